@@ -1,0 +1,4 @@
+Partial Class Contribuciones
+    Inherits System.Windows.Forms.Form
+
+End Class

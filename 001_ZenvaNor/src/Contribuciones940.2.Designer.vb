@@ -1,0 +1,56 @@
+Partial Class Contribuciones940
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ub3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ck6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck7 As System.Windows.Forms.CheckBox
+    Friend WithEvents un08 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un07 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un06 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un05 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un04 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un03 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ck5 As System.Windows.Forms.CheckBox
+    Friend WithEvents un02 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un01 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ck4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents lbNumFed As System.Windows.Forms.Label
+    Friend WithEvents un15 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un14 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un13 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un12 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents un11 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents un10 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ck3 As System.Windows.Forms.CheckBox
+    Friend WithEvents un09 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents mFecPago As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents lbNumConf As System.Windows.Forms.Label
+    Friend WithEvents ck11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck8 As System.Windows.Forms.CheckBox
+    Friend WithEvents un16 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ub12 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ub20 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tbNumPPin As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents lbNumSomN As System.Windows.Forms.Label
+    Friend WithEvents ck9 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents lbFechaSom As System.Windows.Forms.Label
+    Friend WithEvents un21 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un20 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+End Class

@@ -1,0 +1,50 @@
+Partial Class Contribuciones941X
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ck13 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck12 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck11 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck10 As System.Windows.Forms.CheckBox
+    Friend WithEvents mFecImp As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mFecError As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ub2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ck4c As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ck4b As System.Windows.Forms.CheckBox
+    Friend WithEvents tbDet06 As System.Windows.Forms.TextBox
+    Friend WithEvents ck5a As System.Windows.Forms.CheckBox
+    Friend WithEvents tbDet05 As System.Windows.Forms.TextBox
+    Friend WithEvents ck4a As System.Windows.Forms.CheckBox
+    Friend WithEvents tbDet10 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet04 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet09 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet03 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet08 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet02 As System.Windows.Forms.TextBox
+    Friend WithEvents ck3 As System.Windows.Forms.CheckBox
+    Friend WithEvents tbDet07 As System.Windows.Forms.TextBox
+    Friend WithEvents tbDet01 As System.Windows.Forms.TextBox
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck7 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck5d As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbE3 As System.Windows.Forms.RadioButton
+    Friend WithEvents tbNumPtin As System.Windows.Forms.TextBox
+    Friend WithEvents rbE2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbE1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5a As System.Windows.Forms.Label
+    Friend WithEvents ck5c As System.Windows.Forms.CheckBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ck5b As System.Windows.Forms.CheckBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbT4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbT3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbT2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class Contribuciones944
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents un46 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un51 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un45 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un50 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un44 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un49 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un43 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un48 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un42 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un47 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un54 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents un41 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents lbNumFed As System.Windows.Forms.Label
+    Friend WithEvents ck4 As System.Windows.Forms.CheckBox
+    Friend WithEvents un57 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un56 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un55 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents mFechaImp As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ck5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ub6 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub5 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbSometida As System.Windows.Forms.Label
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents lbNumConf As System.Windows.Forms.Label
+    Friend WithEvents lbNumSomN As System.Windows.Forms.Label
+    Friend WithEvents lbNumSom As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents lbImpPla As System.Windows.Forms.Label
+    Friend WithEvents ub9 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LabelEspera7 As System.Windows.Forms.Label
+    Friend WithEvents lbSum2ID As System.Windows.Forms.Label
+    Friend WithEvents lbSum1ID As System.Windows.Forms.Label
+    Friend WithEvents lbSum2 As System.Windows.Forms.Label
+    Friend WithEvents lbSum1 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents LabelEspera6 As System.Windows.Forms.Label
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents ub8 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub7 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LabelEspera5 As System.Windows.Forms.Label
+    Friend WithEvents LabelEspera4 As System.Windows.Forms.Label
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents LabelEspera3 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class Contribuciones944
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class ContribucionesDesInc
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ub1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraButton4 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbT4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbT3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbT2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbT1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents un01 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un07 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un06 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un10 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un02 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents un03 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents un05 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents rbF1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbF2 As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbE3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbE2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbE1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ub4 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tbDuenoRep As System.Windows.Forms.TextBox
+    Friend WithEvents tbPerCont As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tbPerPos As System.Windows.Forms.TextBox
+    Friend WithEvents un04 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents tbNumPtin As System.Windows.Forms.TextBox
+    Friend WithEvents mTelPCont As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mDuenoTel As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbDuenoTit As System.Windows.Forms.TextBox
+    Friend WithEvents mPerPin As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents UltraGroupBox6 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbA4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbA3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbA2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbA1 As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,53 @@
+Partial Class EmpleadosMostrarNom
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents tbCodigoS As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ub3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbExplic As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ub2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cb2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cb1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ub5 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents rb4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb1 As System.Windows.Forms.RadioButton
+    Friend WithEvents mFechaI As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mFechaT As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents UltraGrid2 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ub7 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub6 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ck03 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck08 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck07 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck06 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck05 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck04 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck02 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck01 As System.Windows.Forms.CheckBox
+    Friend WithEvents ub8 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ck09 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class Informes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ReSize1 As LarcomAndYoung.Windows.Forms.ReSize
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbt12 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt08 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt04 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt11 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt07 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt03 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt10 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt06 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt02 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt09 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt05 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbt01 As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents rbc12 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc08 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc04 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc11 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc07 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc03 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc10 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc06 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc02 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc09 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc05 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbc01 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents rbP3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbP1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbP2 As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ub1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ub4 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ub5 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbCodigos As System.Windows.Forms.ListBox
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+End Class
