@@ -10,7 +10,7 @@ Imports System.Security.Cryptography
 ''' send the login token stored on LoginScreen inside the request body.
 ''' </summary>
 Public Module ABS_Manager
-    Private Const ABS_URL As String = "https://backups.example"
+    Private ReadOnly ABS_URL As String = My.Settings.AbsUrl
     ''' <summary>
     ''' Returns the plain token to the caller and stores only its SHA-256 hash in the database. The
     ''' token works only if the current user may restore the company that is open now.

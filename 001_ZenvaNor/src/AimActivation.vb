@@ -324,7 +324,7 @@ Module AimActivation
 
             Using client As New HttpClient()
                 Dim content = New StringContent(json, Encoding.UTF8, "application/json")
-                res = Await client.PostAsync("https://licensing.example/api/validate/securevalidation", content)
+                res = Await client.PostAsync(My.Settings.LicenseServerUrl & "/api/validate/securevalidation", content)
                 body = Await res.Content.ReadAsStringAsync()
 
                 Dim validation As DailyValidationResponse = JsonConvert.DeserializeObject(Of DailyValidationResponse)(body)
@@ -357,7 +357,7 @@ Module AimActivation
 
             Using client As New HttpClient()
                 Dim content = New StringContent(json, Encoding.UTF8, "application/json")
-                res = Await client.PostAsync("https://licensing.example/api/validate/securevalidation", content)
+                res = Await client.PostAsync(My.Settings.LicenseServerUrl & "/api/validate/securevalidation", content)
                 body = Await res.Content.ReadAsStringAsync()
 
                 Dim validation As DailyValidationResponse =

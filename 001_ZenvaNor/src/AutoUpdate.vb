@@ -7,7 +7,7 @@ Public Class AutoUpdate
 
     Public Shared ReadOnly Property PortalTestUrl As String
         Get
-            Return "http://203.0.113.10/NM27/version.txt"
+            Return My.Settings.FileServerUrl & "/NM27/version.txt"
         End Get
     End Property
 
@@ -38,7 +38,7 @@ Public Class AutoUpdate
 
     Public Shared Sub UpdateNow()
         Dim au As New AutoUpdate()
-        Dim remoteBase As String = "http://203.0.113.10/NM27"
+        Dim remoteBase As String = My.Settings.FileServerUrl & "/NM27"
         ' Llama al verificador existente con la ruta por defecto
         au.RunUpdate(remoteBase)
     End Sub

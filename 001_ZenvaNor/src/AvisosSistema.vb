@@ -5,8 +5,8 @@ Imports System.Text
 
 Public Module AvisosSistema
 
-    Private Const UrlControl As String = "http://203.0.113.10/anuncios/NM27/Aviso.txt"
-    Private Const UrlHtml As String = "http://203.0.113.10/anuncios/NM27/Aviso.html"
+    Private ReadOnly UrlControl As String = My.Settings.FileServerUrl & "/anuncios/NM27/Aviso.txt"
+    Private ReadOnly UrlHtml As String = My.Settings.FileServerUrl & "/anuncios/NM27/Aviso.html"
     Private Const ProgramaActual As String = "NM27"
 
     Private ReadOnly ArchivoAvisoOcultado As String =

@@ -22,7 +22,6 @@ Partial Public Class ConfigCkComp
     Private ImageBoxColor As Color = Color.Orange
     Private ImageBorderColor As Color = Color.Black
     Private TextFont As Font = New Font("Arial", 12)
-    Private Property ScrollTimer As Timer = New Timer()
     ''' <summary>
     ''' VB array sizes give the upper index, so each of these four arrays has 139 slots, 0 through
     ''' 138, all Nothing until labels are assigned.

@@ -25,7 +25,7 @@ Partial Public Class Contribuciones940
     Dim tv As Boolean = False
     Dim listaPR As New List(Of String)
     Dim listaOtros As New List(Of String)
-    Dim archivo As String = "C:\Zenvorio\DicRouting.pub"
+    Dim archivo As String = My.Settings.ZenvorioPath("DicRouting.pub")
 
     Public Sub New()
         InitializeComponent()

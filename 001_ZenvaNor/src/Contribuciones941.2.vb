@@ -15,7 +15,7 @@ Partial Public Class Contribuciones941
 
     Public ConnString As String = Database.GetMariaDBConnString
     Dim ec As Boolean = False
-    Dim archivo As String = "C:\Zenvorio\DicRouting.pub"
+    Dim archivo As String = My.Settings.ZenvorioPath("DicRouting.pub")
     Dim HaySospechososAgricolas As Boolean = False
 
 #Region "Initialize"

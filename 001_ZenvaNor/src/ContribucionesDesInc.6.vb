@@ -83,13 +83,13 @@ Partial Public Class ContribucionesDesInc
                         Do While reader.Read
 
                             ESs = Convert.ToString(reader("SegSoc"))
-                            If ESs <> "" Then ESs = QuadaBex.aRight("00" & ESs, 9)
+                            If ESs <> "" Then ESs = AimFunctions.aRight("00" & ESs, 9)
                             ' TTPagos accumulates every employee's total and becomes the
                             ' grand-total row added after the loop.
                             TPagos = reader("TPagos")
                             TTPagos = TTPagos + TPagos
                             Dim newRow As DataRow = dataTable.NewRow
-                            newRow("Seguro Social") = If(ESs <> "", QuadaBex.SSFormatE(ESs), "")
+                            newRow("Seguro Social") = If(ESs <> "", AimFunctions.SSFormatE(ESs), "")
                             newRow("ApellidoPat") = Convert.ToString(reader("ApellidoPat"))
                             newRow("ApellidoMat") = Convert.ToString(reader("ApellidoMat"))
                             newRow("Nombre") = Convert.ToString(reader("Nombre"))

@@ -119,7 +119,7 @@ Partial Public Class ContribucionesPagMen
     ''' </summary>
     Private Sub ClearScreen()
         Dim fac As Control
-        For Each c In Panel1.Controls
+        For Each c As Object In Panel1.Controls
             fac = CType(c, Control)
             If TypeOf fac Is UltraNumericEditor Then c.Value = 0
             If TypeOf fac Is ComboBox Then

@@ -371,12 +371,12 @@ DB17:   With ug3
     End Sub
 
     ''' <summary>
-    ''' An empty address is accepted. A non-empty one that fails QuadaBex.EmailAddressCheck shows
+    ''' An empty address is accepted. A non-empty one that fails AimFunctions.EmailAddressCheck shows
     ''' the WrongEmail dialog and puts focus back on the box.
     ''' </summary>
     Private Sub ValidateForEmail(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles tbEmail.Validating
         If tbEmail.Text = "" Then Exit Sub
-        If Not QuadaBex.EmailAddressCheck(tbEmail.Text) Then
+        If Not AimFunctions.EmailAddressCheck(tbEmail.Text) Then
             MsgId = "WrongEmail" : ErrMsgDialog.ShowDialog()
             tbEmail.Focus()
         End If

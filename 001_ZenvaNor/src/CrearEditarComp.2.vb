@@ -87,9 +87,9 @@ Partial Public Class CrearEditarComp
     ''' throws an exception.
     ''' </summary>
     Private Sub SetActualValuesAsYear()
-        If Not File.Exists("C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo") Then Exit Sub
+        If Not File.Exists(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")) Then Exit Sub
 
-        Dim lines() As String = System.IO.File.ReadAllLines("C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")
+        Dim lines() As String = System.IO.File.ReadAllLines(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"))
         If lines.Length = 0 Then Exit Sub
 
         Dim a As String() = lines(lines.Length - 1).Split("|"c)

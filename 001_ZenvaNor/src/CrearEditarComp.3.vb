@@ -278,7 +278,7 @@ Partial Public Class CrearEditarComp
             End Using
 
             ' ── Crear todas las tablas con el script SQL completo ────────────────
-            Dim tableScript As String = "C:\Zenvorio\Aim.nmbo\AimDefTable\NominasSC_Default_Tables.sql"
+            Dim tableScript As String = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\ZenvaNor.sql")
             ' The whole script runs as a single command. If the file is missing or any statement
             ' fails, the exception reaches the Catch, which drops the new database.
             Dim scriptSql As String = System.IO.File.ReadAllText(tableScript)
@@ -447,7 +447,7 @@ Partial Public Class CrearEditarComp
     ''' inserted for each usable line.
     ''' </summary>
     Private Sub SavePMData()
-        Dim PdirP As String = "C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"
+        Dim PdirP As String = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")
         If Not IO.File.Exists(PdirP) Then Exit Sub
 
         'borrar tabla maximos
@@ -461,12 +461,12 @@ Partial Public Class CrearEditarComp
             If v.Length < 13 Then Continue For
             ' Fields 1 to 12 are placed in the SQL without quotes, so each must be numeric literal
             ' text. Field 0 gets "0101" appended to form PMFecha, so a first field X becomes
-            ' 'X0101'. The caps come from fields 1 to 3 and the rates from fields 4 to 12.
+            ' 'X0101'. The rates come from fields 1 to 9 and the caps from fields 10 to 12.
             sql = "INSERT INTO PMDat (PMFecha,PMPssE,PMPssP,PMPMeE,PMPMeP,PMPIcE,PMPIcP,PDesEst,PDesFed,PMPSch,PMMSSo,PMMDes,PMMInc) " &
                 "VALUES ('" &
                 v(0) & "0101'," &
-                v(4) & "," & v(5) & "," & v(6) & "," & v(7) & "," & v(8) & "," & v(9) & "," & v(10) & "," & v(11) & "," & v(12) & "," & v(1) & "," &
-                v(2) & "," & v(3) & ")"
+                v(1) & "," & v(2) & "," & v(3) & "," & v(4) & "," & v(5) & "," & v(6) & "," & v(7) & "," & v(8) & "," & v(9) & "," & v(10) & "," &
+                v(11) & "," & v(12) & ")"
             ExecuteSQLCmd(sql)
         Next
     End Sub

@@ -63,18 +63,16 @@ Module Database
     ''' and hands it back.
     ''' </summary>
     Public Function GetMariaConStringSecurity() As String
-        ' VerifyCA makes the client check the server certificate against the CA file given by
-        ' SslCa, but it does not match the host name.
-        Dim sslMode As String = "SslMode=VerifyCA"
+        ' Server, port, user, password and TLS mode come from My.Settings (a local server by default).
+        Dim sslMode As String = "SslMode=" & My.Settings.DbSslMode
 
         Dim connPlain() As String = {
-                            "Server=203.0.113.10",
-                            "Port=3307",
+                            "Server=" & My.Settings.DbServer,
+                            "Port=" & My.Settings.DbPort,
                             "Database=mysql",
-                            "User ID=nm27",
-                            "Password=YOUR_DB_PASSWORD",
+                            "User ID=" & My.Settings.DbUser,
+                            "Password=" & My.Settings.DbPassword,
                             sslMode,
-                            "SslCa=C:\Zenvorio\Aim.nmbo\AlraVo\Nóminas Certificado Cert-Perm.pem",
                             "Character Set=utf8mb4",
                             "GuidFormat=None",
                             "Pooling=true",

@@ -18,10 +18,6 @@ Public Module EFile
     ''' with one or the path gets a doubled separator.
     ''' </summary>
     Public ETransDir As String
-    ''' <summary>
-    ''' Written twice as EFIN: in OriginatorGrp and again inside PractitionerPINGrp.
-    ''' </summary>
-    Public appSysOrg As Integer
     Public XMLFile As String
 
     'Creacion de la estructura XML del Fomulario 944

@@ -15,7 +15,7 @@ Partial Public Class EditarTablaVacEnf
         ' nor sets Flage; the Finally block resets it even when loading fails partway.
         Variables.FlagStart = True
 
-        Dim standardPath As String = IO.Path.Combine("C:\Zenvorio\Aim.nmbo\AimDefTable", "AimEstandarVacEnf.nbo")
+        Dim standardPath As String = IO.Path.Combine(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable"), "AimEstandarVacEnf.nbo")
         Dim vac1 As String = ""
         Dim vac2 As String = ""
         Dim vac3 As String = ""

@@ -214,9 +214,9 @@ again:
 
             mailMsg.Body = Msg1
 
-            Dim mailClient As New System.Net.Mail.SmtpClient("email-smtp.us-east-1.amazonaws.com", 587)
+            Dim mailClient As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
 
-            mailClient.EnableSsl = True
+            mailClient.EnableSsl = My.Settings.SmtpSsl
             mailClient.UseDefaultCredentials = False
             mailClient.Credentials = nCredential
 
@@ -264,7 +264,7 @@ again:
         mailMsg.Body = sb.ToString()
 
         ' Configuración
-        Dim mailClient As New System.Net.Mail.SmtpClient("sendblastersmtp.com", 25025)
+        Dim mailClient As New System.Net.Mail.SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
         mailClient.UseDefaultCredentials = False
         mailClient.Credentials = nCredential
 

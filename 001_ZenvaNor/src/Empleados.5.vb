@@ -12,6 +12,7 @@ Partial Public Class Empleados
         CleanScr()
         Dim connection1 = New MySqlConnector.MySqlConnection(Database.GetMariaDBConnString)
         Dim command1 = connection1.CreateCommand
+        Dim tmp, fi As String
         command1.CommandText = "SELECT * FROM Empleados WHERE Codigo=@Codigo"
         ' The employee code is sent as a bound parameter, so it is never spliced into the SQL
         ' text.

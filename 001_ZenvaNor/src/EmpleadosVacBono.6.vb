@@ -16,7 +16,7 @@ Partial Public Class EmpleadosVacBono
         FileName = "Vac." & ExcelExt
         sFile = Udir & "\ExcelBonoVac\"
         If Not Directory.Exists(sFile) Then Directory.CreateDirectory(sFile)
-        sFile = sFile & sNombrePat & "\" & AnoInUse & "\"
+        sFile = sFile & SysDatos.sNombrePat & "\" & AnoInUse & "\"
         Fder = sFile
         If Not Directory.Exists(sFile) Then Directory.CreateDirectory(sFile)
         ' Opening the existing file with an exclusive read-write lock fails when another process
@@ -163,7 +163,7 @@ Partial Public Class EmpleadosVacBono
     ''' </summary>
     Private Sub PrintHeadingVacaciones()
         cux = 350
-        b = sNombrePat
+        b = SysDatos.sNombrePat
         cuy = 28
         Imprimir.PrintAlignCenter2()
         b = "Fecha de este informe: " & Format$(Today, "MM/dd/yyyy")
@@ -273,7 +273,7 @@ Partial Public Class EmpleadosVacBono
     ''' </summary>
     Private Sub PrintHeadingBono()
         cux = 350
-        b = sNombrePat
+        b = SysDatos.sNombrePat
         cuy = 28
         Imprimir.PrintAlignCenter2()
         b = "Fecha de este informe: " & Format$(Today, "MM/dd/yyyy")

@@ -310,7 +310,7 @@ Public Module FilesDef
 
                 Catch ex As Exception
                     'if failed because of newer Data file. do this:
-                    Udir = "C:\Documents\ZenneTec"
+                    Udir = My.Settings.ZenvorioPath("..\Documents\ZenneTec")
                     Compdata = New CompDat
 
                     Compdata.cUDir = Udir
@@ -318,7 +318,7 @@ Public Module FilesDef
                 End Try
             End Using
         Else
-            Udir = "C:\Documents\ZenneTec"
+            Udir = My.Settings.ZenvorioPath("..\Documents\ZenneTec")
             If Directory.Exists(Udir) = False Then
                 Directory.CreateDirectory(Udir)
             End If

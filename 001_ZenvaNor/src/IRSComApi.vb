@@ -12,7 +12,7 @@ Public Class IRSComApi
     ''' Both endpoints build their RestClient from this one root, so they always talk to the same
     ''' server.
     ''' </summary>
-    Private Const BaseUrl As String = "https://203.0.113.10:5012"
+    Private ReadOnly BaseUrl As String = My.Settings.IrsApiUrl
     ''' <summary>
     ''' Set once in the constructor. It is sent in the send body and as the query parameter of every
     ''' acknowledgement poll, so both calls target the same environment.

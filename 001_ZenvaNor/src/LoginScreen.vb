@@ -452,7 +452,7 @@ Public Class LoginScreen
     ''' </summary>
     Private Sub ub03_Click(sender As Object, e As EventArgs) Handles ub03.Click
 
-        Dim _filePath As String = "C:\Zenvorio\Aim.nmbo\InfoX\UserYPwd_Nominas\UserPwd_Nominas.txt"
+        Dim _filePath As String = My.Settings.ZenvorioPath("Aim.nmbo\InfoX\UserYPwd_Nominas\UserPwd_Nominas.txt")
 
         If Not File.Exists(_filePath) Then
             RenvoDor.Show("No existe el archivo de credenciales DEBUG.", MsgBoxStyle.Exclamation, "Atención")

@@ -102,7 +102,7 @@ Public Class MainScreen
         lb04.Text = ""
         lb06.Text = ""
         lb07.Text = ""
-        lb08.Text = UsuarioActual
+        lb08.Text = LoginScreen.UsuarioActual
 
         MdiMain.ToolStripComents.Text = ""
 
@@ -139,7 +139,7 @@ Public Class MainScreen
         ' Shown beside the "Nombre Interno DB" caption.
         lb07.Text = UCom
 
-        lb08.Text = UsuarioActual
+        lb08.Text = LoginScreen.UsuarioActual
 
 
         MdiMain.ToolStripComents.Text = My.Application.Info.ProductName
@@ -269,7 +269,7 @@ Public Class MainScreen
         Try
             ' The query is scoped by the current user, tenant and company in use. The returned
             ' table must contain the display_name and db_name columns read below.
-            Dim dt As DataTable = MRU_Manager.ObtenerCompaniasRecientes(UsuarioActual, TenantActual, CompanyInUse)
+            Dim dt As DataTable = MRU_Manager.ObtenerCompaniasRecientes(LoginScreen.UsuarioActual, LoginScreen.TenantActual, CompanyInUse)
 
             ' For example, 20 entries fill all 15 rows, while 3 entries fill rows 0 to 2 and leave
             ' 12 blank. Zero entries skip the loop.

@@ -75,7 +75,7 @@ Partial Public Class MdiMain
             Exit Sub
         End If
 
-        c = FormatDateTime(Today, DateFormat.ShortDate)
+        c = FormatDateTime(Today, Microsoft.VisualBasic.DateFormat.ShortDate)
         FechaCorrec(c, 0)
         ' Relies on c being a ten-character day/month/year string after FechaCorrec, so characters
         ' 7 to 10 are the year.

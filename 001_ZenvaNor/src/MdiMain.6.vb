@@ -55,7 +55,7 @@ Partial Public Class MdiMain
             If File.Exists(RPCZip) Then File.Delete(RPCZip)
 
             Using wc = New WebClient()
-                wc.DownloadFile("https://descargas.example/DownloadDir/RPC.zip",
+                wc.DownloadFile(My.Settings.FileServerUrl & "/DownloadDir/RPC.zip",
                                 RPCZip)
             End Using
 

@@ -28,11 +28,11 @@ Partial Public Class MdiMain
             Using client As New HttpClient()
                 client.Timeout = TimeSpan.FromSeconds(5)
 
-                Using request As New HttpRequestMessage(HttpMethod.Get, "https://updates.example/Patches/Aim_Maximos_File.nbo")
+                Using request As New HttpRequestMessage(HttpMethod.Get, My.Settings.FileServerUrl & "/Patches/Aim_Maximos_File.nbo")
 
                     ' If file already exists add IF-MODIFIED-SINCE to the http header
-                    If File.Exists("C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo") Then
-                        request.Headers.IfModifiedSince = File.GetLastWriteTimeUtc("C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")
+                    If File.Exists(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")) Then
+                        request.Headers.IfModifiedSince = File.GetLastWriteTimeUtc(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"))
                     End If
 
                     ' ResponseHeadersRead returns as soon as the headers arrive, so a 304 or an
@@ -55,12 +55,12 @@ Partial Public Class MdiMain
                         Dim fileBytes() As Byte = Await response.Content.ReadAsByteArrayAsync()
                         ' Replaces the whole file. If the server sends no Last-Modified, the file
                         ' keeps the time of this write as its date.
-                        File.WriteAllBytes("C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo", fileBytes)
+                        File.WriteAllBytes(My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"), fileBytes)
 
                         ' Set local file last modified date to match server
                         If response.Content.Headers.LastModified.HasValue Then
                             File.SetLastWriteTimeUtc(
-                            "C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo",
+                            My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"),
                             response.Content.Headers.LastModified.Value.UtcDateTime)
                         End If
 

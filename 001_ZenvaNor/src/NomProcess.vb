@@ -1370,9 +1370,9 @@ Module NomProcess
 
                 ' On port 587 with EnableSsl set, SmtpClient upgrades the connection with STARTTLS
                 ' before it authenticates with the credentials above.
-                Using smtp As New SmtpClient("email-smtp.us-east-1.amazonaws.com", 587)
+                Using smtp As New SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
                     smtp.UseDefaultCredentials = False
-                    smtp.EnableSsl = True
+                    smtp.EnableSsl = My.Settings.SmtpSsl
                     smtp.Credentials = smtpUser
                     smtp.Send(mail)
                 End Using
@@ -1695,13 +1695,13 @@ Module NomProcess
     ''' warning appears unless it was silenced.
     ''' </summary>
     Public Sub VerifyTimeForWarning()
-        FileForWarning = "C:\Zenvorio\Aim.nmbo\AimPFiles\Imp84x.dll"
+        FileForWarning = My.Settings.ZenvorioPath("Aim.nmbo\AimPFiles\Imp84x.dll")
         'Check if file is there, if not create it
         If Not File.Exists(FileForWarning) Then
             'Save it here as new
             Try
                 Dim file = New FileStream(FileForWarning, FileMode.Create)
-                Dim writer = New Xml.Serialization.XmlSerializer(FilesDef.TimeVr.[GetType]())
+                Dim writer = New System.Xml.Serialization.XmlSerializer(FilesDef.TimeVr.[GetType]())
                 writer.Serialize(file, FilesDef.TimeVr)
                 file.Close()
             Catch ex As Exception
@@ -1721,7 +1721,7 @@ Module NomProcess
             TimeVr.Date1 = c
             Try
                 Dim file = New FileStream(FileForWarning, FileMode.Create)
-                Dim writer = New Xml.Serialization.XmlSerializer(FilesDef.TimeVr.[GetType]())
+                Dim writer = New System.Xml.Serialization.XmlSerializer(FilesDef.TimeVr.[GetType]())
                 writer.Serialize(file, FilesDef.TimeVr)
                 file.Close()
             Catch ex As Exception
@@ -1787,7 +1787,7 @@ Module NomProcess
         Try
             If Trim(UCom) = "" Then Exit Sub
 
-            Dim sFilePath As String = "C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"
+            Dim sFilePath As String = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")
             If Not System.IO.File.Exists(sFilePath) Then Exit Sub
 
             Dim sFileContent As String = System.IO.File.ReadAllText(sFilePath)
@@ -1984,7 +1984,7 @@ Module NomProcess
                     End Using
                 End Using
             End Using
-            Dim path As String = "C:\Zenvorio\Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo"
+            Dim path As String = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\Aim_Maximos_File.nbo")
             If Not File.Exists(path) Then
                 RestaurarPMDatDesdeInternet = Nothing
                 Exit Function

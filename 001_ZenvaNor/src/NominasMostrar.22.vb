@@ -9,6 +9,16 @@ Imports Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 Partial Public Class NominasMostrar
     Inherits System.Windows.Forms.Form
 
+    ' The report lines here are written to tux; Imprimir prints b, so tux is b.
+    Private Property tux As Object
+        Get
+            Return b
+        End Get
+        Set(value As Object)
+            b = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' Finds the first row whose "Código Empleado" cell equals cog, ignoring case, and makes it the
     ''' active, selected and focused row. Convert.ToString turns a DBNull cell into an empty string,

@@ -25,8 +25,8 @@ Partial Public Class NominasMostrar
 
             ' valCal7 and valCal8 (bonus and tips) are zeroed here, while valCal1 to valCal6 are
             ' zeroed only after a successful load.
-            vValCal7 = 0
-            vValCal8 = 0
+            valCal7 = 0
+            valCal8 = 0
             'Llenado del gridMain
             'inicio de lectura
             Dim MyConnection As MySqlConnection

@@ -259,7 +259,7 @@ Public Class OrdenarComp
         OrdenIncluyeBackup = False
 
         Try
-            Dim urlToken As String = "https://servicio.example/api/NominasCheckout/CrearSesion"
+            Dim urlToken As String = My.Settings.CheckoutUrl & "/api/NominasCheckout/CrearSesion"
             Dim bodyToken As String = "{""TokenLogin"":""" & tokenLogin & """}"
 
             Using clientToken As New HttpClient()
@@ -287,7 +287,7 @@ Public Class OrdenarComp
                 Throw New Exception("No se pudo iniciar la compra.")
             End If
 
-            Dim url As String = "https://servicio.example/api/NominasCheckout/CrearOrden"
+            Dim url As String = My.Settings.CheckoutUrl & "/api/NominasCheckout/CrearOrden"
             ' Built by concatenation; every value is an Integer, a fixed plan code or a hex token,
             ' so none needs escaping.
             Dim body As String = "{""TokenCompra"":""" & TokenSesionCompra & """,""Companias"":" & cantidadCompanias & ",""Usuarios"":" & cantidadUsuarios & ",""PlanBackup"":""" & planBackup & """}"
@@ -357,7 +357,7 @@ Public Class OrdenarComp
         ConsultandoEstado = True
 
         Try
-            Dim url As String = "https://servicio.example/api/NominasCheckout/ConsultarEstadoOrden"
+            Dim url As String = My.Settings.CheckoutUrl & "/api/NominasCheckout/ConsultarEstadoOrden"
             Dim body As String = "{""TokenSeguimiento"":""" & TokenSeguimiento & """,""OrdenId"":" & OrdenIdSeguimiento & "}"
 
             Using client As New HttpClient()

@@ -305,7 +305,7 @@ Partial Module PrintForms
                 End If
 
                 'sumisión: pagina 1
-                If Val(Left(frm.lbNumSom.Text, 5)) > 0 Then
+                If Val(Strings.Left(frm.lbNumSom.Text, 5)) > 0 Then
                     ' The submission banner is written only when the first five characters of
                     ' lbNumSom give a positive Val. "12345678" gives 12345. Text that starts with
                     ' a letter gives 0, so no banner is printed.
@@ -600,7 +600,7 @@ Partial Module PrintForms
                 End If
 
                 'sumisión: pagina 2
-                If Val(Left(frm.lbNumSom.Text, 5)) > 0 Then
+                If Val(Strings.Left(frm.lbNumSom.Text, 5)) > 0 Then
                     ' The page-1 banner is repeated here because CurrentPageNo is now 2. It uses
                     ' the same positions and the same Val test.
                     .PrintWater()

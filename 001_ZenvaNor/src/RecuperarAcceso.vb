@@ -134,7 +134,7 @@ Public Class RecuperarAcceso
 
                 Using content As New StringContent(jsonPayload, System.Text.Encoding.UTF8, "application/json")
 
-                    Using response As HttpResponseMessage = Await httpClient.PostAsync("https://portal.example/api/nominas/recovery/confirm", content)
+                    Using response As HttpResponseMessage = Await httpClient.PostAsync(My.Settings.PortalUrl & "/api/nominas/recovery/confirm", content)
 
                         ' The raw response body becomes the exception message, which the Catch
                         ' block shows after its prefix.
@@ -194,7 +194,7 @@ Public Class RecuperarAcceso
 
                 Using content As New StringContent(jsonPayload, System.Text.Encoding.UTF8, "application/json")
 
-                    Using response As HttpResponseMessage = Await httpClient.PostAsync("https://portal.example/api/nominas/recovery/request", content)
+                    Using response As HttpResponseMessage = Await httpClient.PostAsync(My.Settings.PortalUrl & "/api/nominas/recovery/request", content)
 
                         ' A 429 body is parsed as JSON and its "message" field is shown. If the
                         ' body is not valid JSON, Parse throws and the Catch block reports it;

@@ -113,7 +113,7 @@ Public Class ReiniciacionArchivos
         If Not AsegurarArchivoPMDatLocal() Then Exit Sub
 
         sql = "DELETE FROM PMDat" : ExecuteSQLCmd(sql)
-        Dim lines() As String = IO.File.ReadAllLines("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")
+        Dim lines() As String = IO.File.ReadAllLines(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo"))
         For Each line In lines
             If Trim(line) = "" Then
                 Continue For
@@ -156,23 +156,23 @@ Public Class ReiniciacionArchivos
 
     Private Function AsegurarArchivoPMDatLocal() As Boolean
         ' A file that already exists with nonzero length is reused without downloading.
-        If IO.File.Exists("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo") AndAlso New IO.FileInfo("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo").Length > 0 Then Return True
+        If IO.File.Exists(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")) AndAlso New IO.FileInfo(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")).Length > 0 Then Return True
 
         Try
-            Dim dir As String = IO.Path.GetDirectoryName("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")
+            Dim dir As String = IO.Path.GetDirectoryName(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo"))
             If Not IO.Directory.Exists(dir) Then IO.Directory.CreateDirectory(dir)
 
             ' The download blocks the calling thread for at most ten seconds; a timeout, network
             ' error or write error lands in the Catch and returns False.
             Using client As New Net.Http.HttpClient()
                 client.Timeout = TimeSpan.FromSeconds(10)
-                Dim bytes As Byte() = client.GetByteArrayAsync("https://updates.example/Patches/Maximos_File.nbo").GetAwaiter().GetResult()
+                Dim bytes As Byte() = client.GetByteArrayAsync(My.Settings.FileServerUrl & "/Patches/Maximos_File.nbo").GetAwaiter().GetResult()
                 If bytes Is Nothing OrElse bytes.Length = 0 Then Return False
-                IO.File.WriteAllBytes("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo", bytes)
+                IO.File.WriteAllBytes(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo"), bytes)
             End Using
 
             ' Re-checks the file on disk, so an empty write counts as failure.
-            Return IO.File.Exists("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo") AndAlso New IO.FileInfo("C:\Zenvorio\Aim.nmbo\AlraVo\Aim_Maximos_File.nbo").Length > 0
+            Return IO.File.Exists(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")) AndAlso New IO.FileInfo(My.Settings.ZenvorioPath("Aim.nmbo\AlraVo\Aim_Maximos_File.nbo")).Length > 0
         Catch
             Return False
         End Try

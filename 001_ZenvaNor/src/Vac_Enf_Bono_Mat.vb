@@ -512,7 +512,7 @@ Module Vac_Enf_Bono_Mat
 
         ' The file location is fixed; if the file is missing, an exception stops the whole
         ' calculation.
-        Dim Archivo As String = "C:\Zenvorio\Aim.nmbo\AimDefTable\AimEstandarVacEnf.nbo"
+        Dim Archivo As String = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable\AimEstandarVacEnf.nbo")
         If Not File.Exists(Archivo) Then
             Throw New Exception("No se encontró el archivo estándar de Vacaciones y Enfermedad:" & vbCrLf & Archivo)
         End If

@@ -148,7 +148,7 @@ Public Class ValraNoActivateOnline
             Dim jsonData = JsonConvert.SerializeObject(activationRequest)
             Using httpClient As New HttpClient()
                 Dim content = New StringContent(jsonData, Encoding.UTF8, "application/json")
-                Dim response = Await httpClient.PostAsync("https://licenses.example/api/validate/secureactivationstatus", content)
+                Dim response = Await httpClient.PostAsync(My.Settings.LicenseServerUrl & "/api/validate/secureactivationstatus", content)
                 Dim responseContent = Await response.Content.ReadAsStringAsync()
                 Dim apiResult = JsonConvert.DeserializeObject(Of SecureStatusResponse)(responseContent)
                 If apiResult Is Nothing Then
@@ -186,7 +186,7 @@ Public Class ValraNoActivateOnline
             End Using
             Using httpClient As New HttpClient()
                 Dim content = New StringContent(jsonData, Encoding.UTF8, "application/json")
-                Dim response = Await httpClient.PostAsync("https://licenses.example/api/validate/secureactivate", content)
+                Dim response = Await httpClient.PostAsync(My.Settings.LicenseServerUrl & "/api/validate/secureactivate", content)
                 Dim responseContent = Await response.Content.ReadAsStringAsync()
                 Dim apiResult = JsonConvert.DeserializeObject(Of SecureActivateResponse)(responseContent)
                 If apiResult Is Nothing Then
@@ -201,7 +201,7 @@ Public Class ValraNoActivateOnline
                     ' Demo mode is switched off, and the warning file, if present, is removed
                     ' before the restart.
                     Variables.Demo = "No"
-                    Variables.FileForWarning = "C:\Zenvorio\Aim.nmbo\AimPFiles\Imp84x.dll"
+                    Variables.FileForWarning = My.Settings.ZenvorioPath("Aim.nmbo\AimPFiles\Imp84x.dll")
                     If IO.File.Exists(Variables.FileForWarning) Then IO.File.Delete(Variables.FileForWarning)
                     MessageBox.Show("Activación Completada. El programa se reiniciará.", "Activación", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     ' The restart flag is set before Application.Exit so it is already true when

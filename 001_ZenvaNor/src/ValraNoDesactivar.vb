@@ -49,7 +49,7 @@ Public Class ValraNoDesactivar
             ' Create StringContent with JSON data
             Dim content As New StringContent(jsonString, Encoding.UTF8, "application/json")
             ' Send the POST request asynchronously
-            Dim response As HttpResponseMessage = Await client.PostAsync("https://licensing.example/api/deactivate", content)
+            Dim response As HttpResponseMessage = Await client.PostAsync(My.Settings.LicenseServerUrl & "/api/deactivate", content)
             Dim resultado As String = Await response.Content.ReadAsStringAsync
             ' The reply text alone decides this, whatever the HTTP status. Any other reply is
             ' shown as-is and the file is kept.

@@ -12,7 +12,7 @@ Public Class ConvertScr
     ''' ExecuteSqlScript, the vacation and sick-leave standard file read by LoadStandardVacEnf, and
     ''' the yearly rates file read by SetLatestPMDat.
     ''' </summary>
-    Dim AppDir = "C:\Zenvorio\Aim.nmbo\AimDefTable"
+    Dim AppDir = My.Settings.ZenvorioPath("Aim.nmbo\AimDefTable")
     ''' <summary>
     ''' Pipe-delimited rates file. SetLatestPMDat uses only its last five lines, and each must have
     ''' exactly 13 fields.

@@ -42,13 +42,12 @@ Public Module DatabaseCu
 	''' replace that part.
 	''' </summary>
 	Public Function GetMariaConStringSecurity() As String
-		' VerifyFull makes the driver check the server certificate against the SslCa file and the
-		' host name, so the connection fails if that file can't be read.
-		Dim ssl = "SslMode=VerifyFull"
+		' Server, port, user, password and TLS mode come from My.Settings (a local server by default).
+		Dim ssl = "SslMode=" & My.Settings.DbSslMode
 		' Pooling is on, so the Close and Dispose calls in this module return connections to the
 		' pool rather than ending them.
-		Return String.Join(";", New String() {"Server=203.0.113.10", "Port=3307", "Database=mysql", "User ID=<db-user>", "Password=<db-password>",
-												ssl, "SslCa=C:\Zenvorio\Aim.nmbo\AimDefTable\Nóminas Certificado Cert-Perm.pem",
+		Return String.Join(";", New String() {"Server=" & My.Settings.DbServer, "Port=" & My.Settings.DbPort, "Database=mysql", "User ID=" & My.Settings.DbUser, "Password=" & My.Settings.DbPassword,
+												ssl,
 												"Character Set=utf8mb4", "GuidFormat=None", "Pooling=true", "MaximumPoolSize=50",
 												"ConnectionTimeout=20", "DefaultCommandTimeout=60", "ConnectionReset=false",
 												"AllowUserVariables=true"

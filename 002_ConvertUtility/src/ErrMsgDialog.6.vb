@@ -351,7 +351,7 @@ Partial Public Class ErrMsgDialog
         Me.Dispose()
     End Sub
 
-    Private Sub bt4_Click(sender As System.Object, e As System.EventArgs) Handles bt4.Click
+    Private Sub bt4_Click(sender As System.Object, e As System.EventArgs) Handles ReleaseButton.Click
         answer = 4
         Me.Dispose()
     End Sub
@@ -397,13 +397,13 @@ Partial Public Class ErrMsgDialog
     ''' whatever the box now shows, so a later click never clears it. The company data is saved at
     ''' once through CompdataXmlSaveNormal.
     ''' </summary>
-    Private Sub ck1_Click(sender As Object, e As EventArgs) Handles ck1.Click
+    Private Sub ck1_Click(sender As Object, e As EventArgs) Handles SkipTodayCheckBox.Click
         If valx = 110 Then
-            FileDefinition.Compdata.MostScrVerLim = True
-            FileDefinition.CompdataXmlSaveNormal()
+            Compdata.MostScrVerLim = True
+            CompdataXmlSaveNormal()
         ElseIf valx = 122 Then
-            FileDefinition.Compdata.MostNoMasHoy = True
-            FileDefinition.CompdataXmlSaveNormal()
+            Compdata.MostNoMasHoy = True
+            CompdataXmlSaveNormal()
         End If
     End Sub
 

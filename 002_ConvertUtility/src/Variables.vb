@@ -1,4 +1,4 @@
-Module Variables
+Partial Module Variables
     Public licActual As String
     ''' <summary>
     ''' A custom .NET numeric format in which every # is an optional digit, so no zeros are
@@ -72,11 +72,11 @@ Module Variables
     Public UseForm As String
     Public CodigoEnUso As String
     ''' <summary>
-    ''' In VB.NET a single As clause types every name in the list, so all seven of these are
+    ''' In VB.NET a single As clause types every name in the list, so b1 to Fech2 (not b) are all
     ''' String, not just Fech2. The same rule applies to the other multi-name lines below, such
-    ''' as the valor and CutValue groups.
+    ''' as the valor and cu0 to cu16 groups.
     ''' </summary>
-    Public ScratchText, ScratchText2, InputBuffer, ContextText, FormatText, Fech1, Fech2 As String
+    Public b As Object, b1, ib, c, f, Fech1, Fech2 As String
     Public MsgId As String
     Public usepage As String
     Public Revision As String = My.Application.Info.Version.ToString()
@@ -84,10 +84,10 @@ Module Variables
     Public CurValue As String
     Public Udir As String
     Public PatchDir As String = String.Empty
-    Public UserCommand As String
+    Public UCom As String
     Public NewDir As String
     Public UltBackDir, Word As String
-    Public ReturnValue As String
+    Public rv As String
     Public OtraVar As String
     Public FormToPrint As String
     Public FontUse As String
@@ -103,7 +103,7 @@ Module Variables
     ''' A Byte holds 0 to 255. Under VB.NET's default integer overflow checks, assigning a
     ''' larger or negative Integer throws OverflowException instead of wrapping.
     ''' </summary>
-    Public ValidationFlag As Byte = 0
+    Public tr As Byte = 0
     ''' <summary>
     ''' An upper bound of 2 gives three Booleans, at indices 0, 1 and 2, all False at start.
     ''' </summary>
@@ -140,7 +140,7 @@ Module Variables
     Public IDNumber As String 'Si hay que pedir el Id
     Public PreCompanyInUse As String = ""
     ''' <summary>
-    ''' TotTmp, Nbre, ValueRow and BalanceList are unsized arrays. They stay Nothing until
+    ''' TotTmp, Nbre, ValueRow and TotBal are unsized arrays. They stay Nothing until
     ''' assigned, so check for Nothing before indexing them.
     ''' </summary>
     Public TotTmp() As String
@@ -157,12 +157,12 @@ Module Variables
     ''' </summary>
     Public OverlayLeft, OverlayTop, OverlayWidth, OverlayHeight, Index9 As Integer
     Public FieldBuffer As String
-    Public MargT, MargL, MargR, MargB, CutY, CutX, CutY1, CutY3, TotalPages As Integer
+    Public MargT, MargL, MargR, MargB, cuy, cux, cy1, CutY3, TotalPages As Integer
     ''' <summary>
-    ''' CutValue0 through CutValue16 are seventeen Integer fields, numbered from 0 rather than
+    ''' cu0 through cu16 are seventeen Integer fields, numbered from 0 rather than
     ''' 1.
     ''' </summary>
-    Public CutValue0, CutValue1, CutValue2, CutValue3, CutValue4, CutValue5, CutValue6, CutValue7, CutValue8, CutValue9, CutValue10, CutValue11, CutValue12, CutValue13, CutValue14, CutValue15, CutValue16 As Integer
+    Public cu0, cu1, cu2, cu3, cu4, cu5, cu6, cu7, cu8, cu9, cu10, cu11, cu12, cu13, cu14, cu15, cu16 As Integer
     Public MaxTotal, MinimumIndex, PitchUse, CutZ, CutB, CutC As Integer
     Public SNumSer As String
     Public FechaPorc As String
@@ -227,15 +227,15 @@ Module Variables
     ''' Decimal works in base 10, so currency sums such as 0.10 + 0.20 come out exactly 0.30,
     ''' which Double does not guarantee.
     ''' </summary>
-    Public Amount As Decimal
+    Public Amt As Decimal
     Public TranAct As Integer
     Public TranNow As Integer
     Public SiWpd As Boolean
     Public answer As Integer
     ''' <summary>
-    ''' PaperType through FlagRow941 are Byte fields limited to 0 to 255, all 0 at start.
+    ''' PTy through FlagRow941 are Byte fields limited to 0 to 255, all 0 at start.
     ''' </summary>
-    Public PaperType As Byte
+    Public PTy As Byte
     Public PrintImage As Byte
     Public TransferFlag As Boolean
     Public flagg As Byte
@@ -243,12 +243,12 @@ Module Variables
     Public FileEnabled As Byte
     Public FlagRow941 As Byte
     '#########################DECLARACIONES PARA EL LIQUIDADOR#####################
-    Public Coefficient1 As Decimal
-    Public Coefficient2 As Decimal
-    Public Coefficient3 As Decimal
-    Public Coefficient4 As Decimal
-    Public Coefficient5 As Decimal
-    Public Coefficient6 As Decimal
+    Public c1 As Decimal
+    Public c2 As Decimal
+    Public c3 As Decimal
+    Public c4 As Decimal
+    Public c5 As Decimal
+    Public c6 As Decimal
     Public Max As Decimal
 
     ''' <summary>
@@ -286,7 +286,7 @@ Module Variables
 
     Public MaxO As Decimal
 
-    Public BalanceList() As String
+    Public TotBal() As String
     '#######################DECLARACIONES PARA REPORTES ANUALES###########
 
     Public SocialSecurityEmployeeRate As Decimal           ' %SSo Empl
@@ -344,7 +344,7 @@ Module Variables
     Public TotalNonQuotaPlan As Decimal           ' Total Plan.No Cal-T
     Public TotalNonTaxablePayment1 As Decimal           ' Total Pago No Trib1
     Public TotalNonTaxablePayment2 As Decimal           ' Total Pago No Trib2
-    Public TotalNonTaxablePaymentTri As Decimal           ' Total Pago No Tripl
+    Public TPagNoTri As Decimal           ' Total Pago No Tripl
     Public TNetoNom As Decimal           ' Total Neto Nomina
     Public TNeto As Decimal           ' Total Neto
     Public TotalIncapacityS As Decimal           ' Total Suj a INCenti
@@ -403,16 +403,16 @@ Module Variables
     Public TTAdici3 As Decimal           ' Total Adicional #3
     Public TTAdici4 As Decimal           ' Total Adicional #4
     Public TTAdici5 As Decimal           ' Total Adicional #5
-    Public GrandTotalFixedDeduction1 As Decimal           ' Total Ded.Fija #1
-    Public GrandTotalFixedDeduction2 As Decimal           ' Total Ded.Fija #2
-    Public GrandTotalFixedDeduction3 As Decimal           ' Total Ded.Fija #3
-    Public GrandTotalRetirementFund As Decimal           ' Total Fondo Retiro
-    Public GrandTotalQuotaPlan1 As Decimal           ' Total Deduc.Pla.Caf.
-    Public GrandTotalQuotaPlan2 As Decimal           ' Total Deduc.Pla.Caf.
-    Public GrandTotalNonQuotaPlan As Decimal           ' Total Plan.No Cal-T
-    Public GrandTotalNonTaxablePayment1 As Decimal           ' Total Pago No Trib1
-    Public GrandTotalNonTaxablePayment2 As Decimal           ' Total Pago No Trib2
-    Public GrandTotalNonTaxablePaymentTri As Decimal           ' Total Pago No Tripl
+    Public TTDedFi1 As Decimal           ' Total Ded.Fija #1
+    Public TTDedFi2 As Decimal           ' Total Ded.Fija #2
+    Public TTDedFi3 As Decimal           ' Total Ded.Fija #3
+    Public TTFonReT As Decimal           ' Total Fondo Retiro
+    Public TTDPlaC1 As Decimal           ' Total Deduc.Pla.Caf.
+    Public TTDPlaC2 As Decimal           ' Total Deduc.Pla.Caf.
+    Public TTPlNoCT As Decimal           ' Total Plan.No Cal-T
+    Public TTPagNoT1 As Decimal           ' Total Pago No Trib1
+    Public TTPagNoT2 As Decimal           ' Total Pago No Trib2
+    Public TTPagNoTri As Decimal           ' Total Pago No Tripl
     Public TTNetoNom As Decimal           ' Total Neto Nomina
     Public TTNeto As Decimal           ' Total Neto
     Public GrandTotalIncapacityS As Decimal           ' Total Suj a INChala
@@ -460,7 +460,7 @@ Module Variables
     ''' to a number would drop leading zeros.
     ''' </summary>
     Public EmployeeSocialSecurityNumber As String
-    Public EmployeeMaritalStatus As String
+    Public eEstCiv As String
     ''' <summary>
     ''' A Byte, so the count cannot exceed 255 or go below 0 without an OverflowException.
     ''' </summary>
@@ -530,7 +530,7 @@ Module Variables
     Public EmployeeAge16To26 As Byte
     Public eCusCompa As Byte
     Public eEmpVeter As Byte
-    Public EmployeeMssrrStatus As Byte
+    Public eEmpMssrr As Byte
     Public eRetenSch As Byte
     '########################## Formulas para Calculos para Vacaciones y Enfermedad ################
     Public EmployeeVacationFormula1 As String
@@ -575,13 +575,13 @@ Module Variables
 
     ' Porcentajes y Montos Maximos a ser usados durante el proceso de nomina
     ' y reportes
-    Public SocialSecurityEmployeeCap As Decimal
-    Public SocialSecurityPatronalCap As Decimal
-    Public MedicalEmployeeCap As Decimal
-    Public MedicalPatronalCap As Decimal
+    Public pSSoEmp As Decimal
+    Public pSSoPat As Decimal
+    Public pMedEmp As Decimal
+    Public pMedPat As Decimal
     Public pIncEmp As Decimal
     Public pIncPat As Decimal
-    Public SchoolEmployeeCap As Decimal
+    Public pSchEmp As Decimal
     Public SchoolPatronalCap As Decimal
     Public DisabilityStateCap As Decimal
     Public DisabilityFederalCap As Decimal
@@ -612,6 +612,55 @@ Module Variables
     Public NominasAgricolasSospechosas As New List(Of String)
     Public ErrorMessageTxt As String = ""
 
+    ' Names part 2's own code reads for the same values
+    Public Property ScratchText As String
+        Get
+            Return b
+        End Get
+        Set(value As String)
+            b = value
+        End Set
+    End Property
+    Public Property InputBuffer As String
+        Get
+            Return ib
+        End Get
+        Set(value As String)
+            ib = value
+        End Set
+    End Property
+    Public Property ContextText As String
+        Get
+            Return c
+        End Get
+        Set(value As String)
+            c = value
+        End Set
+    End Property
+    Public Property FormatText As String
+        Get
+            Return f
+        End Get
+        Set(value As String)
+            f = value
+        End Set
+    End Property
+    Public Property UserCommand As String
+        Get
+            Return UCom
+        End Get
+        Set(value As String)
+            UCom = value
+        End Set
+    End Property
+    Public Property Amount As Decimal
+        Get
+            Return Amt
+        End Get
+        Set(value As Decimal)
+            Amt = value
+        End Set
+    End Property
 
     Public Sub ValraNoActivateOnline()
     End Sub

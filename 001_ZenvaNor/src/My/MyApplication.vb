@@ -58,7 +58,7 @@ Partial Class MyApplication
     ''' <returns>Returns True if a blocking update was handled; otherwise, False.</returns>
     Public Function CheckForUpdates(Optional duringSession As Boolean = False) As Boolean
         ' Base path for all updates
-        Const BASE_UPDATE_URL As String = "http://203.0.113.10/NM27/"
+        Dim BASE_UPDATE_URL As String = My.Settings.FileServerUrl & "/NM27/"
 
         ' Reset flags for the new check
         UpdateCheckPending = False
