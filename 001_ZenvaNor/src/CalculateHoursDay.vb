@@ -1510,7 +1510,7 @@ Public Class CalculateHoursDay
       ' The path is wrapped in quotes so a folder with spaces reaches the viewer as one argument.
       Dim Pr As New ProcessStartInfo(AppDir & "SumatraPDF.exe", Chr(34) & NomRep & Chr(34))
       Pr.UseShellExecute = True
-      Process.Start(Pr)
+      If File.Exists(AppDir & "SumatraPDF.exe") Then Process.Start(Pr)
 
    End Sub
 

@@ -434,7 +434,7 @@ Public Module FilesDef
 
     Public Sub UnzipFile(ByVal sDir As String, ByVal sFile As String)
         Dim zbackup As New ZipFile(sDir)
-        Dim ubackup As String = AppDir & "AimPr"
+        Dim ubackup As String = AppDir & If(sDir.Contains("CalmeNex"), "VelvaRa", "AimPr")
         If Not File.Exists(sDir) Then
             MsgId = "ZipFaltaArchivoForma"
             ErrMsgDialog.ShowDialog()

@@ -1050,7 +1050,7 @@ Module NomProcess
     ''' FechaEnUso, then a row count decides between inserting a new row (SaveNew) and adding onto
     ''' the existing one (SaveOld). rv must already hold the totals type.
     ''' </summary>
-    Private Sub SavePagoATotales()
+    Friend Sub SavePagoATotales()
         Dim MyConnection As MySqlConnection
         Dim MyCommand As MySqlCommand
         Dim rd As MySqlDataReader
