@@ -3518,7 +3518,7 @@ Partial Class Contribuciones941
         Me.ub8.Name = "ub8"
         Me.ub8.Size = New System.Drawing.Size(130, 28)
         Me.ub8.TabIndex = 1
-        Me.ub8.Text = "Anejo B"
+        Me.ub8.Visible = False
         '
         'Lbl043
         '
@@ -5398,8 +5398,8 @@ Partial Class Contribuciones941
         Me.Label85.Name = "Label85"
         Me.Label85.Size = New System.Drawing.Size(200, 20)
         Me.Label85.TabIndex = 200
-        Me.Label85.Text = "Obligación por mes"
         Me.Label85.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label85.Visible = False
         '
         'unObM1
         '
@@ -5411,6 +5411,7 @@ Partial Class Contribuciones941
         Me.unObM1.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.unObM1.Size = New System.Drawing.Size(100, 21)
         Me.unObM1.TabIndex = 201
+        Me.unObM1.Visible = False
         '
         'unObM2
         '
@@ -5422,6 +5423,7 @@ Partial Class Contribuciones941
         Me.unObM2.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.unObM2.Size = New System.Drawing.Size(100, 21)
         Me.unObM2.TabIndex = 202
+        Me.unObM2.Visible = False
         '
         'unObM3
         '
@@ -5433,6 +5435,7 @@ Partial Class Contribuciones941
         Me.unObM3.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.unObM3.Size = New System.Drawing.Size(100, 21)
         Me.unObM3.TabIndex = 203
+        Me.unObM3.Visible = False
         '
         'Label3
         '
@@ -5440,8 +5443,8 @@ Partial Class Contribuciones941
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(200, 20)
         Me.Label3.TabIndex = 204
-        Me.Label3.Text = "Primer pago"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label3.Visible = False
         '
         'unPrimPag
         '
@@ -5453,6 +5456,7 @@ Partial Class Contribuciones941
         Me.unPrimPag.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
         Me.unPrimPag.Size = New System.Drawing.Size(100, 21)
         Me.unPrimPag.TabIndex = 205
+        Me.unPrimPag.Visible = False
         '
         'Label170
         '

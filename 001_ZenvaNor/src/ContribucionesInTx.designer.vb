@@ -1005,7 +1005,7 @@ Partial Class ContribucionesInTx
         Me.ck4.Name = "ck4"
         Me.ck4.Size = New System.Drawing.Size(300, 20)
         Me.ck4.TabIndex = 19
-        Me.ck4.Text = "Planilla enmendada"
+        Me.ck4.Visible = False
         '
         'Lbl005
         '
@@ -1835,7 +1835,7 @@ Partial Class ContribucionesInTx
         Me.UltraButton4.Name = "UltraButton4"
         Me.UltraButton4.Size = New System.Drawing.Size(130, 28)
         Me.UltraButton4.TabIndex = 78
-        Me.UltraButton4.Text = "Instrucciones"
+        Me.UltraButton4.Visible = False
         '
         'ub4
         '

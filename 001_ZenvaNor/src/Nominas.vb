@@ -26,6 +26,8 @@ Public Class Nominas
     Private Manual As New List(Of String)
     ''' <summary>Year-to-date figures of the employee before this line, for the yearly maximums.</summary>
     Private AcumPagos, AcumSS, AcumDS, AcumIc As Decimal
+    ''' <summary>Codes of the employees in ListBox1, in the same order.</summary>
+    Private Codigos As New List(Of String)
 
     Private Sub Nominas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Cargando = True
@@ -58,12 +60,14 @@ Public Class Nominas
     ''' <summary>Active employees (Activo=0) in the company's order, shown as "code  name".</summary>
     Private Sub LlenarEmpleados()
         ListBox1.Items.Clear()
+        Codigos.Clear()
         Try
             Using con As New MySqlConnection(ConnString)
                 con.Open()
                 Using cmd As New MySqlCommand("SELECT Codigo, Nombre, ApellidoPat, ApellidoMat FROM Empleados WHERE Activo=0 ORDER BY EmpSort, Codigo", con)
                     Using rdr As MySqlDataReader = cmd.ExecuteReader()
                         While rdr.Read()
+                            Codigos.Add(rdr("Codigo").ToString())
                             ListBox1.Items.Add(rdr("Codigo").ToString().PadRight(8) & " " & Trim(rdr("Nombre").ToString() & " " & rdr("ApellidoPat").ToString() & " " & rdr("ApellidoMat").ToString()))
                         End While
                     End Using
@@ -102,7 +106,7 @@ Public Class Nominas
 
     Private Sub ListBox1_Click(sender As Object, e As EventArgs) Handles ListBox1.Click
         If ListBox1.SelectedIndex < 0 Then Exit Sub
-        tbCodigo.Text = Trim(Microsoft.VisualBasic.Left(ListBox1.SelectedItem.ToString(), 8))
+        tbCodigo.Text = Codigos(ListBox1.SelectedIndex)
         AbrirEmpleado(tbCodigo.Text)
     End Sub
 
