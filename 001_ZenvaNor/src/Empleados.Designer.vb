@@ -566,8 +566,7 @@ Partial Class Empleados
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(600, 30)
         Me.Label37.TabIndex = 0
-        Me.Label37.Text = "Para mover el codigo deje presionada la tecla CTRL y con el botón izquierdo
-del mouse, mueva el código a la nueva localización y suelte el botón del mouse"
+        Me.Label37.Text = "Para mover el codigo deje presionada la tecla CTRL y con el botón izquierdo" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "del mouse, mueva el código a la nueva localización y suelte el botón del mouse"
         '
         'Label49
         '
@@ -599,7 +598,7 @@ del mouse, mueva el código a la nueva localización y suelte el botón del mous
         Me.lbExplic.Name = "lbExplic"
         Me.lbExplic.Size = New System.Drawing.Size(600, 45)
         Me.lbExplic.TabIndex = 4
-        Me.lbExplic.Text = "a) Presione Doble Click sobre el Código o...b) Entre el Código en el Encasillado 'Buscar Empleados' arriba y presionar ENTER o TAB"
+        Me.lbExplic.Text = "a) Presione Doble Click sobre el Código o..." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(13) & "b) Entre el Código en el Encasillado 'Buscar Empleados' arriba y presionar ENTER o TAB"
         '
         'Label118
         '
