@@ -401,7 +401,6 @@ Public Class Nominas
             If r Is Nothing Then Exit Sub
             DatosNominaCheque = r.Table
         End If
-        valor4 = f
         getTransPorEmpleadoCk()
     End Sub
 

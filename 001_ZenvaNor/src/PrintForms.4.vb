@@ -1,10 +1,10 @@
 Partial Module PrintForms
 
     ''' <summary>
-    ''' Produces one printed value for a check layout field. The field caption in valor4 picks a
+    ''' Produces one printed value for a check layout field. The field caption in f picks a
     ''' source, and the text is built into the shared Cadena from one of three places: the first row
     ''' of DatosNominaCheque, the company record in SysDatos, or the address and date values already
-    ''' placed in valor5 through valor14. The caller must set valor4 and fill DatosNominaCheque and
+    ''' placed in valor5 through valor14. The caller must set f and fill DatosNominaCheque and
     ''' those valor fields before each call, which prints exactly one field. Most amount fields come
     ''' in two forms: a short tag prints only the number, and a long caption prints a label before
     ''' it. An empty result prints nothing, and any exception is caught and logged, so one bad field
@@ -32,7 +32,7 @@ Partial Module PrintForms
             ' Captions are matched exactly, including runs of dashes, spaces, accents and sample
             ' numbers. A layout caption changed by even one character no longer matches, and that
             ' field silently prints nothing.
-            Select Case valor4
+            Select Case f
                 Case "Compañía:"
                     ' Company name, address lines, city, country and zip come from SysDatos rather
                     ' than from the check row, so they are the same on every check.
@@ -636,9 +636,8 @@ Partial Module PrintForms
 
             With Imprimir
 
-                ' The only value set before PrintText, which takes no arguments, is the shared
-                ' TextoImp, so the text must be assigned first.
-                TextoImp = Cadena
+                ' PrintText takes no arguments: it draws the shared b, so the text must be assigned first.
+                b = Cadena
                 .PrintText()
 
                 ' When the caller supplied a check number in valor7, valx is set to the row's pID

@@ -1,0 +1,56 @@
+Imports ZenvaNor
+
+' The quarterly 941-PR: the ribbon's tool941PR opens Contribuciones941, the year comes from the payrolls,
+' a quarter button computes the return from Nominas and ub1 prints it to AimPr\AimPR.pdf.
+Public Class TaxForm941Tests
+
+    Private Shared Function Open941() As Contribuciones941
+        Variables.flg941 = 0
+        Variables.AnoDefault = ""
+        Dim F As New Contribuciones941()
+        F.Show()
+        Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0), "the year list was not filled")
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub QuarterReturnComputesAndPrintsTheQuartersWagesAndTaxes()
+        OpenTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        ' The first quarter of 2026 on three pay dates, one with tips; a payroll either side of it.
+        AddPayroll("E1", "20260109", 1000D)
+        AddPayroll("E2", "20260109", 850.5D)
+        AddPayroll("E1", "20260213", 1000D, propinas:=120D)
+        AddPayroll("E2", "20260313", 900.25D)
+        AddPayroll("E1", "20251231", 5000D)
+        AddPayroll("E2", "20260403", 7000D)
+
+        Using F = Open941()
+            Assert.Equal("2026", F.ComboBox1.Text)
+            F.rbT1.PerformClick()
+            Dim Ss As Decimal = SumNominas("TotSujSS", "20260101", "20260331")
+            Dim Tips As Decimal = SumNominas("Propinas", "20260101", "20260331")
+            Dim Med As Decimal = SumNominas("TotSujMR", "20260101", "20260331")
+            Assert.Equal(3750.75D - 120D, CDec(F.un18.Value))
+            Assert.Equal(Ss - Tips, CDec(F.un18.Value))
+            Assert.Equal(Tips, CDec(F.un19.Value))
+            Assert.Equal(Med, CDec(F.un20.Value))
+            Assert.Equal("2", F.tbNumEmp.Text)
+            ' Line 5: Social Security at 12.4 % (employer and employee), Medicare at 2.9 %.
+            Assert.Equal(Math.Round((Ss - Tips) * 0.124D, 2), CDec(F.un24.Value))
+            Assert.Equal(Math.Round(Tips * 0.124D, 2), CDec(F.un25.Value))
+            Assert.Equal(Math.Round(Med * 0.029D, 2), CDec(F.un26.Value))
+            Assert.Equal(CDec(F.un24.Value) + CDec(F.un25.Value) + CDec(F.un26.Value), CDec(F.un27.Value))
+
+            ClearPrintOutput()
+            F.ub1.PerformClick()
+            Dim Pdf As String = PrintedText()
+            Assert.Contains(Money(Ss - Tips), Pdf)
+            Assert.Contains(Money(Med), Pdf)
+            Assert.Contains(Money(CDec(F.un24.Value)), Pdf)
+            Assert.Contains(Money(CDec(F.un27.Value)), Pdf)
+        End Using
+    End Sub
+
+End Class
