@@ -80,7 +80,7 @@ Partial Public Class Contribuciones940
         mTelPCont.Text = Trim(SysDatos.sTelPCont)
         tbDuenoTit.Text = Trim(SysDatos.sDuenoTit)
         mDuenoTel.Text = Trim(SysDatos.sDuenoTel)
-        tbNumPPin.Text = DatosPrep.EspPPrac
+        tbNumPPin.Text = DatosPrep.EspPPrac & ""
         ' When a registration number is on file it replaces the practitioner number just put in
         ' tbNumPPin.
         b1 = Trim(DatosPrep.EspReg)
@@ -473,6 +473,17 @@ salto:
             vlr(6) = "750.0"
         End If
 
+        ' Any other employer: the year's payments and unemployment base from Nominas, and 0.6 % of each quarter's base.
+        If vlr(0) = "" Then
+            valor1 = AnoInUse & "01" : valor2 = AnoInUse & "12"
+            GetCantidadPorAno()
+            vlr(0) = Str(TPagos) : vlr(1) = Str(TDesFed) : vlr(2) = Str(TPagos - TDesFed)
+            For q As Integer = 1 To 4
+                valor1 = AnoInUse & Format(q * 3 - 2, "00") : valor2 = AnoInUse & Format(q * 3, "00")
+                GetCantidadPorAno()
+                vlr(2 + q) = Str(Round(TDesFed * 0.006, 2))
+            Next
+        End If
         TPagos = Val(vlr(0))
         TDesFed = Val(vlr(1))
         TDes = TDesFed * 0.006  ' El desempleado es UI

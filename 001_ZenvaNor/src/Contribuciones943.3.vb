@@ -30,7 +30,7 @@ Partial Public Class Contribuciones943
         mTelPCont.Text = Trim(SysDatos.sTelPCont)
         tbDuenoTit.Text = Trim(SysDatos.sDuenoTit)
         mDuenoTel.Text = Trim(SysDatos.sDuenoTel)
-        tbNumPPin.Text = DatosPrep.EspPPrac
+        tbNumPPin.Text = DatosPrep.EspPPrac & ""
         lbNumFed.Text = SSFormatP(SysDatos.sNumPatSS)
 
         ck6.Checked = (Compdata.ImpFecHoy = 1)

@@ -430,9 +430,8 @@ Partial Public Class CrearEditarComp
                 Command.Parameters.AddWithValue("@DuenoNombre", tbDueno.Text)
                 Command.Parameters.AddWithValue("@DuenoTitulo", tbDuenoTit.Text)
                 Command.Parameters.AddWithValue("@DuenoTel", mDuenoTel.Text)
-                ' i3 is written as it stands, so SysTipoEnt gets whatever entity code i3 holds
-                ' when this runs.
-                Command.Parameters.AddWithValue("@SysTipoEnt", CStr(i3))
+                ' The entity type is the number of the option chosen (rb1 to rb6), 0 when none is.
+                Command.Parameters.AddWithValue("@SysTipoEnt", CStr(Array.FindIndex({rb1, rb2, rb3, rb4, rb5, rb6}, Function(r) r.Checked) + 1))
                 Command.Parameters.AddWithValue("@ComOper", mFechaCO.Text)
                 Command.Parameters.AddWithValue("@FinOper", mFechaSO.Text)
                 Command.ExecuteNonQuery()
@@ -528,8 +527,8 @@ Partial Public Class CrearEditarComp
         valor1 = CleanCompanyName(tbNomCom.Text)
         MsgId = "MostrarNombreInterno"
         Call ErrMsgDialog.ShowDialog()
-        ' An answer of 1 from the dialog cancels, and nothing is created.
-        If answer = 1 Then Exit Sub
+        ' Only "Si" (answer 1) goes on; "No" (answer 0) cancels, and nothing is created.
+        If answer <> 1 Then Exit Sub
 
         CreateNewCompany()
 

@@ -198,13 +198,13 @@ Partial Public Class Empleados
     ' ------------------------------------------------------------------------------------------------------------
 
     Private Sub FillActiveList()
+        ' Clean up any list before filling it, so the last employee inactivated or deleted leaves it.
+        ListBox1.Items.Clear()
         If TotEmpActive = 0 Then
             TotEmpActive = 0
             Exit Sub
         End If
 
-        ' Clean up any list before filling it.
-        ListBox1.Items.Clear()
 
         ' ConActiveList must hold at least TotEmpActive entries, or the indexer fails.
         For i = 0 To TotEmpActive - 1

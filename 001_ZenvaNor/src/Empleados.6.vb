@@ -683,6 +683,7 @@ Partial Public Class Empleados
             lbPanPara.Text = "MODO: Reactivar Empleados"
         End If
         ub18.Visible = True
+        ub19.Visible = True
         ub2.Visible = True
         Label51.Visible = True
 

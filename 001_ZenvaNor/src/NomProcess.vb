@@ -723,14 +723,19 @@ Module NomProcess
     ''' Removes every payroll row dated FechaEnUso in one transaction. Loan installments recorded on
     ''' those rows are added back to the employees' balances, linked CalculatorData rows are
     ''' deleted, and then the payroll rows themselves are deleted. Either all of these changes are
-    ''' committed or none are. answer is 0 on success and &amp;H61 after a failure.
+    ''' committed or none are; each deleted row is then taken out of its month's Totales row. answer
+    ''' is 0 on success and &amp;H61 after a failure.
     ''' </summary>
     Public Sub ProcessBorrarNomina()
+        Dim filas As New DataTable()
         Try
             Using con As New MySqlConnection(GetMariaDBConnString())
                 con.Open()
                 Using tx As MySqlTransaction = con.BeginTransaction()
-
+                    Using cmd As New MySqlCommand("SELECT * FROM Nominas WHERE FechaNM=@Fecha", con, tx)
+                        cmd.Parameters.AddWithValue("@Fecha", FechaEnUso)
+                        filas.Load(cmd.ExecuteReader())
+                    End Using
 
                     ' The rows are copied out first because a connection can have only one open
                     ' data reader, and the updates below run on the same connection and
@@ -797,6 +802,10 @@ Module NomProcess
                     tx.Commit()
                 End Using
             End Using
+            ' Each deleted line is taken out of its month's Totales row.
+            For Each r As DataRow In filas.Rows
+                Nominas.RestarDeTotales(r)
+            Next
             answer = 0
         Catch ex As Exception
             answer = &H61
@@ -1084,7 +1093,7 @@ Module NomProcess
     ''' <summary>
     ''' Builds a month's first total straight from TotBal's source, TotTmp, which is laid out
     ''' differently. TotTmp(8) and TotTmp(9) go to one side of the slot pairs 8/9 and 10/11,
-    ''' depending on TMat. TotTmp(10) to TotTmp(24) move up two slots. TotTmp(25) and TotTmp(29) to
+    ''' depending on TMat. TotTmp(10) to TotTmp(24) move up two slots. TotTmp(25), TotTmp(28) and TotTmp(29) to
     ''' TotTmp(34) fill slots 27 to 34 as listed. SetSumaTotales uses the same layout.
     ''' </summary>
     Private Sub SaveNew()
@@ -1129,7 +1138,7 @@ Module NomProcess
         TotBal(31) = TotTmp(29)
         TotBal(32) = TotTmp(30)
         TotBal(33) = TotTmp(31)
-        TotBal(34) = TotTmp(34)
+        TotBal(34) = TotTmp(28)
         TotBal(35) = TotTmp(35)
         TotBal(36) = TotTmp(36)
         TotBal(37) = TotTmp(37)
@@ -1299,7 +1308,7 @@ Module NomProcess
         TotBal(31) = Val(TotBal(31)) + Val(TotTmp(29))
         TotBal(32) = Val(TotBal(32)) + Val(TotTmp(30))
         TotBal(33) = Val(TotBal(33)) + Val(TotTmp(31))
-        TotBal(34) = Val(TotBal(34)) + Val(TotTmp(34))
+        TotBal(34) = Val(TotBal(34)) + Val(TotTmp(28))
 
         TotBal(35) = Val(TotBal(35)) + Val(TotTmp(35))
         TotBal(36) = Val(TotBal(36)) + Val(TotTmp(36))

@@ -91,12 +91,12 @@ Partial Class Nominas
     ''' </summary>
     Private Function CalcularIncomeTax(tributable As Decimal) As Decimal
         eDepen = CByte(Val(Emp("Dependientes").ToString()))
-        eCusCompa = CByte(Val(Emp("EmpCustodia").ToString()))
+        eCusCompa = If(Val(Emp("EmpCustodia").ToString()) <> 0, -1, 0)
         eEstCiv = Trim(Emp("EstCivil").ToString())
         eExenc = Trim(Emp("Exencion").ToString())
         eConces = CByte(Val(Emp("Concesiones").ToString()))
-        eEmpVeter = CByte(Val(Emp("EmpVeterano").ToString()))
-        eEmpMssrr = CByte(Val(Emp("EmpMSRRS").ToString()))
+        eEmpVeter = If(Val(Emp("EmpVeterano").ToString()) <> 0, -1, 0)
+        eEmpMssrr = If(Val(Emp("EmpMSRRS").ToString()) <> 0, -1, 0)
         Dim anoPrevio As String = AnoInUse
         AnoInUse = dtFecha.Value.Year.ToString()
         c2 = tributable
@@ -289,7 +289,7 @@ Partial Class Nominas
             "DPlanCual1", Num(unPC1), "DPlanCual2", Num(unPC2), "DPlanNoCua", Num(unPNC),
             "Prestamo1", Num(unPrest1), "Prestamo2", Num(unPrest2),
             "AhorraDupDin", Num(unAhorra), "CubSaludPat", Num(unCubSalud), "Donativos", Num(unDonativos),
-            "TotalNeto", TotalNeto, "TotalNetoNom", TotalNetoNom,
+            "TotalNeto", TotalNeto, "TotalNetoNom", TotalNetoNom, "TotalDed", TotalDed,
             "TotSujMR", TotSujMR, "TotSujMA", TotSujMA, "TotSujMR2", TotSujMR2L, "TotSujMA2", TotSujMA2L,
             "TotSujSS", TotSujSS, "TotSujSA", TotSujSA, "TotSujDS", TotSujDS, "TotSujIc", TotSujIcL,
             "TRetMeR", TRetMeR, "TRetMeA", TRetMeA,
@@ -298,7 +298,7 @@ Partial Class Nominas
             "ComDedFija1", Emp("ComDFij1").ToString(), "ComDedFija2", Emp("ComDFij2").ToString(), "ComDedFija3", Emp("ComDFij3").ToString(),
             "ComPagoTri1", Emp("NomPagTrib1").ToString(), "ComPagoTri2", Emp("NomPagTrib2").ToString(), "ComPagoTri3", Emp("NomPagTrib3").ToString(),
             "ComPagNTri1", Emp("NomPagNoTrib1").ToString(), "ComPagNTri2", Emp("NomPagNoTrib2").ToString(),
-            "ComPlanCua1", Emp("NombPlnCua1").ToString(), "ComPlanNoC1", Emp("NombPlnNCua1").ToString(),
+            "ComPlanCua1", Emp("NombPlnCua1").ToString(), "ComPlanCua2", Emp("NombPlnCua2").ToString(), "ComPlanNoC1", Emp("NombPlnNCua1").ToString(),
             "ComPrestamo1", If(Num(unPrest1) > 0, Emp("Prestamo1Descripcion").ToString(), ""),
             "ComPrestamo2", If(Num(unPrest2) > 0, Emp("Prestamo2Descripcion").ToString(), ""),
             "ComentarioAdic", tbComentario.Text}
@@ -315,14 +315,14 @@ Partial Class Nominas
     ''' The saved row's figures in the TotTmp order SaveNew and SetSumaTotales read: 0 TotalPagos,
     ''' 1/2 Medicare bases R/A, 3/4 Social Security bases S/A, 5 unemployment base, 6 disability base,
     ''' 7 tips, 8 Social Security, 9 Medicare (to the R or A columns by TMat), 10 income tax,
-    ''' 11 disability, 12 chauffeur's insurance, 13-17 additional deductions (1-3 here), 18-20 fixed
+    ''' 11 disability, 12 chauffeur's insurance, 13-17 additional deductions, 18-20 fixed
     ''' deductions, 21 retirement fund, 22-24 plans, 25 TotalNetoNom, 26/27 loans, 28 TotalNeto,
     ''' 29/30 non-taxable pays, 31 reimbursed expenses, 32 Ahorra y Duplica, 33 health plan,
     ''' 34 donations, 35/36 extra Medicare bases R/A, 37 tips not added.
     ''' </summary>
-    Private Function TotTmpDeLinea(r As DataRow) As String()
+    Private Shared Function TotTmpDeLinea(r As DataRow) As String()
         Dim cols() As String = {"TotalPagos", "TotSujMR", "TotSujMA", "TotSujSS", "TotSujSA", "TotSujDS", "TotSujIc", "Propinas",
-            "DedSegSoc", "DedMedicare", "DedIncTax", "DedIncapac", "DedSegChof", "DedAdic1", "DedAdic2", "DedAdic3", "", "",
+            "DedSegSoc", "DedMedicare", "DedIncTax", "DedIncapac", "DedSegChof", "DedAdic1", "DedAdic2", "DedAdic3", "DedAdic4", "DedAdic5",
             "DedFija1", "DedFija2", "DedFija3", "FondoRetiro", "DPlanCual1", "DPlanCual2", "DPlanNoCua", "TotalNetoNom",
             "Prestamo1", "Prestamo2", "TotalNeto", "PagoNoTrib1", "PagoNoTrib2", "GastosReemb", "AhorraDupDin", "CubSaludPat",
             "Donativos", "TotSujMR2", "TotSujMA2", "PropinasNS"}
@@ -362,7 +362,7 @@ Partial Class Nominas
     ''' subtracts TotTmp slot by slot from the Totales layout, with the Social Security and Medicare of
     ''' an agricultural line in slots 10 and 11, so the row's figures are put in that layout here.
     ''' </summary>
-    Private Sub RestarDeTotales(r As DataRow)
+    Friend Shared Sub RestarDeTotales(r As DataRow)
         Dim s() As String = TotTmpDeLinea(r)
         Dim t(39) As String
         For k As Integer = 0 To 7
@@ -374,12 +374,12 @@ Partial Class Nominas
         Else
             t(10) = s(8) : t(11) = s(9)
         End If
-        ' Same places SaveNew gives them: 10-24 move up two slots, then 32-34, 25, 29-31, 34 and 35-37.
+        ' Same places SaveNew gives them: 10-24 move up two slots, then 32-34, 25, 29-31, 28 and 35-37.
         For k As Integer = 10 To 24
             t(k + 2) = s(k)
         Next
         t(27) = s(32) : t(28) = s(33) : t(29) = s(34) : t(30) = s(25)
-        t(31) = s(29) : t(32) = s(30) : t(33) = s(31) : t(34) = s(34)
+        t(31) = s(29) : t(32) = s(30) : t(33) = s(31) : t(34) = s(28)
         t(35) = s(35) : t(36) = s(36) : t(37) = s(37) : t(38) = "0" : t(39) = "0"
         For k As Integer = 0 To 39
             If t(k) Is Nothing Then t(k) = "0"

@@ -108,9 +108,8 @@ Partial Public Class NominasMostrar
                     valcal11 = valcal11 + valcal
 
                     ' da la suma de S.Trabajo para obtener los totales devengados en valrCal9
-                    valCal9 = Val((rd.Item("SueldosSem"))) + Val((rd.Item("SueldoBSem"))) + Val((rd.Item("SueldoQui"))) + Val((rd.Item("SueldoMen"))) + Val((rd.Item("Comisiones"))) + Val((rd.Item("Concesiones")))
-                    ' Sueldos adds the weekly, biweekly, semimonthly and monthly wages plus
-                    ' Comisiones and Concesiones.
+                    valCal9 = Val((rd.Item("SueldosSem"))) + Val((rd.Item("SueldoBSem"))) + Val((rd.Item("SueldoQui"))) + Val((rd.Item("SueldoMen")))
+                    ' Sueldos adds the weekly, biweekly, semimonthly and monthly wages.
                     TPagos = TPagos + valCal9
                     myRow.Item("Sueldos") = FormatNumber(valCal9, 2)
                     valcal11 = valcal11 + valCal9
@@ -169,7 +168,7 @@ Partial Public Class NominasMostrar
                     valcal11 = valcal11 + valcal
                     'Otros Pagos
                     valcal = Val(rd.Item("Comisiones")) + Val(rd.Item("Concesiones"))
-                    ' Otros repeats Comisiones plus Concesiones and is accumulated in TDes.
+                    ' Otros is Comisiones plus Concesiones and is accumulated in TDes.
                     myRow.Item("Otros") = FormatNumber(valcal, 2)
                     TDes = TDes + valcal
                     valcal11 = valcal11 + valcal

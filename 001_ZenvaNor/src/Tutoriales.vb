@@ -7,7 +7,7 @@ Public Class Tutoriales
     ' system's viewer.
     Private Sub Tutoriales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ListBox1.Items.Clear()
-        Dim carpeta As String = Path.Combine(AppDir, "Tutoriales")
+        Dim carpeta As String = AppDir & "Tutoriales"
         If Directory.Exists(carpeta) Then
             For Each archivo As String In Directory.GetFiles(carpeta)
                 ListBox1.Items.Add(Path.GetFileName(archivo))
@@ -25,7 +25,7 @@ Public Class Tutoriales
     Private Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click
         If ListBox1.SelectedIndex < 0 Then Exit Sub
         Try
-            Process.Start(New ProcessStartInfo(Path.Combine(AppDir, "Tutoriales", ListBox1.SelectedItem.ToString())) With {.UseShellExecute = True})
+            Process.Start(New ProcessStartInfo(Path.Combine(AppDir & "Tutoriales", ListBox1.SelectedItem.ToString())) With {.UseShellExecute = True})
         Catch ex As Exception
             RenvoDor.Show("No se pudo abrir el tutorial: " & ex.Message, MsgBoxStyle.Exclamation, "Atención")
         End Try

@@ -99,8 +99,8 @@ def write_resx(path, entries):
         f.write(body)
 
 # ---------------------------------------------------------------- designers
-CRM = re.compile(r'ComponentResourceManager\(GetType\((\w+)\)\)')
-GET = re.compile(r'resources\.(GetObject|GetString)\("([^"]+)"\)(?:\s*\)?\s*,\s*([\w.]+))?')
+CRM = re.compile(r'ComponentResourceManager\(GetType\((\w+)\)\)', re.I)
+GET = re.compile(r'resources\.(GetObject|GetString)\("([^"]+)"\)(?:\s*\)?\s*,\s*([\w.]+))?', re.I)
 
 def control_size(text, ctrl):
     m = re.search(r'^\s*(?:Me\.)?' + re.escape(ctrl) + r'\.Size\s*=\s*New System\.Drawing\.Size\((\d+),\s*(\d+)\)', text, re.M)
@@ -114,9 +114,9 @@ def keys_of(text):
     for line in text.splitlines():
         for m in GET.finditer(line):
             key = m.group(2)
-            if m.group(1) == 'GetString':
+            if m.group(1).lower() == 'getstring':
                 out.append((key, 'string', None)); continue
-            cast = re.search(r'CType\(resources\.GetObject\("' + re.escape(key) + r'"\)\s*,\s*([\w.]+)\)', line)
+            cast = re.search(r'CType\(resources\.GetObject\("' + re.escape(key) + r'"\)\s*,\s*([\w.]+)\)', line, re.I)
             typ = cast.group(1) if cast else ''
             out.append((key, 'object', typ))
     return out

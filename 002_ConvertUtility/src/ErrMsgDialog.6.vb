@@ -310,12 +310,13 @@ Partial Public Class ErrMsgDialog
         msg += "Agregar/Editar Compañías y entre la dirección física y el Email!" & vbCrLf
     End Sub
     ''' <summary>
-    ''' Every button handler records its index in answer and then disposes the form. The caller
-    ''' learns the choice from answer, not from DialogResult.
+    ''' Every button handler records its index in answer, then closes and disposes the form (closed
+    ''' first, so the modal loop ends and gives the other forms back). The caller learns the choice
+    ''' from answer, not from DialogResult.
     ''' </summary>
     Private Sub bt0_Click(sender As System.Object, e As System.EventArgs) Handles FirstButton.Click
         answer = 0
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -330,7 +331,7 @@ Partial Public Class ErrMsgDialog
             Me.Close()
         Else
             answer = 1
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         End If
     End Sub
 
@@ -339,7 +340,7 @@ Partial Public Class ErrMsgDialog
     ''' </summary>
     Private Sub bt2_Click(sender As System.Object, e As System.EventArgs) Handles ThirdButton.Click
         answer = 2
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -348,12 +349,12 @@ Partial Public Class ErrMsgDialog
     ''' </summary>
     Private Sub bt3_Click(sender As System.Object, e As System.EventArgs) Handles bt3.Click
         answer = 3
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub bt4_Click(sender As System.Object, e As System.EventArgs) Handles ReleaseButton.Click
         answer = 4
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
     ''' <summary>
     ''' Process.Start with a web address opens it in the default browser. The dialog is then
@@ -362,7 +363,7 @@ Partial Public Class ErrMsgDialog
     Private Sub LinkLabel1_Click(sender As Object, e As EventArgs)
         Dim prog As System.Diagnostics.Process
         prog = System.Diagnostics.Process.Start("http://www.vendor.example/DownloadDirEsp/FoxitReader83_enu_Setup_Prom.exe")
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
     ''' <summary>
     ''' Opens the updates page in the default browser and closes the dialog. As with the other
@@ -371,7 +372,7 @@ Partial Public Class ErrMsgDialog
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Dim prog As System.Diagnostics.Process
         prog = System.Diagnostics.Process.Start("http://www.vendor.example/actualizaciones/")
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
     ''' <summary>
     ''' Opens the products page and then disposes the form, so the order link counts as dismissing
@@ -380,7 +381,7 @@ Partial Public Class ErrMsgDialog
     Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim prog As System.Diagnostics.Process
         prog = System.Diagnostics.Process.Start("http://www.vendor.example/productos")
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
     ''' <summary>
     ''' Opens the login page of the public Social Security service in the browser and then closes
@@ -389,7 +390,7 @@ Partial Public Class ErrMsgDialog
     Private Sub LinkLabel3_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Dim prog As System.Diagnostics.Process
         prog = System.Diagnostics.Process.Start("https://secure.ssa.gov/acu/LoginWeb/")
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
     ''' <summary>
     ''' The valx code picks which company-data flag to set: 110 sets MostScrVerLim and 122 sets

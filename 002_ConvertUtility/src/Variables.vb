@@ -528,9 +528,9 @@ Partial Module Variables
     Public eEmpParc As Byte
     Public EmployeeMinimumWageGroup As Byte
     Public EmployeeAge16To26 As Byte
-    Public eCusCompa As Byte
-    Public eEmpVeter As Byte
-    Public eEmpMssrr As Byte
+    Public eCusCompa As Short
+    Public eEmpVeter As Short
+    Public eEmpMssrr As Short
     Public eRetenSch As Byte
     '########################## Formulas para Calculos para Vacaciones y Enfermedad ################
     Public EmployeeVacationFormula1 As String

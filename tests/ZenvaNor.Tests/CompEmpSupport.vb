@@ -7,7 +7,7 @@ Module CompEmpSupport
 
     ''' <summary>What MdiMain's Load sets before any company work: the program folder.</summary>
     Public Sub StartProgram()
-        Variables.AppDir = AppDomain.CurrentDomain.BaseDirectory
+        Variables.AppDir = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
         Variables.FlagStart = False
         Variables.answer = 0
     End Sub

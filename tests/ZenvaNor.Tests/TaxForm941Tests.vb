@@ -7,15 +7,15 @@ Public Class TaxForm941Tests
     Private Shared Function Open941() As Contribuciones941
         Variables.flg941 = 0
         Variables.AnoDefault = ""
-        Dim F As New Contribuciones941()
-        F.Show()
-        Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0), "the year list was not filled")
+        Dim F = OpenFromRibbon(Of Contribuciones941)("tool941PR")
+        Assert.NotNull(F)
+        Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0, 10), "the year list was not filled")
         Return F
     End Function
 
     <Fact>
     Public Sub QuarterReturnComputesAndPrintsTheQuartersWagesAndTaxes()
-        OpenTaxCompany()
+        NewTaxCompany()
         AddEmployee("E1", "ANA", "PEREZ", "581000001")
         AddEmployee("E2", "JOSE", "DIAZ", "581000002")
         ' The first quarter of 2026 on three pay dates, one with tips; a payroll either side of it.
@@ -26,7 +26,10 @@ Public Class TaxForm941Tests
         AddPayroll("E1", "20251231", 5000D)
         AddPayroll("E2", "20260403", 7000D)
 
-        Using F = Open941()
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+          Try
+            Dim F = Open941()
             Assert.Equal("2026", F.ComboBox1.Text)
             F.rbT1.PerformClick()
             Dim Ss As Decimal = SumNominas("TotSujSS", "20260101", "20260331")
@@ -37,19 +40,24 @@ Public Class TaxForm941Tests
             Assert.Equal(Tips, CDec(F.un19.Value))
             Assert.Equal(Med, CDec(F.un20.Value))
             Assert.Equal("2", F.tbNumEmp.Text)
+            ClearPrintOutput()
+            F.ub1.PerformClick()
+            Dim Pdf As String = PrintedText()
+            Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+            Assert.True(Printed(Pdf, Ss - Tips))
+            Assert.True(Printed(Pdf, Med))
             ' Line 5: Social Security at 12.4 % (employer and employee), Medicare at 2.9 %.
             Assert.Equal(Math.Round((Ss - Tips) * 0.124D, 2), CDec(F.un24.Value))
             Assert.Equal(Math.Round(Tips * 0.124D, 2), CDec(F.un25.Value))
             Assert.Equal(Math.Round(Med * 0.029D, 2), CDec(F.un26.Value))
             Assert.Equal(CDec(F.un24.Value) + CDec(F.un25.Value) + CDec(F.un26.Value), CDec(F.un27.Value))
 
-            ClearPrintOutput()
-            F.ub1.PerformClick()
-            Dim Pdf As String = PrintedText()
-            Assert.Contains(Money(Ss - Tips), Pdf)
-            Assert.Contains(Money(Med), Pdf)
-            Assert.Contains(Money(CDec(F.un24.Value)), Pdf)
-            Assert.Contains(Money(CDec(F.un27.Value)), Pdf)
+            Assert.True(Printed(Pdf, CDec(F.un24.Value)))
+            Assert.True(Printed(Pdf, CDec(F.un27.Value)))
+            Assert.Empty(Seen)
+          Finally
+            CloseProgram()
+          End Try
         End Using
     End Sub
 

@@ -1,0 +1,160 @@
+Imports ZenvaNor
+
+' The employee master (Empleados, opened by the ribbon's "Crear Empleado" on the open company): add
+' an employee with a loan and direct deposit, edit it; inactivate (ub8) and delete (ub19).
+Public Class EmployeeTests
+
+    <Fact>
+    Public Sub NewEmployeeWithLoanAndDirectDepositIsRegisteredThenEdited()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
+        OpenCompany(Db)
+        Dim Seen As New List(Of String)
+        Dim LoanId As String = ""
+        Using F As New Empleados(), R = Reply(Seen, "Si", "Sí")
+            F.Show()
+            F.ub1.PerformClick()
+            Assert.True(F.Panel2.Visible)
+            F.tbCodigo.Text = "E100"
+            F.tbNombre.Text = "Luis"
+            F.tbInicial.Text = "A"
+            F.tbApePat.Text = "Rivera"
+            F.tbApeMat.Text = "Soto"
+            F.tbDirP1.Text = "Calle 5 #12"
+            F.tbMunP.Text = "Ponce"
+            F.tbPaisP.Text = "PR"
+            Assert.True(AimFunctions.FillZipCodes(F.UltraCombo1, "Ponce") > 0)
+            F.UltraCombo1.ActiveRow = F.UltraCombo1.Rows(0)
+            Dim Zip As String = F.UltraCombo1.Value.ToString()
+            F.mNumSS.Text = "123456789"
+            F.mFechaIng.Text = "01152024"
+            F.mFechaNac.Text = "05201990"
+            F.tbDep.Text = "TALLER"
+            F.tbTip1.Text = "12.50"
+            F.cb1.SelectedIndex = 0
+            F.rb1.PerformClick()
+            F.CkE2.Checked = True
+            ' A car loan of 1,500.00, 50.00 each payroll.
+            F.tbPrestOrg1.Text = "1,500.00"
+            F.tbRet1.Text = "1,500.00"
+            F.tbPrest1.Text = "50.00"
+            F.tbPresDesc1.Text = "Auto"
+            ' Direct deposit to a checking account, with prenote.
+            F.ub23.PerformClick()
+            Assert.True(F.Panel10.Visible)
+            F.mNR1.Text = "021000021"
+            F.mNR2.Text = "12345678"
+            F.ckP1.Checked = True
+            F.ckP3.Checked = True
+            F.ub25.PerformClick()
+            Assert.False(F.Panel10.Visible)
+            F.ub5.PerformClick()
+            Assert.Empty(Seen)
+
+            Dim Q As Func(Of String, Object) = Function(Col) Scalar("SELECT " & Col & " FROM `" & Db & "`.Empleados WHERE Codigo='E100'")
+            Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Empleados")))
+            Assert.Equal("Luis", CStr(Q("Nombre")))
+            Assert.Equal("123456789", CStr(Q("SegSoc")))
+            Assert.Equal("20240115", CStr(Q("FechaIng")))
+            Assert.Equal("19900520", CStr(Q("FechaNac")))
+            Assert.StartsWith(Zip, CStr(Q("ZipCode")))
+            Assert.Equal("C", CStr(Q("Exencion")))
+            Assert.Equal("S", CStr(Q("EstCivil")))
+            Assert.StartsWith("Oficinistas y empleados de oficina|8810|", CStr(Q("ClaFondo")))
+            Assert.Equal(12.5, CDbl(Q("TipoHora1")))
+            Assert.Equal(0, CInt(Q("Activo")))
+            Assert.Equal(1500.0, CDbl(Q("Prestamo1Original")))
+            Assert.Equal(1500.0, CDbl(Q("Prestamo1Balance")))
+            Assert.Equal(50.0, CDbl(Q("Prestamo1Descontar")))
+            Assert.False(IsDBNull(Q("Prestamo1Id")))
+            Assert.Equal(Today.ToString("yyyyMMdd"), CStr(Q("Prestamo1FechaIni")))
+            Assert.True(IsDBNull(Q("Prestamo2Id")))
+            Assert.Equal("021000021", CStr(Q("PDRutaCuentaE")))
+            Assert.Equal("1", CStr(Q("PDDigCuentaE")))
+            Assert.Equal("12345678", CStr(Q("PDNumCuentaE")))
+            Assert.Equal(1, CInt(Q("PDCKOAhorro")))
+            Assert.Equal(1, CInt(Q("PDOkPreNote")))
+            Assert.Equal(1L, CLng(Variables.TotEmpActive))
+            Assert.Contains("E100", F.ListBox1.Items.Cast(Of Object)().Select(Function(I) I.ToString()))
+            LoanId = CStr(Q("Prestamo1Id"))
+
+            ' Edit: a payroll already paid carries the old name; the user opens the employee from the list.
+            Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, Nombre, ApellidoPat, FechaNM) VALUES ('E100', 'Luis', 'Rivera', '20260110')")
+            ClickItem(F.ListBox1, "E100")
+            Assert.Equal("Actualizar", F.ub5.Text)
+            Assert.Equal("Luis", F.tbNombre.Text)
+            Assert.Equal("123456789", F.mNumSS.Text)
+            Assert.Equal("01152024", F.mFechaIng.Text)
+            Assert.Equal("1,500.00", F.tbPrestOrg1.Text)
+            Assert.True(F.ub8.Visible AndAlso F.ub8.Enabled, "ub8 (Inactivar)")
+            Assert.True(F.ub19.Visible, "ub19 (Borrar)")
+            F.tbNombre.Text = "Luisa"
+            F.tbApePat.Text = "Rivas"
+            F.tbRet1.Text = "1,450.00"
+            F.ub5.PerformClick()
+            Assert.Empty(Seen)
+            Assert.False(F.Panel2.Visible)
+        End Using
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Empleados")))
+        Assert.Equal("Luisa", CStr(Scalar("SELECT Nombre FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal("Rivas", CStr(Scalar("SELECT ApellidoPat FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal("20240115", CStr(Scalar("SELECT FechaIng FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal(1450.0, CDbl(Scalar("SELECT Prestamo1Balance FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal(LoanId, CStr(Scalar("SELECT Prestamo1Id FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal("021000021", CStr(Scalar("SELECT PDRutaCuentaE FROM `" & Db & "`.Empleados WHERE Codigo='E100'")))
+        Assert.Equal("Luisa Rivas", CStr(Scalar("SELECT CONCAT(Nombre,' ',ApellidoPat) FROM `" & Db & "`.Nominas WHERE CodigoNM='E100'")))
+        ' The edit lock is given back.
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM nm_admin.nm_record_locks WHERE db_name=@d", "@d", Db)))
+    End Sub
+
+    <Fact>
+    Public Sub EmployeesAreInactivatedAndDeletedButNotOneWithPayrolls()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
+        For Each Codigo As String In {"I1", "D1", "P1"}
+            Exec("INSERT INTO `" & Db & "`.Empleados (Codigo, EmpSort, Nombre, ApellidoPat, SegSoc, Departamento, FechaIng, FechaNac, Activo) " &
+                 "VALUES (@c, @s, @c, 'Prueba', @ss, 'TALLER', '20240115', '19900520', 0)", "@c", Codigo, "@s", "000000" & Codigo.Substring(1), "@ss", "58" & NewId().Substring(0, 7))
+        Next
+        Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, Nombre, FechaNM, TotalPagos) VALUES ('P1', 'P1', '20260110', 300)")
+        OpenCompany(Db)
+        Assert.Equal(3L, CLng(Variables.TotEmpActive))
+        Dim Seen As New List(Of String)
+        Using F As New Empleados(), R = Reply(Seen, "Si", "Sí")
+            F.Show()
+            ' Inactivate I1 (ub8, "Si").
+            ClickItem(F.ListBox1, "I1")
+            Assert.True(F.Panel2.Visible)
+            F.ub8.PerformClick()
+            Assert.False(F.Panel2.Visible)
+            ' Delete D1, which has no payrolls (ub19, "Si").
+            ClickItem(F.ListBox1, "D1")
+            F.ub19.PerformClick()
+            ' P1 has a payroll: it is not deleted, only inactivated when the user accepts.
+            ClickItem(F.ListBox1, "P1")
+            F.ub19.PerformClick()
+            Assert.Equal({"ContEstaSegDesac", "ContEstaSegBorrar", "ContInactivarOK"}, Seen.ToArray())
+            Assert.Empty(F.ListBox1.Items)
+        End Using
+        Assert.Equal(1, CInt(Scalar("SELECT Activo FROM `" & Db & "`.Empleados WHERE Codigo='I1'")))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Empleados WHERE Codigo='D1'")))
+        Assert.Equal(1, CInt(Scalar("SELECT Activo FROM `" & Db & "`.Empleados WHERE Codigo='P1'")))
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Nominas WHERE CodigoNM='P1'")))
+        Assert.Equal(0L, CLng(Variables.TotEmpActive))
+        Assert.Equal(2L, CLng(Variables.TotEmpInactive))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM nm_admin.nm_record_locks WHERE db_name=@d", "@d", Db)))
+    End Sub
+
+    ''' <summary>A click on a code of the employee list, as the user gives it.</summary>
+    Private Shared Sub ClickItem(list As ListBox, codigo As String)
+        list.SelectedItem = codigo
+        Assert.Equal(codigo, CStr(list.SelectedItem))
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+    End Sub
+
+End Class

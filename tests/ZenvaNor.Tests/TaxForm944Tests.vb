@@ -1,0 +1,47 @@
+Imports ZenvaNor
+
+' The annual 944-PR (small employers' 941 for the year): tool944PR opens Contribuciones944, which
+' computes the latest payroll year when it is activated; ub1 prints it to AimPr\AimPR.pdf.
+Public Class TaxForm944Tests
+
+    <Fact>
+    Public Sub AnnualReturnComputesTheYearsWagesAndTaxesAndPrintsThem()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddPayroll("E1", "20260130", 1200D)
+        AddPayroll("E2", "20260515", 980.3D)
+        AddPayroll("E1", "20261120", 1200D)
+        AddPayroll("E2", "20251231", 4000D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones944)("tool944PR")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                Assert.Equal("2026", F.ComboBox1.Text)
+                Dim Ss As Decimal = SumNominas("TotSujSS", "20260101", "20261231")
+                Dim Med As Decimal = SumNominas("TotSujMR", "20260101", "20261231")
+                Assert.Equal(3380.3D, Ss)
+                Assert.Equal(Ss, CDec(F.un28.Value))
+                Assert.Equal(Med, CDec(F.un31.Value))
+                Assert.Equal(Math.Round(Ss * 0.124D, 2), CDec(F.un30.Value))
+                Assert.Equal(Math.Round(Med * 0.029D, 2), CDec(F.un33.Value))
+                Assert.Equal(CDec(F.un30.Value) + CDec(F.un33.Value) + CDec(F.un57.Value), CDec(F.un34.Value))
+
+                ClearPrintOutput()
+                F.ub1.PerformClick()
+                Dim Pdf As String = PrintedText()
+                Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+                Assert.True(Printed(Pdf, Ss))
+                Assert.True(Printed(Pdf, CDec(F.un34.Value)))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+End Class
