@@ -359,13 +359,14 @@ Partial Module AimFunctions
     End Function
 
     ''' <summary>
-    ''' Splits an amount ("1,234.56") into its whole part with commas ("1,234") and its two
+    ''' Splits an amount ("1,234.56") into its whole part, with commas when the amount is written
+    ''' with them ("1,234"; "1234.56" gives "1234", as the direct-deposit file needs), and its two
     ''' digits of cents ("56").
     ''' </summary>
     Public Sub ParseNumTwoParts(ByVal cantidad As Object, ByRef entero As Object, ByRef centavos As Object)
         Dim v As Decimal = Math.Round(NumValor(cantidad), 2, MidpointRounding.AwayFromZero)
         Dim ent As Decimal = Decimal.Truncate(v)
-        entero = ent.ToString("#,##0", CultureInfo.InvariantCulture)
+        entero = ent.ToString(If(Convert.ToString(cantidad).Contains(","), "#,##0", "0"), CultureInfo.InvariantCulture)
         centavos = Math.Abs((v - ent) * 100D).ToString("00", CultureInfo.InvariantCulture)
     End Sub
 

@@ -437,9 +437,9 @@ Partial Public Class EditarTablaVacEnf
             MensajeValidacion = Nombre & ": las horas máximas no pueden ser menores que las mínimas."
             Return False
         End If
-        ' A months-to value of 999 means the range has no end, so from 24 to 999 passes, while
-        ' from 24 to 12 fails.
-        If en <> 999 AndAlso en < em Then
+        ' A months-to value of 0 (as CalculoVacEnf reads it) or 999 means the range has no end, so
+        ' from 180 to 0 passes, while from 24 to 12 fails.
+        If en <> 0 AndAlso en <> 999 AndAlso en < em Then
             MensajeValidacion = Nombre & ": los meses hasta no pueden ser menores que los meses desde."
             Return False
         End If
@@ -604,7 +604,7 @@ ErrorHandler:
     ''' <summary>
     ''' Two formulas overlap only when both their hours ranges and their months ranges intersect.
     ''' Endpoints are inclusive, so ranges that only touch still overlap. A maximum of 0 hours or
-    ''' 999 months is treated as unbounded.
+    ''' 0 or 999 months is treated as unbounded.
     ''' </summary>
     Private Function RangosSeCruzan(TrabMin1 As Integer, TrabMax1 As Integer, EmpMin1 As Integer, EmpMax1 As Integer,
                                       TrabMin2 As Integer, TrabMax2 As Integer, EmpMin2 As Integer, EmpMax2 As Integer) As Boolean
@@ -612,8 +612,8 @@ ErrorHandler:
         ' handle unbounded ranges.
         Dim formulaTrabMax1 As Integer = If(TrabMax1 = 0, Integer.MaxValue, TrabMax1)
         Dim formulaTrabMax2 As Integer = If(TrabMax2 = 0, Integer.MaxValue, TrabMax2)
-        Dim formulaEmpMax1 As Integer = If(EmpMax1 = 999, Integer.MaxValue, EmpMax1)
-        Dim formulaEmpMax2 As Integer = If(EmpMax2 = 999, Integer.MaxValue, EmpMax2)
+        Dim formulaEmpMax1 As Integer = If(EmpMax1 = 0 OrElse EmpMax1 = 999, Integer.MaxValue, EmpMax1)
+        Dim formulaEmpMax2 As Integer = If(EmpMax2 = 0 OrElse EmpMax2 = 999, Integer.MaxValue, EmpMax2)
 
         ' Uses the standard interval test: each range's minimum must not exceed the other range's
         ' maximum. For example, hours 0–100 against hours 100–0 gives 0 ≤ MaxValue and 100 ≤ 100,

@@ -567,7 +567,7 @@ Retornito:  'Modified 11-01-2018
             For Each Str5 As String In lstcont
                 For i As Integer = 0 To Objsearch1.Results.Count - 1
                     Qbobject1.QBResponseAggregate = Objsearch1.Results(i).Aggregate
-                    If Str5 = UCase(Qbobject1.GetProperty("Name")) Then
+                    If UCase(Str5) = UCase(Qbobject1.GetProperty("Name")) Then
                         lstcont.Remove(Str5)
                         GoTo Retornito
                     End If
@@ -586,7 +586,7 @@ Retornito2:  'Modified 11-01-2018
             For Each Str5 As String In lstcont
                 For i As Integer = 0 To Objsearch1.Results.Count - 1
                     Qbobject1.QBResponseAggregate = Objsearch1.Results(i).Aggregate
-                    If Str5 = UCase(Qbobject1.GetProperty("Name")) Then
+                    If UCase(Str5) = UCase(Qbobject1.GetProperty("Name")) Then
                         lstcont.Remove(Str5)
                         GoTo Retornito2
                     End If

@@ -699,7 +699,7 @@ Skip:
         DNetoT = Str(DNeto)
         DNetoT = Trim(DNeto)
         ParseNumTwoParts(DNetoT, c, b)
-        DNetoT = "0000000000" + DNetoT
+        DNetoT = "0000000000" + c + b
         DNetoT = aRight(DNetoT, 12)
         ' Batch control line: the last six digits of CountS as the entry count, the route sum,
         ' twelve zeros and the net total, then the employer and route as in the batch header.

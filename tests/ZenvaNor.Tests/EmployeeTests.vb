@@ -150,6 +150,42 @@ Public Class EmployeeTests
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM nm_admin.nm_record_locks WHERE db_name=@d", "@d", Db)))
     End Sub
 
+    <Fact>
+    Public Sub LoanPaidOffByTheEmployeeIsLiquidated()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
+        Dim LoanId As String = Guid.NewGuid().ToString()
+        Exec("INSERT INTO `" & Db & "`.Empleados (Codigo, EmpSort, Nombre, ApellidoPat, SegSoc, Departamento, FechaIng, FechaNac, Activo, " &
+             "Prestamo1Original, Prestamo1Balance, Prestamo1Descontar, Prestamo1Descripcion, Prestamo1Id, Prestamo1FechaIni) " &
+             "VALUES ('L1', '0000001', 'Lola', 'Vega', '581234567', 'TALLER', '20240115', '19900520', 0, 1500, 450, 50, 'Auto', @id, '20250301')", "@id", LoanId)
+        OpenCompany(Db)
+        Dim Seen As New List(Of String)
+        Using F As New Empleados(), R = Reply(Seen, "Dir", "Sí")
+            F.Show()
+            ClickItem(F.ListBox1, "L1")
+            Assert.Equal("450.00", F.tbRet1.Text)
+            Assert.True(F.ub27.Enabled, "ub27 (Liquidar préstamo 1)")
+            Assert.False(F.ub28.Enabled)
+            F.ub27.PerformClick()
+            Assert.Equal(3, Seen.Count)
+            Assert.Contains("Balance pendiente", Seen(0))
+            Assert.Contains("Pago por el Empleado para Saldo", Seen(1))
+            Assert.Contains("liquidado correctamente", Seen(2))
+            Assert.Equal("0.00", F.tbRet1.Text)
+            Assert.False(F.ub27.Enabled)
+        End Using
+        Assert.Equal(450.0, CDbl(Scalar("SELECT CantidadLiquidada FROM `" & Db & "`.PrestamosLiquidados WHERE PrestamoId=@id", "@id", LoanId)))
+        Assert.Equal(1500.0, CDbl(Scalar("SELECT CantidadOriginal FROM `" & Db & "`.PrestamosLiquidados WHERE PrestamoId=@id", "@id", LoanId)))
+        Assert.Equal(1, CInt(Scalar("SELECT Motivo FROM `" & Db & "`.PrestamosLiquidados WHERE PrestamoId=@id", "@id", LoanId)))
+        Assert.Equal("20250301", CStr(Scalar("SELECT FechaInicio FROM `" & Db & "`.PrestamosLiquidados WHERE PrestamoId=@id", "@id", LoanId)))
+        Assert.Equal(User, CStr(Scalar("SELECT Usuario FROM `" & Db & "`.PrestamosLiquidados WHERE PrestamoId=@id", "@id", LoanId)))
+        Assert.Equal(0.0, CDbl(Scalar("SELECT Prestamo1Balance FROM `" & Db & "`.Empleados WHERE Codigo='L1'")))
+        Assert.True(IsDBNull(Scalar("SELECT Prestamo1Id FROM `" & Db & "`.Empleados WHERE Codigo='L1'")))
+    End Sub
+
     ''' <summary>A click on a code of the employee list, as the user gives it.</summary>
     Private Shared Sub ClickItem(list As ListBox, codigo As String)
         list.SelectedItem = codigo

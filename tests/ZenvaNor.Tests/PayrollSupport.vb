@@ -50,7 +50,9 @@ Module PayrollSupport
         Dim Manager = CType(GetType(MdiMain).GetProperty("ToolbarStrip", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(M),
                             Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
         Dim Items = CType(GetType(Infragistics.Win.UltraWinToolbars.SharedProps).GetField("Items", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Manager.Tools(key).SharedProps), List(Of ToolStripItem))
-        Items.First().PerformClick()
+        ' The tool's button on the ribbon (the one that shows its caption).
+        Dim Item As ToolStripItem = If(Items.FirstOrDefault(Function(I) I.Text <> ""), Items.First())
+        Item.PerformClick()
         Application.DoEvents()
         Return M.MdiChildren.OfType(Of T)().LastOrDefault()
     End Function

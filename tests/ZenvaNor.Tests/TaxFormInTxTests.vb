@@ -14,11 +14,10 @@ Public Class TaxFormInTxTests
         AddPayroll("E1", "20260522", 1500D, incTax:=95.2D)
         AddPayroll("E2", "20260630", 1250D, incTax:=61.05D)
         AddPayroll("E1", "20260701", 9000D, incTax:=900D)
-        ' The reminder to rebuild the totals is answered already (reconstructed today).
-        FilesDef.Compdata.FechaUltRecons = Format(Today, "MM/dd/yyyy")
 
         Dim Seen As New List(Of String)
-        Using NoteMessages(Seen)
+        ' The reminder to rebuild the payroll bases first is answered No.
+        Using NoteMessages(Seen, "CorrerRecons=SecondButton")
             Try
                 Dim F = OpenFromRibbon(Of ContribucionesInTx)("tool499R1")
                 Assert.NotNull(F)

@@ -64,10 +64,11 @@ Module TaxFormSupport
     End Sub
 
     ''' <summary>
-    ''' While it runs, every ErrMsgDialog or RenvoDor that opens is noted in seen (ErrMsgDialog's MsgId,
-    ''' RenvoDor's text) and answered with its first button.
+    ''' While it runs, every ErrMsgDialog or RenvoDor that opens is answered with its first button and noted in
+    ''' seen (ErrMsgDialog's MsgId, RenvoDor's text), except an ErrMsgDialog named in replies ("MsgId=ButtonName"),
+    ''' which gets that button and is not noted.
     ''' </summary>
-    Public Function NoteMessages(seen As List(Of String)) As IDisposable
+    Public Function NoteMessages(seen As List(Of String), ParamArray replies() As String) As IDisposable
         Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 100}
         AddHandler Tick.Tick,
             Sub()
@@ -75,8 +76,9 @@ Module TaxFormSupport
                     If Not F.Visible OrElse F.IsDisposed Then Continue For
                     Dim B As Control = Nothing
                     If TypeOf F Is ErrMsgDialog Then
-                        seen.Add(Variables.MsgId)
-                        B = F.Controls.Find("FirstButton", True).FirstOrDefault()
+                        Dim Reply As String = replies.FirstOrDefault(Function(R) R.StartsWith(Variables.MsgId & "="))
+                        If Reply Is Nothing Then seen.Add(Variables.MsgId)
+                        B = F.Controls.Find(If(Reply Is Nothing, "FirstButton", Reply.Substring(Reply.IndexOf("="c) + 1)), True).FirstOrDefault()
                     ElseIf TypeOf F Is RenvoDor Then
                         seen.Add(String.Join(" ", F.Controls.Find("lbMsg", True).Select(Function(L) L.Text)))
                         B = F.Controls.Find("bt0", True).FirstOrDefault()

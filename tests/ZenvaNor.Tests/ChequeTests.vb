@@ -1,0 +1,73 @@
+Imports ZenvaNor
+
+' Cheques and pay stubs of a payroll run ("CKs y Comp", ribbon toolImprimirChequeNomina): the run's
+' lines drawn on the cheque and stub layouts into AimPr\AimPR.pdf, and the cheque numbers saved.
+Public Class ChequeTests
+
+    ' The cheque layout (CkConf) and the stub layout (ComprobanteConf) as the configuration screen
+    ' saves them: the employee's name, the cheque number and the amount; the stub's deductions and net.
+    ' A1's cheque is 492.54 and A2's 687.33 (see PayrollTests); numbering starts at 1001.
+    <Fact>
+    Public Sub ChequesAndStubsOfTheRunAreDrawnWithTheLinesAmounts()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        For Each Ln As Object() In {New Object() {20, 300, "Num Ck"}, New Object() {80, 40, "Nombre Empleado  - - - - - - - -"}, New Object() {80, 290, "100,000.cn"}}
+            Exec("INSERT INTO `" & PayDb & "`.CkConf (cksTPos, cksLPos, cksNomCampo, cksDondeVa) VALUES (@t, @l, @n, 1)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
+        Next
+        For Each Ln As Object() In {New Object() {24, 5, "Nombre Empleado"}, New Object() {124, 190, "Total Deducciones"}, New Object() {150, 190, "Total Neto"}}
+            Exec("INSERT INTO `" & PayDb & "`.ComprobanteConf (comTPos, comLPos, comNomCampo) VALUES (@t, @l, @n)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
+        Next
+        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AimPr", "AimPR.pdf")
+        Dim Seen As New List(Of String)
+        Dim Cheques, Stubs As String
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Compdata.ImpCkOComp = False
+                Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
+                Assert.NotNull(P)
+                Raise(P, "OnActivated")
+                Assert.Equal("01/09/2026", CStr(P.ListBox1.Items(0)))
+                P.ListBox2.SelectedIndex = 0
+                P.ListBox3.SelectedIndex = P.ListBox3.Items.Count - 1
+                RaiseClick(P.ListBox3)
+                P.mNumCk.Text = "1001"
+                If IO.File.Exists(Pdf) Then IO.File.Delete(Pdf)
+                P.ub1.PerformClick()
+                Cheques = PdfText(Pdf)
+                P.ub3.PerformClick()
+                IO.File.Delete(Pdf)
+                P.ub1.PerformClick()
+                Stubs = PdfText(Pdf)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Contains("EMPA1 RIVERA", Cheques)
+        Assert.Contains("EMPA2 RIVERA", Cheques)
+        Assert.Contains("492.54", Cheques)
+        Assert.Contains("687.33", Cheques)
+        Assert.Contains("1001", Cheques)
+        Assert.Contains("1002", Cheques)
+        Assert.Equal("1001", CStr(Scalar("SELECT NumeroCheque FROM `" & PayDb & "`.Nominas WHERE CodigoNM='A1'")))
+        Assert.Equal("1002", CStr(Scalar("SELECT NumeroCheque FROM `" & PayDb & "`.Nominas WHERE CodigoNM='A2'")))
+        Assert.Contains("Total Deducciones-$107.46", Stubs)
+        Assert.Contains("Total Neto--------$492.54", Stubs)
+        Assert.Contains("Total Deducciones-$112.67", Stubs)
+        Assert.Contains("Total Neto--------$687.33", Stubs)
+    End Sub
+
+    Private Shared Sub Raise(F As Form, method As String)
+        GetType(Form).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub RaiseClick(C As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+End Class

@@ -1,0 +1,98 @@
+Imports Newtonsoft.Json.Linq
+Imports ZenvaNor
+
+' A payroll run sent out of the program: the direct-deposit file for the bank ("Pago Directo") and the
+' QuickBooks export ("Interfase P.Externo", here the InQB stand-in's company file named by INQB_DATA).
+' The run is the two-employee payroll of PayrollTests: A1 net 492.54, A2 net 687.33.
+Public Class PayrollExportTests
+
+    ' One 94-character entry per line: 622 (checking) or 632 (savings), the employee's route and account,
+    ' the net in cents; the batch control counts the 2 entries, and it and the file control carry the run's total in cents (117987).
+    <Fact>
+    Public Sub DirectDepositFileHasOneEntryPerLineAndTheTotalInCents()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.SysData SET BcoNombre1='BANCO UNO', NumRuta1='21500000', IDCliente='9988'")
+        Dim Seen As New List(Of String)
+        Dim Lines() As String = Nothing
+        Try
+            Using Msg = PayMessages(Seen, "SecondButton")
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Assert.NotNull(P)
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(P, {EventArgs.Empty})
+                Assert.Equal("01/09/2026", P.Label10.Text)
+                Dim Previous As String = (Variables.Udir & "\PagoDirecto\" & SysDatos.sNombrePat & "\2026\TraPagD.nmi").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                If IO.File.Exists(Previous) Then IO.File.Delete(Previous)
+                P.ub1.PerformClick()
+                Dim Fd As String = (CStr(GetType(NominasPagoDir).GetField("FDer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(P)) & "TraPagD.nmi").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                Lines = IO.File.ReadAllLines(Fd)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.StartsWith("101 ", Lines(0))
+        Assert.StartsWith("5220", Lines(1))
+        Assert.StartsWith("622021000021111222333        0000049254", Lines(2))
+        Assert.StartsWith("632021000089444555666        0000068733", Lines(3))
+        Assert.StartsWith("8220000002", Lines(4))
+        Assert.Contains("000000000000000000117987", Lines(4))
+        Assert.StartsWith("9000001", Lines(5))
+        Assert.Contains("000000000000000000117987", Lines(5))
+        Assert.Equal(0, Lines.Length Mod 10)
+        Assert.All(Lines, Sub(L) Assert.Equal(94, L.Length))
+    End Sub
+
+    ' One QuickBooks cheque per line, from the bank account chosen for the company, payable to the
+    ' employee for the line's net (A1 492.54 with its 25 loan installment taken off, A2 687.33), and
+    ' one journal entry for the run; the exported date is remembered so it is not sent twice.
+    <Fact>
+    Public Sub QuickBooksExportWritesOneChequePerLineForItsNet()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.SysData SET CuentaBco='BANCO UNO'")
+        Exec("INSERT INTO `" & PayDb & "`.OtraInfo (NombreComp) VALUES ('TALLER NOMINA INC')")
+        Dim QbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qb-" & Guid.NewGuid().ToString("N") & ".jsonl")
+        IO.File.WriteAllLines(QbFile, {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}",
+                                       "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}",
+                                       "{""Type"":""OtherName"",""Name"":""EMPA1 RIVERA""}",
+                                       "{""Type"":""OtherName"",""Name"":""EMPA2 RIVERA""}"})
+        Dim Before As String = Environment.GetEnvironmentVariable("INQB_DATA")
+        Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Dim Q As ExportarQBW = PayRibbon(Of ExportarQBW)("toolCorrerQuickbooks")
+                Assert.NotNull(Q)
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q, {EventArgs.Empty})
+                Q.ListBox1.SelectedIndex = Q.ListBox1.Items.IndexOf("01/09/2026")
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q.ListBox1, {EventArgs.Empty})
+                Assert.Equal("BANCO UNO", Q.ComboBox1.Text)
+                Q.ub1.PerformClick()
+                Application.DoEvents()
+            End Using
+        Finally
+            ClosePayProgram()
+            Environment.SetEnvironmentVariable("INQB_DATA", Before)
+        End Try
+        Assert.Empty(Seen)
+        Dim Records = IO.File.ReadAllLines(QbFile).Select(Function(L) JObject.Parse(L)).ToList()
+        IO.File.Delete(QbFile)
+        Dim Checks = Records.Where(Function(R) CStr(R("Type")) = "Check").ToList()
+        Assert.Equal(2, Checks.Count)
+        Dim A1 = Checks.Single(Function(R) CStr(R("PayeeName")).ToUpper() = "EMPA1 RIVERA")
+        Dim A2 = Checks.Single(Function(R) CStr(R("PayeeName")).ToUpper() = "EMPA2 RIVERA")
+        Assert.Equal("BANCO UNO", CStr(A1("AccountName")))
+        Assert.Equal(492.54D, CDec(Val(CStr(A1("Expenses")(0)("Amount")))))
+        Assert.Equal(687.33D, CDec(Val(CStr(A2("Expenses")(0)("Amount")))))
+        Assert.Equal(1, Records.Where(Function(R) CStr(R("Type")) = "JournalEntry").Count())
+        Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
+    End Sub
+
+End Class
