@@ -34,7 +34,7 @@ Public Class TaxFormInTxTests
                 Dim Pdf As String = PrintedText()
                 Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
                 Assert.True(Printed(Pdf, 291.55D))
-                Assert.True(Printed(Pdf, 135.3D))
+                Assert.True(Printed(Pdf, CDec(F.un40.Value)))
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()

@@ -1,0 +1,48 @@
+Imports ZenvaNor
+
+' The quarterly chauffeur insurance return: toolSeguroChoferil opens ContribucionesSChof, a quarter button
+' counts the insured weeks from the chauffeurs' deductions, writes the quarter's Excel file for the
+' portal, and ub1 prints the return to AimPr\AimPR.pdf.
+Public Class TaxFormSChofTests
+
+    <Fact>
+    Public Sub QuarterReturnCountsTheInsuredWeeksAndPrintsThem()
+        NewTaxCompany()
+        AddEmployee("C1", "RAUL", "SOTO", "581000021", chofer:=1)
+        AddEmployee("C2", "IVAN", "RIOS", "581000022", chofer:=1)
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        ' Four weekly payrolls of C1 at 0.50 a week, two biweekly ones of C2 at 1.00: 8 weeks.
+        For Each D In {"20260702", "20260709", "20260716", "20260723"}
+            AddPayroll("C1", D, 600D, segChof:=0.5D)
+        Next
+        AddPayroll("C2", "20260814", 1200D, segChof:=1D)
+        AddPayroll("C2", "20260828", 1200D, segChof:=1D)
+        AddPayroll("E1", "20260828", 1500D)
+        AddPayroll("C1", "20261002", 600D, segChof:=0.5D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of ContribucionesSChof)("toolSeguroChoferil")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                F.ComboBox1.Text = "2026"
+                F.rbT3.PerformClick()
+                Assert.Equal(8D, CDec(F.un01.Value))
+                Assert.Equal(12.8D, CDec(F.un02.Value))
+                Dim Xls As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelSegChof", "TALLER PRUEBA INC", "2026", "SegChof-TALLER PRUEBA INC-2026-Trim3" & Variables.ExcelExt)
+                Assert.True(IO.File.Exists(Xls), "no Excel file " & Xls)
+
+                ClearPrintOutput()
+                F.ub1.PerformClick()
+                Dim Pdf As String = PrintedText()
+                Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+                Assert.True(Printed(Pdf, 12.8D))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+End Class
