@@ -952,7 +952,7 @@ Public Class ContribucionesSChof
         FDer = v
         If Not System.IO.Directory.Exists(v) Then System.IO.Directory.CreateDirectory(v)
 
-        v = v & "SegChof-" & FilesDef.SysDatos.sNombrePat & "-" & AnoInUse & "-Trim" & Trime & ExcelExt
+        v = v & "SegChof-" & FilesDef.SysDatos.sNombrePat & "-" & AnoInUse & "-Trim" & Trime & "." & ExcelExt
         ' If an exclusive read-write open of the existing file fails, another process holds it and
         ' the export stops through L3.
         If System.IO.File.Exists(v) Then

@@ -476,13 +476,13 @@ Partial Public Class ContribucionesW2
             End If
 
             If .mPerFax.Text = "" Then
-                .mPerFax.Text = DatosPrep.TelContactoFax
+                .mPerFax.Text = DatosPrep.TelContactoFax & ""
             End If
 
             ' An empty contact phone brings in both the phone and the extension from DatosPrep,
             ' replacing any stored extension.
             If .mPerTel.Text = "" Then
-                .mPerTel.Text = DatosPrep.TelContactoVox
+                .mPerTel.Text = DatosPrep.TelContactoVox & ""
                 .tbPerExt.Text = DatosPrep.TelContactoExt
 
             End If

@@ -38,10 +38,9 @@ Partial Public Class ContribucionesW2
     Friend WithEvents ub30 As Infragistics.Win.Misc.UltraButton
 
     ''' <summary>
-    ''' Class-level Dim fields are Private, and a String field starts as Nothing until it is
-    ''' assigned.
+    ''' The open company's connection string, read when the form is created.
     ''' </summary>
-    Dim ConnString As String
+    Dim ConnString As String = Database.GetMariaDBConnString()
     ''' <summary>
     ''' A MySqlConnector data reader occupies its connection until it is closed, so only one reader
     ''' can be open at a time on a given connection.
@@ -62,10 +61,9 @@ Partial Public Class ContribucionesW2
     Dim ba, bb As String
     Dim fc As String
     ''' <summary>
-    ''' dataTable and dTable are both DataTable and stay Nothing until a table is assigned, so
-    ''' reading their rows first throws a NullReferenceException.
+    ''' dataTable holds the year's list shown in ug2 and dTable the employees to process in ug3.
     ''' </summary>
-    Dim dataTable, dTable As DataTable
+    Dim dataTable As New DataTable, dTable As New DataTable
     ''' <summary>
     ''' row is the only Public field in this class, so code outside the assembly holding a reference
     ''' to the form can read or replace it.

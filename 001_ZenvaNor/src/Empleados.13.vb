@@ -20,11 +20,12 @@ Partial Public Class Empleados
     ''' Borrar: an employee with payrolls (Nominas rows) is not deleted: an active one may be
     ''' inactivated instead (ContInactivarOK, "Si" gives 1), an inactive one only reactivated
     ''' (ContDebeReactivar). Without payrolls, ContEstaSegBorrar ("Si" gives 1) and Borrarcont.
-    ''' ub8.Enabled tells whether this screen may change the employee (AbrirEmpleado turns it off
-    ''' when another session or the payroll holds it).
+    ''' As ub5 and AbrirEmpleado ask: only an employee loaded here, whose lock this screen holds
+    ''' and that the payroll is not using.
     ''' </summary>
     Private Sub ub19_Click(sender As Object, e As EventArgs) Handles ub19.Click
-        If Not TDat OrElse Not ub8.Enabled Then Return
+        If Not TDat OrElse Not String.Equals(EmpleadoLockCodigo, CodigoActual, StringComparison.OrdinalIgnoreCase) OrElse
+            String.Equals(CodigoActual, EmpleadoNominaEnUso, StringComparison.OrdinalIgnoreCase) Then Return
         If TienePagos(CodigoActual) Then
             MsgId = If(flagp, "ContDebeReactivar", "ContInactivarOK")
             ShowErrorDialog(Me)
@@ -53,8 +54,8 @@ Partial Public Class Empleados
             MultiUserManager.ReleaseLock("EMPLOYEE", EmpleadoLockCodigo)
             EmpleadoLockCodigo = ""
         End If
-        TTr = False
         SetPanelContOff()
+        TTr = False
         If flagp Then SetListadoInactivo()
         tbCodigoS.Focus()
     End Sub

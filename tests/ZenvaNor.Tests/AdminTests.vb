@@ -39,8 +39,10 @@ Public Class AdminTests
             F.tbConfirmar.Text = "Luis#2026"
             F.clbCompanias.SetItemChecked(F.clbCompanias.Items.IndexOf(Db), True)
             F.ck01.Checked = True
-            F.ub02.PerformClick()
-            Assert.Contains("límite de usuarios", Seen.Last())
+            Assert.False(F.ub02.Enabled)
+            ' An inactive user takes no place.
+            F.ck01.Checked = False
+            Assert.True(F.ub02.Enabled)
         End Using
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM nm_admin.nm_users WHERE tenant_key=@t AND username=@u", "@t", Tenant, "@u", NewUser & "b")))
 

@@ -23,7 +23,8 @@ Module CompEmpSupport
     ''' <summary>
     ''' While it runs, every message dialog of the program (both parts' ErrMsgDialog and RenvoDor, and
     ''' MsgBox) is noted in seen as "MsgId" (ErrMsgDialog) or "Type: text", and answered: the first
-    ''' visible button whose caption is one of captions, else its first button.
+    ''' visible button whose caption is one of captions, else its first button. A caption written
+    ''' "MsgId=Caption" is used only for that message (and then before the others).
     ''' </summary>
     Public Function Reply(seen As List(Of String), ParamArray captions() As String) As IDisposable
         Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 100}
@@ -33,13 +34,17 @@ Module CompEmpSupport
                     If Not F.Visible OrElse F.IsDisposed Then Continue For
                     Dim Name As String = F.GetType().Name
                     If Name <> "ErrMsgDialog" AndAlso Name <> "RenvoDor" AndAlso Not Name.Contains("MessageBox") Then Continue For
+                    Dim Wanted As String() = captions.Where(Function(C) Not C.Contains("=")).ToArray()
                     If Name = "ErrMsgDialog" Then
-                        seen.Add(If(F.GetType().Assembly Is GetType(ConvertUtility.ConvertScr).Assembly, ConvertUtility.Variables.MsgId, Variables.MsgId))
+                        Dim Id As String = If(F.GetType().Assembly Is GetType(ConvertUtility.ConvertScr).Assembly, ConvertUtility.Variables.MsgId, Variables.MsgId)
+                        seen.Add(Id)
+                        Dim Own = captions.Where(Function(C) C.StartsWith(Id & "=")).Select(Function(C) C.Substring(Id.Length + 1)).ToArray()
+                        If Own.Length > 0 Then Wanted = Own
                     Else
                         seen.Add(Name & ": " & String.Join(" ", AllControls(F).OfType(Of Label)().Select(Function(L) L.Text)))
                     End If
                     Dim Buttons = AllControls(F).OfType(Of ButtonBase)().Where(Function(B) B.Visible AndAlso B.Enabled).OrderBy(Function(B) B.Name).ToList()
-                    Dim Pick = Buttons.FirstOrDefault(Function(B) captions.Contains(B.Text.Trim()))
+                    Dim Pick = Buttons.FirstOrDefault(Function(B) Wanted.Contains(B.Text.Trim()))
                     If Pick Is Nothing Then Pick = Buttons.FirstOrDefault(Function(B) B.Name = "FirstButton" OrElse B.Name = "bt0")
                     If Pick Is Nothing Then Pick = Buttons.FirstOrDefault()
                     If Pick IsNot Nothing Then

@@ -97,6 +97,31 @@ Public Class ConvertTests
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM `" & OtherDb & "`.Empleados")))
     End Sub
 
+    <Fact>
+    Public Sub CompanyConvertedBeforeIsKeptOnNoAndReplacedOnSi()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        StartProgram()
+        Dim Archivo As String = OldCompanyFile("Colmado Otra Vez " & NewId())
+        Dim Db As String = AimFunctions.CleanCompanyName(IO.Path.GetFileNameWithoutExtension(Archivo))
+        Dim Seen As New List(Of String)
+        For Each Respuesta As String In {"", "No", "Si"}
+            Using C As New ConvertUtility.ConvertScr(), R = Reply(Seen, "YaExisteCompania=" & Respuesta, "Sí", "Si"), P = PickFile(Archivo)
+                C.SetDataOfCompany(LoginScreen.TenantActual)
+                C.Show()
+                C.ub3.PerformClick()
+                C.ub2.PerformClick()
+            End Using
+            If Respuesta = "" Then Exec("UPDATE `" & Db & "`.Empleados SET Nombre='Cambiada' WHERE Codigo='A1'")
+            If Respuesta = "No" Then Assert.Equal("Cambiada", CStr(Scalar("SELECT Nombre FROM `" & Db & "`.Empleados WHERE Codigo='A1'")))
+        Next
+        Assert.Equal(2, Seen.Where(Function(S) S = "YaExisteCompania").Count())
+        Assert.Equal("Ana", CStr(Scalar("SELECT Nombre FROM `" & Db & "`.Empleados WHERE Codigo='A1'")))
+        Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Empleados")))
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM nm_admin.nm_companies WHERE db_name=@d AND tenant_key=@t", "@d", Db, "@t", Tenant)))
+    End Sub
+
     ''' <summary>
     ''' While it runs, the program's file dialog ("Seleccionar Compañía") gets the file typed in its name
     ''' box and "Open" clicked.

@@ -151,6 +151,68 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
+    Public Sub IncompleteOrRepeatedEmployeeIsRefused()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
+        Exec("INSERT INTO `" & Db & "`.Empleados (Codigo, EmpSort, Nombre, ApellidoPat, SegSoc, Departamento, FechaIng, FechaNac, Activo) " &
+             "VALUES ('A1', '0000001', 'Ana', 'Ortiz', '111223333', 'TALLER', '20200101', '19800101', 0)")
+        OpenCompany(Db)
+        Dim Seen As New List(Of String)
+        Using F As New Empleados(), R = Reply(Seen, "OK")
+            F.Show()
+            F.ub1.PerformClick()
+            F.tbCodigo.Text = "B2"
+            F.tbNombre.Text = "Beto"
+            F.tbApePat.Text = "Cruz"
+            F.tbDirP1.Text = "Calle 1"
+            F.tbMunP.Text = "Ponce"
+            F.tbPaisP.Text = "PR"
+            AimFunctions.FillZipCodes(F.UltraCombo1, "Ponce")
+            F.UltraCombo1.ActiveRow = F.UltraCombo1.Rows(0)
+            F.mNumSS.Text = "12345"
+            F.mFechaIng.Text = "01152024"
+            F.mFechaNac.Text = "05201990"
+            F.tbDep.Text = "TALLER"
+            F.tbTip1.Text = "10.00"
+            F.cb1.SelectedIndex = 0
+            F.rb2.PerformClick()
+            F.CkE1.Checked = True
+            F.ub5.PerformClick()
+            ' Born after being hired.
+            F.mNumSS.Text = "444556666"
+            F.mFechaNac.Text = "02012024"
+            F.ub5.PerformClick()
+            ' No hourly rate.
+            F.mFechaNac.Text = "05201990"
+            F.tbTip1.Text = ""
+            F.ub5.PerformClick()
+            ' The social security number of A1.
+            F.tbTip1.Text = "10.00"
+            F.mNumSS.Text = "111223333"
+            F.ub5.PerformClick()
+            ' The code of A1.
+            F.mNumSS.Text = "444556666"
+            F.tbCodigo.Text = "A1"
+            F.ub5.PerformClick()
+            ' Direct deposit with a routing number short of 9 digits stays open.
+            F.ub23.PerformClick()
+            F.mNR1.Text = "02100002"
+            F.mNR2.Text = "12345678"
+            F.ckP1.Checked = True
+            F.ckP3.Checked = True
+            F.ub25.PerformClick()
+            Assert.True(F.Panel10.Visible)
+            Assert.Equal({"EmpFaltaSS", "FechaNacMal", "EmpFaltaTipoHora", "DuplicateEmpSS", "CodigoYaExiste", "ErrorPagDirEmp"}, Seen.ToArray())
+            Assert.Equal("A1", CStr(Variables.valor1))
+        End Using
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Empleados")))
+        Assert.Equal("Ana", CStr(Scalar("SELECT Nombre FROM `" & Db & "`.Empleados WHERE Codigo='A1'")))
+    End Sub
+
+    <Fact>
     Public Sub LoanPaidOffByTheEmployeeIsLiquidated()
         Dim Tenant As String = ""
         Dim User As String = NewTenant(Tenant)

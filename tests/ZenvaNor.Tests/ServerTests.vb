@@ -23,200 +23,225 @@ Public Class ServerTests
 
     <Fact>
     Public Sub PublishedNoticeShowsOnceUntilTheUserHidesIt()
-        Dim Folder As String = Path.Combine(ServersData(), "www", "anuncios", "NM27")
-        Dim Txt As String = Path.Combine(Folder, "Aviso.txt"), Html As String = Path.Combine(Folder, "Aviso.html")
-        Dim OldTxt As String = File.ReadAllText(Txt), OldHtml As String = File.ReadAllText(Html)
-        Dim Marker As String = "Cierre de año " & Guid.NewGuid().ToString("N")
-        Try
-            File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            ' Not published (answer=0): nothing shows.
-            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-            File.WriteAllText(Txt, "answer=1" & vbLf)
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(Function(A) A.Visible), 10))
-            Dim Shown As Anuncios = Application.OpenForms.OfType(Of Anuncios)().Single()
-            Assert.Contains(Marker, Shown.HtmlAviso)
-            Shown.ck01.Checked = True
-            Shown.ub01.PerformClick()
-            Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Anuncios)().Any(), 5))
-            Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
-            ' Hidden by the user: the same notice does not show again.
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-        Finally
-            File.WriteAllText(Txt, OldTxt)
-            File.WriteAllText(Html, OldHtml)
-        End Try
+        Using Ui = UiThread()
+            Dim Folder As String = Path.Combine(ServersData(), "www", "anuncios", "NM27")
+            Dim Txt As String = Path.Combine(Folder, "Aviso.txt"), Html As String = Path.Combine(Folder, "Aviso.html")
+            Dim OldTxt As String = File.ReadAllText(Txt), OldHtml As String = File.ReadAllText(Html)
+            Dim Marker As String = "Cierre de año " & Guid.NewGuid().ToString("N")
+            Try
+                File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                ' Not published (answer=0): nothing shows.
+                Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
+                File.WriteAllText(Txt, "answer=1" & vbLf)
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(Function(A) A.Visible), 10))
+                Dim Shown As Anuncios = Application.OpenForms.OfType(Of Anuncios)().Single()
+                Assert.Contains(Marker, Shown.HtmlAviso)
+                Shown.ck01.Checked = True
+                Shown.ub01.PerformClick()
+                Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Anuncios)().Any(), 5))
+                Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
+                ' Hidden by the user: the same notice does not show again.
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
+            Finally
+                File.WriteAllText(Txt, OldTxt)
+                File.WriteAllText(Html, OldHtml)
+            End Try
+        End Using
     End Sub
 
     <Fact>
     Public Sub PasswordRecoveryCodeFromTheMailSetsTheNewPassword()
-        Dim Tenant As String = ""
-        Dim User As String = NewTenant(Tenant)
-        Dim Email As String = User & "@recupera.example"
-        Exec("UPDATE nm_admin.nm_users SET email=@e WHERE tenant_key=@t", "@e", Email, "@t", Tenant)
-        Dim Seen As New List(Of String)
-        Using Rp = Replies(Seen), F As New RecuperarAcceso()
-            F.Show()
-            F.tbEmail.Text = Email
-            F.ub03.PerformClick()
-            Assert.True(WaitFor(Function() Seen.Count > 0, 15))
-            Assert.Contains("recibirá un código", Seen.Last())
-            Dim Mail As String = MailTo(Email)
-            Assert.NotNull(Mail)
-            Dim Code As String = Regex.Match(Mail, "\b\d{8}\b").Value
-            Assert.Equal(8, Code.Length)
+        Using Ui = UiThread()
+            Dim Tenant As String = ""
+            Dim User As String = NewTenant(Tenant)
+            Dim Email As String = User & "@recupera.example"
+            Exec("UPDATE nm_admin.nm_users SET email=@e WHERE tenant_key=@t", "@e", Email, "@t", Tenant)
+            Dim Seen As New List(Of String)
+            Using Rp = Replies(Seen), F As New RecuperarAcceso()
+                F.Show()
+                F.tbEmail.Text = Email
+                F.ub03.PerformClick()
+                Assert.True(WaitFor(Function() Seen.Count > 0, 15))
+                Assert.Contains("recibirá un código", Seen.Last())
+                Dim Mail As String = MailTo(Email)
+                Assert.NotNull(Mail)
+                Dim Code As String = Regex.Match(Mail, "\b\d{8}\b").Value
+                Assert.Equal(8, Code.Length)
 
-            F.tbCodigo.Text = Code
-            F.tbNuevaContrasena.Text = "Nueva#27"
-            F.tbConfirmarContrasena.Text = "Nueva#28"
-            F.ub01.PerformClick()
-            Assert.Contains("no coinciden", Seen.Last())
-            F.tbConfirmarContrasena.Text = "Nueva#27"
-            F.ub01.PerformClick()
-            Assert.True(WaitFor(Function() F.DialogResult = DialogResult.OK, 15), String.Join(" | ", Seen))
-            Assert.Contains("Contraseña actualizada", String.Join(" | ", Seen))
-        End Using
+                F.tbCodigo.Text = Code
+                F.tbNuevaContrasena.Text = "Nueva#27"
+                F.tbConfirmarContrasena.Text = "Nueva#28"
+                F.ub01.PerformClick()
+                Assert.Contains("no coinciden", Seen.Last())
+                F.tbConfirmarContrasena.Text = "Nueva#27"
+                F.ub01.PerformClick()
+                Assert.True(WaitFor(Function() F.DialogResult = DialogResult.OK, 15), String.Join(" | ", Seen))
+                Assert.Contains("Contraseña actualizada", String.Join(" | ", Seen))
+            End Using
 
-        LoginScreen.UsuarioActual = ""
-        Using Seen2 = Replies(Seen), L As New LoginScreen()
-            L.Show()
-            L.tbUser.Text = User
-            L.tbContrasena.Text = Password
-            L.ub02.PerformClick()
-            Assert.NotEqual(DialogResult.OK, L.DialogResult)
-            L.tbContrasena.Text = "Nueva#27"
-            L.ub02.PerformClick()
-            Assert.Equal(DialogResult.OK, L.DialogResult)
+            LoginScreen.UsuarioActual = ""
+            Using L As New LoginScreen()
+                L.Show()
+                L.tbUser.Text = User
+                L.tbContrasena.Text = "Nueva#27"
+                L.ub02.PerformClick()
+                Assert.Equal(DialogResult.OK, L.DialogResult)
+            End Using
+            Assert.Equal(User, LoginScreen.UsuarioActual)
+            ' The old password no longer opens.
+            Using Rp = Replies(Seen), L As New LoginScreen()
+                L.Show()
+                L.tbUser.Text = User
+                L.tbContrasena.Text = Password
+                L.ub02.PerformClick()
+                Assert.NotEqual(DialogResult.OK, L.DialogResult)
+            End Using
+            Assert.Contains("incorrectos", Seen.Last())
         End Using
-        Assert.Equal(User, LoginScreen.UsuarioActual)
     End Sub
 
     <Fact>
     Public Sub LicenceActivationIsRefusedAndNothingIsSaved()
-        Dim Key As String = "NM27-" & Guid.NewGuid().ToString("N").Substring(0, 10).ToUpper()
-        Variables.Demo = "Si"
-        Variables.RestartProgram = False
-        Dim Seen As New List(Of String)
-        Using Rp = Replies(Seen), F As New ValraNoActivateOnline()
-            F.Show()
-            F.ub2.PerformClick()
-            Assert.Contains("Licencia", Seen.Last())
-            F.txtLicenseID.Text = Key
-            F.txtPassword.Text = "CLAVE"
-            F.ub2.PerformClick()
-            Assert.True(WaitFor(Function() Seen.Count > 1, 15))
-            Assert.Contains("No se puede activar la licencia " & Key, Seen.Last())
-            Assert.True(F.Visible)
+        Using Ui = UiThread()
+            Dim Key As String = "NM27-" & Guid.NewGuid().ToString("N").Substring(0, 10).ToUpper()
+            Variables.Demo = "Si"
+            Variables.RestartProgram = False
+            Dim Seen As New List(Of String)
+            Using Rp = Replies(Seen), F As New ValraNoActivateOnline()
+                F.Show()
+                F.ub2.PerformClick()
+                Assert.Contains("Licencia", Seen.Last())
+                F.txtLicenseID.Text = Key
+                F.txtPassword.Text = "CLAVE"
+                F.ub2.PerformClick()
+                Assert.True(WaitFor(Function() Seen.Count > 1, 15))
+                Assert.Contains("No se puede activar la licencia " & Key, Seen.Last())
+                Assert.True(F.Visible)
+            End Using
+            Assert.Equal("Si", Variables.Demo)
+            Assert.False(Variables.RestartProgram)
+            Assert.Contains(Key, File.ReadAllText(Path.Combine(ServersData(), "licensing", "requests.log")))
         End Using
-        Assert.Equal("Si", Variables.Demo)
-        Assert.False(Variables.RestartProgram)
-        Assert.Contains(Key, File.ReadAllText(Path.Combine(ServersData(), "licensing", "requests.log")))
     End Sub
 
     <Fact>
     Public Sub CheckoutOrderStaysUnpaidUntilThePaymentIsConfirmed()
-        Dim Tenant As String = ""
-        Dim User As String = NewTenant(Tenant)
-        ' The purchase token comes from a real sign-in.
-        Using L As New LoginScreen()
-            L.Show()
-            L.tbUser.Text = User
-            L.tbContrasena.Text = Password
-            L.ub02.PerformClick()
-            Assert.Equal(DialogResult.OK, L.DialogResult)
+        Using Ui = UiThread()
+            Dim Tenant As String = ""
+            Dim User As String = NewTenant(Tenant)
+            ' The purchase token comes from a real sign-in.
+            Using L As New LoginScreen()
+                L.Show()
+                L.tbUser.Text = User
+                L.tbContrasena.Text = Password
+                L.ub02.PerformClick()
+                Assert.Equal(DialogResult.OK, L.DialogResult)
+            End Using
+            Dim Orders As String = Path.Combine(ServersData(), "checkout", "orders")
+            Dim Here As String = Environment.CurrentDirectory
+            Dim Browser As String = StandInBrowser()
+            Dim Seen As New List(Of String)
+            Try
+                Using Rp = Replies(Seen), F As New OrdenarComp()
+                    F.Show()
+                    F.rb01.Checked = True
+                    F.rbB02.Checked = True
+                    Assert.Equal("$54.95", F.tbTotal.Text)
+                    F.ub02.PerformClick()
+                    Dim Order As String = Nothing
+                    Assert.True(WaitFor(Function()
+                                            Order = If(Directory.Exists(Orders), Directory.GetFiles(Orders, "*.json").FirstOrDefault(Function(P) File.ReadAllText(P).Contains(Tenant)), Nothing)
+                                            Return Order IsNot Nothing
+                                        End Function, 15), String.Join(" | ", Seen))
+                    Assert.Contains("""total"": ""54.95""", File.ReadAllText(Order))
+                    ' Polled every 3 s: still pending, the form waits.
+                    WaitFor(Function() False, 7)
+                    Assert.True(F.Visible, String.Join(" | ", Seen))
+                    Assert.True(Seen.Count = 0, String.Join(" | ", Seen))
+                    Dim Paid As String = Path.Combine(ServersData(), "checkout", "paid")
+                    Directory.CreateDirectory(Paid)
+                    File.WriteAllText(Path.Combine(Paid, Path.GetFileNameWithoutExtension(Order)), "")
+                    Assert.True(WaitFor(Function() F.DialogResult = DialogResult.OK, 10))
+                    Assert.Contains("Su orden fue completada", Seen.Single())
+                End Using
+            Finally
+                Environment.CurrentDirectory = Here
+            End Try
+            Assert.Contains("https://www.sandbox.paypal.com/", File.ReadAllText(Browser))
         End Using
-        Dim Orders As String = Path.Combine(ServersData(), "checkout", "orders")
-        Dim Browser As String = NoBrowser()
-        Dim Seen As New List(Of String)
-        Using Rp = Replies(Seen), F As New OrdenarComp()
-            F.Show()
-            F.rb01.Checked = True
-            F.rbB02.Checked = True
-            Assert.Equal("$54.95", F.tbTotal.Text)
-            F.ub02.PerformClick()
-            Dim Order As String = Nothing
-            Assert.True(WaitFor(Function()
-                                    Order = If(Directory.Exists(Orders), Directory.GetFiles(Orders, "*.json").FirstOrDefault(Function(P) File.ReadAllText(P).Contains(Tenant)), Nothing)
-                                    Return Order IsNot Nothing
-                                End Function, 15), String.Join(" | ", Seen))
-            Assert.Contains("""total"": ""54.95""", File.ReadAllText(Order))
-            ' Polled every 3 s: still pending, the form waits.
-            WaitFor(Function() False, 7)
-            Assert.True(F.Visible, String.Join(" | ", Seen))
-            Assert.Empty(Seen)
-            Dim Paid As String = Path.Combine(ServersData(), "checkout", "paid")
-            Directory.CreateDirectory(Paid)
-            File.WriteAllText(Path.Combine(Paid, Path.GetFileNameWithoutExtension(Order)), "")
-            Assert.True(WaitFor(Function() F.DialogResult = DialogResult.OK, 10))
-            Assert.Contains("Su orden fue completada", Seen.Single())
-        End Using
-        Assert.True(File.Exists(Browser & ".opened"))
     End Sub
 
     ''' <summary>
-    ''' The desktop's URL opener (xdg-open) stood in by a script that only notes the call, so no
-    ''' browser goes to the payment site; returns the script's path.
+    ''' A stand-in for the browser the checkout opens on the payment page: a script where the program
+    ''' looks for Chrome (with no ProgramFiles folder here, a relative path that is tested with its
+    ''' backslashes and started with them as folders), in a new current folder. It only notes the
+    ''' address it was given; returns the file it writes.
     ''' </summary>
-    Private Function NoBrowser() As String
-        Dim Dir As String = Path.Combine(Path.GetTempPath(), "tshell-bin")
-        Directory.CreateDirectory(Dir)
-        Dim Script As String = Path.Combine(Dir, "xdg-open")
-        File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Script & ".opened""" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x """ & Script & """").WaitForExit()
-        If File.Exists(Script & ".opened") Then File.Delete(Script & ".opened")
-        Dim PathVar As String = Environment.GetEnvironmentVariable("PATH")
-        If Not PathVar.StartsWith(Dir & ":") Then Environment.SetEnvironmentVariable("PATH", Dir & ":" & PathVar)
-        Return Script
+    Private Function StandInBrowser() As String
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "tshell-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim Opened As String = Path.Combine(Dir, "opened")
+        Dim Script As String = "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Opened & """" & vbLf
+        Directory.CreateDirectory(Path.Combine(Dir, "Google", "Chrome", "Application"))
+        For Each Target As String In {Path.Combine(Dir, "Google\Chrome\Application\chrome.exe"), Path.Combine(Dir, "Google", "Chrome", "Application", "chrome.exe")}
+            File.WriteAllText(Target, Script)
+            Diagnostics.Process.Start("chmod", "+x """ & Target & """").WaitForExit()
+        Next
+        Environment.CurrentDirectory = Dir
+        Return Opened
     End Function
 
     <Fact>
     Public Sub BackupListAndRestoreBringsTheCompanyBack()
-        Dim Tenant As String = ""
-        Dim User As String = NewTenant(Tenant)
-        Dim Db As String = NewCompany(Tenant, User)
-        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Antes del cambio', '')")
-        ' The service takes its backup of the company.
-        Dim Abs As String = Path.GetFullPath(Path.Combine(ServersData(), "..", "abs_backups.py"))
-        Using P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("python3", """" & Abs & """ backup " & Db) With {.UseShellExecute = False})
-            P.WaitForExit()
-            Assert.Equal(0, P.ExitCode)
-        End Using
-        Exec("UPDATE `" & Db & "`.SysData SET SysNomP='Después del cambio'")
-        SignIn(Tenant, User)
-        AppBaseAsInTheProgram()
-        Variables.UCom = Db
-        Dim Shell As MdiMain = Global.ZenvaNor.My.MyProject.Forms.MdiMain
-        RemoveHandler Shell.Disposed, AddressOf Shell.MDIMain_Disposed
-        Shell.OpenExistingDatabase()
-        Assert.True(Variables.CompOn)
-        Assert.Equal("Después del cambio", SysDatos.sNombrePat)
+        Using Ui = UiThread()
+            Dim Tenant As String = ""
+            Dim User As String = NewTenant(Tenant)
+            Dim Db As String = NewCompany(Tenant, User)
+            Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Antes del cambio', '')")
+            ' The service takes its backup of the company.
+            Dim Abs As String = Path.GetFullPath(Path.Combine(ServersData(), "..", "abs_backups.py"))
+            Using P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("python3", """" & Abs & """ backup " & Db) With {.UseShellExecute = False})
+                P.WaitForExit()
+                Assert.Equal(0, P.ExitCode)
+            End Using
+            Exec("UPDATE `" & Db & "`.SysData SET SysNomP='Después del cambio'")
+            SignIn(Tenant, User)
+            AppBaseAsInTheProgram()
+            Variables.UCom = Db
+            Dim Shell As MdiMain = Global.ZenvaNor.My.MyProject.Forms.MdiMain
+            RemoveHandler Shell.Disposed, AddressOf Shell.MDIMain_Disposed
+            Shell.OpenExistingDatabase()
+            Assert.True(Variables.CompOn)
+            Assert.Equal("Después del cambio", SysDatos.sNombrePat)
 
-        Dim Seen As New List(Of String)
-        Using Replies(Seen, "Sí", "Si")
-            frmRestoreABS.Abrir()
-            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of frmRestoreABS)().Any(Function(R) R.Visible), 15), String.Join(" | ", Seen))
-            Dim F As frmRestoreABS = Application.OpenForms.OfType(Of frmRestoreABS)().Single()
-            Assert.Equal(1, F.UltraGrid1.Rows.Count)
-            Assert.False(F.ub01.Enabled)
-            F.UltraGrid1.Rows(0).Selected = True
-            Assert.True(F.ub01.Enabled)
-            F.ub01.PerformClick()
-            Assert.True(WaitFor(Function() Seen.Any(Function(S) S.Contains("restaurada correctamente") OrElse S.Contains("Error")), 60), String.Join(" | ", Seen))
-            Assert.Contains("restaurada correctamente", Seen.Last())
-        End Using
-        Assert.Equal("Antes del cambio", CStr(Scalar("SELECT SysNomP FROM `" & Db & "`.SysData")))
-        Assert.Equal("Antes del cambio", SysDatos.sNombrePat)
+            Dim Seen As New List(Of String)
+            Dim Listed As Integer = -1, RestoreWasOff As Boolean
+            Using Rp = Replies(Seen, "Sí", "Si"), Chooser = WhenShown(Of frmRestoreABS)(Sub(R)
+                                                                                             Listed = R.UltraGrid1.Rows.Count
+                                                                                             RestoreWasOff = Not R.ub01.Enabled
+                                                                                             R.UltraGrid1.Rows(0).Selected = True
+                                                                                             R.ub01.PerformClick()
+                                                                                         End Sub)
+                frmRestoreABS.Abrir()
+                Assert.True(WaitFor(Function() Seen.Any(Function(S) S.Contains("restaurada correctamente") OrElse S.Contains("Error") OrElse S.Contains("No se pudieron")), 60), String.Join(" | ", Seen))
+                Assert.Contains("restaurada correctamente", Seen.Last())
+            End Using
+            Assert.Equal(1, Listed)
+            Assert.True(RestoreWasOff)
+            Assert.Equal("Antes del cambio", CStr(Scalar("SELECT SysNomP FROM `" & Db & "`.SysData")))
+            Assert.Equal("Antes del cambio", SysDatos.sNombrePat)
 
-        ' Without the backup permission no token is issued and nothing is listed.
-        Exec("UPDATE nm_admin.nm_users SET role='user', perm_backup_restore=0 WHERE tenant_key=@t", "@t", Tenant)
-        Seen.Clear()
-        Using Replies(Seen)
-            frmRestoreABS.Abrir()
-            Assert.True(WaitFor(Function() Seen.Count > 0, 10))
+            ' Without the backup permission no token is issued and nothing is listed.
+            Exec("UPDATE nm_admin.nm_users SET role='user', perm_backup_restore=0 WHERE tenant_key=@t", "@t", Tenant)
+            Seen.Clear()
+            Using Replies(Seen)
+                frmRestoreABS.Abrir()
+                Assert.True(WaitFor(Function() Seen.Count > 0, 10))
+            End Using
+            Assert.Contains("No tiene permiso", Seen.Single())
         End Using
-        Assert.Contains("No tiene permiso", Seen.Single())
     End Sub
 
 End Class

@@ -35,10 +35,49 @@ Module ShellSupport
         Variables.AppDir = AppDomain.CurrentDomain.BaseDirectory
     End Sub
 
+    ''' <summary>
+    ''' While it lasts, the program's Await continuations come back to this thread's message loop, as
+    ''' in the program (a WinForms thread), instead of going to the test runner's threads.
+    ''' </summary>
+    Public Function UiThread() As IDisposable
+        Dim Before As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Return New Undo(Sub() Threading.SynchronizationContext.SetSynchronizationContext(Before))
+    End Function
+
+    ''' <summary>
+    ''' While the returned timer runs, action is done once on each form of type T that shows: a modal
+    ''' form opened by an Await continuation runs its own loop above the test's, so the test acts in it
+    ''' from this timer, as a user would.
+    ''' </summary>
+    Public Function WhenShown(Of T As Form)(action As Action(Of T)) As IDisposable
+        Dim Done As New HashSet(Of Form)
+        Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 150}
+        AddHandler Tick.Tick,
+            Sub()
+                For Each Shown As T In Application.OpenForms.OfType(Of T)().ToList()
+                    If Shown.Visible AndAlso Done.Add(Shown) Then action(Shown)
+                Next
+            End Sub
+        Tick.Start()
+        Return Tick
+    End Function
+
+    Private Class Undo
+        Implements IDisposable
+        Private ReadOnly Action As Action
+        Public Sub New(action As Action)
+            Me.Action = action
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Action()
+        End Sub
+    End Class
+
     ''' <summary>Closes the main window and its children; the timers and heartbeat stop with it.</summary>
     Public Sub StopShell(F As MdiMain)
-        For Each T In {F.Timer1, F.Timer2, F.Timer3, F.Timer4, F.Timer5, F.Timer6, F.Timer7, F.Timer8}
-            T.Stop()
+        For Each Tm As System.Windows.Forms.Timer In {F.Timer1, F.Timer2, F.Timer3, F.Timer4, F.Timer5, F.Timer6, F.Timer7, F.Timer8}
+            Tm.Stop()
         Next
         If Not F.IsDisposed Then F.Close()
         If Not F.IsDisposed Then F.Dispose()
@@ -91,7 +130,7 @@ Module ShellSupport
     Private Iterator Function Descendants(parent As Control) As IEnumerable(Of Control)
         For Each C As Control In parent.Controls
             Yield C
-            For Each D In Descendants(C)
+            For Each D As Control In Descendants(C)
                 Yield D
             Next
         Next

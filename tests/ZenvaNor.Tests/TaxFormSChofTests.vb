@@ -21,16 +21,19 @@ Public Class TaxFormSChofTests
         AddPayroll("C1", "20261002", 600D, segChof:=0.5D)
 
         Dim Seen As New List(Of String)
-        Using NoteMessages(Seen)
+        ' The export's closing notice is expected.
+        Using NoteMessages(Seen, "FinExpExcel=FirstButton")
             Try
                 Dim F = OpenFromRibbon(Of ContribucionesSChof)("toolSeguroChoferil")
                 Assert.NotNull(F)
                 Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                ' The quarter's file of an earlier run (same employer name) is taken away first.
+                Dim Xls As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelSegChof", "TALLER PRUEBA INC", "2026", "SegChof-TALLER PRUEBA INC-2026-Trim3." & Variables.ExcelExt)
+                If IO.File.Exists(Xls) Then IO.File.Delete(Xls)
                 F.ComboBox1.Text = "2026"
                 F.rbT3.PerformClick()
                 Assert.Equal(8D, CDec(F.un01.Value))
                 Assert.Equal(12.8D, CDec(F.un02.Value))
-                Dim Xls As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelSegChof", "TALLER PRUEBA INC", "2026", "SegChof-TALLER PRUEBA INC-2026-Trim3" & Variables.ExcelExt)
                 Assert.True(IO.File.Exists(Xls), "no Excel file " & Xls)
 
                 ClearPrintOutput()

@@ -18,8 +18,8 @@ Module TaxFormSupport
         Dim User As String = NewTenant(Tenant)
         SignIn(Tenant, User)
         TaxDb = NewCompany(Tenant, User)
-        Exec("INSERT INTO `" & TaxDb & "`.SysData (SysNomP, SysDir1, SysCiud, SysPais, SysZip, SysDiF1, SysCiuF, SysPaiF, SysZipF, SysNPaF, SysNPaE, SysNSch, PerContacto, PerPosicion, PerContTel, PerPin, DuenoNombre, DuenoTitulo, DuenoTel, CodigoInd, CodigoCla) " &
-             "VALUES ('TALLER PRUEBA INC', 'CALLE 1', 'SAN JUAN', 'PR', '00901', 'CALLE 1', 'SAN JUAN', 'PR', '00901', '660123456', '1234567', '7654321', 'ANA RIVERA', 'CONTADORA', '7875551234', '12345', 'LUIS RIVERA', 'PRESIDENTE', '7875554321', '0', '0')")
+        Exec("INSERT INTO `" & TaxDb & "`.SysData (SysNomP, SysDir1, SysCiud, SysPais, SysZip, SysDiF1, SysCiuF, SysPaiF, SysZipF, SysNPaF, SysNPaE, SysNSch, PerContacto, PerPosicion, PerContTel, PerPin, DuenoNombre, DuenoTitulo, DuenoTel, CodigoInd, CodigoCla, SysEmail) " &
+             "VALUES ('TALLER PRUEBA INC', 'CALLE 1', 'SAN JUAN', 'PR', '00901', 'CALLE 1', 'SAN JUAN', 'PR', '00901', '660123456', '1234567', '7654321', 'ANA RIVERA', 'CONTADORA', '7875551234', '12345', 'LUIS RIVERA', 'PRESIDENTE', '7875554321', '0', '0', 'taller@example.com')")
         Return TaxDb
     End Function
 
@@ -34,6 +34,8 @@ Module TaxFormSupport
             RemoveHandler M.Disposed, AddressOf M.MDIMain_Disposed
             M.Show()
             Application.DoEvents()
+            ' The start's Timer7 finds the spreadsheet program (ExcelExt) shortly after the window shows.
+            WaitFor(Function() Variables.ExcelExt <> "", 5)
         End If
         ' The program's folder as the program sees it: the test host gives it without the closing separator.
         Variables.AppDir = ProgramDir()
@@ -94,8 +96,8 @@ Module TaxFormSupport
 
     ''' <summary>An employee of the company.</summary>
     Public Sub AddEmployee(codigo As String, nombre As String, apellido As String, ssn As String, Optional agricola As Integer = 0, Optional chofer As Integer = 0)
-        Exec("INSERT INTO `" & TaxDb & "`.Empleados (Codigo, Activo, Nombre, ApellidoPat, SegSoc, Dire1, Ciudad, Pais, ZipCode, FechaIng, EmpAgrSN, EmpIncChof, Licencia) " &
-             "VALUES (@c, 1, @n, @a, @s, 'CALLE 2', 'PONCE', 'PR', '00716', '20200101', @g, @h, @l)",
+        Exec("INSERT INTO `" & TaxDb & "`.Empleados (Codigo, Activo, Nombre, ApellidoPat, SegSoc, Dire1, Ciudad, Pais, ZipCode, FechaIng, FechaNac, EstCivil, EmpAgrSN, EmpIncChof, Licencia) " &
+             "VALUES (@c, 0, @n, @a, @s, 'CALLE 2', 'PONCE', 'PR', '00716', '20200101', '19800115', 'S', @g, @h, @l)",
              "@c", codigo, "@n", nombre, "@a", apellido, "@s", ssn, "@g", agricola, "@h", chofer, "@l", If(chofer = 1, "L" & codigo, ""))
     End Sub
 
