@@ -68,9 +68,10 @@ Public Class TaxFormW2Tests
                 IO.File.AppendAllText("/tmp/t-tax-w2.log", "21\n")
                 If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
                 IO.File.AppendAllText("/tmp/t-tax-w2.log", "22\n")
-                F.ub27.PerformClick()
+                ' ub27 sits on the employer panel, which PerformClick does not reach here: the click is raised as a mouse click raises it.
+                ClickGrid.Invoke(F.ub27, New Object() {EventArgs.Empty})
                 IO.File.AppendAllText("/tmp/t-tax-w2.log", "23\n")
-                Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen) & " errors: " & String.Join(" | ", F.ListBox4.Items.Cast(Of Object)()) & " " & F.Panel4.Visible & F.Panel5.Visible & Variables.answer & F.ub27.Enabled & F.ub27.Visible & "[" & F.mNumPat.Text & "][" & F.mPerTel.Text & "][" & F.mZipcode.Text & "]" & Variables.Flg & Variables.valz1)
+                Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen) & " errors: " & String.Join(" | ", F.ListBox4.Items.Cast(Of Object)()) & " " & F.Panel4.Visible & F.Panel5.Visible & Variables.answer & F.ub27.Enabled & F.ub27.Visible & "[" & F.mNumPat.Text & "][" & F.mPerTel.Text & "][" & F.mZipcode.Text & "]" & Variables.valz1 & " w2info=" & CStr(Scalar("SELECT COUNT(*) FROM `" & TaxDb & "`.W2Info")) & " msg=" & Variables.MsgId & " udir=" & Variables.Udir)
                 IO.File.AppendAllText("/tmp/t-tax-w2.log", "24\n")
                 Dim Rw = IO.File.ReadAllLines(Txt).Where(Function(L) L.StartsWith("RW")).ToList()
                 IO.File.AppendAllText("/tmp/t-tax-w2.log", "25\n")
