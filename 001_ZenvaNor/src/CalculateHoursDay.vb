@@ -1098,14 +1098,14 @@ Public Class CalculateHoursDay
    ''' </summary>
    Private Sub btnAccept_Click(sender As Object, e As System.EventArgs) Handles btnAccept.Click
       SaveCalculatorData()
-      Me.Dispose()
+      Me.Close() : Me.Dispose()
    End Sub
 
    ''' <summary>
    ''' Leaves without touching vls, so an earlier accepted session stays available to SetDataToGrid.
    ''' </summary>
    Private Sub btnExit_Click(sender As Object, e As System.EventArgs) Handles btnExit.Click
-      Me.Dispose()
+      Me.Close() : Me.Dispose()
    End Sub
 
 #End Region

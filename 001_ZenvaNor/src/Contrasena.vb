@@ -50,7 +50,7 @@ Public Class Contrasena
                 CP = Trim(tbCsna1.Text)
                 If CP <> "" And CP = "<MASTER_PASSWORD>" Then
                     CP = ""
-                    Me.Dispose()
+                    Me.Close() : Me.Dispose()
                     Exit Sub
                 End If
             End If
@@ -112,7 +112,7 @@ Public Class Contrasena
                     If tbCsna2.Text = tbCsna3.Text Then
                         CP = tbCsna2.Text
                         Call SaveNewCsna()
-                        Me.Dispose()
+                        Me.Close() : Me.Dispose()
                         Exit Sub
                     Else
                         tbCsna2.Text = ""
@@ -264,7 +264,7 @@ Public Class Contrasena
         End Try
         SysDatos.sCna = ""
         FicE = 144
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click, ub2.Click

@@ -211,7 +211,7 @@ Public Class Mantenimiento
             .ProgressBar1.Value = 0
         End With
         ' The form is closed once the PDF has been handed to PrintNow.
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -418,7 +418,7 @@ sigte:
         Else
             MsgId = "VerificacionTerminada"
             ErrMsgDialog.ShowDialog()
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         End If
     End Sub
 
@@ -431,7 +431,7 @@ sigte:
         If answer = 92 Then
             MsgId = "ReconsNoTerminada"
             ErrMsgDialog.ShowDialog()
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
             Exit Sub
         End If
         c = Format(Today(), "MM/dd/yyyy")
@@ -439,7 +439,7 @@ sigte:
         CompdataXmlSaveNormal()
         MsgId = "RecalculoTotalesTerminado"
         ErrMsgDialog.ShowDialog()
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -652,7 +652,7 @@ sigte:
     ''' </summary>
     Private Sub ub1_Click(sender As System.Object, e As System.EventArgs) Handles ub1.Click
         If ub1.Text = "Salir" Then
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         Else
             CancelNow = True
         End If

@@ -85,7 +85,7 @@ Public Class ReiniciacionArchivos
             End If
             ' The form closes only after every step succeeds; on an exception it stays open, the
             ' status text returns to its idle value and an error dialog is shown.
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         Catch ex As Exception
             Label6.Text = "Listo para Procesar"
             MsgId = "ReinicioFallido"
