@@ -55,9 +55,8 @@ def validate(req):
         errors.append({"rule": "ReturnTypeCd",
                        "message": "ReturnTypeCd %s no corresponde a formType %s." % (return_type, form_type)})
     tax_yr = _find_text(root, "ReturnHeader", "TaxYr")
-    if tax_yr is None:
-        errors.append({"rule": "TaxYr", "message": "Falta ReturnHeader/TaxYr."})
-    elif tax_yr != str(req.get("taxYear")):
+    # The 941 returns carry the year in the manifest only; a header TaxYr, where there is one, must agree.
+    if tax_yr is not None and tax_yr != str(req.get("taxYear")):
         errors.append({"rule": "TaxYr", "message": "TaxYr %s no corresponde a taxYear %s." % (tax_yr, req.get("taxYear"))})
     ein = _find_text(root, "ReturnHeader", "Filer", "EIN")
     if ein is None:
