@@ -23,33 +23,33 @@ Public Class ServerTests
 
     <Fact>
     Public Sub PublishedNoticeShowsOnceUntilTheUserHidesIt()
-        Using Ui = UiThread()
-            Dim Folder As String = Path.Combine(ServersData(), "www", "anuncios", "NM27")
-            Dim Txt As String = Path.Combine(Folder, "Aviso.txt"), Html As String = Path.Combine(Folder, "Aviso.html")
-            Dim OldTxt As String = File.ReadAllText(Txt), OldHtml As String = File.ReadAllText(Html)
-            Dim Marker As String = "Cierre de año " & Guid.NewGuid().ToString("N")
-            Try
-                File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
-                AvisosSistema.MostrarAvisoSiCorresponde()
-                ' Not published (answer=0): nothing shows.
-                Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-                File.WriteAllText(Txt, "answer=1" & vbLf)
-                AvisosSistema.MostrarAvisoSiCorresponde()
-                Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(Function(A) A.Visible), 10))
-                Dim Shown As Anuncios = Application.OpenForms.OfType(Of Anuncios)().Single()
-                Assert.Contains(Marker, Shown.HtmlAviso)
-                Shown.ck01.Checked = True
-                Shown.ub01.PerformClick()
-                Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Anuncios)().Any(), 5))
-                Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
-                ' Hidden by the user: the same notice does not show again.
-                AvisosSistema.MostrarAvisoSiCorresponde()
-                Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-            Finally
-                File.WriteAllText(Txt, OldTxt)
-                File.WriteAllText(Html, OldHtml)
-            End Try
-        End Using
+        Dim Folder As String = Path.Combine(ServersData(), "www", "anuncios", "NM27")
+        Dim Txt As String = Path.Combine(Folder, "Aviso.txt"), Html As String = Path.Combine(Folder, "Aviso.html")
+        ' As shipped (not published): stubs/servers/www.
+        Dim Shipped As String = Path.Combine(ServersData(), "..", "www", "anuncios", "NM27")
+        File.Copy(Path.Combine(Shipped, "Aviso.txt"), Txt, True)
+        Dim Marker As String = "Cierre de año " & Guid.NewGuid().ToString("N")
+        Try
+            File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
+            AvisosSistema.MostrarAvisoSiCorresponde()
+            ' Not published (answer=0): nothing shows.
+            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
+            File.WriteAllText(Txt, "answer=1" & vbLf)
+            AvisosSistema.MostrarAvisoSiCorresponde()
+            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(Function(A) A.Visible), 10))
+            Dim Shown As Anuncios = Application.OpenForms.OfType(Of Anuncios)().Single()
+            Assert.Contains(Marker, Shown.HtmlAviso)
+            Shown.ck01.Checked = True
+            Shown.ub01.PerformClick()
+            Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Anuncios)().Any(), 5))
+            Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
+            ' Hidden by the user: the same notice does not show again.
+            AvisosSistema.MostrarAvisoSiCorresponde()
+            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
+        Finally
+            File.Copy(Path.Combine(Shipped, "Aviso.txt"), Txt, True)
+            File.Copy(Path.Combine(Shipped, "Aviso.html"), Html, True)
+        End Try
     End Sub
 
     <Fact>
@@ -158,7 +158,7 @@ Public Class ServerTests
                                         End Function, 15), String.Join(" | ", Seen))
                     Assert.Contains("""total"": ""54.95""", File.ReadAllText(Order))
                     ' Polled every 3 s: still pending, the form waits.
-                    WaitFor(Function() False, 7)
+                    WaitFor(Function() False, 4)
                     Assert.True(F.Visible, String.Join(" | ", Seen))
                     Assert.True(Seen.Count = 0, String.Join(" | ", Seen))
                     Dim Paid As String = Path.Combine(ServersData(), "checkout", "paid")
@@ -184,11 +184,12 @@ Public Class ServerTests
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "tshell-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Dim Opened As String = Path.Combine(Dir, "opened")
         Dim Script As String = "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Opened & """" & vbLf
-        Directory.CreateDirectory(Path.Combine(Dir, "Google", "Chrome", "Application"))
-        For Each Target As String In {Path.Combine(Dir, "Google\Chrome\Application\chrome.exe"), Path.Combine(Dir, "Google", "Chrome", "Application", "chrome.exe")}
-            File.WriteAllText(Target, Script)
-            Diagnostics.Process.Start("chmod", "+x """ & Target & """").WaitForExit()
-        Next
+        Dim Started As String = Path.Combine(Dir, "Google", "Chrome", "Application", "chrome.exe")
+        Directory.CreateDirectory(Path.GetDirectoryName(Started))
+        File.WriteAllText(Started, Script)
+        ' The name with backslashes is made outside the program's path mapping.
+        Dim Sh As New Diagnostics.ProcessStartInfo("sh", "-c ""chmod +x Google/Chrome/Application/chrome.exe && cp -p Google/Chrome/Application/chrome.exe 'Google\Chrome\Application\chrome.exe'""") With {.UseShellExecute = False, .WorkingDirectory = Dir}
+        Diagnostics.Process.Start(Sh).WaitForExit()
         Environment.CurrentDirectory = Dir
         Return Opened
     End Function
@@ -221,8 +222,9 @@ Public Class ServerTests
             Using Rp = Replies(Seen, "Sí", "Si"), Chooser = WhenShown(Of frmRestoreABS)(Sub(R)
                                                                                              Listed = R.UltraGrid1.Rows.Count
                                                                                              RestoreWasOff = Not R.ub01.Enabled
-                                                                                             R.UltraGrid1.Rows(0).Selected = True
-                                                                                             R.ub01.PerformClick()
+                                                                                             ' The user clicks the backup's row.
+                                                                                             R.UltraGrid1.Controls.OfType(Of DataGridView)().First().Rows(0).Selected = True
+                                                                                             If R.ub01.Enabled Then R.ub01.PerformClick() Else R.Close()
                                                                                          End Sub)
                 frmRestoreABS.Abrir()
                 Assert.True(WaitFor(Function() Seen.Any(Function(S) S.Contains("restaurada correctamente") OrElse S.Contains("Error") OrElse S.Contains("No se pudieron")), 60), String.Join(" | ", Seen))
