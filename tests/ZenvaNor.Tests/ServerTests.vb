@@ -29,27 +29,31 @@ Public Class ServerTests
         Dim Shipped As String = Path.Combine(ServersData(), "..", "www", "anuncios", "NM27")
         File.Copy(Path.Combine(Shipped, "Aviso.txt"), Txt, True)
         Dim Marker As String = "Cierre de año " & Guid.NewGuid().ToString("N")
-        Try
-            File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            ' Not published (answer=0): nothing shows.
-            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-            File.WriteAllText(Txt, "answer=1" & vbLf)
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(Function(A) A.Visible), 10))
-            Dim Shown As Anuncios = Application.OpenForms.OfType(Of Anuncios)().Single()
-            Assert.Contains(Marker, Shown.HtmlAviso)
-            Shown.ck01.Checked = True
-            Shown.ub01.PerformClick()
-            Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Anuncios)().Any(), 5))
-            Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
-            ' Hidden by the user: the same notice does not show again.
-            AvisosSistema.MostrarAvisoSiCorresponde()
-            Assert.False(WaitFor(Function() Application.OpenForms.OfType(Of Anuncios)().Any(), 3))
-        Finally
-            File.Copy(Path.Combine(Shipped, "Aviso.txt"), Txt, True)
-            File.Copy(Path.Combine(Shipped, "Aviso.html"), Html, True)
-        End Try
+        Dim Shown As String = Nothing
+        Using Ui = UiThread(), Reader = WhenShown(Of Anuncios)(Sub(A)
+                                                                   Shown = A.HtmlAviso
+                                                                   A.ck01.Checked = True
+                                                                   A.ub01.PerformClick()
+                                                               End Sub)
+            Try
+                File.WriteAllText(Html, "<html><body><p>" & Marker & "</p></body></html>")
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                ' Not published (answer=0): nothing shows.
+                Assert.False(WaitFor(Function() Shown IsNot Nothing, 2))
+                File.WriteAllText(Txt, "answer=1" & vbLf)
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                Assert.True(WaitFor(Function() Shown IsNot Nothing AndAlso Not Application.OpenForms.OfType(Of Anuncios)().Any(), 10))
+                Assert.Contains(Marker, Shown)
+                Assert.True(AvisosSistema.AvisoFueOcultado(AvisosSistema.HashAviso(File.ReadAllText(Html))))
+                ' Hidden by the user: the same notice does not show again.
+                Shown = Nothing
+                AvisosSistema.MostrarAvisoSiCorresponde()
+                Assert.False(WaitFor(Function() Shown IsNot Nothing, 2))
+            Finally
+                File.Copy(Path.Combine(Shipped, "Aviso.txt"), Txt, True)
+                File.Copy(Path.Combine(Shipped, "Aviso.html"), Html, True)
+            End Try
+        End Using
     End Sub
 
     <Fact>
@@ -107,6 +111,7 @@ Public Class ServerTests
     Public Sub LicenceActivationIsRefusedAndNothingIsSaved()
         Using Ui = UiThread()
             Dim Key As String = "NM27-" & Guid.NewGuid().ToString("N").Substring(0, 10).ToUpper()
+            Dim WasDemo As String = Variables.Demo
             Variables.Demo = "Si"
             Variables.RestartProgram = False
             Dim Seen As New List(Of String)
@@ -123,6 +128,7 @@ Public Class ServerTests
             End Using
             Assert.Equal("Si", Variables.Demo)
             Assert.False(Variables.RestartProgram)
+            Variables.Demo = WasDemo
             Assert.Contains(Key, File.ReadAllText(Path.Combine(ServersData(), "licensing", "requests.log")))
         End Using
     End Sub
@@ -170,7 +176,9 @@ Public Class ServerTests
             Finally
                 Environment.CurrentDirectory = Here
             End Try
-            Assert.Contains("https://www.sandbox.paypal.com/", File.ReadAllText(Browser))
+            Dim Address As String = File.ReadAllText(Browser)
+            Directory.Delete(Path.GetDirectoryName(Browser), True)
+            Assert.Contains("https://www.sandbox.paypal.com/", Address)
         End Using
     End Sub
 
@@ -203,7 +211,8 @@ Public Class ServerTests
             Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Antes del cambio', '')")
             ' The service takes its backup of the company.
             Dim Abs As String = Path.GetFullPath(Path.Combine(ServersData(), "..", "abs_backups.py"))
-            Using P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("python3", """" & Abs & """ backup " & Db) With {.UseShellExecute = False})
+            Using P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("python3", """" & Abs & """ backup " & Db) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                P.StandardOutput.ReadToEnd()
                 P.WaitForExit()
                 Assert.Equal(0, P.ExitCode)
             End Using

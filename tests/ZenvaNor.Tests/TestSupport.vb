@@ -12,8 +12,8 @@ Module TestSupport
     ''' <summary>A new active tenant with one admin user; returns the user name and sets Password.</summary>
     Public Function NewTenant(ByRef tenant As String, Optional role As String = "admin") As String
         Dim Id As String = Guid.NewGuid().ToString("N").Substring(0, 10)
-        tenant = "t_" & Id
-        Dim User As String = "u_" & Id
+        tenant = "t" & Id
+        Dim User As String = "u" & Id
         Exec("INSERT INTO nm_admin.nm_tenants (tenant_key, active) VALUES (@t, 1)", "@t", tenant)
         Exec("INSERT INTO nm_admin.nm_users (tenant_key, username, password_hash, role, active) VALUES (@t, @u, @h, @r, 1)",
              "@t", tenant, "@u", User, "@h", NmPasswordSecurity.GenerarPasswordHash(Password), "@r", role)
