@@ -83,7 +83,6 @@ Partial Public Class Contribuciones944X
     End Sub
 
     Private Sub ub2_Click(sender As Object, e As EventArgs) Handles ub2.Click
-        mFecError.Text = "09102026"
         ' A return with a zero total in unE12 is refused before anything else is checked. Each
         ' MsgId is set before ErrMsgDialog opens so the dialog shows the matching message.
         If unE12.Value = 0 Then

@@ -164,7 +164,6 @@ Actualizar:
     End Sub
 
     Private Sub ub2_Click(sender As System.Object, e As System.EventArgs) Handles ub2.Click
-        mFecError.Text = "09102026"
 
         'Cual Trim esta seleccionado?
         If rbT1.Checked = False And rbT2.Checked = False And rbT3.Checked = False And rbT4.Checked = False Then

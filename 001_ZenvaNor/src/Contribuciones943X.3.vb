@@ -327,7 +327,7 @@ Partial Public Class Contribuciones943X
         Dim FechaHasta As String = CStr(CInt(AnoInUse) + 1) & "0101"
         ' COALESCE makes each SUM return 0 when the year has no payroll rows, so Read still yields
         ' one row and the totals become zero rather than DBNull.
-        sql = "SELECT COALESCE(SUM(TotSujSS),0) AS TSegSocA, COALESCE(SUM(TotSujMR),0) AS TMedicaA, COALESCE(SUM(TotSujMR2),0) AS TMedicaB FROM Nominas WHERE FechaNM>=@FechaDesde AND FechaNM<@FechaHasta"
+        sql = "SELECT COALESCE(SUM(TotSujSA),0) AS TSegSocA, COALESCE(SUM(TotSujMA),0) AS TMedicaA, COALESCE(SUM(TotSujMA2),0) AS TMedicaB FROM Nominas WHERE FechaNM>=@FechaDesde AND FechaNM<@FechaHasta"
 
         Try
             Using Dbcon As New MySqlConnection(ConnString)

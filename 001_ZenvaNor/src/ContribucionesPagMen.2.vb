@@ -7,7 +7,7 @@ Partial Public Class ContribucionesPagMen
     ''' <summary>
     ''' Maximizes the window once its handle exists and enables ReSize1.
     ''' </summary>
-    Private Sub _HandleCreated(sender As Object, e As EventArgs)
+    Private Sub _HandleCreated(sender As Object, e As EventArgs) Handles Me.HandleCreated
         ReSize1.Enabled = True
         Me.WindowState = FormWindowState.Maximized 'presentation when screen starts
     End Sub
@@ -18,7 +18,7 @@ Partial Public Class ContribucionesPagMen
     ''' Generic_Enter and ComboBox1_SelectedValueChanged from reacting while the year list is
     ''' rebuilt.
     ''' </summary>
-    Private Sub _Activated(sender As Object, e As EventArgs)
+    Private Sub _Activated(sender As Object, e As EventArgs) Handles Me.Activated
         UseForm = "ContribucionesPM"
         FlagStart = True
 
@@ -29,7 +29,7 @@ Partial Public Class ContribucionesPagMen
     ''' <summary>
     ''' KeyPreview lets the form see key presses before the focused control.
     ''' </summary>
-    Private Sub _Load(sender As Object, e As EventArgs)
+    Private Sub _Load(sender As Object, e As EventArgs) Handles Me.Load
         KeyPreview = True
         FlagStart = False
     End Sub

@@ -51,10 +51,10 @@ Partial Public Class ContribucionesPagMen
     Friend WithEvents ub5 As Infragistics.Win.Misc.UltraButton
 
     ''' <summary>
-    ''' Dim at class level makes these fields Private to the form, and ConnString starts as Nothing,
-    ''' so it must be assigned before any MySqlConnection is built from it.
+    ''' Dim at class level makes these fields Private to the form; ConnString is the open company's
+    ''' connection string, read when the form is created.
     ''' </summary>
-    Dim ConnString As String
+    Dim ConnString As String = Database.GetMariaDBConnString()
     ''' <summary>
     ''' rd is kept at form level, so a reader opened in one method stays open across calls until it
     ''' is closed, and because MySqlConnector allows only one open reader per connection, rd must be

@@ -9,6 +9,12 @@ Public Module EmailManager
 
     Dim Yai As Boolean = False
 
+    Private ReadOnly Property ConnString As String
+        Get
+            Return Database.GetMariaDBConnString()
+        End Get
+    End Property
+
     Public Sub CheckEmailAllIncluded()
         valx = 1
         Try
@@ -113,6 +119,9 @@ Public Module EmailManager
 
                 appr.Dispose()
                 appdb.Close()
+                ' getTransPorEmpleadoComp draws the stub from this employee's row in DatosNominaCheque.
+                DatosNominaCheque = New DataTable()
+                appdb.Open() : DatosNominaCheque.Load(appcommand.ExecuteReader()) : appdb.Close()
 
                 FileToOpen = "NoBorrar.pdf"
                 UnzipFile((AppDir & "AimPFiles\ImpEsp.dll"), FileToOpen)

@@ -202,7 +202,7 @@ Partial Public Class EmpleadosVacBono
         Dim txt As String = CStr(s)
 
         ' Normaliza los posibles espacios “invisibles”
-        txt = Replace(txt, ChrW(160), " ")   ' NBSP unicode
+        txt = txt.Replace(ChrW(160), " "c)   ' NBSP unicode
 
         ' Quita espacios, pasa a mayúsculas
         Dim test As String = txt.Trim().ToUpperInvariant()

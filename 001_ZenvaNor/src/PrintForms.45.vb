@@ -6,7 +6,6 @@ Partial Module PrintForms
     ''' arguments, so b, cux and cuy must all be set before each call.
     ''' </summary>
     Public Sub Print943PRX26(frm As Contribuciones943X)
-        Stop
         FileToOpen = "Forma943PR-X-2025.pdf"
         ' Takes the first page template out of the archive into the AimPr folder. answer is
         ' checked for 255 right after this call. On that value, the missing-PDF message is shown

@@ -7,10 +7,13 @@ Imports ConvertUtility
 
 Partial Module PrintForms
     ''' <summary>
-    ''' Read once when the module is first used and reused by PrintCkOneTime; PrintComprobanteLive
-    ''' asks Database for its own connection strings.
+    ''' The open company's connection string, asked of Database on every use (the company can change).
     ''' </summary>
-    Dim ConnString As String = Database.GetMariaDBConnString()
+    Private ReadOnly Property ConnString As String
+        Get
+            Return Database.GetMariaDBConnString()
+        End Get
+    End Property
     Public reader2 As MySqlDataReader = Nothing
     Public reader3 As MySqlDataReader = Nothing
     Dim rd As MySqlDataReader

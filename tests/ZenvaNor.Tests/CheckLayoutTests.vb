@@ -1,0 +1,58 @@
+Imports System.Reflection
+Imports ZenvaNor
+
+' The cheque layout designer (ribbon toolConfigurarCheques → ConfigCkComp): the saved layout (CkConf) is
+' laid out on the cheque, a field marked with a right click moves with the arrow keys (3 points a
+' press), ub7 ends the marking, ub5 saves the layout back to CkConf and the screen shows it again where it was left.
+Public Class CheckLayoutTests
+
+    <Fact>
+    Public Sub MovedChequeFieldIsSavedAndLoadedAtItsNewPlace()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        For Each Ln As Object() In {New Object() {20, 300, "Num Ck"}, New Object() {80, 40, "Nombre Empleado"}}
+            Exec("INSERT INTO `" & PayDb & "`.CkConf (cksTPos, cksLPos, cksNomCampo, cksDondeVa) VALUES (@t, @l, @n, 1)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
+        Next
+        Dim Seen As New List(Of String)
+        Try
+            Using PayMessages(Seen)
+                Dim F As ConfigCkComp = PayRibbon(Of ConfigCkComp)("toolConfigurarCheques")
+                Assert.NotNull(F)
+                Dim Field As Label = Field_(F, "Num Ck")
+                Assert.Equal(20, Field.Top)
+                Assert.Equal(300, Field.Left)
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).
+                    Invoke(Field, {New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0)})
+                Press(F, Keys.Down) : Press(F, Keys.Down) : Press(F, Keys.Right)
+                F.ub7.PerformClick()
+                F.ub5.PerformClick()
+                F.Close()
+                Application.DoEvents()
+                Assert.Equal(26, CInt(Scalar("SELECT cksTPos FROM `" & PayDb & "`.CkConf WHERE cksNomCampo='Num Ck' AND cksDondeVa=1")))
+                Assert.Equal(303, CInt(Scalar("SELECT cksLPos FROM `" & PayDb & "`.CkConf WHERE cksNomCampo='Num Ck' AND cksDondeVa=1")))
+                Assert.Equal(80, CInt(Scalar("SELECT cksTPos FROM `" & PayDb & "`.CkConf WHERE cksNomCampo='Nombre Empleado'")))
+
+                Dim G As ConfigCkComp = PayRibbon(Of ConfigCkComp)("toolConfigurarCheques")
+                Assert.NotSame(F, G)
+                Dim Again As Label = Field_(G, "Num Ck")
+                Assert.Equal(26, Again.Top)
+                Assert.Equal(303, Again.Left)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal({"ConfCKDone"}, Seen.ToArray())
+    End Sub
+
+    ''' <summary>The visible label of the cheque template that shows the field.</summary>
+    Private Shared Function Field_(F As ConfigCkComp, name As String) As Label
+        Return F.PanelCk.Controls.OfType(Of Label)().Single(Function(L) L.Visible AndAlso L.Text = name)
+    End Function
+
+    Private Shared Sub Press(F As Form, key As Keys)
+        Dim M As Message = Message.Create(F.Handle, &H100, CType(key, IntPtr), IntPtr.Zero)
+        GetType(ConfigCkComp).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {M, key})
+        Application.DoEvents()
+    End Sub
+
+End Class

@@ -1,0 +1,84 @@
+Imports System.Reflection
+Imports ZenvaNor
+
+' The hours calculator (CalculateHoursDay), opened from the payroll screen ("Trabajar con Nóminas",
+' its calculator button): a week's time cards give regular hours (8 a day, 40 a week), extra hours and
+' meal-period hours, which go back to the employee's line (an employee hired after the 2017 reform
+' gets the meal hours as Tiempo ½ B); opened again it shows the accepted card.
+Public Class HoursCalculatorTests
+
+    ''' <summary>Types the digits in the cell of the grid and leaves it, as the user does.</summary>
+    Private Shared Sub Punch(C As CalculateHoursDay, row As Integer, col As Integer, digits As String)
+        C.dgvCalculateHrs.Rows(row).Cells(col).Value = digits
+        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(C.dgvCalculateHrs, {New DataGridViewCellEventArgs(col, row)})
+    End Sub
+
+    <Fact>
+    Public Sub AWeekOfTimeCardsGivesRegularExtraAndMealHoursToThePayrollLine()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Totals As String() = Nothing
+        Dim Day0 As String() = Nothing
+        Dim Day5 As String() = Nothing
+        Dim Again As String()() = Nothing
+        Dim Shows As Integer = 0
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          Dim Cells = Function(R As Integer) Enumerable.Range(1, 9).Select(Function(K) Convert.ToString(C.dgvCalculateHrs.Rows(R).Cells(K).Value)).ToArray()
+                          Shows += 1
+                          If Day0 IsNot Nothing Then
+                              ' Opened again: the accepted card is shown back; leaving changes nothing.
+                              Again = New String()() {Cells(0), Cells(5), New String() {C.txt1stRegular.Text, C.txt1stExtra.Text, C.txt1stMeal.Text, C.txtSimple.Text, C.txtHalfTime.Text}}
+                              C.btnExit.PerformClick()
+                              Return
+                          End If
+                          ' Day 0: 7:00-12:00 and 12:30-6:00, 10:30 with a half-hour meal break after a 5-hour shift.
+                          Punch(C, 0, 1, "700") : Punch(C, 0, 2, "1200") : Punch(C, 0, 3, "1230") : Punch(C, 0, 4, "600")
+                          ' Days 1 to 5: 8:00-4:00 without a meal break; the sixth day passes 40 hours.
+                          For R As Integer = 1 To 5
+                              Punch(C, R, 1, "800") : Punch(C, R, 2, "400")
+                          Next
+                          Day0 = Cells(0)
+                          Day5 = Cells(5)
+                          Totals = {C.txt1stRegular.Text, C.txt1stExtra.Text, C.txt1stMeal.Text, C.txtSimple.Text, C.txtHalfTime.Text}
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 0
+                F.ub5.PerformClick()
+                Assert.Equal("A1", F.tbCodigo.Text)
+                F.ub1.PerformClick()
+                Assert.Equal({"7:00", "12:00", "12:30", "6:00", "", "", "08:00", "02:30", ""}, Day0)
+                Assert.Equal({"8:00", "4:00", "", "", "", "", "", "08:00", "01:00"}, Day5)
+                Assert.Equal({"40:00", "10:30", "05:00", "40:00", "15:30"}, Totals)
+                Assert.Equal(40D, CDec(F.unHrsS0.Value))
+                Assert.Equal(0D, CDec(F.unHrsD0.Value))
+                Assert.Equal(10.5D, CDec(F.unHrsM0.Value))
+                Assert.Equal(5D, CDec(F.unHrsM1.Value))
+                Assert.Equal(0D, CDec(F.unHrsD1.Value))
+                Try
+                    Assert.True(F.ub1.CanSelect, "ub1 " & F.Enabled & " " & F.MdiParent.Enabled & " " & F.ub1.Enabled & " " & F.ub1.Visible)
+                    F.ub1.PerformClick()
+                Catch ex As Exception
+                    Assert.Fail(ex.ToString())
+                End Try
+                Assert.Equal(2, Shows)
+                Assert.Equal(Day0, Again(0))
+                Assert.Equal(Day5, Again(1))
+                Assert.Equal(Totals, Again(2))
+                Assert.Equal(10.5D, CDec(F.unHrsM0.Value))
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
+End Class

@@ -1,0 +1,99 @@
+Imports ZenvaNor
+
+' Mantenimiento (ribbon "Reconstruir Base de Datos"): it checks the employees' records and rewrites the
+' subject wage bases of the payroll lines under the year's caps (2026: unemployment 7,000, disability
+' 9,000); "Reiniciar Archivos" wipes the payroll data, keeping what the user ticks.
+Public Class MaintenanceTests
+
+    ''' <summary>A company with the employer row, employees A1 (complete) and B2 (bad SS and status), and A1's two 5,000 lines of January 2026.</summary>
+    Private Shared Function CompanyWithPayroll() As String
+        Dim Db As String = NewPayrollCompany()
+        AddPayEmployee("A1", "1", "EstCivil", "S", "Departamento", "TALLER", "FechaNac", "19800101", "TipoHora1", 15, "ClaFondo", "8810")
+        AddPayEmployee("B2", "2", "EstCivil", "X", "Departamento", "TALLER", "FechaNac", "19800101", "TipoHora1", 15, "ClaFondo", "8810")
+        Exec("UPDATE `" & Db & "`.Empleados SET SegSoc='5800' WHERE Codigo='B2'")
+        For Each D As String In {"20260109", "20260116"}
+            Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, FechaNM, DepartamentoNM, TotalPagos, DedSegSoc, DedMedicare) VALUES ('A1', @f, 'TALLER', 5000, 310, 72.5)", "@f", D)
+        Next
+        Return Db
+    End Function
+
+    Private Shared Function Base(db As String, fecha As String, column As String) As Decimal
+        Return CDec(Scalar("SELECT " & column & " FROM `" & db & "`.Nominas WHERE CodigoNM='A1' AND FechaNM=@f", "@f", fecha))
+    End Function
+
+    <Fact>
+    Public Sub MantenimientoListsBadEmployeeRecordsAndRebuildsTheCappedWageBases()
+        Dim Db As String = CompanyWithPayroll()
+        Dim Seen As New List(Of String)
+        Dim Errors As String() = Nothing
+        Dim Count As String = ""
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Work = WhenShown(Of Mantenimiento)(Sub(M)
+                                                         ' Check every employee's record: the errors panel lists B2's two faults.
+                                                         M.ck1.Checked = True : M.ck4.Checked = True
+                                                         M.ck2.Checked = False : M.ck3.Checked = False
+                                                         M.ub2.PerformClick()
+                                                         Errors = M.ListBox1.Items.Cast(Of Object)().Select(Function(I) CStr(I)).ToArray()
+                                                         Count = M.Label8.Text
+                                                         M.ub4.PerformClick()
+                                                         ' Recalculate from the oldest year.
+                                                         M.ck1.Checked = False : M.ck2.Checked = True
+                                                         M.ub2.PerformClick()
+                                                     End Sub)
+                PayRibbon(Of Form)("toolReconstruirBaseDatos")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal(2, Errors.Length)
+        Assert.Contains("Seg Social", Errors(0))
+        Assert.Contains("Estatus Civil", Errors(1))
+        Assert.Equal("2", Count)
+        Assert.Equal(New String() {"RecalculoTotalesTerminado"}, Seen.ToArray())
+        Assert.Equal(5000D, Base(Db, "20260109", "TotSujSS"))
+        Assert.Equal(5000D, Base(Db, "20260109", "TotSujDS"))
+        Assert.Equal(5000D, Base(Db, "20260109", "TotSujIc"))
+        Assert.Equal(5000D, Base(Db, "20260116", "TotSujSS"))
+        Assert.Equal(2000D, Base(Db, "20260116", "TotSujDS"))
+        Assert.Equal(4000D, Base(Db, "20260116", "TotSujIc"))
+        Assert.Equal(0D, Base(Db, "20260116", "TotSujSA"))
+    End Sub
+
+    <Fact>
+    Public Sub ReiniciarArchivosClearsThePayrollDataAndKeepsWhatIsTicked()
+        Dim Db As String = CompanyWithPayroll()
+        Exec("INSERT INTO `" & Db & "`.W2Info (Ano) VALUES (2026)")
+        Exec("INSERT INTO `" & Db & "`.F941PR (p9TrmAno) VALUES ('12026')")
+        Exec("INSERT INTO `" & Db & "`.CkConf (cksNomCampo) VALUES ('Nombre')")
+        Exec("INSERT INTO `" & Db & "`.ComprobanteConf (comNomCampo) VALUES ('Nombre')")
+        Exec("INSERT INTO `" & Db & "`.PMDat (PMFecha, PMMSSo) VALUES ('20990101', 1)")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Work = WhenShown(Of ReiniciacionArchivos)(Sub(R)
+                                                                ' Keep the employees; reset the cheque set-up and the rates.
+                                                                R.ck01.Checked = True : R.ck02.Checked = False : R.ck03.Checked = False
+                                                                R.ub1.PerformClick()
+                                                            End Sub)
+                PayRibbon(Of Form)("toolReiniciarArchivos")
+                Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of ReiniciacionArchivos)().Any(), 10), "the reset did not finish")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal(New String() {"SeguroReiniciar"}, Seen.ToArray())
+        Dim Rows As Func(Of String, Long) = Function(T) CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`." & T))
+        Assert.Equal(0L, Rows("Nominas"))
+        Assert.Equal(0L, Rows("W2Info"))
+        Assert.Equal(0L, Rows("F941PR"))
+        Assert.Equal(0L, Rows("CkConf"))
+        Assert.Equal(0L, Rows("ComprobanteConf"))
+        Assert.Equal(2L, Rows("Empleados"))
+        ' The rates are rebuilt from the shipped rates file: one row a year, 2019 to 2026.
+        Assert.Equal(8L, Rows("PMDat"))
+        Assert.Equal(184500D, CDec(Scalar("SELECT PMMSSo FROM `" & Db & "`.PMDat WHERE PMFecha='20260101'")))
+        Assert.False(Variables.HayNom)
+    End Sub
+
+End Class
