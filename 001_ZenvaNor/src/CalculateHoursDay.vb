@@ -35,8 +35,8 @@ Public Class CalculateHoursDay
    ''' </summary>
    Private usi As Boolean
    ''' <summary>
-   ''' Number of grid cells SaveCalculatorData copies into vls(1..ct), column by column: 63 weekly,
-   ''' 144 biweekly, 310 monthly, set together with x in SetDataToGrid.
+   ''' Number of grid cells SaveCalculatorData copies into vls(1..ct), column by column: 70 weekly,
+   ''' 160 biweekly, 310 monthly, set together with x in SetDataToGrid.
    ''' </summary>
    Private ct As Integer
    ''' <summary>
@@ -113,12 +113,12 @@ Public Class CalculateHoursDay
 
       If tpe = 1 Then
          x = 7
-         ct = 63
+         ct = 70
          Me.rbWeekly.Checked = True
       End If
       If tpe = 2 Then
          x = 16
-         ct = 144
+         ct = 160
          Me.rbBiweekly.Checked = True
       End If
       If tpe = 3 Then
@@ -1093,19 +1093,19 @@ Public Class CalculateHoursDay
    End Sub
 
    ''' <summary>
-   ''' Results go into vls and the Return* fields before Dispose, which is the only way out because
-   ''' FormClosing cancels every close.
+   ''' Results go into vls and the Return* fields before the form closes; the buttons take off the
+   ''' FormClosing guard, which cancels every other close.
    ''' </summary>
    Private Sub btnAccept_Click(sender As Object, e As System.EventArgs) Handles btnAccept.Click
       SaveCalculatorData()
-      Me.Close() : Me.Dispose()
+      RemoveHandler Me.FormClosing, AddressOf CalculateHoursDay_FormClosing : Me.Close() : Me.Dispose()
    End Sub
 
    ''' <summary>
    ''' Leaves without touching vls, so an earlier accepted session stays available to SetDataToGrid.
    ''' </summary>
    Private Sub btnExit_Click(sender As Object, e As System.EventArgs) Handles btnExit.Click
-      Me.Close() : Me.Dispose()
+      RemoveHandler Me.FormClosing, AddressOf CalculateHoursDay_FormClosing : Me.Close() : Me.Dispose()
    End Sub
 
 #End Region
@@ -1173,7 +1173,7 @@ Public Class CalculateHoursDay
             col = col + 1
          End If
 
-         ' Copying stops once idx passes ct; weekly, 63 cells cover columns 0 to 8 of the seven
+         ' Copying stops once idx passes ct; weekly, 70 cells cover columns 0 to 9 of the seven
          ' rows.
          If idx > ct Then Exit Do
       Loop

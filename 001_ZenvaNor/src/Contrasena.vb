@@ -44,7 +44,7 @@ Public Class Contrasena
 
     Private Sub tbCsna1_KeyDown(sender As Object, e As KeyEventArgs) Handles tbCsna1.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If tm = 5 Then Dispose()
+            If tm = 5 Then Me.Close() : Me.Dispose()
 
             If FicE = 124 Then
                 CP = Trim(tbCsna1.Text)
@@ -65,7 +65,7 @@ Public Class Contrasena
                 If e.KeyCode = Keys.Enter And CP <> "" Then
                     Call ReadToCompare()
                     If FicE = 144 Then
-                        Dispose()
+                        Me.Close() : Me.Dispose()
                     Else
                         tm += 1
                     End If
@@ -268,7 +268,7 @@ Public Class Contrasena
     End Sub
 
     Private Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click, ub2.Click
-        Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub ub3_Click(sender As Object, e As EventArgs) Handles ub3.Click

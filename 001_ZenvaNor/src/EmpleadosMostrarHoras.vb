@@ -661,9 +661,8 @@ redo:
         Dim myrow As DataRow = dataTable.NewRow()
         c = SetWholeName(Nbre)
         myrow("Nombre Empleado") = c
-        ' The Departamento column is filled from Nbre(4), which BuscarPorMes loads from the Puesto
-        ' field.
-        myrow("Departamento") = Nbre(4)
+        ' The Departamento column is filled from Nbre(6), which BuscarPorMes loads from Departamento.
+        myrow("Departamento") = Nbre(6)
         myrow("Sencillas 0") = valCal1
         myrow("Sencillas 1") = valCal2
         myrow("Dobles 0") = valCal3

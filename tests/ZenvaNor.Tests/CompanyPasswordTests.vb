@@ -72,6 +72,7 @@ Public Class CompanyPasswordTests
                 Assert.True(Variables.CompOn)
                 Assert.True(WaitFor(Function() Not Variables.CompOn, 15), "the company stayed open")
                 Assert.True(StayedOpen, "a wrong password did not keep the dialog asking five times")
+                Assert.True(F.Enabled, "the main window stayed disabled")
                 Assert.Equal("", Variables.UCom)
                 Assert.Equal("", Variables.CompanyInUse)
                 Assert.StartsWith("No Hay Compañía Abierta", F.Text)

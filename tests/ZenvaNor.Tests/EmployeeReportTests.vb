@@ -3,7 +3,10 @@ Imports ZenvaNor
 
 ' The employee reports of the ribbon: "Mostrar Nominas" opens the payroll history (EmpleadosMostrarNom),
 ' where a click on an employee of the list fills the grid with that employee's payrolls of the newest
-' year and a "Gran Total" row.
+' year and a "Gran Total" row; "Datos Personales" opens the data sheets (EmpleadosMostrarDatos), where a
+' click on a code shows that employee and the next two side by side and ub2 prints them to AimPr\AimPR.pdf;
+' toolHorasTrabajadas opens the hours worked (EmpleadosMostrarHoras), where ub3 sums each employee's hours
+' of the chosen months (rbc start month, rbt end month of the year in ComboBox1).
 Public Class EmployeeReportTests
 
     <Fact>
@@ -31,6 +34,66 @@ Public Class EmployeeReportTests
                 Assert.Equal(3, Fechas.Count)
                 Assert.Equal("Gran Total", Fechas.Last())
                 Assert.Equal("2,234.56", CStr(Rows.Last().Cells("Salar/Sueld").Value))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DataSheetsShowThreeEmployeesAndPrintThem()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddEmployee("E3", "LUZ", "ORTIZ", "581000003")
+        AddEmployee("E4", "PEDRO", "COLON", "581000004")
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of EmpleadosMostrarDatos)("Datos Personales")
+                Assert.NotNull(F)
+                F.lbCodigos.SelectedItem = "E2"
+                RaiseClick(F.lbCodigos)
+                ClearPrintOutput()
+                F.ub2.PerformClick()
+                Dim Pdf As String = PrintedText()
+                Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+                Assert.Matches("Nombre Completo +Jose Diaz +Luz Ortiz +Pedro Colon", Pdf)
+                Assert.Matches("Seguro Social +581-00-0002 +581-00-0003 +581-00-0004", Pdf)
+                Assert.DoesNotContain("Perez", Pdf)
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HoursWorkedSumsTheChosenMonthsPerEmployee()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET Departamento='VENTAS', Puesto='CAJERA' WHERE Codigo='E1'")
+        For Each P As Object() In {New Object() {"20260109", 40, 2, 8}, New Object() {"20260320", 35.5, 0, 0}, New Object() {"20260410", 40, 0, 0}, New Object() {"20251219", 40, 0, 0}}
+            AddPayroll("E1", CStr(P(0)), 600D)
+            Exec("UPDATE `" & TaxDb & "`.Nominas SET HrsSencillas0=@s, HrsTMedio0=@m, HrsVac=@v WHERE CodigoNM='E1' AND FechaNM=@f", "@s", P(1), "@m", P(2), "@v", P(3), "@f", P(0))
+        Next
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of EmpleadosMostrarHoras)("toolHorasTrabajadas")
+                Assert.NotNull(F)
+                F.ComboBox1.Text = "2026"
+                F.rbc01.Checked = True
+                F.rbt03.Checked = True
+                F.ub3.PerformClick()
+                Assert.Equal(1, F.UltraGrid1.Rows.Count)
+                Dim Row = F.UltraGrid1.Rows(0)
+                Assert.Equal("VENTAS", CStr(Row.Cells("Departamento").Value))
+                Assert.Equal(75.5, CDbl(Row.Cells("Sencillas 0").Value))
+                Assert.Equal(2.0, CDbl(Row.Cells("T.Medio 0").Value))
+                Assert.Equal(8.0, CDbl(Row.Cells("Hras Vac").Value))
+                Assert.Equal(85.5, CDbl(Row.Cells("Total Trab").Value))
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()

@@ -62,12 +62,9 @@ Public Class HoursCalculatorTests
                 Assert.Equal(10.5D, CDec(F.unHrsM0.Value))
                 Assert.Equal(5D, CDec(F.unHrsM1.Value))
                 Assert.Equal(0D, CDec(F.unHrsD1.Value))
-                Try
-                    Assert.True(F.ub1.CanSelect, "ub1 " & F.Enabled & " " & F.MdiParent.Enabled & " " & F.ub1.Enabled & " " & F.ub1.Visible)
-                    F.ub1.PerformClick()
-                Catch ex As Exception
-                    Assert.Fail(ex.ToString())
-                End Try
+                ' The calculator gave the payroll screen back: it opens again from it.
+                Assert.True(F.ub1.CanSelect, "the payroll screen stayed disabled")
+                F.ub1.PerformClick()
                 Assert.Equal(2, Shows)
                 Assert.Equal(Day0, Again(0))
                 Assert.Equal(Day5, Again(1))

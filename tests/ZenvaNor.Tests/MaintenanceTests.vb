@@ -42,6 +42,7 @@ Public Class MaintenanceTests
                                                          M.ub2.PerformClick()
                                                      End Sub)
                 PayRibbon(Of Form)("toolReconstruirBaseDatos")
+                Assert.True(Global.ZenvaNor.My.MyProject.Forms.MdiMain.Enabled, "the main window stayed disabled")
             End Using
         Finally
             ClosePayProgram()
@@ -78,6 +79,7 @@ Public Class MaintenanceTests
                                                             End Sub)
                 PayRibbon(Of Form)("toolReiniciarArchivos")
                 Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of ReiniciacionArchivos)().Any(), 10), "the reset did not finish")
+                Assert.True(Global.ZenvaNor.My.MyProject.Forms.MdiMain.Enabled, "the main window stayed disabled")
             End Using
         Finally
             ClosePayProgram()

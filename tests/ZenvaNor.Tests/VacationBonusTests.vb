@@ -5,7 +5,48 @@ Imports ZenvaNor
 ' (Vac_Enf_Bono_Mat / GetCalBonoVigente): hires before 26 January 2017 need 700 hours and get 3 % capped
 ' at 300 (fewer than 16 employees), later hires need 1350 hours and get 2 % capped at 300, halved when
 ' the first anniversary falls after the cut-off.
+' The vacation and sick balances (toolVacacionesEnfermedad, FlagM 1): ub3 shows each active employee's
+' available hours (Vac_Enf_Bono_Mat.CalculoVacEnf): a month earns the formula's days × 8 hours when its
+' hours (worked + vacation taken, + sick taken for sick leave) reach tm, the balance is capped at a,
+' taken hours are subtracted, and an opening balance (VacCalFecha, HorasVac) is carried in.
 Public Class VacationBonusTests
+
+    <Fact>
+    Public Sub VacationAndSickBalancesFollowTheAccrualFormulas()
+        NewTaxCompany()
+        Const Vac As String = "<d1.25><tm115><tn000><em000><en000><a0080>"
+        Const Enf As String = "<d1.00><tm115><tn000><em000><en000><a0000>"
+        For Each Cod As String In {"V1", "V2"}
+            AddEmployee(Cod, "EMP" & Cod, "RIVERA", "58200000" & Cod.Substring(1))
+            Exec("UPDATE `" & TaxDb & "`.Empleados SET FechaIng='20250101', Vac1=@v, Enf1=@e WHERE Codigo=@c", "@v", Vac, "@e", Enf, "@c", Cod)
+        Next
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET VacCalFecha='20251231', HorasVac=75 WHERE Codigo='V2'")
+        ' V1: January earns 10 + 8; February's 100 hours earn nothing; March's 112 worked + 8 vacation
+        ' hours earn 10 + 8 and the 8 taken leave 12 vacation hours. V2: 75 + 10 capped at 80.
+        For Each P As Object() In {New Object() {"V1", "20260109", 120, 0}, New Object() {"V1", "20260213", 100, 0},
+                                   New Object() {"V1", "20260313", 112, 8}, New Object() {"V2", "20260109", 120, 0}}
+            AddPayroll(CStr(P(0)), CStr(P(1)), 1000D)
+            Exec("UPDATE `" & TaxDb & "`.Nominas SET HrsSencillas0=@h, HrsVac=@v WHERE CodigoNM=@c AND FechaNM=@f", "@h", P(2), "@v", P(3), "@c", P(0), "@f", P(1))
+        Next
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of EmpleadosVacBono)("toolVacacionesEnfermedad")
+                Assert.NotNull(F)
+                F.ub3.PerformClick()
+                Dim Rows As New Dictionary(Of String, String)
+                For I As Integer = 0 To F.UltraGrid1.Rows.Count - 1
+                    Dim R = F.UltraGrid1.Rows(I)
+                    Rows(CStr(R.Cells("Código Empleado").Value)) = CStr(R.Cells("Hrs Vac").Value) & "/" & CStr(R.Cells("Hrs Enf").Value)
+                Next
+                Assert.Equal("12/16", Rows("V1"))
+                Assert.Equal("80/8", Rows("V2"))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
 
     <Fact>
     Public Sub ChristmasBonusFollowsTheHoursPercentCapAndFirstYearRules()
