@@ -56,6 +56,10 @@ Public Class CompanyPasswordTests
         Dim Seen As New List(Of String)
         Dim StayedOpen As Boolean = False
         Dim F As MdiMain = Nothing
+        ' Closing the company clears the data folder and keeps that in compdata.nma: both are put back after.
+        Dim Saved As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "compdata.nma")
+        Dim SavedBytes As Byte() = If(IO.File.Exists(Saved), IO.File.ReadAllBytes(Saved), Nothing)
+        Dim SavedUdir As String = Variables.Udir
         Using Msg = Replies(Seen), _
               Give = WhenShown(Of Contrasena)(Sub(D)
                                                   ' Five wrong tries: each is wiped and asked again.
@@ -80,6 +84,9 @@ Public Class CompanyPasswordTests
                 Assert.Equal(ConvPalabraToAlf("Llave2026"), CStr(Scalar("SELECT SenaC FROM `" & Db & "`.SysData")))
             Finally
                 If F IsNot Nothing Then StopShell(F)
+                If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes)
+                Variables.Udir = SavedUdir
+                FilesDef.Compdata.cUDir = SavedUdir
             End Try
         End Using
     End Sub
