@@ -51,15 +51,15 @@ Partial Public Class Informes
         oExcel = CreateObject("Excel.Application")
         oBook = oExcel.workbooks.add
         oSheet = oExcel.worksheets(1)
-        ' Columns C through M hold the amounts, so they get two decimals and right alignment,
+        ' Columns C through N hold the amounts, so they get two decimals and right alignment,
         ' while row 1 holds centered captions.
-        oSheet.range("C" & 2, "M" & i2).Cells.NumberFormat = "##,###,###.00"
+        oSheet.range("C" & 2, "N" & i2).Cells.NumberFormat = "##,###,###.00"
         oSheet.range("A" & 2, "A" & i2).cells.ColumnWidth = 32
         oSheet.range("B" & 2, "B" & i2).cells.ColumnWidth = 12
-        oSheet.range("C" & 2, "M" & i2).cells.ColumnWidth = 12
-        oSheet.range("A1", "M1").Cells.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
+        oSheet.range("C" & 2, "N" & i2).cells.ColumnWidth = 12
+        oSheet.range("A1", "N1").Cells.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
         oSheet.range("B2", "B" & i2).Cells.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
-        oSheet.range("C2", "M" & i2).Cells.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlRight
+        oSheet.range("C2", "N" & i2).Cells.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlRight
         oSheet.name = "Informe Anual de Nóminas"
         oSheet.Range("A1").Value = "Nombre Empleado"
         oSheet.Range("B1").Value = "Año"
@@ -69,11 +69,12 @@ Partial Public Class Informes
         oSheet.Range("F1").Value = "T.SS Ret"
         oSheet.Range("G1").Value = "T.Medic"
         oSheet.Range("H1").Value = "T.SS/Med"
-        oSheet.Range("I1").Value = "T.Incap"
-        oSheet.Range("J1").Value = "T.SChof"
-        oSheet.Range("K1").Value = "T.Otros"
-        oSheet.Range("L1").Value = "T.PagNoTr"
-        oSheet.Range("M1").Value = "T.Gas Reemb"
+        oSheet.Range("I1").Value = "T.IncTx"
+        oSheet.Range("J1").Value = "T.Incap"
+        oSheet.Range("K1").Value = "T.SChof"
+        oSheet.Range("L1").Value = "T.Otros"
+        oSheet.Range("M1").Value = "T.PagNoTr"
+        oSheet.Range("N1").Value = "T.Gas Reemb"
         ' i3 is the sheet row being written; it starts below the caption row.
         i3 = 2
         System.Windows.Forms.Application.DoEvents()
@@ -83,7 +84,7 @@ Partial Public Class Informes
                     For Each rowus As UltraWinGrid.UltraGridRow In .Rows
                         ' i2 now holds the grid row index and no longer the last sheet row.
                         i2 = rowus.Index
-                        ' Grid cells 0 through 12 map in order to sheet columns A through M.
+                        ' Grid cells 0 through 13 map in order to sheet columns A through N.
                         oSheet.Range("A" & i3).Value = .Rows(i2).Cells(0).Value
                         oSheet.Range("B" & i3).Value = .Rows(i2).Cells(1).Value
                         oSheet.Range("C" & i3).Value = .Rows(i2).Cells(2).Value
@@ -97,6 +98,7 @@ Partial Public Class Informes
                         oSheet.Range("K" & i3).Value = .Rows(i2).Cells(10).Value
                         oSheet.Range("L" & i3).Value = .Rows(i2).Cells(11).Value
                         oSheet.Range("M" & i3).Value = .Rows(i2).Cells(12).Value
+                        oSheet.Range("N" & i3).Value = .Rows(i2).Cells(13).Value
                         i3 = i3 + 1
                         ProgressBar1.PerformStep()
                         Me.Refresh()

@@ -147,6 +147,24 @@ Partial Class Nominas
         Calcular()
     End Sub
 
+    ''' <summary>
+    ''' The calculator's card saved under IDtCalc back in vls (empty when there is none), where
+    ''' CalculateHoursDay.SetDataToGrid rebuilds it; SalvarLinea keeps vls, tab-separated, in Tarjeta.
+    ''' </summary>
+    Private Sub LeerTarjeta()
+        Dim t() As String
+        Using con As New MySqlConnection(ConnString)
+            con.Open()
+            Using cmd As New MySqlCommand("SELECT Tarjeta FROM CalculatorData WHERE IDt=@IDt", con)
+                cmd.Parameters.AddWithValue("@IDt", IDtCalc)
+                t = Split(Convert.ToString(cmd.ExecuteScalar()), vbTab)
+            End Using
+        End Using
+        For i As Integer = 0 To UBound(vls)
+            vls(i) = If(i < t.Length, t(i), "")
+        Next
+    End Sub
+
     ''' <summary>"hh:mm" or a decimal number of hours as hours.</summary>
     Private Function Horas(s As Object) As Decimal
         Dim t As String = Trim(If(s, "").ToString())
@@ -192,6 +210,14 @@ Partial Class Nominas
                         cmd.ExecuteNonQuery()
                         nuevoID = CInt(cmd.LastInsertedId)
                     End Using
+                    ' The calculator's card (vls) is kept with the line under its IDt.
+                    If IDtCalc <> "" Then
+                        Using cmd As New MySqlCommand("INSERT INTO CalculatorData (IDt, Tarjeta) VALUES (@IDt, @Tarjeta)", con, tx)
+                            cmd.Parameters.AddWithValue("@IDt", IDtCalc)
+                            cmd.Parameters.AddWithValue("@Tarjeta", Join(vls, vbTab))
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    End If
                     Using cmd As New MySqlCommand("UPDATE Empleados SET " &
                             "Prestamo1Balance=COALESCE(Prestamo1Balance,0)-@P1, Prestamo2Balance=COALESCE(Prestamo2Balance,0)-@P2 WHERE Codigo=@Codigo", con, tx)
                         cmd.Parameters.AddWithValue("@P1", Num(unPrest1))
@@ -215,7 +241,8 @@ Partial Class Nominas
 
     ''' <summary>
     ''' Takes a saved line away inside tx: its loan payments go back to the balances when the
-    ''' employee still has the same loan (as ProcessBorrarNomina does), then the row is deleted.
+    ''' employee still has the same loan (as ProcessBorrarNomina does), then the row and its
+    ''' calculator card are deleted.
     ''' </summary>
     Private Sub QuitarLinea(con As MySqlConnection, tx As MySqlTransaction, r As DataRow)
         Using cmd As New MySqlCommand("UPDATE Empleados " &
@@ -231,6 +258,10 @@ Partial Class Nominas
         End Using
         Using cmd As New MySqlCommand("DELETE FROM Nominas WHERE pID=@pID", con, tx)
             cmd.Parameters.AddWithValue("@pID", r("pID"))
+            cmd.ExecuteNonQuery()
+        End Using
+        Using cmd As New MySqlCommand("DELETE FROM CalculatorData WHERE IDt=@IDt", con, tx)
+            cmd.Parameters.AddWithValue("@IDt", r("IDt").ToString())
             cmd.ExecuteNonQuery()
         End Using
     End Sub

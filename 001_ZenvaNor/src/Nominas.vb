@@ -325,6 +325,7 @@ Public Class Nominas
         unSueldo.Value = Val(r(sueldo(cbTipo.SelectedIndex)).ToString())
         tbComentario.Text = r("ComentarioAdic").ToString()
         IDtCalc = r("IDt").ToString()
+        LeerTarjeta()
         Cargando = False
     End Sub
 

@@ -107,6 +107,7 @@ Partial Public Class NominasMostrar
         TNetoNom = 0
 
         TPagNoTri = 0
+        TPagNoT1 = 0
         TNeto = 0
         TDedFi1 = 0
         TDedFi2 = 0
@@ -141,6 +142,7 @@ Partial Public Class NominasMostrar
         TTNetoNom = 0
 
         TTPagNoTri = 0
+        TTPagNoT1 = 0
         TTNeto = 0
         TTDedFi1 = 0
         TTDedFi2 = 0

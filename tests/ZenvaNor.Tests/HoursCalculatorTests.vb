@@ -78,4 +78,49 @@ Public Class HoursCalculatorTests
         Assert.Empty(Seen)
     End Sub
 
+    ' Saved with the line, the accepted card stays in CalculatorData under the line's IDt; the line opened
+    ' again on a fresh payroll screen hands the card back to the calculator.
+    <Fact>
+    Public Sub TheCardOfASavedLineIsKeptAndShownWhenTheLineIsOpenedAgain()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim First As String() = Nothing
+        Dim Again As String() = Nothing
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          If First IsNot Nothing Then
+                              Again = Enumerable.Range(0, 10).Select(Function(K) Convert.ToString(C.dgvCalculateHrs.Rows(1).Cells(K).Value)).Concat({C.txt1stRegular.Text}).ToArray()
+                              C.btnExit.PerformClick()
+                              Return
+                          End If
+                          Punch(C, 1, 1, "800") : Punch(C, 1, 2, "430")
+                          First = Enumerable.Range(0, 10).Select(Function(K) Convert.ToString(C.dgvCalculateHrs.Rows(1).Cells(K).Value)).Concat({C.txt1stRegular.Text}).ToArray()
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                For Each Pass In {1, 2}
+                    Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                    F.dtFecha.Value = New Date(2026, 1, 9)
+                    F.cbTipo.SelectedIndex = 0
+                    F.ub5.PerformClick()
+                    Assert.Equal("A1", F.tbCodigo.Text)
+                    F.ub1.PerformClick()
+                    If Pass = 1 Then F.ub3.PerformClick()
+                    F.Close()
+                Next
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal({"01/08/2026", "8:00", "4:30"}, First.Take(3))
+        Dim Card As String = CStr(Scalar("SELECT c.Tarjeta FROM `" & PayDb & "`.CalculatorData c JOIN `" & PayDb & "`.Nominas n ON n.IDt=c.IDt WHERE n.CodigoNM='A1'"))
+        Assert.Contains(vbTab & "4:30" & vbTab, Card)
+        Assert.Equal(First, Again)
+    End Sub
+
 End Class

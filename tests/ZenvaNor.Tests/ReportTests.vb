@@ -3,7 +3,8 @@ Imports ZenvaNor
 
 ' The annual totals report: toolTotalesAnuales opens Informes (FlagM 4), ub2 fills the grid with each
 ' employee's totals for the chosen years, ub3 prints it to AimPr\AimPR.pdf and ub6 exports it to
-' Udir\ExcelInformes\<employer>\<year>\InfAnualNom.xlsx (read back with ClosedXML).
+' Udir\ExcelInformes\<employer>\<year>\InfAnualNom.xlsx (read back with ClosedXML), every grid column under
+' its own heading. The payroll run's report ("Mostrar Nóminas") keeps its totals however often it is shown.
 Public Class ReportTests
 
     <Fact>
@@ -15,6 +16,7 @@ Public Class ReportTests
         AddPayroll("E1", "20260605", 1234.56D, incTax:=61.2D)
         AddPayroll("E2", "20260320", 777.77D, incTax:=12.5D)
         AddPayroll("E2", "20251219", 5000D, incTax:=300D)
+        Exec("UPDATE `" & TaxDb & "`.Nominas SET GastosReemb=12.34 WHERE CodigoNM='E1' AND FechaNM='20260109'")
 
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen, "FinExpExcel=FirstButton")
@@ -39,9 +41,14 @@ Public Class ReportTests
                 If IO.File.Exists(Xls) Then IO.File.Delete(Xls)
                 F.ub6.PerformClick()
                 Assert.True(IO.File.Exists(Xls), "no Excel file " & Xls)
-                Dim Cells As String = SheetText(Xls)
-                Assert.Contains("2234.56", Cells)
-                Assert.Contains("777.77", Cells)
+                Dim Sheet As List(Of String()) = SheetRows(Xls)
+                Dim Heads As String() = Sheet(0)
+                Assert.Equal({"Nombre Empleado", "Año", "T.PagTri", "T.Prop", "Total Pagos", "T.SS Ret", "T.Medic", "T.SS/Med", "T.IncTx", "T.Incap", "T.SChof", "T.Otros", "T.PagNoTr", "T.Gas Reemb", ""}, Heads)
+                Dim Ana As String() = Sheet.Single(Function(R) R(0) = "Ana Perez")
+                Assert.Equal("2234.56", Ana(Array.IndexOf(Heads, "Total Pagos")))
+                Assert.Equal("111.2", Ana(Array.IndexOf(Heads, "T.IncTx")))
+                Assert.Equal("12.34", Ana(Array.IndexOf(Heads, "T.Gas Reemb")))
+                Assert.Equal("777.77", Sheet.Single(Function(R) R(0) = "Jose Diaz")(Array.IndexOf(Heads, "Total Pagos")))
                 ' Opening the saved file in the desktop's viewer is the one step Mono cannot do here
                 ' (Process.Start of a document fails with "Access denied"); the file is the job's result.
                 Assert.Empty(Seen.Where(Function(m) m <> "Access denied"))
@@ -51,19 +58,57 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ''' <summary>Every non-empty cell of the workbook's first sheet, read with ClosedXML (in the output folder).</summary>
-    Private Shared Function SheetText(path As String) As String
+    ''' <summary>The used rows of the workbook's first sheet, columns A to O as invariant text, read with ClosedXML (in the output folder).</summary>
+    Private Shared Function SheetRows(path As String) As List(Of String())
         Dim Asm = Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
         Dim Book As Object = Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
         Try
-            Dim Texts As New List(Of String)
+            Dim Rows As New SortedDictionary(Of Integer, String())
             For Each Cell As Object In Book.Worksheet(1).CellsUsed()
-                Texts.Add(CStr(Cell.GetFormattedString()) & "|" & Convert.ToString(Cell.Value, Globalization.CultureInfo.InvariantCulture))
+                Dim R As Integer = CInt(Cell.Address.RowNumber)
+                If Not Rows.ContainsKey(R) Then Rows(R) = Enumerable.Repeat("", 15).ToArray()
+                Rows(R)(CInt(Cell.Address.ColumnNumber) - 1) = Convert.ToString(Cell.Value, Globalization.CultureInfo.InvariantCulture)
             Next
-            Return String.Join(" ", Texts)
+            Return Rows.Values.ToList()
         Finally
             Book.Dispose()
         End Try
     End Function
+
+    ' Report 1 (withholdings) with totals (cb1) and report 3 (cheques) of the run: the "Total" and "Gran Total"
+    ' of non-taxable pay (P.No trb) stay the 25.00 of A1's line when the reports are shown again.
+    <Fact>
+    Public Sub PayrollReportTotalsOfNonTaxablePayStayTheSumOfTheLines()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Dim Seen As New List(Of String)
+        Dim Shown As New List(Of Decimal)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 0
+                EnterLine(F, "A1", Sub() F.unPNT1.Value = 25D)
+                F.Close()
+                Dim M As NominasMostrar = PayRibbon(Of NominasMostrar)("toolMostrarNomina")
+                GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {EventArgs.Empty})
+                M.cb1.Checked = True
+                M.ListBox1.SelectedIndex = 0
+                Dim ClickDate = Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M.ListBox1, {EventArgs.Empty})
+                Dim NoTrib = Function(Label As String) CDec(CType(M.UltraGrid1.DataSource, DataTable).Select("[Código Empleado]='" & Label & "'").Single()("P.No trb"))
+                ClickDate()
+                M.ComboBox1.SelectedIndex = 1
+                ClickDate()
+                Shown.Add(NoTrib("Total")) : Shown.Add(NoTrib("Gran Total"))
+                M.ComboBox1.SelectedIndex = 3
+                ClickDate()
+                Shown.Add(NoTrib("Gran Total"))
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal({25D, 25D, 25D}, Shown)
+    End Sub
 
 End Class
