@@ -11,7 +11,7 @@ Partial Public Class Contribuciones940
     ''' the MsgId set just before it. If every check passes, it calls the print routine that matches
     ''' AnoInUse.
     ''' </summary>
-    Private Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click
+    Friend Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click
 
 
         If un14.Value = 0 Then

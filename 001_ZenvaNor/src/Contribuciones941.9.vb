@@ -504,7 +504,7 @@ mostrarmsj:
     ''' English form and any other value the Spanish one. For 2021 and 2022, the first quarter uses
     ''' a different form than the later quarters. Years outside 2021–2026 print nothing.
     ''' </summary>
-    Private Sub PrintForm941()
+    Friend Sub PrintForm941()
         If AnoInUse = 2026 Then
             If Compdata.ImpIng = 1 Then
                 PrintForms.Print941PR2026Ing(Me)

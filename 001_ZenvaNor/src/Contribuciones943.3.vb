@@ -346,7 +346,7 @@ Partial Public Class Contribuciones943
     ''' selected, an apply/refund choice when there is an overpayment, and eight digits in the print
     ''' date when ck6 is set. Only after all pass is the year's print routine called.
     ''' </summary>
-    Private Sub ub01_Click(sender As System.Object, e As System.EventArgs) Handles ub01.Click
+    Friend Sub ub01_Click(sender As System.Object, e As System.EventArgs) Handles ub01.Click
         '//' Chequear si hay error antes de continuar'
         If CInt(AnoInUse) < 2024 OrElse CInt(AnoInUse) > 2026 Then
             MsgId = "NoReadyEseAno"

@@ -235,9 +235,9 @@ Partial Public Class Contribuciones944
 
     End Sub
     Private Sub ub3_Click(sender As Object, e As EventArgs) Handles ub3.Click
-        ' Payment rows for form '5' in the current year, ordered by Trim, so rows fill the editors
-        ' in that order.
-        Database.sql = "SELECT * FROM PagosPlanillas WHERE Forma='5' AND Ano=@Ano ORDER BY Trim"
+        ' Payment rows for form '1' (941 or 944 in the deposit register) in the current year,
+        ' ordered by Trim, so rows fill the editors in that order.
+        Database.sql = "SELECT * FROM PagosPlanillas WHERE Forma='1' AND Ano=@Ano ORDER BY Trim"
         Dim connection As New MySqlConnector.MySqlConnection(ConnString)
         Dim command As MySqlConnector.MySqlCommand = connection.CreateCommand()
         command.CommandText = Database.sql

@@ -143,9 +143,10 @@ Partial Public Class ContribucionesFondo
             Else
                 Dim sp(3) As String
                 ' SplitString fills sp, and its return value is stored in sp(3). Below, sp(1) is
-                ' used as the class label, sp(2) as the key and sp(3) as the group.
+                ' used as the class label, sp(2) as the key and sp(3) as the group. The key is
+                ' compared without its leading zeros, as the key editors show it ("0005" as "5").
                 sp(3) = SplitString(c, "|", sp)
-                rv = sp(2)
+                rv = sp(2).TrimStart("0"c)
                 ' The empty branches mean the key already owns a slot, so nothing is done.
                 If rv = unClave01.Text Then
 
@@ -283,7 +284,7 @@ Partial Public Class ContribucionesFondo
                     Else
                         Dim sp(3) As String
                         sp(3) = SplitString(c, "|", sp)
-                        rv = sp(2)
+                        rv = sp(2).TrimStart("0"c)
                         ' Counted even when the key matches none of the ten slots. In that case
                         ' the pay is added nowhere, but the employee still appears in unEmpTot.
                         Temp = Temp + 1

@@ -161,8 +161,9 @@ Partial Public Class ContribucionesInTx
         If FlagStart = True Then Exit Sub
         If ComboBox2.SelectedIndex < 0 Then Exit Sub
         ' The comparison only works while the items in ComboBox2 are in the same order as the
-        ' group numbers 0 to 18 assigned in ChoseTheOneFirstCombo.
-        If ComboBox2.SelectedIndex = SysDatos.sCodInd Then Exit Sub
+        ' group numbers 0 to 18 assigned in ChoseTheOneFirstCombo. It is made as text, so a
+        ' company with no group stored yet (sCodInd "") never matches.
+        If CStr(ComboBox2.SelectedIndex) = SysDatos.sCodInd Then Exit Sub
         ' The FillLine methods only add items, so the list must be emptied first or the old
         ' group's codes would remain.
         ComboBox3.Items.Clear()

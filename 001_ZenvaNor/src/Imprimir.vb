@@ -39,11 +39,31 @@ Public Class Imprimir
             Case "PrintW2" : ContribucionesW2.W2ImprimirPDF()
             Case "ImprimirListadoW2" : ContribucionesW2.W2ImprimirListado()
             Case "ImprimirListadoW2Errores" : ContribucionesW2.W2ImprimirListadoErrores()
+            ' The returns print through the calling form (the active window of the main screen).
+            Case "Print940PR" : CType(MdiMain.ActiveMdiChild, Contribuciones940).ub1_Click(Nothing, Nothing)
+            Case "Print941PR" : CType(MdiMain.ActiveMdiChild, Contribuciones941).PrintForm941()
+            Case "Print943PR" : CType(MdiMain.ActiveMdiChild, Contribuciones943).ub01_Click(Nothing, Nothing)
+            Case "Print940-Ins" : Print940Ins()
+            Case "PrintNomEmpQBW" : PrintNomEmpleadosErr()
         End Select
         If Not Me.IsDisposed Then
             ub1.Enabled = True
             Me.Close()
         End If
+    End Sub
+
+    ' The 940 instructions, printed as stored, as the other instruction templates are.
+    Private Sub Print940Ins()
+        FileToOpen = "F940PR-2025-Inst.pdf"
+        UnzipFile(AppDir & "AimPFiles\Imp94x25.dll", FileToOpen)
+        FileToSave = AppDir & "AimPr\" & FileToOpen
+        If answer = 255 Then
+            MsgId = "FaltaArchivoPDF"
+            ErrMsgDialog.ShowDialog()
+            Exit Sub
+        End If
+        InitializePDFControl()
+        PrintNow()
     End Sub
 
     Private Sub ub2_Click(sender As Object, e As EventArgs) Handles ub2.Click

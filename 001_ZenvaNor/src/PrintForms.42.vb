@@ -2,7 +2,7 @@ Module PrintForms
 
     Public Sub PrintNomEmpleadosErr()
 
-        FileToOpen = "AimPFiles\NoBorrar-WLine4.pdf"
+        FileToOpen = "NoBorrar-WLine4.pdf"
 
         ' UnzipFile pulls FileToOpen out of the bundled archive, and the check below treats answer
         ' equal to Byte.MaxValue as the template being unavailable, showing the missing-PDF

@@ -44,4 +44,36 @@ Public Class TaxForm944Tests
         End Using
     End Sub
 
+    ' "Traer Pagos" (ub3) brings in the year's 941/944 deposits of the deposit register (Forma 1), not the
+    ' 943's (Forma 5) nor another year's.
+    <Fact>
+    Public Sub BringingInDepositsTakesOnlyThe941And944Ones()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260130", 10000D)
+        Dim Deposit = Sub(ano As Integer, trimestre As Integer, forma As Integer, cantidad As Decimal) _
+            Exec("INSERT INTO `" & TaxDb & "`.PagosPlanillas (Ano, Trim, Forma, FechaPago, Cantidad) VALUES (@a, @t, @f, '20260415', @c)",
+                 "@a", ano, "@t", trimestre, "@f", forma, "@c", cantidad)
+        Deposit(2026, 1, 1, 600D)
+        Deposit(2026, 3, 1, 671D)
+        Deposit(2026, 1, 5, 459D)
+        Deposit(2025, 2, 1, 9999D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones944)("tool944PR")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                F.ub3.PerformClick()
+                Assert.Equal({600D, 671D, 0D}, {CDec(F.un01.Value), CDec(F.un02.Value), CDec(F.un03.Value)})
+                Assert.Equal(1271D, CDec(F.un37.Value))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -46,4 +46,43 @@ Public Class TaxFormFondoTests
         End Using
     End Sub
 
+    ' The farm class 0005 (its key with leading zeros) gets its own line and its wages, like 8810 and 7380.
+    <Fact>
+    Public Sub FarmClassWagesAreCountedInItsLine()
+        NewTaxCompany()
+        Dim Classes = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClaFondo.nmpr"))
+        Dim ClassOf = Function(key As String) Classes.First(Function(L) L.Split("|"c)(1) = key)
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddEmployee("E3", "LUZ", "ORTIZ", "581000003")
+        AddEmployee("E4", "PEDRO", "CRUZ", "581000004")
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET ClaFondo=CASE Codigo WHEN 'E1' THEN @a WHEN 'E2' THEN @b ELSE @c END",
+             "@a", ClassOf("8810"), "@b", ClassOf("7380"), "@c", ClassOf("0005"))
+        AddPayroll("E1", "20251015", 5000D)
+        AddPayroll("E2", "20260115", 3400D)
+        AddPayroll("E3", "20260301", 1000D)
+        AddPayroll("E4", "20260401", 2000D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesFondo)("ToolFondoSeguroEstado")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                F.ComboBox1.SelectedIndex = -1
+                F.ComboBox1.SelectedItem = 2026
+                Assert.Equal(ClassOf("0005").Split("|"c)(0), F.Clasif03.Text)
+                Assert.Equal(5, CInt(F.unClave03.Value))
+                Assert.Equal(-1, CInt(F.unClave04.Value))
+                Assert.Equal(3000D, CDec(F.un03.Value))
+                Assert.Equal(2, CInt(F.unEmp03.Value))
+                Assert.Equal(11400D, CDec(F.un34.Value))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
