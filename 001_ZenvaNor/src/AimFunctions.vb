@@ -433,12 +433,13 @@ Partial Module AimFunctions
 
     ''' <summary>
     ''' Splits a stored zip ("007251234" or "00725-1234") into its 5 digits, left in zip and
-    ''' returned, and the 4 digits of the extension, left in b1 ("" when there is none).
+    ''' returned, and the 4 digits of the extension, left in b1 (4 spaces when there is none).
+    ''' Both keep their widths, 5 and 4, for the fixed-width records.
     ''' </summary>
     Public Function ZipSeparate(ByRef zip As Object) As String
         Dim g As String = SoloDigitos(zip)
-        b1 = If(g.Length >= 9, g.Substring(5, 4), "")
-        zip = If(g.Length >= 5, g.Substring(0, 5), If(zip Is Nothing OrElse IsDBNull(zip), "", CStr(zip)).Trim())
+        b1 = If(g.Length >= 9, g.Substring(5, 4), Space(4))
+        zip = If(g.Length >= 5, g.Substring(0, 5), If(zip Is Nothing OrElse IsDBNull(zip), "", CStr(zip)).Trim()).PadRight(5).Substring(0, 5)
         Return CStr(zip)
     End Function
 

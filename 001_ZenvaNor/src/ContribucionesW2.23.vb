@@ -458,7 +458,7 @@ DB17:   With ug3
             c = aRight(rv, 9)
             NSer = c
             MyDataRowg3("PROCESAR A") = ug2.Rows(i2).Cells(0).Value
-            If AnoInUse <= 2018 Then MyDataRowg3("NUM. CONTROL") = rv
+            If AnoInUse <= 2018 Then MyDataRowg3("NUM. CONTROL") = c
             dTable.Rows.Add(MyDataRowg3)
             ' The number moves up by one and is written back to tbNumInic while FlagStart is still
             ' set, so SetOnlyNumbers does not trim it. For example, "800000101" becomes 800000102.

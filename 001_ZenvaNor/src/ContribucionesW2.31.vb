@@ -433,7 +433,7 @@ Partial Public Class ContribucionesW2
         ' AnoInUse, or "" when none exists.
         W2NumSerieVerify()
         ' With no stored serial, NSer is zero-prefixed and c gets the 9-column value that goes
-        ' into the record. W2SalvarNumeroSerie then saves rv as it stands after the prefix.
+        ' into the record. W2SalvarNumeroSerie then saves the same nine digits.
         ' Finally NSer is incremented; with Option Strict Off the string converts to a number, so
         ' "000000041" becomes 42 for the next employee.
         If b = "" Then
@@ -683,9 +683,9 @@ cancel:
 
     End Sub
     ''' <summary>
-    ''' Inserts rv as the serial for employee v and AnoInUse. Its only caller runs it after
-    ''' W2NumSerieVerify found nothing, so one row is added per employee and year. The Using blocks
-    ''' dispose the command and connection even if the insert throws.
+    ''' Inserts the last nine characters of rv as the serial for employee v and AnoInUse. Its only
+    ''' caller runs it after W2NumSerieVerify found nothing, so one row is added per employee and
+    ''' year. The Using blocks dispose the command and connection even if the insert throws.
     ''' </summary>
     Private Sub W2SalvarNumeroSerie()
 
@@ -694,7 +694,7 @@ cancel:
             Using cmd As MySqlCommand = cnn.CreateCommand
                 cmd.CommandText = sql
                 cmd.Parameters.AddWithValue("@Ano", AnoInUse)
-                cmd.Parameters.AddWithValue("@NumSerieW2", rv)
+                cmd.Parameters.AddWithValue("@NumSerieW2", aRight(rv, 9))
                 cmd.Parameters.AddWithValue("@CodigoEmp", v)
                 cnn.Open()
                 cmd.ExecuteNonQuery()

@@ -126,9 +126,9 @@ Public Class MainScreen
         ZipSeparate(b)
 
         ' Builds "city country zip". For example, city Ponce, country PR, b 00731 and b1 1234 give
-        ' "Ponce PR 00731-1234"; with b1 empty the result is "Ponce PR 00731".
+        ' "Ponce PR 00731-1234"; with b1 blank the result is "Ponce PR 00731".
         c = SysDatos.sCiudadP & " " & SysDatos.sPaisP & " "
-        If b1 <> "" Then
+        If Trim(b1) <> "" Then
             b = c & b & "-" & b1
         Else
             b = c & b

@@ -1,12 +1,12 @@
 #!/usr/bin/env python3
 """Writes the blank W-2 (499R-2/W-2PR) Excel templates that ContribucionesW2 copies and fills:
-data/AimPFiles/F499R-2W-2PR-<year>.xlsx, three sheets each (the code fills sheet 3 with the employer and
-sheet 2 with the employees). Their plainest working form: empty sheets. Run: python3 tools/make_w2_templates.py"""
+data/AimPFiles/F499R-2W-2PR-<year>.xlsx, three sheets each (the code fills sheet 3 with the employees and
+sheet 2 with the employer). Their plainest working form: empty sheets. Run: python3 tools/make_w2_templates.py"""
 import os, zipfile
 
 HERE = os.path.dirname(os.path.abspath(__file__))
 OUT = os.path.join(HERE, "..", "data", "AimPFiles")
-SHEETS = ["Instrucciones", "Empleados", "Patrono"]
+SHEETS = ["Instrucciones", "Patrono", "Empleados"]
 
 def part(name, body):
     return name, '<?xml version="1.0" encoding="UTF-8" standalone="yes"?>\n' + body

@@ -35,21 +35,13 @@ Public Class TaxFormW2Tests
                 Assert.Equal(2, F.ug3.Rows.Count)
 
                 F.ub29.PerformClick()
-                F.mNumPat.Text = "660123456"
-                F.tbPin.Text = "12345678"
-                F.tbName.Text = "TALLER PRUEBA INC"
-                F.tbDir1.Text = "CALLE 1"
-                F.tbCiudad.Text = "SAN JUAN"
-                F.tbPais.Text = "PR"
-                F.mZipcode.Text = "00901"
-                F.tbPers.Text = "ANA RIVERA"
-                F.tbEmail.Text = "taller@example.com"
-                F.mPerTel.Text = "7875551234"
+                FillEmployerPanel(F)
                 Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2026", "W2_TALLER PRUEBA INC.txt")
                 If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
                 ' ub27 sits on the employer panel, which PerformClick does not reach here: the click is raised as a mouse click raises it.
                 RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
                 Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen) & " " & String.Join(" | ", F.ListBox4.Items.Cast(Of Object)()))
+                Assert.All(IO.File.ReadAllLines(Txt), Sub(L) Assert.Equal(512, L.Length))
                 Dim Rw = IO.File.ReadAllLines(Txt).Where(Function(L) L.StartsWith("RW")).ToList()
                 Assert.Equal(2, Rw.Count)
                 Dim E1 = Rw.Single(Function(L) L.Contains("581000001"))
@@ -64,5 +56,109 @@ Public Class TaxFormW2Tests
             End Try
         End Using
     End Sub
+
+    ' A 2018 payroll entered through "Trabajar con Nóminas", on a company whose rates are loaded as CrearEditarComp
+    ' loads them: E1 is paid 130,000 in one week, over the 2018 Social Security maximum (128,400), E2 1,000. The W-2
+    ' screen then prints the forms (ub8), writes the EFW2 file twice (ub11) and the SURI workbook (ub10).
+    <Fact>
+    Public Sub W2For2018PayrollShowsSocialSecurityWagesAndNineDigitControlNumbers()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        ' The rate globals as the program starts; an earlier test may have left another year's rates in them.
+        Variables.pSSoEmp = 0 : Variables.pMedEmp = 0 : Variables.pMaxSSo = 0
+        Dim Seen As New List(Of String)
+        Using Msg = NoteMessages(Seen, "FinExpRegular=FirstButton", "FinExpExcel=FirstButton"), Pr = Answer(Of Imprimir)("ub1")
+            Try
+                Dim N = OpenFromRibbon(Of Nominas)("toolCrearNomina")
+                NomProcess.UpdatePMDatFromLocalFile(True)
+                N.dtFecha.Value = New Date(2018, 1, 5)
+                N.cbTipo.SelectedIndex = 0
+                EnterLine(N, "E1", Sub() N.unSueldo.Value = 130000D)
+                EnterLine(N, "E2", Sub() N.unSueldo.Value = 1000D)
+                N.Close()
+                Assert.Equal(7960.8D + 62D, SumNominas("DedSegSoc", "20180101", "20181231"))
+                Assert.Equal(1885D + 14.5D, SumNominas("DedMedicare", "20180101", "20181231"))
+
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+                F.ComboBox1.Text = "2018"
+                F.ub14.PerformClick()
+                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
+                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                For R As Integer = 0 To 1
+                    F.ug2.ActiveRow = F.ug2.Rows(R)
+                    RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
+                Next
+
+                ClearPrintOutput()
+                F.tbNumConf.Text = "A1234567890"
+                F.ub8.PerformClick()
+                Dim Pdf As String = PrintedText()
+                Assert.True(Pdf <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+                Assert.True(Printed(Pdf, 128400D), "no Social Security wages on the W-2")
+                Assert.Matches("(?<![0-9])800000101(?![0-9])", Pdf)
+
+                ' The second run takes the control numbers the first one kept.
+                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2018", "W2_TALLER PRUEBA INC.txt")
+                Dim Runs As New List(Of String())
+                For Run As Integer = 1 To 2
+                    F.ub11.PerformClick()
+                    FillEmployerPanel(F)
+                    If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
+                    RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                    Runs.Add(IO.File.ReadAllLines(Txt))
+                Next
+                Assert.All(Runs(1), Sub(L) Assert.Equal(512, L.Length))
+                Assert.Equal(Runs(0), Runs(1))
+                Assert.Contains("00012840000", Runs(1).Single(Function(L) L.StartsWith("RW") AndAlso L.Contains("581000001")))
+
+                F.ub10.PerformClick()
+                FillEmployerPanel(F)
+                Dim Xlsx As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelExport", "TALLER PRUEBA INC", "2018", "W2-TALLER PRUEBA INC-2018.xlsx")
+                If IO.File.Exists(Xlsx) Then IO.File.Delete(Xlsx)
+                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Assert.True(IO.File.Exists(Xlsx), "no workbook; messages: " & String.Join(" | ", Seen))
+                Dim Rows = SheetRows(Xlsx, "Empleados")
+                Assert.Equal({"581000001", "581000002"}, Rows.Select(Function(W) W("B")).ToArray())
+                Assert.Equal("128400", Rows(0)("AM"))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The employer panel's fields the EFW2 file and the SURI workbook need, as the user types them.</summary>
+    Private Shared Sub FillEmployerPanel(F As ContribucionesW2)
+        F.mNumPat.Text = "660123456"
+        F.tbPin.Text = "12345678"
+        F.tbName.Text = "TALLER PRUEBA INC"
+        F.tbDir1.Text = "CALLE 1"
+        F.tbCiudad.Text = "SAN JUAN"
+        F.tbPais.Text = "PR"
+        F.mZipcode.Text = "00901"
+        F.tbPers.Text = "ANA RIVERA"
+        F.tbEmail.Text = "taller@example.com"
+        F.mPerTel.Text = "7875551234"
+    End Sub
+
+    ''' <summary>The named sheet's rows from 16 on (column letter → shown text), read with ClosedXML from the output folder.</summary>
+    Private Shared Function SheetRows(path As String, sheet As String) As List(Of Dictionary(Of String, String))
+        Dim Asm = Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
+        Dim Book As Object = Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
+        Try
+            Dim R As New SortedDictionary(Of Integer, Dictionary(Of String, String))
+            For Each Cell As Object In Book.Worksheet(sheet).CellsUsed()
+                Dim Row As Integer = CInt(Cell.Address.RowNumber)
+                If Row < 16 Then Continue For
+                If Not R.ContainsKey(Row) Then R(Row) = New Dictionary(Of String, String)
+                R(Row)(CStr(Cell.Address.ColumnLetter)) = CStr(Cell.GetFormattedString())
+            Next
+            Return R.Values.ToList()
+        Finally
+            Book.Dispose()
+        End Try
+    End Function
 
 End Class
