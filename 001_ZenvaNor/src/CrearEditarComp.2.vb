@@ -192,20 +192,20 @@ Partial Public Class CrearEditarComp
             tbDirP2.Text = FilesDef.SysDatos.sDir2P
             tbMunP.Text = FilesDef.SysDatos.sCiudadP
             tbPaisP.Text = FilesDef.SysDatos.sPaisP
-            mZipP.Text = FilesDef.SysDatos.sZipP
+            mZipP.Text = Mid(FilesDef.SysDatos.sZipP, 6)
             tbDirF1.Text = FilesDef.SysDatos.sDir1F
             tbDirF2.Text = FilesDef.SysDatos.sDir2F
             tbMunF.Text = FilesDef.SysDatos.sCiudadF
             tbPaisF.Text = FilesDef.SysDatos.sPaisF
-            mZipF.Text = FilesDef.SysDatos.sZipF
+            mZipF.Text = Mid(FilesDef.SysDatos.sZipF, 6)
 
-            ' Each zip combo is filled from the town text just loaded, and its first row, if any,
-            ' becomes the active row.
+            ' Each zip combo is filled from the town text just loaded and shows the stored zip's
+            ' first five digits; the extension box above holds the rest.
             FillZipCodes(UltraCombo1, tbMunP.Text.Trim)
-            If UltraCombo1.Rows.Count > 0 Then UltraCombo1.ActiveRow = UltraCombo1.Rows(0)
+            UltraCombo1.Value = aleft(FilesDef.SysDatos.sZipP, 5)
 
             FillZipCodes(UltraCombo2, tbMunF.Text.Trim)
-            If UltraCombo2.Rows.Count > 0 Then UltraCombo2.ActiveRow = UltraCombo2.Rows(0)
+            UltraCombo2.Value = aleft(FilesDef.SysDatos.sZipF, 5)
 
             mNumPat.Text = FilesDef.SysDatos.sNumPatSS
             tbNumPatEst.Text = FilesDef.SysDatos.sNumPatDes

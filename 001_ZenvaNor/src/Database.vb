@@ -222,6 +222,7 @@ Module Database
                 If Not IsDBNull(rd.Item("PerContTel")) Then   'Telefono de la persona de contacto 
                     SysDatos.sTelPCont = Trim(CStr(rd.Item("PerContTel")))
                 End If
+                SysDatos.sPerPin = ""
                 If Not IsDBNull(rd.Item("PerPin")) Then   'Pin
                     SysDatos.sPerPin = Trim(CStr(rd.Item("PerPin")))
                 End If

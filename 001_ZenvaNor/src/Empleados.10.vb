@@ -72,9 +72,9 @@ Partial Public Class Empleados
         Variables.eTelEme = mTelEmer.Text
 
         Variables.ePuesto = tbPosOcupa.Text
-        Variables.eDedFija1 = tbDed1.Text
-        Variables.eDedFija2 = tbDed2.Text
-        Variables.eDedFija3 = tbDed3.Text
+        Variables.eDedFija1 = Val(tbDed1.Text.Replace(",", ""))
+        Variables.eDedFija2 = Val(tbDed2.Text.Replace(",", ""))
+        Variables.eDedFija3 = Val(tbDed3.Text.Replace(",", ""))
         Variables.eDFijaCo1 = tbDedDesc1.Text
         Variables.eDFijaCo2 = tbDedDesc2.Text
         Variables.eDFijaCo3 = tbDedDesc3.Text

@@ -333,7 +333,7 @@ Partial Public Class Empleados
     ' Functions for Adding New Employee
 
     Private Sub CleanScr()
-        ' Blanks the identity, address, date, deduction, pay, leave, loan and tbI/tbD fields.
+        ' Blanks the identity, address, date, deduction, pay, leave, loan, tbI/tbD and bank fields.
         ' Controls not listed here, such as tbTip3, tbZip4, tbExtension and the other salary
         ' boxes, keep their contents.
         tbCodigo.Text = ""
@@ -425,6 +425,8 @@ Partial Public Class Empleados
         ckP2.Checked = False
         ckP3.Checked = False
         ckP4.Checked = False
+        mNR1.Text = ""
+        mNR2.Text = ""
         ' rb1 is the default choice after a reset; the checkboxes are all unchecked, and TranAct
         ' and TranNow drop their references.
         rb1.Checked = True

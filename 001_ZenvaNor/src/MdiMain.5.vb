@@ -61,12 +61,12 @@ Partial Public Class MdiMain
                 Call CrearEditarCompania()
             Case "CerrarCompania"
                 ' ShowErrorDialog asks for confirmation and leaves the choice in the shared
-                ' answer; 1 cancels the close.
+                ' answer; 0 ("No", the first button) cancels the close.
                 MsgId = "SeguroCerrarCompania"
                 ShowErrorDialog(Me)
-                If answer = 1 Then
+                If answer = 0 Then
                     ' Exit Sub, unlike Exit Select, skips the answer reset at the end of the
-                    ' handler, so answer stays at 1 after a cancelled close.
+                    ' handler, so answer stays at 0 after a cancelled close.
                     Exit Sub
                 End If
                 CompOn = False

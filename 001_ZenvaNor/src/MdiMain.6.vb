@@ -143,6 +143,7 @@ Partial Public Class MdiMain
 
             ' Abre el archivo de empleados y nombres
             NomProcess.ReadEmpleados()
+            Variables.HayNom = CBool(Database.CheckSiHayNominas())
 
             Variables.FileToOpen = Variables.UCom
 

@@ -6,7 +6,8 @@ Imports System.IO
 ''' <summary>
 ''' Works out, per employee code and up to a cut-off date, how many vacation and sick-leave hours
 ''' were earned, used and remain. CalculoVacEnf loads the standard formulas with
-''' CargarDefaultVacEnf, reads each employee's record to get an opening balance and formulas, then
+''' CargarDefaultVacEnf, lays the company's table from SysData over them, reads each employee's
+''' record to get an opening balance and formulas, then
 ''' walks that employee's payroll totals month by month in date order. For each month,
 ''' DecifrarVacyEnf turns the formula matching the employee's seniority into numbers, which decide
 ''' the hours earned, the cap and the hours used. Running balances live in dictionaries keyed by
@@ -50,8 +51,8 @@ Module Vac_Enf_Bono_Mat
         Property Proyecto As String
         Property Categoria As String
         ''' <summary>
-        ''' Vac1 to Vac4 and Enf1 to Enf4 hold formula strings, trimmed, with the standard-table
-        ''' text put in place of blank vacation slots and a blank Enf1.
+        ''' Vac1 to Vac4 and Enf1 to Enf4 hold formula strings, trimmed, with the company's table
+        ''' text, else the standard-table text, put in place of blank slots.
         ''' </summary>
         Property Vac1 As String
         Property Vac2 As String
@@ -123,6 +124,19 @@ Module Vac_Enf_Bono_Mat
             Using cn As New MySqlConnection(ConnString)
                 cn.Open()
 
+                ' The company's table (Editar Tabla de Vacaciones, SysData) is the default for
+                ' employees without formulas of their own: each slot it fills replaces that slot of
+                ' the standard table.
+                Using cmdSys As New MySqlCommand("SELECT SysVac1 AS VAC1,SysVac2 AS VAC2,SysVac3 AS VAC3,SysVac4 AS VAC4,SysEnf1 AS ENF1,SysEnf2 AS ENF2,SysEnf3 AS ENF3,SysEnf4 AS ENF4 FROM SysData LIMIT 1", cn)
+                    Using rs As MySqlDataReader = cmdSys.ExecuteReader()
+                        If rs.Read() Then
+                            For i As Integer = 0 To rs.FieldCount - 1
+                                If Convert.ToString(rs(i)).Trim() <> "" Then dicDefaults(rs.GetName(i)) = Convert.ToString(rs(i)).Trim()
+                            Next
+                        End If
+                    End Using
+                End Using
+
                 Using cmd As MySqlCommand = cn.CreateCommand()
                     ' One named parameter per code builds the IN list, so codes are never pasted
                     ' into the SQL text.
@@ -178,9 +192,13 @@ Module Vac_Enf_Bono_Mat
                             If Res.Vac2 = "" Then Res.Vac2 = dicDefaults("VAC2")
                             If Res.Vac3 = "" Then Res.Vac3 = dicDefaults("VAC3")
                             If Res.Vac4 = "" Then Res.Vac4 = dicDefaults("VAC4")
-                            ' Only Enf1 has a standard fallback; blank Enf2 to Enf4 stay blank and
-                            ' are skipped when a sick-leave formula is picked.
+                            ' Only Enf1 has a standard fallback; blank Enf2 to Enf4 take the
+                            ' company's table, else stay blank and are skipped when a sick-leave
+                            ' formula is picked.
                             If Res.Enf1 = "" Then Res.Enf1 = dicDefaults("ENF1")
+                            If Res.Enf2 = "" AndAlso dicDefaults.ContainsKey("ENF2") Then Res.Enf2 = dicDefaults("ENF2")
+                            If Res.Enf3 = "" AndAlso dicDefaults.ContainsKey("ENF3") Then Res.Enf3 = dicDefaults("ENF3")
+                            If Res.Enf4 = "" AndAlso dicDefaults.ContainsKey("ENF4") Then Res.Enf4 = dicDefaults("ENF4")
 
                             Res.FechaCorte = FechaCorte
 

@@ -248,6 +248,62 @@ Public Class EmployeeTests
         Assert.True(IsDBNull(Scalar("SELECT Prestamo1Id FROM `" & Db & "`.Empleados WHERE Codigo='L1'")))
     End Sub
 
+    <Fact>
+    Public Sub SecondNewEmployeeIsSavedWithOnlyItsOwnDeductionsAndBankData()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        SignIn(Tenant, User)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
+        OpenCompany(Db)
+        Dim Seen As New List(Of String)
+        Using F As New Empleados(), R = Reply(Seen, "Si", "Sí")
+            F.Show()
+            ' A1 with two fixed deductions and direct deposit; then B2, whose boxes are left empty.
+            For Each Cod As String In {"A1", "B2"}
+                F.ub1.PerformClick()
+                F.tbCodigo.Text = Cod
+                F.tbNombre.Text = "Emp" & Cod
+                F.tbApePat.Text = "Cruz"
+                F.tbDirP1.Text = "Calle 1"
+                F.tbMunP.Text = "Ponce"
+                F.tbPaisP.Text = "PR"
+                AimFunctions.FillZipCodes(F.UltraCombo1, "Ponce")
+                F.UltraCombo1.ActiveRow = F.UltraCombo1.Rows(0)
+                F.mNumSS.Text = If(Cod = "A1", "581112222", "583334444")
+                F.mFechaIng.Text = "01152024"
+                F.mFechaNac.Text = "05201990"
+                F.tbDep.Text = "TALLER"
+                F.tbTip1.Text = "10.00"
+                F.cb1.SelectedIndex = 0
+                F.rb1.PerformClick()
+                F.CkE2.Checked = True
+                If Cod = "A1" Then
+                    F.tbDed1.Text = "15.00"
+                    F.tbDedDesc1.Text = "Uniforme"
+                    F.tbDed2.Text = "1,250.00"
+                    F.tbDedDesc2.Text = "Herramientas"
+                    F.ub23.PerformClick()
+                    F.mNR1.Text = "021000021"
+                    F.mNR2.Text = "12345678"
+                    F.ckP1.Checked = True
+                    F.ckP3.Checked = True
+                    F.ub25.PerformClick()
+                End If
+                F.ub5.PerformClick()
+            Next
+            Assert.Empty(Seen)
+        End Using
+        Dim Q As Func(Of String, String, Object) = Function(Col, Cod) Scalar("SELECT " & Col & " FROM `" & Db & "`.Empleados WHERE Codigo=@c", "@c", Cod)
+        Assert.Equal(15.0, CDbl(Q("DedFija1", "A1")))
+        Assert.Equal(1250.0, CDbl(Q("DedFija2", "A1")))
+        Assert.Equal("021000021", CStr(Q("PDRutaCuentaE", "A1")))
+        Assert.Equal(0.0, CDbl(Q("DedFija1", "B2")))
+        Assert.Equal(0.0, CDbl(Q("DedFija2", "B2")))
+        Assert.Equal("", Convert.ToString(Q("PDRutaCuentaE", "B2")))
+        Assert.Equal("", Convert.ToString(Q("PDNumCuentaE", "B2")))
+    End Sub
+
     ''' <summary>A click on a code of the employee list, as the user gives it.</summary>
     Private Shared Sub ClickItem(list As ListBox, codigo As String)
         list.SelectedItem = codigo

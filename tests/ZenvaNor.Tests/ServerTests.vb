@@ -209,7 +209,8 @@ Public Class ServerTests
             Dim User As String = NewTenant(Tenant)
             Dim Db As String = NewCompany(Tenant, User)
             Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Antes del cambio', '')")
-            ' The service takes its backup of the company.
+            Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, Nombre, FechaNM) VALUES ('E1', 'Ana', '20260109')")
+            ' The service takes its backup of the company (with its payroll line).
             Dim Abs As String = Path.GetFullPath(Path.Combine(ServersData(), "..", "abs_backups.py"))
             Using P = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("python3", """" & Abs & """ backup " & Db) With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 P.StandardOutput.ReadToEnd()
@@ -217,6 +218,7 @@ Public Class ServerTests
                 Assert.Equal(0, P.ExitCode)
             End Using
             Exec("UPDATE `" & Db & "`.SysData SET SysNomP='Después del cambio'")
+            Exec("DELETE FROM `" & Db & "`.Nominas")
             SignIn(Tenant, User)
             AppBaseAsInTheProgram()
             Variables.UCom = Db
@@ -225,6 +227,7 @@ Public Class ServerTests
             Shell.OpenExistingDatabase()
             Assert.True(Variables.CompOn)
             Assert.Equal("Después del cambio", SysDatos.sNombrePat)
+            Assert.False(Variables.HayNom)
 
             Dim Seen As New List(Of String)
             Dim Listed As Integer = -1, RestoreWasOff As Boolean
@@ -243,6 +246,8 @@ Public Class ServerTests
             Assert.True(RestoreWasOff)
             Assert.Equal("Antes del cambio", CStr(Scalar("SELECT SysNomP FROM `" & Db & "`.SysData")))
             Assert.Equal("Antes del cambio", SysDatos.sNombrePat)
+            ' The restored payroll is seen: the payroll tools no longer answer NoHayNominasCreadas.
+            Assert.True(Variables.HayNom)
 
             ' Without the backup permission no token is issued and nothing is listed.
             Exec("UPDATE nm_admin.nm_users SET role='user', perm_backup_restore=0 WHERE tenant_key=@t", "@t", Tenant)

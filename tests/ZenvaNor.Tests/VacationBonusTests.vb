@@ -8,7 +8,8 @@ Imports ZenvaNor
 ' The vacation and sick balances (toolVacacionesEnfermedad, FlagM 1): ub3 shows each active employee's
 ' available hours (Vac_Enf_Bono_Mat.CalculoVacEnf): a month earns the formula's days × 8 hours when its
 ' hours (worked + vacation taken, + sick taken for sick leave) reach tm, the balance is capped at a,
-' taken hours are subtracted, and an opening balance (VacCalFecha, HorasVac) is carried in.
+' taken hours are subtracted, and an opening balance (VacCalFecha, HorasVac) is carried in. An employee
+' without formulas of his own follows the company's table (Editar Tabla de Vacaciones), else the standard one.
 Public Class VacationBonusTests
 
     <Fact>
@@ -42,6 +43,39 @@ Public Class VacationBonusTests
                 Assert.Equal("12/16", Rows("V1"))
                 Assert.Equal("80/8", Rows("V2"))
                 Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeWithoutFormulasFollowsTheCompanyTable()
+        NewTaxCompany()
+        AddEmployee("V3", "EMPV3", "RIVERA", "582000003")
+        ' 100 hours a month: short of the standard table's 130, enough for the company's 100.
+        For Each Fecha As String In {"20260109", "20260213"}
+            AddPayroll("V3", Fecha, 1000D)
+            Exec("UPDATE `" & TaxDb & "`.Nominas SET HrsSencillas0=100 WHERE CodigoNM='V3' AND FechaNM=@f", "@f", Fecha)
+        Next
+        Dim Seen As New List(Of String)
+        ' Mantenimiento → Editar Tabla de Vacaciones: 1 vacation day and half a sick day a month from 100 hours.
+        Using Msg = NoteMessages(Seen), Tabla = WhenShown(Of EditarTablaVacEnf)(Sub(T)
+                                                                                    T.tbVac1A.Text = "1.00" : T.tbVac2A.Text = "100" : T.tbVac3A.Text = "0"
+                                                                                    T.tbVac4A.Text = "0" : T.tbVac5A.Text = "0" : T.tbVac6A.Text = "0"
+                                                                                    T.tbEnf1A.Text = "0.50" : T.tbEnf2A.Text = "100" : T.tbEnf3A.Text = "0"
+                                                                                    T.tbEnf4A.Text = "0" : T.tbEnf5A.Text = "0" : T.tbEnf6A.Text = "0"
+                                                                                    T.ub3.PerformClick()
+                                                                                    T.ub1.PerformClick()
+                                                                                End Sub)
+            Try
+                OpenFromRibbon(Of EditarTablaVacEnf)("toolEditarTablaVacaciones")
+                Assert.Equal({"SalvadaFormulaVac"}, Seen.ToArray())
+                Dim F = OpenFromRibbon(Of EmpleadosVacBono)("toolVacacionesEnfermedad")
+                F.ub3.PerformClick()
+                Dim R = F.UltraGrid1.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(X) CStr(X.Cells("Código Empleado").Value) = "V3")
+                Assert.Equal("16/8", CStr(R.Cells("Hrs Vac").Value) & "/" & CStr(R.Cells("Hrs Enf").Value))
+                Assert.Equal({"SalvadaFormulaVac"}, Seen.ToArray())
             Finally
                 CloseProgram()
             End Try

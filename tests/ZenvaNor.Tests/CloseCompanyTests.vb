@@ -1,0 +1,37 @@
+Imports ZenvaNor
+
+' "Cerrar Compañía" (ribbon CerrarCompania) asks SeguroCerrarCompania ("No" first, "Si" second): "No"
+' keeps the company open, "Si" closes it and leaves the main window with no company.
+Public Class CloseCompanyTests
+
+    <Fact>
+    Public Sub NoKeepsTheCompanyOpenAndSiClosesIt()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Colmado Uno', '')")
+        SignIn(Tenant, User)
+        Dim Seen As New List(Of String)
+        Dim F As MdiMain = Nothing
+        Try
+            F = StartShell()
+            Assert.Equal(Db, Variables.UCom)
+            Using Replies(Seen, "No")
+                ClickTool(F, "CerrarCompania")
+            End Using
+            Assert.Equal(Db, Variables.UCom)
+            Assert.True(Variables.CompOn)
+            Using Replies(Seen, "Si")
+                ClickTool(F, "CerrarCompania")
+            End Using
+            Assert.Equal({"SeguroCerrarCompania", "SeguroCerrarCompania"}, Seen.ToArray())
+            Assert.Equal("", Variables.UCom)
+            Assert.False(Variables.CompOn)
+            Assert.Equal("NINGUNA ABIERTA", F.MdiChildren.OfType(Of MainScreen)().Single().Text)
+            Assert.Contains(F.MdiChildren, Function(C) TypeOf C Is CrearEditarComp AndAlso C.Visible)
+        Finally
+            If F IsNot Nothing Then StopShell(F)
+        End Try
+    End Sub
+
+End Class
