@@ -418,7 +418,7 @@ sigte:
         Else
             MsgId = "VerificacionTerminada"
             ErrMsgDialog.ShowDialog()
-            Me.Close() : Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

@@ -209,7 +209,7 @@ Partial Module PrintForms
             End Try
             .PrintNow()
         End With
-        Imprimir.Dispose()
+        Imprimir.Close() : Imprimir.Dispose()
     End Sub
     ''' <summary>
     ''' Previews sample pay stubs from the same CkPreview.nmpr file. Here every record, the first

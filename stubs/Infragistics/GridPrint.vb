@@ -127,6 +127,9 @@ Namespace Infragistics.Win.UltraWinGrid
             If _grid Is Nothing Then Return
             _page += 1
             Dim g As Graphics = e.Graphics
+            ' Mono's printer Graphics places and clips text at another scale than lines unless its unit is the point: the
+            ' printed page is drawn in points, hundredths of an inch by a transform (the heights below in hundredths too).
+            If Not PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point : g.ScaleTransform(0.72F, 0.72F)
             Dim area As Rectangle = e.MarginBounds
             Dim baseFont As Font = _grid.Font
             Dim core As GridCore = _grid.Core
@@ -137,13 +140,13 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim bottom As Integer = area.Bottom
             If Not String.IsNullOrEmpty(_pageInfo.PageHeader) Then
                 Dim hf As Font = If(core.FontFor(_pageInfo.PageHeaderAppearance, baseFont), baseFont)
-                Dim h As Integer = If(_pageInfo.PageHeaderHeight > 0, _pageInfo.PageHeaderHeight, CInt(hf.GetHeight(g)) + 6)
+                Dim h As Integer = If(_pageInfo.PageHeaderHeight > 0, _pageInfo.PageHeaderHeight, CInt(hf.GetHeight(100)) + 6)
                 DrawBox(g, New Rectangle(area.Left, top, area.Width, h), PageText(_pageInfo.PageHeader), hf, _pageInfo.PageHeaderAppearance, _pageInfo.PageHeaderBorderStyle, HAlign.Left)
                 top += h + 4
             End If
             If Not String.IsNullOrEmpty(_pageInfo.PageFooter) Then
                 Dim ff As Font = If(core.FontFor(_pageInfo.PageFooterAppearance, baseFont), baseFont)
-                Dim h As Integer = If(_pageInfo.PageFooterHeight > 0, _pageInfo.PageFooterHeight, CInt(ff.GetHeight(g)) + 6)
+                Dim h As Integer = If(_pageInfo.PageFooterHeight > 0, _pageInfo.PageFooterHeight, CInt(ff.GetHeight(100)) + 6)
                 DrawBox(g, New Rectangle(area.Left, bottom - h, area.Width, h), PageText(_pageInfo.PageFooter), ff, _pageInfo.PageFooterAppearance, _pageInfo.PageFooterBorderStyle, HAlign.Left)
                 bottom -= h + 4
             End If
@@ -170,7 +173,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim limit As Single = (bottom - top) / scale
             Dim y As Single = 0
             Dim band As UltraGridBand = layout.Bands(0)
-            Dim lineHeight As Integer = CInt(Math.Ceiling(baseFont.GetHeight(g))) + 6
+            Dim lineHeight As Integer = CInt(Math.Ceiling(baseFont.GetHeight(100))) + 6
             Dim rowHeight As Integer = Math.Max(lineHeight, layout.Override.DefaultRowHeight)
 
             If band.HeaderVisible AndAlso band.Header.Caption <> "" Then

@@ -84,9 +84,13 @@ Namespace Global.Gnostice.PDFOne
             End Using
         End Sub
 
-        ''' <summary>Writes text with its top-left corner at x, y.</summary>
+        ''' <summary>Writes text with its top-left corner at x, y; each line of a multi-line text (CR, LF or CRLF) under the one before.</summary>
         Public Sub WriteText(ByVal text As String, ByVal font As PDFFont, ByVal x As Single, ByVal y As Single)
-            Graphics().DrawString(If(text, ""), font.ToXFont(), XBrushes.Black, x, y, XStringFormats.TopLeft)
+            Dim xf As XFont = font.ToXFont()
+            For Each line As String In If(text, "").Replace(vbCrLf, vbLf).Split(ControlChars.Cr, ControlChars.Lf)
+                Graphics().DrawString(line, xf, XBrushes.Black, x, y, XStringFormats.TopLeft)
+                y += CSng(xf.GetHeight())
+            Next
         End Sub
 
         ''' <summary>Writes text inside a rectangle; align 0 = left, 1 = centred, 2 = right.</summary>

@@ -44,6 +44,28 @@ Public Class CheckLayoutTests
         Assert.Equal({"ConfCKDone"}, Seen.ToArray())
     End Sub
 
+    ' The cheque preview (ub3) draws the layout's fields on the sample cheque and hands the screen back.
+    <Fact>
+    Public Sub ChequePreviewIsDrawnAndTheScreenStaysUsable()
+        NewPayrollCompany()
+        Exec("INSERT INTO `" & PayDb & "`.CkConf (cksTPos, cksLPos, cksNomCampo, cksDondeVa) VALUES (80, 40, 'Nombre Empleado', 1)")
+        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AimPr", "AimPR.pdf")
+        If IO.File.Exists(Pdf) Then IO.File.Delete(Pdf)
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), Print = WhenShown(Of Imprimir)(Sub(I) I.ub1.PerformClick())
+                Dim F As ConfigCkComp = PayRibbon(Of ConfigCkComp)("toolConfigurarCheques")
+                F.ub3.PerformClick()
+                Assert.True(WaitFor(Function() Not Application.OpenForms.OfType(Of Imprimir)().Any(Function(I) I.Visible), 10), "the preview did not end")
+                Assert.True(F.Enabled AndAlso Global.ZenvaNor.My.MyProject.Forms.MdiMain.Enabled, "the screens stayed disabled")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Contains("Nombre Empleado", PdfText(Pdf))
+    End Sub
+
     ''' <summary>The visible label of the cheque template that shows the field.</summary>
     Private Shared Function Field_(F As ConfigCkComp, name As String) As Label
         Return F.PanelCk.Controls.OfType(Of Label)().Single(Function(L) L.Visible AndAlso L.Text = name)

@@ -60,6 +60,42 @@ Public Class ChequeTests
         Assert.Contains("Total Neto--------$687.33", Stubs)
     End Sub
 
+    ' The whole address (DireccionToda) is one text of three lines: street, second line, town state zip.
+    <Fact>
+    Public Sub ChequeAddressIsPrintedOnThreeLines()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.Empleados SET Dire1='CALLE SOL 10', Dire2='APT 3', Ciudad='MAYAGUEZ', ZipCode='00680' WHERE Codigo='A1'")
+        Exec("INSERT INTO `" & PayDb & "`.CkConf (cksTPos, cksLPos, cksNomCampo, cksDondeVa) VALUES (120, 40, 'DireccionToda', 1)")
+        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AimPr", "AimPR.pdf")
+        Dim Seen As New List(Of String)
+        Dim Cheques As String
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Compdata.ImpCkOComp = False
+                Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
+                Raise(P, "OnActivated")
+                P.ListBox2.SelectedIndex = 0
+                P.ListBox3.SelectedIndex = P.ListBox3.Items.Count - 1
+                RaiseClick(P.ListBox3)
+                P.mNumCk.Text = "1001"
+                If IO.File.Exists(Pdf) Then IO.File.Delete(Pdf)
+                P.ub1.PerformClick()
+                Cheques = PdfText(Pdf)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Dim Lines As String() = Cheques.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(L) L.Trim()).ToArray()
+        Dim Street As Integer = Array.IndexOf(Lines, "CALLE SOL 10")
+        Assert.True(Street >= 0, Cheques)
+        Assert.Equal({"CALLE SOL 10", "APT 3", "MAYAGUEZ PR 00680"}, Lines.Skip(Street).Take(3).ToArray())
+    End Sub
+
     Private Shared Sub Raise(F As Form, method As String)
         GetType(Form).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {EventArgs.Empty})
         Application.DoEvents()

@@ -13,6 +13,10 @@ Public Class CloseCompanyTests
         SignIn(Tenant, User)
         Dim Seen As New List(Of String)
         Dim F As MdiMain = Nothing
+        ' Closing the company clears the data folder and keeps that in compdata.nma: both are put back after.
+        Dim Saved As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "compdata.nma")
+        Dim SavedBytes As Byte() = If(IO.File.Exists(Saved), IO.File.ReadAllBytes(Saved), Nothing)
+        Dim SavedUdir As String = Variables.Udir
         Try
             F = StartShell()
             Assert.Equal(Db, Variables.UCom)
@@ -31,6 +35,9 @@ Public Class CloseCompanyTests
             Assert.Contains(F.MdiChildren, Function(C) TypeOf C Is CrearEditarComp AndAlso C.Visible)
         Finally
             If F IsNot Nothing Then StopShell(F)
+            If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes)
+            Variables.Udir = SavedUdir
+            FilesDef.Compdata.cUDir = SavedUdir
         End Try
     End Sub
 

@@ -61,6 +61,42 @@ Public Class MaintenanceTests
         Assert.Equal(0D, Base(Db, "20260116", "TotSujSA"))
     End Sub
 
+    ' A clean check of the records followed by the recalculation from the oldest year: the check closes the
+    ' dialog, the recalculation still runs and reports, and the ribbon gets the main window back.
+    <Fact>
+    Public Sub CleanCheckThenRecalculationReturnsToTheMainWindow()
+        Dim Db As String = NewPayrollCompany()
+        AddPayEmployee("A1", "1", "EstCivil", "S", "Departamento", "TALLER", "FechaNac", "19800101", "TipoHora1", 15, "ClaFondo", "8810")
+        Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, FechaNM, DepartamentoNM, TotalPagos) VALUES ('A1', '20260109', 'TALLER', 9500)")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Work = WhenShown(Of Mantenimiento)(Sub(M)
+                                                         M.ck1.Checked = True : M.ck4.Checked = True
+                                                         M.ck2.Checked = True : M.ck3.Checked = False
+                                                         M.ub2.PerformClick()
+                                                     End Sub), _
+                  Guard = Deadline()
+                PayRibbon(Of Form)("toolReconstruirBaseDatos")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal(New String() {"VerificacionTerminada", "RecalculoTotalesTerminado"}, Seen.ToArray())
+        Assert.Equal(7000D, Base(Db, "20260109", "TotSujDS"))
+    End Sub
+
+    ''' <summary>Fails the test from within the ribbon's dialog when it has not returned 15 s on.</summary>
+    Private Shared Function Deadline() As IDisposable
+        Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 15000}
+        AddHandler Tick.Tick, Sub()
+                                  Tick.Stop()
+                                  Throw New TimeoutException("the rebuild did not return to the main window")
+                              End Sub
+        Tick.Start()
+        Return Tick
+    End Function
+
     <Fact>
     Public Sub ReiniciarArchivosClearsThePayrollDataAndKeepsWhatIsTicked()
         Dim Db As String = CompanyWithPayroll()
@@ -92,8 +128,8 @@ Public Class MaintenanceTests
         Assert.Equal(0L, Rows("CkConf"))
         Assert.Equal(0L, Rows("ComprobanteConf"))
         Assert.Equal(2L, Rows("Empleados"))
-        ' The rates are rebuilt from the shipped rates file: one row a year, 2019 to 2026.
-        Assert.Equal(8L, Rows("PMDat"))
+        ' The rates are rebuilt from the shipped rates file: one row a year, 2017 to 2026.
+        Assert.Equal(10L, Rows("PMDat"))
         Assert.Equal(184500D, CDec(Scalar("SELECT PMMSSo FROM `" & Db & "`.PMDat WHERE PMFecha='20260101'")))
         Assert.False(Variables.HayNom)
     End Sub

@@ -121,6 +121,33 @@ Public Class ShellTests
         Assert.Contains(User, Mail)
     End Sub
 
+    ' Remote help ("Ayuda Remota") fetches RPC.zip from the files server into %APPDATA%\SoporteRemoto and unpacks
+    ' the remote-support program there; that program is a host program, not rebuilt (see stubs/servers/README.md).
+    <Fact>
+    Public Sub RemoteHelpDownloadsAndUnpacksTheRemoteSupportProgram()
+        Dim Tenant As String = ""
+        Dim User As String = NewTenant(Tenant)
+        Dim Db As String = NewCompany(Tenant, User)
+        Exec("INSERT INTO `" & Db & "`.SysData (SysNomP, PerPin) VALUES ('Colmado Ayuda', '')")
+        SignIn(Tenant, User)
+        Dim Folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SoporteRemoto")
+        If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
+        Dim Seen As New List(Of String)
+        Dim F As MdiMain = Nothing
+        Using Replies(Seen)
+            Try
+                F = StartShell()
+                ClickTool(F, "Ayuda Remota")
+            Finally
+                If F IsNot Nothing Then StopShell(F)
+            End Try
+        End Using
+        Assert.True(IO.File.Exists(IO.Path.Combine(Folder, "RPC.zip")), String.Join(" | ", Seen))
+        Assert.StartsWith("Placeholder for RemotePCAttended.exe", IO.File.ReadAllText(IO.Path.Combine(Folder, "RemotePCAttended.exe")))
+        ' Mono refuses to start the placeholder ("Access denied"), which the program reports.
+        Assert.Contains("Access denied", Assert.Single(Seen))
+    End Sub
+
     <Fact>
     Public Sub RecentCompaniesShowInTheMainScreenList()
         Dim Tenant As String = ""
