@@ -35,7 +35,7 @@ Public Class CloseCompanyTests
             Assert.Contains(F.MdiChildren, Function(C) TypeOf C Is CrearEditarComp AndAlso C.Visible)
         Finally
             If F IsNot Nothing Then StopShell(F)
-            If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes)
+            If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes) Else IO.File.Delete(Saved)
             Variables.Udir = SavedUdir
             FilesDef.Compdata.cUDir = SavedUdir
         End Try

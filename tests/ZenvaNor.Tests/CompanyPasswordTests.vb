@@ -84,7 +84,7 @@ Public Class CompanyPasswordTests
                 Assert.Equal(ConvPalabraToAlf("Llave2026"), CStr(Scalar("SELECT SenaC FROM `" & Db & "`.SysData")))
             Finally
                 If F IsNot Nothing Then StopShell(F)
-                If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes)
+                If SavedBytes IsNot Nothing Then IO.File.WriteAllBytes(Saved, SavedBytes) Else IO.File.Delete(Saved)
                 Variables.Udir = SavedUdir
                 FilesDef.Compdata.cUDir = SavedUdir
             End Try
