@@ -81,8 +81,7 @@ Public Class AuditTests
 
     ''' <summary>The first sheet's used cells (address → value text), read with ClosedXML from the output folder.</summary>
     Private Shared Function SheetCells(path As String) As Dictionary(Of String, String)
-        Dim Asm = Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
-        Dim Book As Object = Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
+        Dim Book As Object = OpenWorkbook(path)
         Try
             Dim R As New Dictionary(Of String, String)
             For Each Cell As Object In Book.Worksheet(1).CellsUsed()

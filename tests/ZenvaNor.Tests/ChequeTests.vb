@@ -28,7 +28,7 @@ Public Class ChequeTests
                 Compdata.ImpCkOComp = False
                 Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
                 Assert.NotNull(P)
-                Raise(P, "OnActivated")
+                Raise(P, GetType(Form), "OnActivated")
                 Assert.Equal("01/09/2026", CStr(P.ListBox1.Items(0)))
                 P.ListBox2.SelectedIndex = 0
                 P.ListBox3.SelectedIndex = P.ListBox3.Items.Count - 1
@@ -77,7 +77,7 @@ Public Class ChequeTests
                 F.Close()
                 Compdata.ImpCkOComp = False
                 Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
-                Raise(P, "OnActivated")
+                Raise(P, GetType(Form), "OnActivated")
                 P.ListBox2.SelectedIndex = 0
                 P.ListBox3.SelectedIndex = P.ListBox3.Items.Count - 1
                 RaiseClick(P.ListBox3)
@@ -94,16 +94,6 @@ Public Class ChequeTests
         Dim Street As Integer = Array.IndexOf(Lines, "CALLE SOL 10")
         Assert.True(Street >= 0, Cheques)
         Assert.Equal({"CALLE SOL 10", "APT 3", "MAYAGUEZ PR 00680"}, Lines.Skip(Street).Take(3).ToArray())
-    End Sub
-
-    Private Shared Sub Raise(F As Form, method As String)
-        GetType(Form).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub RaiseClick(C As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
-        Application.DoEvents()
     End Sub
 
 End Class

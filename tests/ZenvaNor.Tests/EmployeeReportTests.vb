@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports ZenvaNor
 
 ' The employee reports of the ribbon: "Mostrar Nominas" opens the payroll history (EmpleadosMostrarNom),
@@ -99,11 +98,6 @@ Public Class EmployeeReportTests
                 CloseProgram()
             End Try
         End Using
-    End Sub
-
-    Private Shared Sub RaiseClick(C As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
-        Application.DoEvents()
     End Sub
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports ZenvaNor
 
 ' Printing a grid through the program: the line detail of "Mostrar Nóminas Trabajadas" (a right click on a
@@ -24,15 +23,17 @@ Public Class GridPrintTests
                 MakeTwoEmployeePayroll(F)
                 F.Close()
                 Dim M As NominasMostrar = PayRibbon(Of NominasMostrar)("toolMostrarNomina")
-                Raise(M, GetType(Form), "OnActivated", EventArgs.Empty)
+                Raise(M, GetType(Form), "OnActivated")
                 M.ListBox1.SelectedIndex = 0
-                Raise(M.ListBox1, GetType(Control), "OnClick", EventArgs.Empty)
+                RaiseClick(M.ListBox1)
                 Raise(M.UltraGrid1, GetType(Control), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 10, RowTop(M.UltraGrid1, "A1"), 0))
                 Assert.True(M.Panel3.Visible, "the line detail did not open")
                 M.ub4.PerformClick()
             End Using
         Finally
             ClosePayProgram()
+            ' The print dialog keeps the choice "Impresora"; a new one goes back to the PDF reader for later tests.
+            Global.ZenvaNor.My.MyProject.Forms.Imprimir = Nothing
         End Try
         Assert.Empty(Seen)
         Dim Printed As String = ""
@@ -58,10 +59,5 @@ Public Class GridPrintTests
         Next
         Throw New InvalidOperationException("no row " & code)
     End Function
-
-    Private Shared Sub Raise(C As Object, owner As Type, method As String, e As EventArgs)
-        owner.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {e})
-        Application.DoEvents()
-    End Sub
 
 End Class

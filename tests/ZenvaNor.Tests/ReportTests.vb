@@ -60,8 +60,7 @@ Public Class ReportTests
 
     ''' <summary>The used rows of the workbook's first sheet, columns A to O as invariant text, read with ClosedXML (in the output folder).</summary>
     Private Shared Function SheetRows(path As String) As List(Of String())
-        Dim Asm = Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
-        Dim Book As Object = Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
+        Dim Book As Object = OpenWorkbook(path)
         Try
             Dim Rows As New SortedDictionary(Of Integer, String())
             For Each Cell As Object In Book.Worksheet(1).CellsUsed()

@@ -145,8 +145,7 @@ Public Class TaxFormW2Tests
 
     ''' <summary>The named sheet's rows from 16 on (column letter → shown text), read with ClosedXML from the output folder.</summary>
     Private Shared Function SheetRows(path As String, sheet As String) As List(Of Dictionary(Of String, String))
-        Dim Asm = Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
-        Dim Book As Object = Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
+        Dim Book As Object = OpenWorkbook(path)
         Try
             Dim R As New SortedDictionary(Of Integer, Dictionary(Of String, String))
             For Each Cell As Object In Book.Worksheet(sheet).CellsUsed()

@@ -109,4 +109,20 @@ Module TestSupport
         Return True
     End Function
 
+    ''' <summary>A workbook read with ClosedXML from the output folder (late-bound); dispose it after use.</summary>
+    Public Function OpenWorkbook(path As String) As Object
+        Dim Asm = Reflection.Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClosedXML.dll"))
+        Return Activator.CreateInstance(Asm.GetType("ClosedXML.Excel.XLWorkbook"), New Object() {path})
+    End Function
+
+    ''' <summary>Calls owner's protected event method (OnActivated, OnClick, ...) on C, then lets its messages run.</summary>
+    Public Sub Raise(C As Object, owner As Type, method As String, Optional e As EventArgs = Nothing)
+        owner.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {If(e, EventArgs.Empty)})
+        Application.DoEvents()
+    End Sub
+
+    Public Sub RaiseClick(C As Control)
+        Raise(C, GetType(Control), "OnClick")
+    End Sub
+
 End Module
