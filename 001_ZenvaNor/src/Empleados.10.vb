@@ -85,23 +85,23 @@ Partial Public Class Empleados
         Variables.eDepen = Val(tbDepen.Text)
 
         Variables.eTieSer = tbAnoServ.Text
-        Variables.eSueldSem = tbSueldoSem.Text
-        Variables.eSuelBSem = tbSueldoBSem.Text
-        Variables.eSueldQui = tbSueldoQui.Text
-        Variables.eSueldMen = tbSueldoMen.Text
+        Variables.eSueldSem = Val(tbSueldoSem.Text.Replace(",", ""))
+        Variables.eSuelBSem = Val(tbSueldoBSem.Text.Replace(",", ""))
+        Variables.eSueldQui = Val(tbSueldoQui.Text.Replace(",", ""))
+        Variables.eSueldMen = Val(tbSueldoMen.Text.Replace(",", ""))
         Variables.ePorcAdic = Val(tbPorcIncTx.Text)
-        Variables.eCantAdic = tbCantIncTx.Text
+        Variables.eCantAdic = Val(tbCantIncTx.Text.Replace(",", ""))
         ' eVacVenc is always reset to 0 by this routine.
         Variables.eVacVenc = 0
-        Variables.ePagoTrib1 = tbI01.Text
-        Variables.ePagoTrib2 = tbI02.Text
-        Variables.ePagoTrib3 = tbI03.Text
-        Variables.ePagoNoTrib1 = tbI04.Text
-        Variables.ePagoNoTrib2 = tbI05.Text
-        Variables.ePagoNoTrib3 = tbI06.Text
-        Variables.ePlanCua1 = tbI07.Text
-        Variables.ePlanCua2 = tbI08.Text
-        Variables.ePlanNoCua = tbI09.Text
+        Variables.ePagoTrib1 = Val(tbI01.Text.Replace(",", ""))
+        Variables.ePagoTrib2 = Val(tbI02.Text.Replace(",", ""))
+        Variables.ePagoTrib3 = Val(tbI03.Text.Replace(",", ""))
+        Variables.ePagoNoTrib1 = Val(tbI04.Text.Replace(",", ""))
+        Variables.ePagoNoTrib2 = Val(tbI05.Text.Replace(",", ""))
+        Variables.ePagoNoTrib3 = Val(tbI06.Text.Replace(",", ""))
+        Variables.ePlanCua1 = Val(tbI07.Text.Replace(",", ""))
+        Variables.ePlanCua2 = Val(tbI08.Text.Replace(",", ""))
+        Variables.ePlanNoCua = Val(tbI09.Text.Replace(",", ""))
         Variables.ePagoTribCom1 = tbD01.Text
         Variables.ePagoTribCom2 = tbD02.Text
         Variables.ePagoTribCom3 = tbD03.Text

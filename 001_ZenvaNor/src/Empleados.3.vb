@@ -333,7 +333,8 @@ Partial Public Class Empleados
     ' Functions for Adding New Employee
 
     Private Sub CleanScr()
-        ' Blanks the identity, address, date, deduction, pay, leave, loan, tbI/tbD and bank fields.
+        ' Blanks the identity, address, date, deduction, pay, leave, loan, tbI/tbD and bank fields and the
+        ' employee's own vacation/sick formulas.
         ' Controls not listed here, such as tbTip3, tbZip4, tbExtension and the other salary
         ' boxes, keep their contents.
         tbCodigo.Text = ""
@@ -427,6 +428,8 @@ Partial Public Class Empleados
         ckP4.Checked = False
         mNR1.Text = ""
         mNR2.Text = ""
+        Variables.eForVac1 = "" : Variables.eForVac2 = "" : Variables.eForVac3 = "" : Variables.eForVac4 = ""
+        Variables.eForEnf1 = "" : Variables.eForEnf2 = "" : Variables.eForEnf3 = "" : Variables.eForEnf4 = ""
         ' rb1 is the default choice after a reset; the checkboxes are all unchecked, and TranAct
         ' and TranNow drop their references.
         rb1.Checked = True

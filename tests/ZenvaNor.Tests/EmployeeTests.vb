@@ -257,9 +257,15 @@ Public Class EmployeeTests
         Exec("INSERT INTO `" & Db & "`.SysData (SysNomP) VALUES ('Taller Ríos')")
         OpenCompany(Db)
         Dim Seen As New List(Of String)
-        Using F As New Empleados(), R = Reply(Seen, "Si", "Sí")
+        Using F As New Empleados(), R = Reply(Seen, "Si", "Sí"),
+              Tabla = WhenShown(Of EditarTablaVacEnf)(Sub(T)
+                                                          T.tbVac1A.Text = "1.00" : T.tbVac2A.Text = "100" : T.tbVac3A.Text = "0"
+                                                          T.tbVac4A.Text = "0" : T.tbVac5A.Text = "0" : T.tbVac6A.Text = "0"
+                                                          T.ub3.PerformClick()
+                                                      End Sub)
             F.Show()
-            ' A1 with two fixed deductions and direct deposit; then B2, whose boxes are left empty.
+            ' A1 with a weekly salary, extra income tax, two fixed deductions, direct deposit and its own
+            ' vacation table; then B2, whose boxes are left empty.
             For Each Cod As String In {"A1", "B2"}
                 F.ub1.PerformClick()
                 F.tbCodigo.Text = Cod
@@ -289,6 +295,9 @@ Public Class EmployeeTests
                     F.ckP1.Checked = True
                     F.ckP3.Checked = True
                     F.ub25.PerformClick()
+                    F.tbSueldoSem.Text = "500.00"
+                    F.tbCantIncTx.Text = "10.00"
+                    F.ub14.PerformClick()
                 End If
                 F.ub5.PerformClick()
             Next
@@ -302,6 +311,30 @@ Public Class EmployeeTests
         Assert.Equal(0.0, CDbl(Q("DedFija2", "B2")))
         Assert.Equal("", Convert.ToString(Q("PDRutaCuentaE", "B2")))
         Assert.Equal("", Convert.ToString(Q("PDNumCuentaE", "B2")))
+        Assert.Equal(10.0, CDbl(Q("EmpCantAdic", "A1")))
+        Assert.StartsWith("<d1.00>", CStr(Q("Vac1", "A1")))
+        Assert.Equal(0.0, CDbl(Q("SueldoSem", "B2")))
+        Assert.Equal(0.0, CDbl(Q("EmpCantAdic", "B2")))
+        Assert.Equal("", Convert.ToString(Q("Vac1", "B2")))
+        ' The weekly run pays each its own salary.
+        PayDb = Db
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim N As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                N.dtFecha.Value = New Date(2026, 1, 9)
+                N.cbTipo.SelectedIndex = 0
+                EnterLine(N, "A1", Sub() Assert.Equal(500D, CDec(N.unSueldo.Value)))
+                EnterLine(N, "B2", Sub()
+                                       Assert.Equal(0D, CDec(N.unSueldo.Value))
+                                       N.unHrsS0.Value = 8D
+                                   End Sub)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal(500D, Line("A1", "20260109", "SueldosSem"))
+        Assert.Equal(0D, Line("B2", "20260109", "SueldosSem"))
     End Sub
 
     ''' <summary>A click on a code of the employee list, as the user gives it.</summary>
