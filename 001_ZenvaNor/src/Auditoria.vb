@@ -94,6 +94,8 @@ Public Class Auditoria
     ''' match the argument order there.
     ''' </summary>
     Private Sub ConfigurarGridSalarios()
+        UltraGrid1.DataSource = Nothing
+        dataTable.DefaultView.RowFilter = ""
         dataTable.Rows.Clear()
         dataTable.Columns.Clear()
         With dataTable.Columns
@@ -426,13 +428,14 @@ Public Class Auditoria
     End Sub
 
     ''' <summary>
-    ''' The chosen year is saved to user settings before the wage audit reruns.
+    ''' The chosen year is saved to user settings before the wage audit reruns, when the wage
+    ''' report is the one selected.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         If Variables.FlagStart OrElse ComboBox1.SelectedIndex = -1 Then Exit Sub
         My.Settings.AutAno = ComboBox1.SelectedItem.ToString()
         My.Settings.Save()
-        AuditarSalarios()
+        If UltraComboEditor1.SelectedIndex = 0 Then AuditarSalarios()
     End Sub
 
     ''' <summary>
