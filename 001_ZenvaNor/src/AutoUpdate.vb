@@ -107,6 +107,7 @@ Public Class AutoUpdate
                                          End Using
 
                                          ' Mover a nombre final SOLO si ambas descargas fueron bien
+                                         If File.Exists(zipUpdateFinal) Then File.Delete(zipUpdateFinal)
                                          If File.Exists(exeUpdateFinal) Then File.Delete(exeUpdateFinal)
                                          File.Move(exeUpdateTmp, exeUpdateFinal)
 
