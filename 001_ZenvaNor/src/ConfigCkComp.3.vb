@@ -253,7 +253,9 @@ Partial Public Class ConfigCkComp
             End If
             '-----------------------------------------------------------------------
         Else
+            Return MyBase.ProcessCmdKey(msg, keydata)
         End If
+        Return True
 
 
     End Function 'ProcessCmdKey
