@@ -151,6 +151,8 @@ Partial Public Class ConfigCkComp
             drCompro.Close()
             connXp.Close()
         Catch ex As Exception
+            drCompro.Close()
+            connXp.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' After showing the message, 255 is stored in the shared answer variable for code that
             ' reads it later.
@@ -164,7 +166,7 @@ Partial Public Class ConfigCkComp
     ''' at 0.
     ''' </summary>
     Private Sub LoadSavedCheck()
-        Dim drCheque As MySqlDataReader
+        Dim drCheque As MySqlDataReader = Nothing
 
         i2 = 0
         i3 = 0
@@ -257,6 +259,8 @@ Partial Public Class ConfigCkComp
             drCheque.Close()
             connXp.Close()
         Catch ex As Exception
+            If drCheque IsNot Nothing Then drCheque.Close()
+            connXp.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
         End Try
@@ -298,6 +302,7 @@ Partial Public Class ConfigCkComp
             FileClose(FileInUse)
             flagas = True
         Catch ex As Exception
+            FileClose(FileInUse)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
     End Sub
@@ -349,10 +354,11 @@ Partial Public Class ConfigCkComp
                     lbNuev(i2).Top = CkDatos.tPos
                     lbNuev(i2).Left = CkDatos.lPos
                     lbNuev(i2).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbNuev(i2).Text = b
                     lbNuev(i2).Visible = True
                     i2 += 1
                     Ln += 1
@@ -363,10 +369,11 @@ Partial Public Class ConfigCkComp
                     lbTal1(i3).Top = CkDatos.tPos
                     lbTal1(i3).Left = CkDatos.lPos
                     lbTal1(i3).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbTal1(i3).Text = b
                     lbTal1(i3).Visible = True
                     i3 += 1
                     Lm += 1
@@ -377,10 +384,11 @@ Partial Public Class ConfigCkComp
                     lbTal2(i4).Top = CkDatos.tPos
                     lbTal2(i4).Left = CkDatos.lPos
                     lbTal2(i4).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbTal2(i4).Text = b
                     lbTal2(i4).Visible = True
                     i4 += 1
                     Lz += 1
@@ -391,6 +399,7 @@ Partial Public Class ConfigCkComp
             Me.Refresh()
             flagas = True
         Catch ex As Exception
+            FileClose(FileInUse)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
     End Sub
@@ -424,6 +433,7 @@ Partial Public Class ConfigCkComp
             FileClose(FileInUse)
             flagas = True
         Catch ex As Exception
+            FileClose(FileInUse)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
     End Sub
