@@ -48,10 +48,11 @@ Partial Public Class ConfigCkComp
                     lbNuev(i2).Top = CkDatos.tPos
                     lbNuev(i2).Left = CkDatos.lPos
                     lbNuev(i2).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbNuev(i2).Text = b
                     lbNuev(i2).Visible = True
                     i2 = i2 + 1
                     ' Ln, Lm and Lz count the labels loaded per part, and this method never resets
@@ -64,10 +65,11 @@ Partial Public Class ConfigCkComp
                     lbTal1(i3).Top = CkDatos.tPos
                     lbTal1(i3).Left = CkDatos.lPos
                     lbTal1(i3).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbTal1(i3).Text = b
                     lbTal1(i3).Visible = True
                     i3 = i3 + 1
                     Lm += 1
@@ -78,10 +80,11 @@ Partial Public Class ConfigCkComp
                     lbTal2(i4).Top = CkDatos.tPos
                     lbTal2(i4).Left = CkDatos.lPos
                     lbTal2(i4).Text = Trim(CkDatos.nCampo)
-                    b = CkDatos.nCampo
+                    b = Trim(CkDatos.nCampo)
                     If b = "Cantidad Alfabética" Then
                         b = "Novecientos noventa y nueve mil novecientos noventa y nueve con 99/100"
                     End If
+                    lbTal2(i4).Text = b
                     lbTal2(i4).Visible = True
                     i4 = i4 + 1
                     Lz += 1
@@ -95,6 +98,7 @@ Partial Public Class ConfigCkComp
             flagas = True
 
         Catch ex As Exception
+            FileClose(FileInUse)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
     End Sub
