@@ -470,6 +470,7 @@ Partial Public Class ConfigCkComp
         ' A new field takes index Ln, which then advances; a moved label keeps its index lo. E.g.
         ' with Ln = 3, a list drop fills lbNuev(3) and Ln becomes 4, while moving lbNuev(1) leaves
         ' Ln at 3.
+        If Flgg = False AndAlso e.Data.GetData(DataFormats.Text).ToString = "" Then Exit Sub
         If Flgg = False Then ps = Ln Else ps = lo
 
         lbNuev(ps).Left = LP
@@ -533,12 +534,13 @@ Partial Public Class ConfigCkComp
 
     ''' <summary>
     ''' Places the dropped text on the first stub, using counter Lm for new fields and lq for moves,
-    ''' as Flgh selects; Tag is not assigned here.
+    ''' as Flgh selects; Tag is set to the slot index.
     ''' </summary>
     Private Sub PanelTal1_DragDrop(sender As Object, e As DragEventArgs) Handles PanelTal1.DragDrop
 
         If FlagStart Then Exit Sub
 
+        If Flgh = False AndAlso e.Data.GetData(DataFormats.Text).ToString = "" Then Exit Sub
         If Flgh = False Then ps = Lm Else ps = lq
 
         lbTal1(ps).Left = LP
@@ -547,6 +549,7 @@ Partial Public Class ConfigCkComp
         b = e.Data.GetData(DataFormats.Text).ToString
         lbTal1(ps).Font = CkFont
         lbTal1(ps).Text = b
+        lbTal1(ps).Tag = ps
         lbTal1(ps).AllowDrop = True
         lbTal1(ps).Visible = True
         If Flgh = False Then Lm += 1
@@ -598,6 +601,7 @@ Partial Public Class ConfigCkComp
 
         If FlagStart Then Exit Sub
 
+        If Flgi = False AndAlso e.Data.GetData(DataFormats.Text).ToString = "" Then Exit Sub
         If Flgi = False Then ps = Lz Else ps = lr
 
         lbTal2(ps).Left = LP
@@ -606,6 +610,7 @@ Partial Public Class ConfigCkComp
         b = e.Data.GetData(DataFormats.Text).ToString
         lbTal2(ps).Font = CkFont
         lbTal2(ps).Text = b
+        lbTal2(ps).Tag = ps
         lbTal2(ps).AllowDrop = True
         lbTal2(ps).Visible = True
         If Flgi = False Then Lz += 1
@@ -714,6 +719,7 @@ Partial Public Class ConfigCkComp
 
         If FlagStart Then Exit Sub
 
+        If Flgg = False AndAlso e.Data.GetData(DataFormats.Text).ToString = "" Then Exit Sub
         If Flgg = False Then ps = Ln Else ps = lo
 
         lbCom(ps).Left = LP
@@ -906,6 +912,9 @@ Partial Public Class ConfigCkComp
             If PanelTal2.Visible Then PanelTal2.Focus()
         Next
 
+        pmrT = 0
+        pmrL = 0
+
         SetCkCmdOn()
 
     End Sub
@@ -989,6 +998,8 @@ Partial Public Class ConfigCkComp
             lbTal2(i).Tag = i
 
         Next
+
+        Lz = Lm
 
         flagas = True
 
@@ -1138,8 +1149,8 @@ Partial Public Class ConfigCkComp
     End Sub
 
     ''' <summary>
-    ''' Clears only the layout whose option button is checked, but resets all three counters
-    ''' regardless of which layout was cleared.
+    ''' Clears only the layout whose option button is checked, and resets only that layout's
+    ''' counter.
     ''' </summary>
     Private Sub LimpiarPantallaCk()
 
@@ -1185,9 +1196,9 @@ Partial Public Class ConfigCkComp
 
         End If
 
-        Ln = 0
-        Lm = 0
-        Lz = 0
+        If rb1.Checked Then Ln = 0
+        If rb2.Checked Then Lm = 0
+        If rb3.Checked Then Lz = 0
 
     End Sub
 
