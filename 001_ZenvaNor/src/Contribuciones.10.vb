@@ -266,9 +266,9 @@ Partial Public Class Contribuciones
             Dim cmd As MySqlConnector.MySqlCommand = conn.CreateCommand()
             cmd.CommandText = sql
             cmd.Parameters.AddWithValue("@FechaNM", f)
-            conn.Open()
-            rd = cmd.ExecuteReader()
             Try
+                conn.Open()
+                rd = cmd.ExecuteReader()
                 While rd.Read
                     'Total Sujeto a S.S.
                     TTsSS = TTsSS + Val(rd("TotSujSS")) + Val(rd("TotSujSA"))
