@@ -122,9 +122,9 @@ Partial Public Class Contribuciones
             cmd.CommandText = Database.sql
             cmd.Parameters.AddWithValue("@FechaDesde", Variables.valor8)
             cmd.Parameters.AddWithValue("@FechaHasta", Variables.valor9)
-            cnTemp.Open()
-            rd = cmd.ExecuteReader
             Try
+                cnTemp.Open()
+                rd = cmd.ExecuteReader
                 ' Only the column matching the checked rbD button is read. A NULL value makes CStr
                 ' throw, which lands in the Catch below.
                 Do While rd.Read
@@ -159,6 +159,7 @@ Partial Public Class Contribuciones
                 cnTemp.Dispose()
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                 Variables.answer = 255
+                UseWaitCursor = False
                 Return
             End Try
 
@@ -196,9 +197,9 @@ Partial Public Class Contribuciones
 
         cnTemp = New MySqlConnection(Database.GetMariaDBConnString)
         Dim cmd As New MySqlCommand("SELECT Min(FechaNM) AS FechaMenor, Max(FechaNM) AS FechaMayor FROM Nominas", cnTemp)
-        cnTemp.Open()
-        rd = cmd.ExecuteReader
         Try
+            cnTemp.Open()
+            rd = cmd.ExecuteReader
             If rd.Read Then
                 ' A NULL maximum means the payroll table has no rows. The routine returns early,
                 ' leaving the year list and AnoInUse unchanged.
@@ -357,9 +358,9 @@ Partial Public Class Contribuciones
         cmd.Parameters.AddWithValue("@FechaHasta", Variables.valor9)
         ' @Valor is always added, even when the rbD1 text has no matching placeholder.
         cmd.Parameters.AddWithValue("@Valor", Variables.valor6)
-        cnTemp.Open()
-        rd = cmd.ExecuteReader
         Try
+            cnTemp.Open()
+            rd = cmd.ExecuteReader
             If rd.Read Then
                 ' Temp receives the number of distinct CodigoNm values in the range for the chosen
                 ' filter.
@@ -459,9 +460,9 @@ Partial Public Class Contribuciones
                 cmd.Parameters.AddWithValue("@FechaDesde", Variables.valor8)
                 cmd.Parameters.AddWithValue("@FechaHasta", Variables.valor9)
                 cmd.Parameters.AddWithValue("@Valor", Variables.valor6)
-                cnTemp.Open()
-                rd = cmd.ExecuteReader
                 Try
+                    cnTemp.Open()
+                    rd = cmd.ExecuteReader
                     If rd.Read Then
                         Variables.Temp = CInt(rd("Cnt"))
                     End If
