@@ -365,6 +365,7 @@ Partial Public Class Contribuciones
             If answer = 255 Then
                 answer = 0
                 Me.ug1.Visible = False
+                Me.UseWaitCursor = False
                 Exit Sub
             End If
             ' Months with no payments are skipped but still use a column index, because ts is
@@ -388,6 +389,7 @@ Partial Public Class Contribuciones
         If answer = 255 Then
             answer = 0
             Me.ug1.Visible = False
+            Me.UseWaitCursor = False
             Exit Sub
         End If
         If TPagos > 0 Then
