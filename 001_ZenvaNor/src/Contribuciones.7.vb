@@ -277,8 +277,9 @@ Partial Public Class Contribuciones
                 i2 += 1
 
                 Dim ValTemp As Decimal = valcal + valCal1 + valCal2 + valCal3 + valCal4 + valCal5 + valCal6 + valCal10
-                ' Rows whose eight amounts sum to zero add no codes and are skipped.
-                If ValTemp = 0 Then
+                ' Rows whose eight amounts sum to zero add no codes and are skipped, as is the
+                ' "TOTALES" row.
+                If ValTemp = 0 OrElse CStr(Row.Cells(0).Value) = "TOTALES" Then
                     Continue For
 
                 End If
@@ -443,8 +444,8 @@ Partial Public Class Contribuciones
 
     End Sub
     ''' <summary>
-    ''' Adds every positive amount whose paired code equals c into GastosNb(i3). Only the pairs in
-    ''' cells 2 through 15 are examined.
+    ''' Adds every positive amount whose paired code equals c into GastosNb(i3). The pairs in
+    ''' cells 2 through 17 are examined.
     ''' </summary>
     Private Sub SumTotalesGastos()
         i4 = 0
@@ -495,6 +496,11 @@ Partial Public Class Contribuciones
 
                 valcal = Val(.Rows(i4).Cells(14).Value)
                 If c = .Rows(i4).Cells(15).Value And valcal > 0 Then
+                    GastosNb(i3) += valcal
+                End If
+
+                valcal = Val(.Rows(i4).Cells(16).Value)
+                If c = .Rows(i4).Cells(17).Value And valcal > 0 Then
                     GastosNb(i3) += valcal
                 End If
 
