@@ -34,12 +34,11 @@ Partial Public Class Contribuciones
         cmd.Parameters.AddWithValue("@Fc", Fc)
         cmd.Parameters.AddWithValue("@Ft", Ft)
 
-        ' Open and ExecuteReader run before the Try, so a failure to connect or to query is not
-        ' caught by this method's Catch and goes back to the caller.
-        conn.Open()
-        rd = cmd.ExecuteReader
-
         Try
+            ' Open and ExecuteReader run inside the Try, so a failure to connect or to query is
+            ' caught by this method's Catch and the connection is closed there.
+            conn.Open()
+            rd = cmd.ExecuteReader
 
 
             'se procesan los datos
@@ -94,6 +93,8 @@ Partial Public Class Contribuciones
                 If vx(15) = "0" Then vx(15) = ""
 
                 vx(16) = If(IsDBNull(rd.Item("DedFija3")), 0, rd.Item("DedFija3"))  'deduccion fija 3
+                vx(17) = Convert.ToString(rd.Item("ComDedFija3")) 'comentario de la deduccion fija 3
+                If vx(17) = "0" Then vx(17) = ""
 
 
                 'se llenan las variables de manera acumulativa
