@@ -483,9 +483,9 @@ Partial Public Class Contribuciones
         cm.CommandText = sql
         cm.Parameters.AddWithValue("@desde", valor1)
         cm.Parameters.AddWithValue("@hasta", valor2)
-        cn.Open()
-        rd = cm.ExecuteReader
         Try
+            cn.Open()
+            rd = cm.ExecuteReader
             While rd.Read
                 ' Each stored FechaNm value goes through AimFunctions.FechaInvertBackE before it
                 ' is added to ListBox5, so the list shows the converted form, not the raw column
