@@ -166,9 +166,10 @@ Partial Public Class Contribuciones940
 
         GetAnoMasRecienteYAntiguo()
 
-        ' GetAnoMasRecienteYAntiguo reports failure through answer; in that case no year list is
-        ' built and the screen stays cleared.
-        If answer = 255 Then
+        ' GetAnoMasRecienteYAntiguo reports failure through answer, and an empty FechaMasReciente
+        ' when there is no payroll yet; in either case no year list is built and the screen stays
+        ' cleared.
+        If answer = 255 OrElse FechaMasReciente = "" Then
             Exit Sub
         End If
 
@@ -302,12 +303,14 @@ Partial Public Class Contribuciones940
 
     Private Sub ReadF940PR()
 
+        Dim con As MySqlConnection = Nothing
+
         Try
 
             ' One saved row per year, keyed by p9Ano and filled from the year picked in ComboBox1.
             sql = "SELECT * FROM F940PR WHERE p9Ano=@ano"
 
-            Dim con As New MySqlConnection(ConnString)
+            con = New MySqlConnection(ConnString)
             Dim cmd As MySqlCommand = con.CreateCommand
             cmd.CommandText = sql
             cmd.Parameters.AddWithValue("@ano", CStr(i9))
@@ -391,6 +394,8 @@ salto:
 
         Catch ex As Exception
             RenvoDor.Show("ReadF940PR:" & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            If rd IsNot Nothing Then rd.Close()
+            If con IsNot Nothing Then con.Close()
         End Try
 
         FlagStart = False
@@ -558,6 +563,8 @@ salto:
             con.Close()
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            If rd IsNot Nothing Then rd.Close()
+            con.Close()
             answer = 255
             Exit Sub
         End Try
