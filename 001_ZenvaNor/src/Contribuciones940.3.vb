@@ -101,8 +101,9 @@ Partial Public Class Contribuciones940
     End Sub
     ''' <summary>
     ''' Prints the payment voucher. It needs both un14 and un16 to be nonzero. Each year calls its
-    ''' own voucher routine, except that 2022 calls the 2021 routine and every year up to 2020 calls
-    ''' the 2017 routine.
+    ''' own voucher routine, except that 2022 calls the 2021 routine, 2026 calls the 2025 routine
+    ''' (as the 2026 return prints on the 2025 templates), and every year up to 2020 calls the 2017
+    ''' routine.
     ''' </summary>
     Private Sub ub2_Click(sender As Object, e As EventArgs) Handles ub2.Click
 
@@ -117,6 +118,9 @@ Partial Public Class Contribuciones940
             Exit Sub
         End If
 
+        If AnoInUse = 2026 Then
+            PrintForms.Print940PR2025V(Me)
+        End If
         If AnoInUse = 2025 Then
             PrintForms.Print940PR2025V(Me)
         End If
@@ -160,6 +164,7 @@ Partial Public Class Contribuciones940
         ConnDB.Open()
 
         rd = CmdDB.ExecuteReader
+        un01.Value = 0 : un02.Value = 0 : un03.Value = 0 : un04.Value = 0 : un05.Value = 0 : un06.Value = 0 : un07.Value = 0
         If rd.Read = True Then
             ' Each assignment raises ValueChanged, which runs SumDepositos unless FlagStart is set
             ' or answer is 156.
@@ -185,8 +190,10 @@ Partial Public Class Contribuciones940
         End If
 
 
-        ' Resets the running total so rows from an earlier load are not added again. Label56 stays
-        ' hidden unless the extra rows add up to more than zero.
+        ' Resets un08 and the running total so rows from an earlier load are not added again;
+        ' un08 goes first, as its ValueChanged handler uses valcal. Label56 stays hidden unless the
+        ' extra rows add up to more than zero.
+        un08.Value = 0
         valcal = Nothing
         Label56.Visible = False
 
