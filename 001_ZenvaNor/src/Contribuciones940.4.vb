@@ -103,6 +103,10 @@ Partial Public Class Contribuciones940
                 tbRuta.Focus()
                 FlagStart = False
 
+            Finally
+                If rd IsNot Nothing Then rd.Close()
+                mConn.Close()
+
             End Try
 
         Else
@@ -171,8 +175,8 @@ Partial Public Class Contribuciones940
 
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
         ' Any change here saves all seven contact fields together through SavePersonaContacto, not
-        ' just this one.
-        If (Trim(tbPerCont.Text)) <> ActualValor1 Then
+        ' just this one. After a failed save, the next Leave saves again.
+        If (Trim(tbPerCont.Text)) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -185,7 +189,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If (Trim(tbPerPos.Text)) <> ActualValor3 Then
+        If (Trim(tbPerPos.Text)) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -199,7 +203,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If (Trim(mTelPCont.Text)) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text)) <> ActualValor5 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -212,7 +216,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If (Trim(mPerPin.Text)) <> ActualValor8 Then
+        If (Trim(mPerPin.Text)) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -226,7 +230,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If (Trim(tbDuenoRep.Text)) <> ActualValor2 Then
+        If (Trim(tbDuenoRep.Text)) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -239,7 +243,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If (Trim(tbDuenoTit.Text)) <> ActualValor6 Then
+        If (Trim(tbDuenoTit.Text)) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -252,7 +256,7 @@ Partial Public Class Contribuciones940
     End Sub
 
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If (Trim(mDuenoTel.Text)) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text)) <> ActualValor7 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -384,11 +388,13 @@ Partial Public Class Contribuciones940
         End If
 
     End Sub
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes all seven owner and contact fields to SysData with parameters. The UPDATE has no
     ''' WHERE clause, so every SysData row gets these values. The in-memory SysDatos copy is updated
-    ''' only after ExecuteNonQuery succeeds. On an error the message is shown and SysDatos keeps its
-    ''' old values.
+    ''' only after ExecuteNonQuery succeeds. On an error the message is shown, SysDatos keeps its
+    ''' old values and the next Leave of a contact field saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
 
@@ -424,9 +430,11 @@ Partial Public Class Contribuciones940
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             mConn.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
 
         mConn.Close()
