@@ -21,6 +21,7 @@ Partial Public Class Contribuciones941
                     ' Each Read moves one row forward, so these fifteen lines fill the fields in
                     ' order and stop filling once the rows run out. For example, 18 rows fill un01
                     ' to un15, and rows 16 to 18 are summed below.
+                    un01.Value = 0 : un02.Value = 0 : un03.Value = 0 : un04.Value = 0 : un05.Value = 0 : un06.Value = 0 : un07.Value = 0 : un08.Value = 0 : un09.Value = 0 : un10.Value = 0 : un11.Value = 0 : un12.Value = 0 : un13.Value = 0 : un14.Value = 0 : un15.Value = 0
                     If reader.Read Then un01.Value = FormatNumber(reader.Item("Cantidad"), 2)
                     If reader.Read Then un02.Value = FormatNumber(reader.Item("Cantidad"), 2)
                     If reader.Read Then un03.Value = FormatNumber(reader.Item("Cantidad"), 2)
@@ -38,7 +39,7 @@ Partial Public Class Contribuciones941
                     If reader.Read Then un15.Value = FormatNumber(reader.Item("Cantidad"), 2)
                     ' The extra total is cleared and the notice label hidden before summing, so
                     ' the label appears only when this quarter has more than fifteen deposits.
-                    valcal = 0 : Label56.Visible = False
+                    valcal = 0 : Label56.Visible = False : un16.Value = 0
 
                     While reader.Read
                         valcal = valcal + FormatNumber(reader.Item("Cantidad"), 2)
@@ -118,7 +119,8 @@ Partial Public Class Contribuciones941
                                 tbBanco.Text = readerx.Item("pTBanco")
                                 b = readerx.Item("pTipo")
                                 un76.Value = readerx.Item("pTPago")
-                                Panel9.Visible = True : tbRuta.Focus()
+                                lbCant.Text = FormatCurrency(un35.Value)
+                                Panel9.Visible = True : Panel9.BringToFront() : tbRuta.Focus()
                                 FlagStart = False
                                 Exit Sub
                             End If
