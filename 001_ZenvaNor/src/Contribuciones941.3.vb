@@ -254,8 +254,8 @@ FF:
         End If
 
         ' Any exception, whether from opening the connection or from reading a column, ends the
-        ' load and is discarded. Fields already filled keep their new values, and the rest keep
-        ' the old ones.
+        ' load and its message is shown to the user. Fields already filled keep their new values,
+        ' and the rest keep the old ones.
         Try
             ' The key is sent as a parameter, and only the first matching row is read.
             Database.sql = "SELECT * FROM F941PR WHERE p9TrmAno=@p9TrmAno"
@@ -391,6 +391,7 @@ FF:
             End Using
 
         Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
 
         End Try
 
