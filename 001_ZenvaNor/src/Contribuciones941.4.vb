@@ -26,11 +26,12 @@ Partial Public Class Contribuciones941
         ' been released since.
         If tv Then Exit Sub
 
+        ' p9Esp is stored as "1" when rbE2 is checked and "0" otherwise; saveSubmission
+        ' repeats the same rule.
+        Variables.b1 = "0"
+        If rbE2.Checked Then Variables.b1 = "1"
+
         If Not ec Then
-            ' p9Esp is stored as "1" when rbE2 is checked and "0" otherwise; saveSubmission
-            ' repeats the same rule.
-            Variables.b1 = "0"
-            If rbE2.Checked Then Variables.b1 = "1"
 
             Dim existe As Boolean = False
             ' Any matching row makes ExecuteScalar non-null; with no match it returns Nothing, so
@@ -78,15 +79,15 @@ Partial Public Class Contribuciones941
 
                 Catch ex As Exception
                     RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
-                    ' A failed insert is shown to the user and not rethrown; the method still sets
-                    ' ec and leaves.
+                    ' A failed insert is shown to the user and not rethrown; the method leaves ec
+                    ' cleared and leaves.
                     Variables.answer = 137
                 End Try
 
                 ' Once ec is set, later calls skip the existence check and go straight to the
                 ' update.
                 ec = True
-                If Variables.answer = 141 Then ec = False
+                If Variables.answer = 137 Then ec = False
                 Variables.answer = 0
                 Exit Sub
             End If
