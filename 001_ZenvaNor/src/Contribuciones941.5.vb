@@ -78,7 +78,8 @@ Partial Public Class Contribuciones941
 
     Private Sub tbPerCont_Enter(sender As Object, e As EventArgs) Handles tbPerCont.Enter
         ' The Enter/Leave pairs below share one pattern: Enter remembers the trimmed text in its
-        ' own ActualValor field and Leave calls SavePersonaContacto only when the text differs.
+        ' own ActualValor field and Leave calls SavePersonaContacto only when the text differs or
+        ' the last save failed; a phone number is saved only when it is empty or complete.
         ' Because an empty box is not recorded on Enter, ActualValor keeps whatever it held from
         ' the previous visit, so typing into a box that was blank on Enter is compared against
         ' that older value.
@@ -89,8 +90,8 @@ Partial Public Class Contribuciones941
 
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
         ' Any one changed box writes all seven contact fields at once; ActualValor1 is refreshed
-        ' afterwards, whether or not the save itself succeeded.
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        ' afterwards, and a failed save is retried on the next Leave of a contact box.
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -103,7 +104,7 @@ Partial Public Class Contribuciones941
     End Sub
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -116,7 +117,7 @@ Partial Public Class Contribuciones941
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -129,7 +130,7 @@ Partial Public Class Contribuciones941
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -159,7 +160,7 @@ Partial Public Class Contribuciones941
         End If
     End Sub
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -173,7 +174,7 @@ Partial Public Class Contribuciones941
     End Sub
 
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -185,16 +186,18 @@ Partial Public Class Contribuciones941
         End If
     End Sub
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
     End Sub
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes the owner and contact fields from the seven text boxes to SysData and then mirrors
     ''' them into SysDatos. The SysDatos copies are assigned only after ExecuteNonQuery returns; if
-    ''' the connection or the update throws, the message is shown and SysDatos keeps its previous
-    ''' values.
+    ''' the connection or the update throws, the message is shown, SysDatos keeps its previous
+    ''' values and the next Leave of a contact box saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
 
@@ -228,11 +231,13 @@ Partial Public Class Contribuciones941
                     SysDatos.sPerPosi = Trim(tbPerPos.Text)
                     SysDatos.sTelPCont = Trim(mTelPCont.Text)
                     SysDatos.sPerPin = Trim(mPerPin.Text)
+                    ContactoPendiente = False
 
                 End Using
             End Using
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
             Exit Sub
         End Try
     End Sub
@@ -311,8 +316,8 @@ Partial Public Class Contribuciones941
         VerNumTelefono()
         If answer = 255 Then
             sender.text = ""
-            ' Focus always goes to mTelPCont, even when the refused number was typed in mDuenoTel.
-            mTelPCont.Focus()
+            ' Focus goes back to the box whose number was refused.
+            sender.Focus()
         End If
         Exit Sub
 
@@ -727,7 +732,7 @@ Partial Public Class Contribuciones941
         un21.Value = FormatNumber((pSSoPat * 100), 2)
         If un19.Value > 0 Then un22.Value = FormatNumber((pSSoPat * 100), 2)
         un23.Value = FormatNumber((pMedPat * 100), 2)
-        If Val(un37.Value) > 0 Then un38.Value = ".09"
+        If Val(un37.Value) > 0 Then un38.Value = ".90"
 
         tbNumEmp.Text = DTemp
         un77.Value = valorCorrecto
