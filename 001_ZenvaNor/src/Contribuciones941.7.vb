@@ -127,11 +127,12 @@ Partial Public Class Contribuciones941
             answer = 255
             Return False
         End If
-        ' Searches from day 31 backwards for the last day with a positive amount. For example, a
-        ' month total of 1,000.00 against days summing to 999.97 adds 0.03 to that day.
+        ' Searches from day 31 backwards for the last day with a positive amount that stays
+        ' non-negative after the adjustment. For example, a month total of 1,000.00 against days
+        ' summing to 999.97 adds 0.03 to that day.
         For d As Integer = 31 To 1 Step -1
             Dim objeto = GetDiaAnejoB(mesTrimestre, d)
-            If objeto IsNot Nothing AndAlso Convert.ToDecimal(objeto.Value) > 0D Then
+            If objeto IsNot Nothing AndAlso Convert.ToDecimal(objeto.Value) > 0D AndAlso Convert.ToDecimal(objeto.Value) + diferencia >= 0D Then
                 objeto.Value = Math.Round(Convert.ToDecimal(objeto.Value) + diferencia, 2, MidpointRounding.AwayFromZero)
                 Return True
             End If
