@@ -171,7 +171,7 @@ Partial Public Class Contribuciones941
         If sender.text = "" Then
         Else
             ' Each character's code is tested against 48 to 57, the digits 0 to 9. On a non-digit
-            ' the last character is cut off and the caret moves to the end. Example: typing a
+            ' that character is cut out and the caret moves to the end. Example: typing a
             ' after 12 gives 12a, code 97 fails, and the text goes back to 12. Setting Text raises
             ' TextChanged again, so the handler runs again on the shorter text.
             For x = 1 To TxtLen
@@ -179,8 +179,9 @@ Partial Public Class Contribuciones941
                 bba = Asc(c)
                 If bba < 48 Or bba > 57 Then
                     b = sender.text
-                    sender.text = b.Substring(0, TxtLen - 1)
+                    sender.text = b.Remove(x - 1, 1)
                     sender.SelectionStart = sender.MaxLength
+                    Exit For
                 End If
             Next x
         End If
