@@ -86,6 +86,7 @@ Partial Public Class Contribuciones941
         ' contains "Session limit reached" (case-insensitive) gets its own dialog instead of the
         ' raw error.
         If Not sr.Success Then
+            Me.UseWaitCursor = False : SetLabelBackToBlack() : ub9.Enabled = True
             If sr.Error IsNot Nothing AndAlso sr.Error.IndexOf("Session limit reached", StringComparison.OrdinalIgnoreCase) >= 0 Then
                 MsgId = "SessionLimit" : ShowErrorDialog(Me) : answer = 220 : Exit Sub
             End If
