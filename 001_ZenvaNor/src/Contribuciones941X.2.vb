@@ -164,6 +164,7 @@ Partial Public Class Contribuciones941X
         End Try
 
 
+        If Trim(Variables.FechaMasReciente) = "" OrElse Trim(Variables.FechaMasVieja) = "" Then GoTo 11
         Variables.valor1 = Mid(Variables.FechaMasReciente, 1, 4)
         Variables.valor2 = Mid(Variables.FechaMasVieja, 1, 4)
 
@@ -331,11 +332,12 @@ Partial Public Class Contribuciones941X
     End Sub
 
     ''' <summary>
-    ''' Saves only when the trimmed text differs from the snapshot. The snapshot is then updated, so
-    ''' leaving again without editing does not write a second time.
+    ''' Saves only when the trimmed text differs from the snapshot or the last save failed. The
+    ''' snapshot is then updated, so leaving again without editing does not write a second time.
+    ''' The phone boxes save only an empty or complete number.
     ''' </summary>
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
-        If Trim(tbPerCont.Text) = ActualValor1 Then Exit Sub
+        If Trim(tbPerCont.Text) = ActualValor1 And Not ContactoPendiente Then Exit Sub
         SavePersonaContacto()
         ActualValor1 = Trim(tbPerCont.Text)
     End Sub
@@ -345,7 +347,7 @@ Partial Public Class Contribuciones941X
     End Sub
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) = ActualValor3 Then Exit Sub
+        If Trim(tbPerPos.Text) = ActualValor3 And Not ContactoPendiente Then Exit Sub
         SavePersonaContacto()
         ActualValor3 = Trim(tbPerPos.Text)
     End Sub
@@ -355,7 +357,7 @@ Partial Public Class Contribuciones941X
         If Trim(mTelPCont.Text) <> "" Then ActualValor5 = Trim(mTelPCont.Text)
     End Sub
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) = ActualValor5 Then Exit Sub
+        If (Trim(mTelPCont.Text) = ActualValor5 And Not ContactoPendiente) Or (mTelPCont.Text.Length > 0 And mTelPCont.Text.Length < 10) Then Exit Sub
         SavePersonaContacto()
         ActualValor5 = Trim(mTelPCont.Text)
     End Sub
@@ -365,7 +367,7 @@ Partial Public Class Contribuciones941X
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) = ActualValor8 Then Exit Sub
+        If Trim(mPerPin.Text) = ActualValor8 And Not ContactoPendiente Then Exit Sub
         SavePersonaContacto()
         ActualValor8 = Trim(mPerPin.Text)
     End Sub
@@ -374,7 +376,7 @@ Partial Public Class Contribuciones941X
         If Trim(tbDuenoRep.Text) <> "" Then ActualValor2 = Trim(tbDuenoRep.Text)
     End Sub
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) = ActualValor2 Then Exit Sub
+        If Trim(tbDuenoRep.Text) = ActualValor2 And Not ContactoPendiente Then Exit Sub
         SavePersonaContacto()
         ActualValor2 = Trim(tbDuenoRep.Text)
     End Sub
@@ -383,7 +385,7 @@ Partial Public Class Contribuciones941X
         If Trim(tbDuenoTit.Text) <> "" Then ActualValor6 = Trim(tbDuenoTit.Text)
     End Sub
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) = ActualValor6 Then Exit Sub
+        If Trim(tbDuenoTit.Text) = ActualValor6 And Not ContactoPendiente Then Exit Sub
         SavePersonaContacto()
         ActualValor6 = Trim(tbDuenoTit.Text)
     End Sub
@@ -392,7 +394,7 @@ Partial Public Class Contribuciones941X
         If Trim(mDuenoTel.Text) <> "" Then ActualValor7 = Trim(mDuenoTel.Text)
     End Sub
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) = ActualValor7 Then Exit Sub
+        If (Trim(mDuenoTel.Text) = ActualValor7 And Not ContactoPendiente) Or (mDuenoTel.Text.Length > 0 And mDuenoTel.Text.Length < 10) Then Exit Sub
         SavePersonaContacto()
         ActualValor7 = Trim(mDuenoTel.Text)
     End Sub
@@ -412,9 +414,12 @@ Partial Public Class Contribuciones941X
         ActualValor4 = Trim(tbNumPtin.Text)
     End Sub
 
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes all seven contact and owner fields together, whichever one changed. Every Leave
-    ''' handler above calls this, so each save sends the full current set.
+    ''' handler above calls this, so each save sends the full current set. After a failed write
+    ''' the next Leave of a contact field saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
         Try
@@ -451,8 +456,10 @@ Partial Public Class Contribuciones941X
             FilesDef.SysDatos.sPerPosi = Trim(tbPerPos.Text)
             FilesDef.SysDatos.sTelPCont = Trim(mTelPCont.Text)
             FilesDef.SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             RenvoDor.Show(ex.Message, vbOKOnly, "Atención")
+            ContactoPendiente = True
         End Try
     End Sub
 
