@@ -60,7 +60,7 @@ Partial Public Class Contribuciones943
         Panel3.Left = (MdiMain.Width - Panel3.Width) / 2
         Panel6.Top = 10
         Panel6.Left = (MdiMain.Width - Panel6.Width) / 2
-        ub08.Visible = True
+        ub08.Visible = False
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As System.EventArgs) Handles Timer1.Tick
@@ -131,21 +131,23 @@ Partial Public Class Contribuciones943
 
     ''' <summary>
     ''' Loads the row for year i9 into the twenty-six deposit editors, then recomputes the totals.
-    ''' Any exception is caught with no message. The editors then keep whatever they held before,
-    ''' and ev stays False. FlagStart is reset to False on both paths.
+    ''' A year with no saved row yet stops quietly; any exception is caught and a message is shown.
+    ''' In both cases the editors keep whatever they held before, and ev stays False. FlagStart is
+    ''' reset to False on both paths.
     ''' </summary>
     Private Sub ReadF943PR()
         Try
             sql = "SELECT * FROM F943PR WHERE p9Ano=@ano"
-            Dim cn As New MySqlConnection(ConnString)
+            Using cn As New MySqlConnection(ConnString)
             Dim cm As MySqlCommand = cn.CreateCommand
             cm.CommandText = sql
             ' The year is bound as a parameter, not concatenated into the SQL text.
             cm.Parameters.AddWithValue("@ano", CStr(i9))
             cn.Open()
             rd = cm.ExecuteReader
-            rd.Read()
             lbFechaSom.Text = "No Sometida aún"
+            If Not rd.Read() Then Exit Try
+            b1 = Val(rd.Item("p9Esp"))
             ' A non-empty submission date means the return was already filed. In that case the
             ' confirmation number and the converted date replace the "not yet submitted" label.
             If rd.Item("pFecRad") <> "" Then
@@ -157,7 +159,6 @@ Partial Public Class Contribuciones943
             End If
             ' Keeps Generic_Enter from selecting text while the values are assigned.
             FlagStart = True
-            b1 = Val(rd.Item("p9Esp"))
             un01.Value = rd.Item("p9Amt01")
             un02.Value = rd.Item("p9Amt02")
             un03.Value = rd.Item("p9Amt03")
@@ -186,10 +187,14 @@ Partial Public Class Contribuciones943
             un26.Value = rd.Item("p9Amt26")
             rd.Close()
             cn.Close()
+            End Using
             BalanceOReintegro()
             Me.Refresh()
             ev = True
         Catch
+            RenvoDor.Show(
+            "No se pudo leer la información de la planilla para el año seleccionado.",
+            MsgBoxStyle.Exclamation, "Atención")
         End Try
         FlagStart = False
     End Sub
@@ -321,10 +326,8 @@ Partial Public Class Contribuciones943
             valCal1 = System.Math.Round(un37.Value - un65.Value, 2)
             rbA1.Enabled = True
             rbA2.Enabled = True
-            ' Both are set to True. If the two buttons share a container, WinForms auto-check
-            ' leaves rbA2 as the selected one.
-            rbA1.Checked = True
-            rbA2.Checked = True
+            ' The current apply/refund choice is kept; the print handler asks for one when none
+            ' is selected.
         End If
         If valcal > 0 Then un38.Value = valcal
         If valCal1 > 0 Then un39.Value = valCal1
