@@ -5,8 +5,8 @@ Partial Public Class Contribuciones943
 
     ''' <summary>
     ''' Fills the deposit editors from PagosPlanillas for form '5' and the year in use, sorted by
-    ''' Trim. Each If rd.Read consumes the next row, so with only 3 rows un01 to un03 change and
-    ''' un04 to un25 keep their previous values instead of being cleared.
+    ''' Trim. The editors are cleared first and each If rd.Read consumes the next row, so with only
+    ''' 3 rows un01 to un03 are filled and un04 to un26 stay at zero.
     ''' </summary>
     Private Sub ub03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ub03.Click
         sql = "SELECT * FROM PagosPlanillas WHERE Forma='5' AND Ano=@Ano ORDER BY Trim"
@@ -16,6 +16,8 @@ Partial Public Class Contribuciones943
         cmd.Parameters.AddWithValue("@Ano", AnoInUse)
         Con.Open()
         rd = cmd.ExecuteReader
+        un01.Value = 0 : un02.Value = 0 : un03.Value = 0 : un04.Value = 0 : un05.Value = 0 : un06.Value = 0 : un07.Value = 0 : un08.Value = 0 : un09.Value = 0 : un10.Value = 0 : un11.Value = 0 : un12.Value = 0 : un13.Value = 0
+        un14.Value = 0 : un15.Value = 0 : un16.Value = 0 : un17.Value = 0 : un18.Value = 0 : un19.Value = 0 : un20.Value = 0 : un21.Value = 0 : un22.Value = 0 : un23.Value = 0 : un24.Value = 0 : un25.Value = 0
         If rd.Read Then un01.Value = FormatNumber(rd("Cantidad"), 2)
         If rd.Read Then un02.Value = FormatNumber(rd("Cantidad"), 2)
         If rd.Read Then un03.Value = FormatNumber(rd("Cantidad"), 2)
@@ -44,12 +46,11 @@ Partial Public Class Contribuciones943
 
         ' Rows after the 25th are summed here. With 27 rows, where rows 26 and 27 hold 100.00 and
         ' 50.00, un26 becomes 150.00.
-        valcal = 0
+        valcal = 0 : un26.Value = 0
         Do While rd.Read
             valcal = valcal + FormatNumber(rd("Cantidad"), 2)
         Loop
-        ' un26 is written only for a positive sum, so with 25 rows or fewer it keeps whatever it
-        ' held before.
+        ' un26 is written only for a positive sum, so with 25 rows or fewer it stays at zero.
         If valcal > 0 Then
             un26.Value = FormatNumber(valcal, 2)
         End If
@@ -320,6 +321,8 @@ Partial Public Class Contribuciones943
         ' this method.
         Dim resultSubmission = irsApi.SendSubmission(appSysOrg.ToString, sbn, taxFormTypeCode, CInt(AnoInUse), patronEFile, taxPeriodBeg, taxPeriodEnd, XMLdata)
         If resultSubmission.Success = False Then
+            UseWaitCursor = False
+            ub16.Enabled = True
             ' A "Session limit reached" error is matched case-insensitively and gets its own
             ' message; every other failure shows the service's error text as it is. Both cases set
             ' answer to 220 and stop.
