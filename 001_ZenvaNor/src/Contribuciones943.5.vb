@@ -213,7 +213,7 @@ End Sub
 Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
     ' If ActualValor1 still holds an older name and the box was entered empty, leaving it
     ' empty differs from that name and triggers a save.
-    If Trim(tbPerCont.Text) = ActualValor1 Then Exit Sub
+    If Trim(tbPerCont.Text) = ActualValor1 And Not ContactoPendiente Then Exit Sub
 
     SavePersonaContacto()
     ActualValor1 = Trim(tbPerCont.Text)
@@ -223,7 +223,7 @@ Private Sub tbPerPos_Enter(sender As Object, e As EventArgs) Handles tbPerPos.En
     If Trim(tbPerPos.Text) <> "" Then ActualValor3 = Trim(tbPerPos.Text)
 End Sub
 Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-    If Trim(tbPerPos.Text) = ActualValor3 Then Exit Sub
+    If Trim(tbPerPos.Text) = ActualValor3 And Not ContactoPendiente Then Exit Sub
 
     SavePersonaContacto()
     ActualValor3 = Trim(tbPerPos.Text)
@@ -234,7 +234,7 @@ Private Sub mTelPCont_Enter(sender As Object, e As EventArgs) Handles mTelPCont.
 End Sub
 
 Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-    If Trim(mTelPCont.Text) = ActualValor5 Then Exit Sub
+    If (Trim(mTelPCont.Text) = ActualValor5 And Not ContactoPendiente) Or (mTelPCont.Text.Length > 0 And mTelPCont.Text.Length < 10) Then Exit Sub
 
     SavePersonaContacto()
     ActualValor5 = Trim(mTelPCont.Text)
@@ -246,7 +246,7 @@ Private Sub mPerpin_Enter(sender As Object, e As EventArgs) Handles mPerPin.Ente
 End Sub
 
 Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-    If Trim(mPerPin.Text) = ActualValor8 Then Exit Sub
+    If Trim(mPerPin.Text) = ActualValor8 And Not ContactoPendiente Then Exit Sub
 
     SavePersonaContacto()
     ActualValor8 = Trim(mPerPin.Text)
@@ -257,7 +257,7 @@ Private Sub tbDuenoRep_Enter(sender As Object, e As EventArgs) Handles tbDuenoRe
 End Sub
 
 Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-    If Trim(tbDuenoRep.Text) = ActualValor2 Then Exit Sub
+    If Trim(tbDuenoRep.Text) = ActualValor2 And Not ContactoPendiente Then Exit Sub
     SavePersonaContacto()
     ActualValor2 = Trim(tbDuenoRep.Text)
 End Sub
@@ -267,7 +267,7 @@ Private Sub tbDuenoTit_Enter(sender As Object, e As EventArgs) Handles tbDuenoTi
 End Sub
 
 Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-    If Trim(tbDuenoTit.Text) = ActualValor6 Then Exit Sub
+    If Trim(tbDuenoTit.Text) = ActualValor6 And Not ContactoPendiente Then Exit Sub
 
     SavePersonaContacto()
     ActualValor6 = Trim(tbDuenoTit.Text)
@@ -278,7 +278,7 @@ Private Sub mDuenoTel_Enter(sender As Object, e As EventArgs) Handles mDuenoTel.
 End Sub
 
 Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-    If Trim(mDuenoTel.Text) = ActualValor7 Then Exit Sub
+    If (Trim(mDuenoTel.Text) = ActualValor7 And Not ContactoPendiente) Or (mDuenoTel.Text.Length > 0 And mDuenoTel.Text.Length < 10) Then Exit Sub
 
     SavePersonaContacto()
     ActualValor7 = Trim(mDuenoTel.Text)
@@ -305,9 +305,11 @@ Private Sub tbNumPtin_Leave(sender As Object, e As EventArgs) Handles tbNumPtin.
     ActualValor4 = Trim(tbNumPtin.Text)
 End Sub
 
+Private ContactoPendiente As Boolean
+
 ''' <summary>
 ''' Writes owner and contact details to SysData with a parameterized command, then mirrors them
-''' into SysDatos.
+''' into SysDatos. After a failed write the next Leave of a contact field saves again.
 ''' </summary>
 Private Sub SavePersonaContacto()
     Dim csql As New MySqlConnection(ConnString)
@@ -336,9 +338,11 @@ Private Sub SavePersonaContacto()
         SysDatos.sPerPosi = Trim(tbPerPos.Text)
         SysDatos.sTelPCont = Trim(mTelPCont.Text)
         SysDatos.sPerPin = Trim(mPerPin.Text)
+        ContactoPendiente = False
     Catch Ex As Exception
         csql.Close()
         RenvoDor.Show(Ex.Message, MsgBoxStyle.OkOnly, "Atención")
+        ContactoPendiente = True
     End Try
     ' Runs on both paths. After an error the connection is already closed, and closing a
     ' closed connection does nothing.
@@ -383,11 +387,11 @@ Private Sub mTelPCont_KeyUp(sender As Object, e As KeyEventArgs) Handles mTelPCo
     Else
         c = sender.text 'cadena
         VerNumTelefono()
-        ' On answer 255 the box that raised the event is cleared, but focus always goes to
-        ' mTelPCont, even when the key was pressed in mDuenoTel.
+        ' On answer 255 the box that raised the event is cleared and focus returns to that
+        ' same box.
         If answer = 255 Then
             sender.text = ""
-            mTelPCont.Focus()
+            sender.Focus()
         End If
     End If
 End Sub
