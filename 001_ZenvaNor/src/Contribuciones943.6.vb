@@ -8,6 +8,9 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class Contribuciones943
     Inherits System.Windows.Forms.Form
 
+    ' Set by CalcularObligacion when a month's query fails, so Preparar943PR stops before reconciling.
+    Private MesFallido As Boolean
+
     Private Sub Preparar943PR()
 
         ' The year comes from the combo box and also becomes the default. A non-numeric entry,
@@ -74,7 +77,7 @@ Partial Public Class Contribuciones943
             End If
         End If
 
-        Variables.f = Variables.valor2 & "01"
+        Variables.f = Variables.AnoInUse & "1201"
 
         NomProcess.ReadPorcientosSegunFecha()
 
@@ -123,11 +126,12 @@ Partial Public Class Contribuciones943
         Variables.valcal = Me.un30.Value + Me.un33.Value + Me.un57.Value
         Me.un34.Value = FormatNumber(Variables.valcal, 2)
 
-        Variables.AnoInUse = Me.ComboBox1.Text
+        Variables.AnoInUse = Me.ComboBox1.Text.Trim
         ' The running monthly total starts at zero because CalcularObligacion adds each month to
         ' it.
         Variables.TSegSocA = 0
         Variables.TTSegSocA = 0
+        MesFallido = False
         Variables.valor1 = Variables.AnoInUse & "01"
         ' Both bounds use the same year-month, so the query covers day 01 through 31 of that
         ' month, e.g. 20250201 to 20250231. f is set to the month before ReadPorcientosSegunFecha
@@ -202,6 +206,9 @@ Partial Public Class Contribuciones943
         Variables.f = Variables.valor2
         NomProcess.ReadPorcientosSegunFecha()
         CalcularObligacion()
+
+        ' A failed month is missing from the boxes, so nothing is summed or reconciled.
+        If MesFallido Then Exit Sub
 
         ' un53 first shows the unadjusted sum of the twelve months. VerifyObligacionConTotalEnc34
         ' rewrites it only if it moves a difference into one month.
@@ -485,6 +492,7 @@ ReSum943PR:
             ' they are still open. The month box keeps its previous value and nothing is added to
             ' TTSegSocA.
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            MesFallido = True
             If rd IsNot Nothing AndAlso Not rd.IsClosed Then
                 rd.Close()
             End If
