@@ -149,6 +149,7 @@ Partial Public Class Contribuciones943X
         Variables.valor2 = Mid(Variables.FechaMasVieja, 1, 4)
 
         ComboBox1.Items.Clear()
+        If Variables.FechaMasReciente = "" Or Variables.FechaMasVieja = "" Then Exit Sub
         CurYear = Variables.AnoInUse
 
 
