@@ -13,8 +13,9 @@ Partial Public Class Contribuciones943X
 
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
         ' A change to any one contact field saves all seven SysData contact columns. The stored
-        ' value is refreshed afterwards, so leaving again without an edit does not write again.
-        If (Trim(tbPerCont.Text) <> ActualValor1) Then
+        ' value is refreshed afterwards, so leaving again without an edit does not write again
+        ' unless the last save failed.
+        If (Trim(tbPerCont.Text) <> ActualValor1) Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -27,7 +28,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If (Trim(tbPerPos.Text) <> ActualValor3) Then
+        If (Trim(tbPerPos.Text) <> ActualValor3) Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -38,7 +39,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If (Trim(mTelPCont.Text) <> ActualValor5) Then
+        If ((Trim(mTelPCont.Text) <> ActualValor5) Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -49,7 +50,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If (Trim(mPerPin.Text) <> ActualValor8) Then
+        If (Trim(mPerPin.Text) <> ActualValor8) Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -60,7 +61,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If (Trim(tbDuenoRep.Text) <> ActualValor2) Then
+        If (Trim(tbDuenoRep.Text) <> ActualValor2) Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -71,7 +72,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If (Trim(tbDuenoTit.Text) <> ActualValor6) Then
+        If (Trim(tbDuenoTit.Text) <> ActualValor6) Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -82,7 +83,7 @@ Partial Public Class Contribuciones943X
     End Sub
 
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If (Trim(mDuenoTel.Text) <> ActualValor7) Then
+        If ((Trim(mDuenoTel.Text) <> ActualValor7) Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -101,6 +102,8 @@ Partial Public Class Contribuciones943X
             ActualValor4 = Trim(tbNumPtin.Text)
         End If
     End Sub
+
+    Private ContactoPendiente As Boolean
 
     ''' <summary>
     ''' Writes all owner and contact fields from their current text in one UPDATE, whichever field
@@ -125,7 +128,8 @@ Partial Public Class Contribuciones943X
             End Using
 
             ' The in-memory SysDatos copies are updated only after ExecuteNonQuery succeeds. If
-            ' the update throws, they keep their old values and only the error message is shown.
+            ' the update throws, they keep their old values, the error message is shown and the
+            ' next Leave of a contact field saves again.
             SysDatos.sDuenoNom = Trim(tbDuenoRep.Text)
             SysDatos.sDuenoTit = Trim(tbDuenoTit.Text)
             SysDatos.sDuenoTel = Trim(mDuenoTel.Text)
@@ -133,8 +137,10 @@ Partial Public Class Contribuciones943X
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
     End Sub
 
