@@ -19,6 +19,8 @@ Partial Public Class Contribuciones944
 
     Private ATS944Obligaciones As New Dictionary(Of String, Decimal)
 
+    Private PantallaCargada As Boolean
+
     ''' <summary>
     ''' The resizer gets the form as its host here, but it is switched on only in _HandleCreated,
     ''' once the window exists.
@@ -38,12 +40,18 @@ Partial Public Class Contribuciones944
     End Sub
 
     ''' <summary>
-    ''' Runs each time the form gains focus, so the numeric editors are cleared and the print
-    ''' preferences are reloaded on every activation. FlagStart stays True until LoadInformation
-    ''' finishes, which stops Generic_Enter from selecting text during loading.
+    ''' Runs each time the form gains focus, but the numeric editors are cleared and the print
+    ''' preferences are loaded only on the first activation; a later one only takes the shown year
+    ''' back into the shared AnoInUse, which other screens change. FlagStart stays True until
+    ''' LoadInformation finishes, which stops Generic_Enter from selecting text during loading.
     ''' </summary>
     Private Sub _Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Variables.UseForm = "Contribuciones944PR"
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then Variables.AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
         Variables.FlagStart = True
         Me.AutoScroll = False
 
@@ -91,7 +99,7 @@ Partial Public Class Contribuciones944
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' The timer is disabled first, so it fires once per activation.
+        ' The timer is disabled first, so it fires only once.
         Timer1.Enabled = False
         LoadInformation()
     End Sub
@@ -124,11 +132,11 @@ Partial Public Class Contribuciones944
             ComboBox1.Items.Add(yr.ToString())
         Next
         ' Index 0 is the newest year, so the screen opens on the latest payroll year.
-        ComboBox1.SelectedIndex = 0
+        If ComboBox1.Items.Count > 0 Then ComboBox1.SelectedIndex = 0
         ComboBox1.Refresh()
         Me.Refresh()
 
-        Preparar944PR()
+        If ComboBox1.Items.Count > 0 Then Preparar944PR()
 
         Me.Cursor = Cursors.Default
         ' FlagStart is cleared before the focus call, so un01 gets its select-all on entry.
@@ -518,8 +526,9 @@ Partial Public Class Contribuciones944
 
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
         ' The contact data is saved only when the text differs from the value remembered on entry.
-        ' Updating ActualValor1 afterwards stops a second exit without edits from saving again.
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        ' Updating ActualValor1 afterwards stops a second exit without edits from saving again,
+        ' unless the last save failed.
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -535,7 +544,7 @@ Partial Public Class Contribuciones944
     End Sub
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -551,7 +560,7 @@ Partial Public Class Contribuciones944
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -567,7 +576,7 @@ Partial Public Class Contribuciones944
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -583,7 +592,7 @@ Partial Public Class Contribuciones944
     End Sub
 
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
 
