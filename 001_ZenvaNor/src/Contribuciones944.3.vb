@@ -18,10 +18,11 @@ Partial Public Class Contribuciones944
 
     ''' <summary>
     ''' Saves the contact data only when the trimmed title differs from ActualValor6, which holds
-    ''' the value last saved, so leaving the field unchanged causes no database write.
+    ''' the value last saved, so leaving the field unchanged causes no database write unless the
+    ''' last save failed.
     ''' </summary>
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -37,11 +38,12 @@ Partial Public Class Contribuciones944
     End Sub
 
     ''' <summary>
-    ''' Any change saves the whole contact block through SavePersonaContacto, not just this phone,
-    ''' and then takes the new text as the baseline for the next comparison.
+    ''' Any change to a blank or complete number saves the whole contact block through
+    ''' SavePersonaContacto, not just this phone, and then takes the new text as the baseline for
+    ''' the next comparison.
     ''' </summary>
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -69,9 +71,12 @@ Partial Public Class Contribuciones944
 
     End Sub
 
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes all seven owner and contact fields in one statement, so a change to any one field
-    ''' rewrites them all with the screen's current values.
+    ''' rewrites them all with the screen's current values. After a failed write the next Leave of
+    ''' a contact field saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
         Dim connection1 As New MySqlConnection(ConnString)
@@ -99,10 +104,12 @@ Partial Public Class Contribuciones944
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
 
         Catch ex As Exception
             connection1.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
         connection1.Close()
 
@@ -141,8 +148,8 @@ Partial Public Class Contribuciones944
             VerNumTelefono()
             If answer = 255 Then
                 sender.text = ""
-                ' Focus always goes back to mTelPCont, even when the key was pressed in mDuenoTel.
-                mTelPCont.Focus()
+                ' Focus goes back to the field where the key was pressed.
+                sender.Focus()
             End If
         End If
 
@@ -696,15 +703,20 @@ Partial Public Class Contribuciones944
     Private Sub GetEmpleados12Marzo()
 
         sql = "SELECT COUNT(DISTINCT CodigoNM) AS Cnt FROM Nominas " & "Where FechaNM BETWEEN @Desde AND @Hasta"
-        Dim connection1 As New MySqlConnection(ConnString)
-        Dim command1 As MySqlCommand = connection1.CreateCommand()
-        command1.CommandText = sql
-        command1.Parameters.AddWithValue("@Desde", AnoInUse & "0101")
-        command1.Parameters.AddWithValue("@Hasta", AnoInUse & "0131")
-        connection1.Open()
-        rd = command1.ExecuteReader()
-        rd.Read()
-        un54.Value = rd("Cnt")
+        Using connection1 As New MySqlConnection(ConnString)
+            Dim command1 As MySqlCommand = connection1.CreateCommand()
+            command1.CommandText = sql
+            command1.Parameters.AddWithValue("@Desde", AnoInUse & "0101")
+            command1.Parameters.AddWithValue("@Hasta", AnoInUse & "0131")
+            connection1.Open()
+            rd = command1.ExecuteReader()
+            Try
+                rd.Read()
+                un54.Value = rd("Cnt")
+            Finally
+                rd.Close()
+            End Try
+        End Using
 
     End Sub
 
