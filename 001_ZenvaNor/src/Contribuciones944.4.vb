@@ -238,13 +238,16 @@ Partial Public Class Contribuciones944
         ' Payment rows for form '1' (941 or 944 in the deposit register) in the current year,
         ' ordered by Trim, so rows fill the editors in that order.
         Database.sql = "SELECT * FROM PagosPlanillas WHERE Forma='1' AND Ano=@Ano ORDER BY Trim"
-        Dim connection As New MySqlConnector.MySqlConnection(ConnString)
+        Using connection As New MySqlConnector.MySqlConnection(ConnString)
         Dim command As MySqlConnector.MySqlCommand = connection.CreateCommand()
         command.CommandText = Database.sql
         command.Parameters.AddWithValue("@Ano", Variables.AnoInUse)
         connection.Open() : rd = command.ExecuteReader()
+        Try
         ' Each Read moves to the next row, so rows 1 through 25 go into un01 through un25 in
-        ' order. Editors with no matching row keep their earlier values.
+        ' order. Editors with no matching row stay at zero.
+        un01.Value = 0 : un02.Value = 0 : un03.Value = 0 : un04.Value = 0 : un05.Value = 0 : un06.Value = 0 : un07.Value = 0 : un08.Value = 0 : un09.Value = 0 : un10.Value = 0 : un11.Value = 0 : un12.Value = 0 : un13.Value = 0
+        un14.Value = 0 : un15.Value = 0 : un16.Value = 0 : un17.Value = 0 : un18.Value = 0 : un19.Value = 0 : un20.Value = 0 : un21.Value = 0 : un22.Value = 0 : un23.Value = 0 : un24.Value = 0 : un25.Value = 0
         If rd.Read() Then : un01.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
         If rd.Read() Then : un02.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
         If rd.Read() Then : un03.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
@@ -270,21 +273,25 @@ Partial Public Class Contribuciones944
         If rd.Read() Then : un23.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
         If rd.Read() Then : un24.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
         If rd.Read() Then : un25.Value = FormatNumber(rd.Item("Cantidad"), 2) : End If
-        ' valcal and Label56 are reset before the overflow loop so an earlier click's total does
-        ' not carry over.
-        Variables.valcal = 0 : Label56.Visible = False
+        ' valcal, un26 and Label56 are reset before the overflow loop so an earlier click's total
+        ' does not carry over.
+        Variables.valcal = 0 : Label56.Visible = False : un26.Value = 0
         ' Every row after the 25th is added into valcal.
         Do While rd.Read()
             Variables.valcal = Variables.valcal + FormatNumber(rd.Item("Cantidad"), 2)
         Loop
         If Variables.valcal > 0 Then
             ' un26 is written and Label56 shown only when the overflow total is positive.
-            ' Otherwise un26 keeps whatever value it had.
+            ' Otherwise un26 stays at zero.
             un26.Value = FormatNumber(Variables.valcal, 2) : Label56.Visible = True
         End If
         ' The reader and connection are closed before BalanceOReintegro runs, so that method works
         ' with the editor values just loaded.
-        rd.Close() : connection.Close() : BalanceOReintegro()
+        Finally
+            rd.Close() : connection.Close()
+        End Try
+        End Using
+        BalanceOReintegro()
     End Sub
     Private Sub ub4_Click(sender As Object, e As EventArgs) Handles ub4.Click
         ' The MDI parent is read into a local before Dispose so the main-screen call still has a
