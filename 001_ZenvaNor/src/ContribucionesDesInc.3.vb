@@ -31,6 +31,8 @@ Partial Public Class ContribucionesDesInc
     Catch ex As Exception
       RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
       answer = 255
+      rd.Close()
+      cnn.Close()
       Return
     End Try
 
@@ -238,14 +240,14 @@ Partial Public Class ContribucionesDesInc
 
     path = path & b
 
-    ' If the file already exists, the dialog's answer decides what happens. Answer 1 deletes the
-    ' file first, and every other answer goes on to write, with Output mode replacing the
-    ' contents. Only a failed delete stops the export.
+    ' If the file already exists, the dialog's answer decides what happens. Answer 0 stops the
+    ' export, answer 1 deletes the file first, and every other answer goes on to write, with
+    ' Output mode replacing the contents. A failed delete also stops the export.
     If IO.File.Exists(path) Then
       MsgId = "W2ExcelFileExiste"
       ErrMsgDialog.ShowDialog()
       If answer = 0 Then
-        GoTo Continue1
+        Return
       Else
         Try
           If answer = 1 Then
@@ -308,8 +310,8 @@ Continue1:
         Application.DoEvents()
 
         ' flagg = 1 jumps to FinishedUit, which closes the file without the completion message.
-        ' When i2 + 1 equals i5 and flagi is True, the method sets answer to 92 and returns before
-        ' closing the file or the progress dialog.
+        ' When i2 + 1 equals i5 and flagi is True, the method sets answer to 92 and also jumps to
+        ' FinishedUit.
         If flagg = 1 Then GoTo FinishedUit
         i2 = i2 + 1
         If i2 = i5 Then
@@ -317,7 +319,7 @@ Continue1:
           Application.DoEvents()
           If flagi = True Then
             answer = 92
-            Return
+            GoTo FinishedUit
           End If
         End If
 
