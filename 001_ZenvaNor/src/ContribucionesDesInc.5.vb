@@ -123,6 +123,8 @@ Partial Public Class ContribucionesDesInc
                 Application.DoEvents()
                 If flagi Then
                     answer = 92
+                    FileClose(Fi)
+                    ProcessDialog.Dispose()
                     Exit Sub
                 End If
             End If
