@@ -1,6 +1,8 @@
 Partial Public Class ContribucionesFondo
     Inherits System.Windows.Forms.Form
 
+    Private yaCargado As Boolean
+
     Public Sub New()
         ' The connection string and noLeave are set before InitializeComponent, so both already
         ' hold values when the designer code creates the controls.
@@ -41,13 +43,18 @@ Partial Public Class ContribucionesFondo
     Private Sub _Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         ' Cambio 1/31/2019
         UseForm = "ContribucionesFondo"
+        If yaCargado Then
+            If ComboBox1.Text <> "" Then Variables.AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        yaCargado = True
         ' FlagStart stays True until LoadInformation finishes. Until then Generic_Enter,
         ' SumPreliminar and SumarNetoActual return at once, so the zeroing in ClearScreen does not
         ' trigger totals or text selection.
         FlagStart = True
 
-        ' Activated runs every time the form regains focus, so the panel is cleared and the saved
-        ' options and names are reloaded on each activation, not just the first.
+        ' Activated runs every time the form regains focus, but the panel is cleared and the saved
+        ' options and names are loaded only on the first activation.
         ClearScreen()
 
         ' Cambio 4/16/12 Datos Especiales para el S.S.
@@ -141,7 +148,7 @@ Partial Public Class ContribucionesFondo
         If Variables.AnoDefault <> "" AndAlso Val(Variables.AnoDefault) >= 2021 AndAlso ComboBox1.Items.Contains(CInt(Variables.AnoDefault)) Then ' 24/09/2024
             ComboBox1.Text = Variables.AnoDefault
             Variables.AnoInUse = Variables.AnoDefault
-        Else ' Si no hay valor, selecciona el 0
+        ElseIf ComboBox1.Items.Count > 0 Then ' Si no hay valor, selecciona el 0
             ' Index 0 is the newest year, because the list was built counting down. It is written
             ' back as the new default, so the next load finds it in the list.
             ComboBox1.SelectedIndex = 0 ' Cambio 02/01/2021
@@ -417,8 +424,8 @@ Partial Public Class ContribucionesFondo
     Private Sub tbPerCont_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbPerCont.Leave
         ' The contact details are saved only when the trimmed text differs from the value seen on
         ' entry. For example, entering "A" and leaving with "A " saves nothing, while leaving with
-        ' "AB" saves and makes "AB" the new baseline.
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        ' "AB" saves and makes "AB" the new baseline. After a failed save the next Leave saves again.
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ' The baseline is updated after the save, so leaving the field again without editing
             ' it does not save a second time.
@@ -432,7 +439,7 @@ Partial Public Class ContribucionesFondo
         End If
     End Sub
     Private Sub tbPerPos_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -445,7 +452,7 @@ Partial Public Class ContribucionesFondo
         End If
     End Sub
     Private Sub mTelPCont_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
 
@@ -460,7 +467,7 @@ Partial Public Class ContribucionesFondo
         End If
     End Sub
     Private Sub mPerpin_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -476,7 +483,7 @@ Partial Public Class ContribucionesFondo
         End If
     End Sub
     Private Sub tbDuenoRep_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
