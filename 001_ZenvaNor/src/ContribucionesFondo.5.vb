@@ -42,7 +42,7 @@ Partial Public Class ContribucionesFondo
                  "@v131, @v132, @v133, @v134, @v135, @v136, @v137)"
         ' The connection is opened inside the Try, so open and execute errors both reach the same
         ' handler.
-        Dim tn As New MySqlConnection(ConnString)
+        Using tn As New MySqlConnection(ConnString)
             tn.Open()
             Dim command As MySqlCommand = New MySqlCommand(sql, tn)
             ' 0 To 137 is inclusive, giving 138 parameters for the 138 columns; adding a column
@@ -61,6 +61,7 @@ Partial Public Class ContribucionesFondo
             ' year already exists.
             command.ExecuteNonQuery()
             tn.Close()
+        End Using
         Catch ex As Exception
             RenvoDor.Show("SaveDatosFondo:" & Chr(13) & Chr(10) & ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 92
@@ -104,7 +105,7 @@ Partial Public Class ContribucionesFondo
            "VenCla1=@v116, VenCla2=@v117, VenCla3=@v118, VenCla4=@v119, VenCla5=@v120, VenFec1=@v121, VenFec2=@v122, VenFec3=@v123, VenFec4=@v124, VenFec5=@v125, VenDuen1=@v126, VenDuen2=@v127, VenDuen3=@v128, VenDuen4=@v129, VenDuen5=@v130, LibroNom=@v131, LibroDir=@v132, LibroMun=@v133, LibroPai=@v134, LibroZip=@v135, LibroTel=@v136, LibroFax=@v137 " &
               "WHERE ANO=@ano"
 
-        Dim tn As New MySqlConnection(ConnString)
+        Using tn As New MySqlConnection(ConnString)
         tn.Open()
         Dim command As MySqlCommand = New MySqlCommand(sql, tn)
         For i As Integer = 0 To 137
@@ -116,6 +117,7 @@ Partial Public Class ContribucionesFondo
         command.Parameters.AddWithValue("@ano", If(AnoAUsar, ""))
         command.ExecuteNonQuery()
         tn.Close()
+        End Using
         Catch ex As Exception
             RenvoDor.Show("SaveDatosFondo:" & Chr(13) & Chr(10) & ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 92
