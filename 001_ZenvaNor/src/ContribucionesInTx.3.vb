@@ -7,18 +7,26 @@ Imports Infragistics.Win.UltraWinEditors
 Partial Public Class ContribucionesInTx
     Inherits System.Windows.Forms.Form
 
+    Private PantallaCargada As Boolean = False
+
     ''' <summary>
-    ''' Runs on every activation, not just the first, so it rebuilds the whole screen from the
-    ''' stored settings each time. FlagStart stays True until the end so that handlers which check
+    ''' Runs on every activation, but rebuilds the whole screen from the stored settings only on
+    ''' the first one; a later one only takes the shown year back into the shared AnoInUse, which
+    ''' other screens change. FlagStart stays True until the end so that handlers which check
     ''' it (Generic_Enter, ComboBox3_DropDownClosed) ignore the changes made here. The last step
     ''' enables Timer1 so that year loading happens later, in LoadInformation.
     ''' </summary>
     Private Sub _Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         'puedo usar el siguente timer para pintar la pantalla, despues de desplegarla.
         UseForm = "ContribucionesITx"
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
         FlagStart = True
-        ' Every numeric editor is zeroed on each activation, so amounts typed before switching
-        ' away from the form are discarded when it is activated again.
+        ' Every numeric editor is zeroed on the first activation only, so amounts typed before
+        ' switching away from the form are kept when it is activated again.
         ClearScreen()
         ' Each option group is restored from the same numbers its Click handler below writes back,
         ' so rbE3 means 0, rbE1 means 1 and rbE2 means 2. A stored value outside the listed cases
@@ -93,8 +101,8 @@ Partial Public Class ContribucionesInTx
         tbEmail.Text = SysDatos.sEmail
         lbNumFed.Text = SSFormatP(SysDatos.sNumPatSS)
         Me.Text = SysDatos.sNombrePat
-        ' Timer1_Tick turns the timer off before calling LoadInformation, so each activation leads
-        ' to exactly one load.
+        ' Timer1_Tick turns the timer off before calling LoadInformation, so the first activation
+        ' leads to exactly one load.
         Timer1.Enabled = True
         ' FlagStart is cleared only after all restoring is done, so only user actions from here on
         ' reach the guarded handlers.
