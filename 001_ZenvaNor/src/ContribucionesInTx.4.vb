@@ -13,13 +13,14 @@ Partial Class ContribucionesInTx
     End Sub
 
     ''' <summary>
-    ''' Writes to the database only when the trimmed text differs from the value recorded on entry.
+    ''' Writes to the database when the trimmed text differs from the value recorded on entry, or
+    ''' when an earlier save of these fields did not complete.
     ''' The recorded value is updated after the save so that a second Leave with no edit does not
     ''' save again. The other contact and owner fields below follow the same Enter/Leave pattern,
     ''' each with its own ActualValor variable.
     ''' </summary>
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 OrElse ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -32,7 +33,7 @@ Partial Class ContribucionesInTx
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 OrElse ContactoPendiente) AndAlso (mTelPCont.Text.Length = 0 OrElse mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -45,7 +46,7 @@ Partial Class ContribucionesInTx
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 OrElse ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -58,7 +59,7 @@ Partial Class ContribucionesInTx
     End Sub
 
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 OrElse ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -71,7 +72,7 @@ Partial Class ContribucionesInTx
     End Sub
 
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 OrElse ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -84,7 +85,7 @@ Partial Class ContribucionesInTx
     End Sub
 
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 OrElse ContactoPendiente) AndAlso (mDuenoTel.Text.Length = 0 OrElse mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -107,6 +108,8 @@ Partial Class ContribucionesInTx
             ActualValor4 = Trim(tbNumPtin.Text)
         End If
     End Sub
+
+    Private ContactoPendiente As Boolean
 
     ''' <summary>
     ''' Writes all eight owner and contact fields in one statement, whatever field triggered the
@@ -141,8 +144,10 @@ Partial Class ContribucionesInTx
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
             SysDatos.sEmail = Trim(tbEmail.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
     End Sub
 
