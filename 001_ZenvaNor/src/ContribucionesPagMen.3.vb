@@ -44,23 +44,40 @@ Partial Public Class ContribucionesPagMen
 
     End Sub
 
+    ''' <summary>
+    ''' Checks the quarter and form buttons that match Trm and Frm, so the buttons agree with the
+    ''' rows on screen.
+    ''' </summary>
+    Private Sub RestoreRbx()
+        rb1.Checked = (Trm = 1)
+        rb2.Checked = (Trm = 2)
+        rb3.Checked = (Trm = 3)
+        rb4.Checked = (Trm = 4)
+
+        rbT1.Checked = (Frm = 1)
+        rbT2.Checked = (Frm = 2)
+        rbT3.Checked = (Frm = 3)
+        rbT4.Checked = (Frm = 4)
+        rbT5.Checked = (Frm = 5)
+    End Sub
+
 
     ''' <summary>
     ''' Quarter selection, shared with rb2–rb4: when Flg is True, ErrMsgDialog is shown with MsgId
-    ''' "hizocambiosPagos" and an answer of 1 ends the handler before any state changes. Otherwise
-    ''' the year is read, Trm is set and the rows are reloaded.
+    ''' "hizocambiosPagos" and an answer of 1 puts the buttons back to match Trm and Frm and ends
+    ''' the handler. Otherwise the year is read, Trm is set and the rows are reloaded.
     ''' </summary>
     Private Sub rb1_Click(sender As Object, e As EventArgs) Handles rb1.Click
         If Flg = True Then
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
-        ' The year is read from ComboBox1 only in the quarter handlers. For example, year 2023
-        ' with quarter 2 gives AnoInUse "2023". If ComboBox1 is then set to 2024 and rbT3 is
-        ' clicked, the query still uses 2023 until a quarter button is clicked again.
+        ' The year is read from ComboBox1 in both the quarter and the form handlers, so the query
+        ' uses the year shown when the button is clicked.
         AnoInUse = ComboBox1.Text
         ' Sent to the query as the string "1" for @Trim.
         Trm = 1
@@ -78,6 +95,7 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
@@ -95,6 +113,7 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
@@ -112,6 +131,7 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
@@ -123,17 +143,18 @@ Partial Public Class ContribucionesPagMen
 
     ''' <summary>
     ''' Form selection, shared with rbT2–rbT5: the same Flg and answer check as the quarter
-    ''' handlers, then Frm is set to 1–5. AnoInUse is left as it stands, so the year used is
-    ''' whichever one the last quarter click stored.
+    ''' handlers, then the year is read from ComboBox1 and Frm is set to 1–5.
     ''' </summary>
     Private Sub rbT1_Click(sender As Object, e As EventArgs) Handles rbT1.Click
         If Flg = True Then
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
+        AnoInUse = ComboBox1.Text
         Frm = 1
         BuscarPagos()
         mFec01.Focus()
@@ -148,9 +169,11 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
+        AnoInUse = ComboBox1.Text
         Frm = 2
         BuscarPagos()
         mFec01.Focus()
@@ -165,9 +188,11 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
+        AnoInUse = ComboBox1.Text
         Frm = 3
         BuscarPagos()
         mFec01.Focus()
@@ -182,9 +207,11 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
+        AnoInUse = ComboBox1.Text
         Frm = 4
         BuscarPagos()
         mFec01.Focus()
@@ -199,9 +226,11 @@ Partial Public Class ContribucionesPagMen
             MsgId = "hizocambiosPagos"
             ErrMsgDialog.ShowDialog()
             If answer = 1 Then
+                RestoreRbx()
                 Exit Sub
             End If
         End If
+        AnoInUse = ComboBox1.Text
         Frm = 5
         BuscarPagos()
         mFec01.Focus()
@@ -274,6 +303,7 @@ Partial Public Class ContribucionesPagMen
         command.Parameters.AddWithValue("@Forma", CStr(Frm))
         command.Parameters.AddWithValue("@Ano", AnoInUse)
         command.Parameters.AddWithValue("@Trim", CStr(Trm))
+        Try
         connection.Open()
         ' The reader is kept in the rd field rather than a local variable. It stays open only
         ' until the close at the end of this method.
@@ -420,9 +450,11 @@ Partial Public Class ContribucionesPagMen
             un16.Value = FormatNumber(rd("Cantidad"), 2)
         End If
 
+        Finally
         ' The reader is closed before the connection it reads from.
-        rd.Close()
+        If rd IsNot Nothing Then rd.Close()
         connection.Close()
+        End Try
 
         ' Reached only when both checks passed. By this point every row has been written or left
         ' as ClearScreen set it, and the connection is already closed.
