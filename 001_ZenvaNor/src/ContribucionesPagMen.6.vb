@@ -128,7 +128,7 @@ Partial Public Class ContribucionesPagMen
             sender.SelectionStart = i2
             Exit Sub
         End If
-        If sender.Text <> "" Then
+        If sender.Text <> "" And i2 > 0 Then
         Else
             Exit Sub
         End If
@@ -202,8 +202,7 @@ Partial Public Class ContribucionesPagMen
         ' the shared c.
         c = Trim(sender.text)
 
-        ' The name is added to the in-memory list before the save, so it stays there even if the
-        ' insert fails.
+        ' The name is added to the in-memory list before the save; a failed insert removes it again.
         BankList.Add(c)
         SaveToBankList()
     End Sub
@@ -221,8 +220,11 @@ Partial Public Class ContribucionesPagMen
                 End Using
             End Using
         Catch ex As Exception
-            ' Any failure on connecting or inserting is not raised; it only leaves answer at 117.
+            ' Any failure on connecting or inserting is not raised; it leaves answer at 117, takes
+            ' the name out of the in-memory list again and is shown to the user.
             answer = 117
+            BankList.Remove(c)
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
 
     End Sub
