@@ -580,13 +580,16 @@ Partial Public Class ContribucionesPagMen
         cmmAcc.Parameters.AddWithValue("@Forma", CStr(Frm))
         cmmAcc.Parameters.AddWithValue("@Ano", AnoInUse)
         cnAcc.Open()
-        Using sdaAcc As New MySqlDataAdapter
-            sdaAcc.SelectCommand = cmmAcc
-            sdaAcc.Fill(AcDs)
-            ' b now holds the row count, replacing any row number InsertLine left in it.
-            b = AcDs.Tables(0).Rows.Count
-        End Using
-        cnAcc.Close()
+        Try
+            Using sdaAcc As New MySqlDataAdapter
+                sdaAcc.SelectCommand = cmmAcc
+                sdaAcc.Fill(AcDs)
+                ' b now holds the row count, replacing any row number InsertLine left in it.
+                b = AcDs.Tables(0).Rows.Count
+            End Using
+        Finally
+            cnAcc.Close()
+        End Try
         If b > 0 Then
             PrintPagos()
         Else
@@ -613,12 +616,15 @@ Partial Public Class ContribucionesPagMen
         cmmAcc.Parameters.AddWithValue("@Forma", CStr(Frm))
         cmmAcc.Parameters.AddWithValue("@Ano", AnoInUse)
         cnAcc.Open()
-        Using sdaAcc As New MySqlDataAdapter
-            sdaAcc.SelectCommand = cmmAcc
-            sdaAcc.Fill(AcDs)
-            b = AcDs.Tables(0).Rows.Count
-        End Using
-        cnAcc.Close()
+        Try
+            Using sdaAcc As New MySqlDataAdapter
+                sdaAcc.SelectCommand = cmmAcc
+                sdaAcc.Fill(AcDs)
+                b = AcDs.Tables(0).Rows.Count
+            End Using
+        Finally
+            cnAcc.Close()
+        End Try
         With Imprimir
             FileToOpen = "NoBorrar-WLine3.pdf"
             UnzipFile(AppDir & "AimPFiles\ImpEsp.dll", FileToOpen)
