@@ -98,8 +98,8 @@ Partial Public Class ContribucionesW2
         i3 = 16
         Application.DoEvents()
         ' flagi is checked after DoEvents lets pending UI events run; when it is true the method
-        ' returns at once.
-        If flagi = True Then Exit Sub
+        ' goes straight to cleanup at label 410.
+        If flagi = True Then GoTo 410
 
         ProcessDialog.ShowProcess()
 
@@ -178,9 +178,9 @@ Partial Public Class ContribucionesW2
 
         Catch ex As Exception
             RenvoDor.Show(ex.Message, , "Atención")
-            ' answer 5 records the failure; this path returns directly without passing label 410.
+            ' answer 5 records the failure; this path then goes to cleanup at label 410.
             answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:
@@ -192,7 +192,7 @@ Partial Public Class ContribucionesW2
         ' file was locked. ReleaseComObject drops the COM reference so the Excel process can end.
         Try
             ProcessDialog.Dispose()
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
             oExcel.quit()
             Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
@@ -284,7 +284,7 @@ Partial Public Class ContribucionesW2
         FileToSave = v
         i3 = 16
         Application.DoEvents()
-        If flagi = True Then Exit Sub
+        If flagi = True Then GoTo 410
 
         ProcessDialog.ShowProcess()
 
@@ -356,7 +356,7 @@ Partial Public Class ContribucionesW2
         Catch ex As Exception
             RenvoDor.Show(ex.Message, , "Atención")
             answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:
@@ -365,7 +365,7 @@ Partial Public Class ContribucionesW2
 
         Try
             ProcessDialog.Dispose()
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
             oExcel.quit()
             Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
