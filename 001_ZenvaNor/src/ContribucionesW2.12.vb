@@ -87,7 +87,7 @@ Partial Public Class ContribucionesW2
         FileToSave = v
         i3 = 16
         System.Windows.Forms.Application.DoEvents()
-        If flagi = True Then GoTo endall
+        If flagi = True Then GoTo 410
         ProcessDialog.ShowProcess()
         ' f is the year's last day as text, so 2019 gives 20191231; it is set before
         ' ReadPorcientosSegunFecha runs.
@@ -124,17 +124,17 @@ Partial Public Class ContribucionesW2
             ErrMsgDialog.ShowDialog()
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
-            ' This path jumps to endall, past the 410 cleanup.
+            ' This path jumps to the 410 cleanup.
             answer = 5
-            GoTo endall
+            GoTo 410
         End Try
 410:
         If ck3.Checked Then ck3.Checked = False
-        ' The empty Catch ends cleanup quietly if any step fails, as when the workbook was never
-        ' opened.
+        ' The empty Catch ends cleanup quietly if any step fails, as when Excel was never
+        ' started.
         Try
             ProcessDialog.Dispose()
-            oBook.Close(Missing.Value, Missing.Value, Missing.Value)
+            If oBook IsNot Nothing Then oBook.Close(Missing.Value, Missing.Value, Missing.Value)
             oBook = Nothing
             oExcel.quit()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
