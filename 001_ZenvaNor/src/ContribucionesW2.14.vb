@@ -106,7 +106,7 @@ Partial Public Class ContribucionesW2
         Application.DoEvents()
 
         If flagi Then
-            Exit Sub '  "Se cancelo el proceso
+            GoTo 410 '  "Se cancelo el proceso
         End If
 
         ' When ck3 is checked, this year's serial numbers are deleted and reassigned before the
@@ -174,7 +174,7 @@ Partial Public Class ContribucionesW2
         Catch ex As Exception
             RenvoDor.Show(ex.Message, vbOKOnly, "Atención")
             answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:    If ck3.Checked Then
@@ -186,7 +186,7 @@ Partial Public Class ContribucionesW2
         ' is left running, and any failure here is ignored.
         Try
             ProcessDialog.Dispose()
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
             oExcel.quit()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
