@@ -136,9 +136,9 @@ Start:
         i3 = 2
         System.Windows.Forms.Application.DoEvents()
 
-        ' When flagi is set, the method returns directly rather than jumping to f1.
+        ' When flagi is set, the method jumps to f1 without writing any employee rows.
         If flagi = True Then
-            Exit Sub
+            GoTo f1
         End If
 
         ProcessDialog.ShowProcess()
@@ -196,9 +196,9 @@ Start:
             End With
         Catch ex As Exception
             RenvoDor.Show(ex.Message, vbOKOnly, "Atención")
-            ' Exceptions set answer to 5 and leave without reaching f1.
+            ' Exceptions set answer to 5 and go to f1 for cleanup.
             answer = 5
-            Exit Sub
+            GoTo f1
         End Try
 
 ' All cleanup steps share one Try, so the first failing step silently skips the rest.
