@@ -62,10 +62,10 @@ Partial Public Class ContribucionesW2
         oSheet.Range("Z" & Variables.i3).Value = FormatNumber(Variables.TAhoDupT, 2)
 
         'Pensiones 
-        If Variables.AnoInUse = 2019 Then If (Variables.valCal3 >= 132300) Then Variables.valCal3 = 132300
+        If Variables.AnoInUse = 2019 Then If (Variables.valCal3 >= 132900) Then Variables.valCal3 = 132900
         If Variables.AnoInUse = 2018 Then If (Variables.valCal3 >= 128400) Then Variables.valCal3 = 128400
         If Variables.AnoInUse = 2017 Then If (Variables.valCal3 >= 127200) Then Variables.valCal3 = 127200
-        ' valCal3 has just been capped by year: in 2019 a value of 140000 becomes 132300. Other
+        ' valCal3 has just been capped by year: in 2019 a value of 140000 becomes 132900. Other
         ' years, and amounts below the cap, pass through unchanged.
         oSheet.Range("AA" & Variables.i3).Value = FormatNumber(Variables.valCal3, 2)
 
@@ -116,7 +116,7 @@ Partial Public Class ContribucionesW2
         With Imprimir
             .ProgressBar1.Minimum = 0
             .ProgressBar1.Maximum = ug3.Rows.Count
-            .ProgressBar1.Value = 1
+            .ProgressBar1.Value = Math.Min(1, ug3.Rows.Count)
             .ProgressBar1.Step = 1
         End With
         For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In ug3.Rows
@@ -146,6 +146,7 @@ Partial Public Class ContribucionesW2
                 ' When valy reads 6, both restart, with valy at 0 and cy1 at 50.
                 If Variables.valy = 6 Then Variables.valy = 0 : Variables.cy1 = 50 Else Variables.cy1 += 110
             Catch ex As Exception
+                RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             End Try
         Next
 
@@ -208,16 +209,16 @@ Partial Public Class ContribucionesW2
             ' no message added.
             rd.Read()
 
-            If rd.Item("Dire1") = "" Then ListBox4.Items.Add("Complete la Dirección línea 1 de " & rd.Item("Codigo"))
-            If rd.Item("Ciudad") = "" Then ListBox4.Items.Add("Complete la Ciudad de " & rd.Item("Codigo"))
-            If rd.Item("Pais") = "" Then ListBox4.Items.Add("Complete el País de " & rd.Item("Codigo"))
-            If rd.Item("ZipCode") = "" Then ListBox4.Items.Add("Complete la zona postal de " & rd.Item("Codigo"))
-            If rd.Item("FechaNac") = "" Then ListBox4.Items.Add("Complete la Fecha Nacimiento de " & rd.Item("Codigo"))
-
-            rd.Close()
-            conn.Close()
+            If rd.Item("Dire1").ToString() = "" Then ListBox4.Items.Add("Complete la Dirección línea 1 de " & rd.Item("Codigo"))
+            If rd.Item("Ciudad").ToString() = "" Then ListBox4.Items.Add("Complete la Ciudad de " & rd.Item("Codigo"))
+            If rd.Item("Pais").ToString() = "" Then ListBox4.Items.Add("Complete el País de " & rd.Item("Codigo"))
+            If rd.Item("ZipCode").ToString() = "" Then ListBox4.Items.Add("Complete la zona postal de " & rd.Item("Codigo"))
+            If rd.Item("FechaNac").ToString() = "" Then ListBox4.Items.Add("Complete la Fecha Nacimiento de " & rd.Item("Codigo"))
 
         Catch ex As Exception
+        Finally
+            rd.Close()
+            conn.Close()
         End Try
     End Sub
 
