@@ -90,9 +90,12 @@ Partial Public Class ContribucionesW2
             While rd.Read
                 SNumCE = rd("NumRadElec")
             End While
+            rd.Close()
 
         Catch ex As Exception
 
+        Finally
+            con.Close()
         End Try
 
     End Sub
@@ -365,6 +368,8 @@ Ok:
             ' A social security number shorter than nine characters sets answer to 255, which
             ' stops the print run in W2ImprimirPDF.
             If Len(valor6) < 9 Then
+                rd.Close()
+                con.Close()
                 answer = 255
                 Exit Sub
             End If
@@ -380,6 +385,8 @@ Ok:
             rd.Close()
             con.Close()
         Catch ex As Exception
+            rd.Close()
+            con.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
             Exit Sub
@@ -433,7 +440,7 @@ Ok:
             TMedicaR = Val(rd("TMedicaR"))
             TPropinas = Val(rd("TPropinas"))
             If Not IsDBNull(rd("TPropinasNs")) Then
-                TPropinasNs = CDec(TTPropinas) + Val(rd("TPropinasNs"))
+                TPropinasNs = CDec(TPropinas) + Val(rd("TPropinasNs"))
             End If
             TGastoRem = Val(rd("TGastoRem"))
             TComisiones = Val(rd("TComisiones"))
@@ -523,9 +530,12 @@ Ok:
                 End If
 
             End While
+            rd.Close()
 
         Catch
 
+        Finally
+            con.Close()
         End Try
 
         TDma = TPagos
@@ -599,10 +609,10 @@ Ok:
         TTIncTax = TTIncTax + TIncTax
         TTPlanCua = TTPlanCua + TPlanCua
         ValCalT1 = ValCalT1 + valCal1
-        ValCalT2 = ValCalT2 + TTsSA
-        ValCalT3 = ValCalT3 + TTMedicaA
-        ValCalT4 = ValCalT4 + TTMedicaR
-        ValCalT5 = ValCalT5 + TTPropinas
+        ValCalT2 = ValCalT2 + (TSegSocR + TTSegSocA)
+        ValCalT3 = ValCalT3 + (TPagos + TPropinas)
+        ValCalT4 = ValCalT4 + TMedicaR
+        ValCalT5 = ValCalT5 + TPropinas
         ValCalT6 = ValCalT6 + valCal6
 
     End Sub
