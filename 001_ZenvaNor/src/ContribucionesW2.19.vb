@@ -60,6 +60,8 @@ Partial Public Class ContribucionesW2
             cn.Close() 'debe cerrarse
 
         Catch ex As Exception
+            rd.Close() 'debe cerrarse
+            cn.Close() 'debe cerrarse
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' This is the same 255 set in the second Catch, so the caller sees one failure code
             ' from either query.
@@ -107,7 +109,7 @@ Partial Public Class ContribucionesW2
 
             TPagos = Val(rd("TPagos")) + Val(rd("TPagTrib")) : TSegSocR = Val(rd("TSegSocR")) : TIncTax = Val(rd("TIncTax"))
             TMedicaR = Val(rd("TMedicaR")) : TPropinas = Val(rd("TPropinas"))
-            If Not IsDBNull(rd("TPropinasNs")) Then TPropinasNs = TTPropinas + Val(rd("TPropinasNs"))
+            If Not IsDBNull(rd("TPropinasNs")) Then TPropinasNs = TPropinas + Val(rd("TPropinasNs"))
             TGastoRem = Val(rd("TGastoRem")) : TComisiones = Val(rd("TComisiones")) : TConcesiones = Val(rd("TConcesiones"))
             TFondoRetiro = Val(rd("TFondoRetiro")) : TAhoDupT = Val(rd("TAhorraDupDin")) : TDonatiT = Val(rd("TDonativos"))
             TCubSalT = Val(rd("TCubSaludPat"))
@@ -174,6 +176,8 @@ Partial Public Class ContribucionesW2
             cn.Close() 'debe cerrarse
 
         Catch ex As Exception
+            rd.Close() 'debe cerrarse
+            cn.Close() 'debe cerrarse
         End Try
 
         TDma = TPagos
@@ -216,8 +220,8 @@ Partial Public Class ContribucionesW2
                 valCal1 = valCal6
                 valCal6 = 40000
                 valCal2 = valCal1
-            ElseIf valCal6 > 40000.0F Then
-                valCal1 = valCal1 - valCal6
+            ElseIf valCal6 >= 40000.0F Then
+                valCal1 = valCal6
                 valCal6 = 40000
                 valCal2 = valCal1
             Else
