@@ -23,20 +23,19 @@ Partial Public Class ContribucionesW2
 
     ''' <summary>
     ''' Runs every time the form gains focus, not just once. It marks this form as the one in use,
-    ''' maximizes it and empties the grids and entry boxes through CleanScreen. It also clears
-    ''' FlagStart, so later year picks in ComboBox1 are acted on.
+    ''' maximizes it and empties the grids and entry boxes through CleanScreen only while setup is
+    ''' not done. It also clears FlagStart, so later year picks in ComboBox1 are acted on.
     ''' </summary>
     Private Sub _Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         Variables.UseForm = "ContribucionesW2"
         WindowState = FormWindowState.Maximized
-        CleanScreen()
+        If Variables.Flag <> 2 Then
+            CleanScreen()
+        End If
         ReSize1.Enabled = False
         Cursor = Cursors.Default
         Variables.FlagStart = False
-        ' Resetting answer keeps an earlier dialog reply from carrying into ub29_Click, which
-        ' cancels only when answer is 1.
-        Variables.answer = 0
 
     End Sub
     ''' <summary>
@@ -201,6 +200,8 @@ Partial Public Class ContribucionesW2
             rd.Close()
             Cx1.Close()
         Catch ex As Exception
+            rd.Close()
+            Cx1.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             Variables.answer = 255
             Exit Sub
@@ -223,6 +224,7 @@ Partial Public Class ContribucionesW2
         ' FlagStart is still True here, so that handler does nothing.
         If Variables.AnoDefault <> "" Then
             ComboBox1.Text = Variables.AnoDefault
+            Variables.AnoInUse = Variables.AnoDefault
         Else
             ComboBox1.SelectedIndex = 0
             Variables.AnoDefault = ComboBox1.Text
@@ -433,6 +435,9 @@ Partial Public Class ContribucionesW2
         ErrMsgDialog.ShowDialog()
 
         If ck3.Checked Then
+            ' Resetting answer keeps an earlier dialog reply from carrying into the check below,
+            ' which cancels only when answer is 1.
+            Variables.answer = 0
             Variables.MsgId = "SeguroReinicial"
             ErrMsgDialog.ShowDialog()
             ' Only a reply of 1 cancels. Any other answer goes on to delete the year's rows.
