@@ -318,7 +318,7 @@ Partial Public Class ContribucionesW2
 
             b = FilesDef.SysDatos.sZipP
             If Len(b) > 5 Then c = AimFunctions.ZipChange(b)
-            b = FilesDef.SysDatos.sCiudadP & " " & FilesDef.SysDatos.sDir1P & " " & b
+            b = FilesDef.SysDatos.sCiudadP & " " & b
             cuy = cuy + cy1
             .PrintText()
 
