@@ -31,7 +31,7 @@ Partial Public Class ContribucionesW2
             If Trim(SysDatos.sDir2P) <> "" Then cuy = cuy + cy1 : b = SysDatos.sDir2P : .PrintText()
 
             b = SysDatos.sZipP : If Len(b) > 5 Then c = ZipChange(b)
-            b = SysDatos.sCiudadP & " " & SysDatos.sDir1P & " " & b
+            b = SysDatos.sCiudadP & " " & b
             cuy = cuy + cy1 : .PrintText()
 
             If cb5.Checked Then cuy = 245 : cux = 140 : b = FormatTel(SysDatos.sTelVoz, 0) : .PrintText()
@@ -270,7 +270,7 @@ Partial Public Class ContribucionesW2
             ' blank.
             If Trim(valor8) <> "" Then
                 b = "Fecha Cese " & valor8
-                cux = 18 : cuy = cuy + valz : .PrintText()
+                cux = 18 : cuy = cy1 + 7 * valz : .PrintText()
             End If
 
             ' Labels at x 230 pair with amounts right-aligned on x 306, and labels at 400 with
