@@ -308,6 +308,8 @@ Partial Public Class ContribucionesW2
             valor4 = ""
             valor5 = ""
             valor6 = ""
+            valor7 = ""
+            valor8 = ""
 
             valor = ""
 
@@ -587,13 +589,14 @@ Partial Public Class ContribucionesW2
                 Case 44 To 57 'period number
 
                 Case 65 To 90 'character
-                ' Removes the last character: "ABC1" followed by a typed "a" (97) goes back to
+                ' Removes the disallowed character: "ABC1" followed by a typed "a" (97) goes back to
                 ' "ABC1". Setting Text raises TextChanged again, so the shortened text is scanned
                 ' anew.
                 Case Else
                     b = sender.text
-                    sender.text = b.Substring(0, i - 1)
+                    sender.text = b.Remove(x - 1, 1)
                     sender.SelectionStart = sender.MaxLength
+                    Exit For
             End Select
         Next
     End Sub
