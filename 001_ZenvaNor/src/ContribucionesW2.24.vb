@@ -86,7 +86,7 @@ Partial Public Class ContribucionesW2
             End With
 
         Catch ex As Exception
-
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
 ' Every exit from the loop ends here, including failure, cancellation and a caught exception, so
 ' the file number in Fi is closed and the progress dialog is removed.
@@ -290,6 +290,7 @@ Seguir:
                 answer = 255
             End Try
         End If
+        cn.Dispose()
 
     End Sub
 
@@ -358,7 +359,7 @@ Seguir:
             End With
 
         Catch ex As Exception
-
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
 ' The SetParaMagnetico abort also lands here, so FileClose(Fi) and the dialog disposal run on that
 ' path as well.
