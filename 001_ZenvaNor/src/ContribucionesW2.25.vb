@@ -174,7 +174,8 @@ Partial Public Class ContribucionesW2
         Variables.flagg = 0
         ClearRegVar()
         ClearTotVar()
-        W2MagneticoIRS2023Part1()
+        Try
+            W2MagneticoIRS2023Part1()
         ' The date is built as year plus "1231": an AnoInUse of 2025 gives "20251231".
         ' ReadPorcientosSegunFecha reads by that date.
         Variables.f = CStr(Variables.AnoInUse) & "1231"
@@ -189,7 +190,6 @@ Partial Public Class ContribucionesW2
         ProcessDialog.ShowProcess()
         ProcessDialog.Refresh()
 
-        Try
             With ug3
                 If .Rows.Count > -1 Then
                     Dim Row As UltraGridRow
@@ -233,9 +233,9 @@ Partial Public Class ContribucionesW2
             End With
 
         Catch ex As Exception
-
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
-' L2 is the single exit. Normal completion, an abort, a cancel and the empty Catch all reach
+' L2 is the single exit. Normal completion, an abort, a cancel and the Catch all reach
 ' FileClose and the dialog disposal.
 L2:     a = 410
 
@@ -354,6 +354,7 @@ L2:     a = 410
         ' 3 and "S", and index 4 gives "O".
         Variables.b = cbs2.SelectedIndex
         Variables.b = Variables.b + 1
+        Variables.valor1 = " "
         If Variables.b = 1 Then Variables.valor1 = "A"
         If Variables.b = 2 Then Variables.valor1 = "L"
         If Variables.b = 3 Then Variables.valor1 = "S"
