@@ -101,12 +101,12 @@ Partial Public Class ContribucionesW2
         vl = vl & rv
 
         'campo18
+        valCal5 = TSegSocR
         If CDbl(TSegSocR) >= 10453.2 Then
             valCal5 = 10453.2
         End If
-        ' The field is always written from TSegSocR + TTSegSocA as they stand; the threshold test
-        ' above only sets valCal5.
-        rv = (TSegSocR + TTSegSocA).ToString
+        ' The field is written from TSegSocR, capped at 10453.2 through valCal5, plus TTSegSocA.
+        rv = (valCal5 + TTSegSocA).ToString
         ParseCantidad11()
         vl = vl & rv
 
@@ -498,11 +498,12 @@ Partial Public Class ContribucionesW2
         vl = vl & rv
 
         'campo18
+        valCal5 = TSegSocR
         If CDbl(TSegSocR) >= 10918.2 Then
-            valCal5 = 10453.2
+            valCal5 = 10918.2
         End If
-        ' As in the 2024 routine, the value written is the unadjusted TSegSocR + TTSegSocA.
-        rv = (TSegSocR + TTSegSocA).ToString
+        ' As in the 2024 routine, the value written is TSegSocR capped through valCal5, plus TTSegSocA.
+        rv = (valCal5 + TTSegSocA).ToString
         ParseCantidad11()
         vl = vl & rv
 
