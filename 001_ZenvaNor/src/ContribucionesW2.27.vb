@@ -73,14 +73,15 @@ Partial Public Class ContribucionesW2
         ParseCantidad11()
         vl = vl & rv
 
+        Dim segSocR As Decimal = CDec(TSegSocR)
         If AnoInUse = 2024 Then
-            If TSegSocR >= 10453.2 Then valCal5 = 10453.2
+            If TSegSocR >= 10453.2 Then segSocR = 10453.2D
         End If
         If AnoInUse = 2023 Then
-            If TSegSocR >= 9932.4 Then valCal5 = 9932.4
+            If TSegSocR >= 9932.4 Then segSocR = 9932.4D
         End If
-        ' The social security field adds the two contributions, TSegSocR and TTSegSocA.
-        rv = CStr(CDec(TSegSocR) + CDec(TTSegSocA))
+        ' The social security field adds TSegSocR, capped at the year's maximum, and TTSegSocA.
+        rv = CStr(segSocR + CDec(TTSegSocA))
         ParseCantidad11()
         vl = vl & rv
         ' Wages include tips: TPagos 30000 plus TPropinas 1200 is written as 31200.
@@ -346,6 +347,7 @@ Partial Public Class ContribucionesW2
             End With
         Catch ex As Exception
             'Salir del Loop
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
 
         ' Grabar la ultima pagina aunque no se complete la pagina.
@@ -472,6 +474,7 @@ Salir:
         ' Combo positions 0 to 4 become 1 to 5 and map to A, L, S, P and O.
         b = cbs2.SelectedIndex
         b += 1
+        valor1 = " "
         If b = 1 Then
             valor1 = "A"
         End If
