@@ -65,9 +65,10 @@ Partial Public Class ContribucionesW2
         ParseCantidad11() ' 'Social Security Wages
         vl = vl & rv
 
-        If TSegSocR >= 9114 Then valCal5 = 8853.6D
-        ' The two totals are summed before formatting, so the record carries their combined value.
-        rv = TSegSocR + TTSegSocA  'Total Social Security Tax Withheld
+        valCal5 = TSegSocR
+        If TSegSocR >= 9114 Then valCal5 = 9114D
+        ' TSegSocR, capped at 9114 through valCal5, and TTSegSocA are summed before formatting.
+        rv = valCal5 + TTSegSocA  'Total Social Security Tax Withheld
         ParseCantidad11()
         vl = vl & rv
 
@@ -344,6 +345,7 @@ Partial Public Class ContribucionesW2
                     End If
                 End With
             Catch ex As Exception
+                RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             End Try
 
         End If
@@ -472,6 +474,7 @@ Partial Public Class ContribucionesW2
         ' SelectedIndex + 1 picks the letter, so index 0 writes "A" and index 4 writes "O".
         b = cbs2.SelectedIndex
         b = b + 1
+        valor1 = " "
         If b = 1 Then valor1 = "A"
         If b = 2 Then valor1 = "L"
         If b = 3 Then valor1 = "S"
@@ -559,7 +562,7 @@ Partial Public Class ContribucionesW2
         valor1 = tbPerExt.Text
         c = TrimToSpace(valor1, 5)
         vl = vl & c '(5 ALFA A)
-        valor1 = mPerTel.Text
+        valor1 = mPerFax.Text
         c = TrimToSpace(valor1, 10)
         vl = vl & c
         valor1 = tbEmail.Text
