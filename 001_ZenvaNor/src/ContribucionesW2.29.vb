@@ -49,11 +49,12 @@ Partial Public Class ContribucionesW2
         rv = b
         ParseCantidad11()
         vl += rv
+        valCal5 = TSegSocR
         If TSegSocR >= 8853.6 Then
             valCal5 = 8853.6
         End If
-        ' The Social Security field is the sum of TSegSocR and TTSegSocA.
-        rv = CStr(TSegSocR + TTSegSocA)
+        ' The Social Security field is TSegSocR, capped at 8853.6.
+        rv = CStr(valCal5)
         ParseCantidad11()
         vl += rv
         ' Payments and tips are combined into one amount field.
