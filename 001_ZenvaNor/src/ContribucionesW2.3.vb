@@ -326,7 +326,7 @@ msg:
 
         i3 = 16
         System.Windows.Forms.Application.DoEvents()
-        If flagi Then GoTo salirSave
+        If flagi Then GoTo salir
 
         ProcessDialog.ShowProcess()
 
@@ -388,9 +388,9 @@ msg:
 
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
-            ' An unexpected error sets answer to 5 and jumps to salirSave, past the Excel cleanup.
+            ' An unexpected error sets answer to 5 and jumps to salir, so the Excel cleanup still runs.
             answer = 5
-            GoTo salirSave
+            GoTo salir
         End Try
 
 salir:
@@ -404,10 +404,10 @@ salir:
 
             ProcessDialog.Dispose()
 
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
-            Marshal.ReleaseComObject(oExcel)
             oExcel.quit()
+            Marshal.ReleaseComObject(oExcel)
             oExcel = Nothing
 
         Catch
