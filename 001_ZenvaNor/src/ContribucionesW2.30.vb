@@ -46,6 +46,8 @@ Partial Public Class ContribucionesW2
             ' flag the error handlers use, and the employee is dropped before any payroll is read.
             If Len(valor6) < 9 Then
                 answer = 255
+                rd.Close()
+                conn.Close()
                 Exit Sub
             End If
             ' The age test below reads the birth year from characters 7 to 10 of valor7, so that
@@ -60,6 +62,8 @@ Partial Public Class ContribucionesW2
             rd.Close()
             conn.Close()
         Catch ex As Exception
+            rd.Close()
+            conn.Close()
             RenvoDor.Show(ex.Message, , "Atención")
             answer = 255
             Exit Sub
@@ -106,7 +110,7 @@ Partial Public Class ContribucionesW2
             TMedicaR = Val(rd("TMedicaR"))
             TPropinas = Val(rd("TPropinas"))
             If Not IsDBNull(rd("TPropinasNs")) Then
-                TPropinasNs = CDec(CDec(TTPropinas) + Val(rd("TPropinasNs")))
+                TPropinasNs = CDec(CDec(TPropinas) + Val(rd("TPropinasNs")))
             End If
             TGastoRem = Val(rd("TGastoRem"))
             TComisiones = Val(rd("TComisiones"))
@@ -171,7 +175,11 @@ Partial Public Class ContribucionesW2
                     If b = 8 Then vv(8) = vv(8) + TSalario
                 End If
             Loop
+            rd.Close()
+            conn.Close()
         Catch ex As Exception
+            rd.Close()
+            conn.Close()
         End Try
         TDma = TPagos
         '--------------------------------------------------------------------------
@@ -241,10 +249,10 @@ Partial Public Class ContribucionesW2
         TTPlanCua = CDec(TTPlanCua + TPlanCua)
         '---------------------------------------------------------
         ValCalT1 = CDec(ValCalT1 + valCal1)
-        ValCalT2 = CDec(ValCalT2 + TTsSA)
-        ValCalT3 = CDec(ValCalT3 + TTMedicaA)
-        ValCalT4 = CDec(ValCalT4 + TTMedicaR)
-        ValCalT5 = CDec(ValCalT5 + TTPropinas)
+        ValCalT2 = CDec(ValCalT2 + (TSegSocR + TTSegSocA))
+        ValCalT3 = CDec(ValCalT3 + (TPagos + TPropinas))
+        ValCalT4 = CDec(ValCalT4 + TMedicaR)
+        ValCalT5 = CDec(ValCalT5 + TPropinas)
         ValCalT6 = CDec(ValCalT6 + valCal6)
     End Sub
 
@@ -351,6 +359,7 @@ Partial Public Class ContribucionesW2
         ' SelectedIndex 0 to 4 becomes 1 to 5 and is mapped to A, L, S, P or O.
         b = cbs2.SelectedIndex
         b = b + 1
+        valor1 = " "
         If b = 1 Then valor1 = "A"
         If b = 2 Then valor1 = "L"
         If b = 3 Then valor1 = "S"
