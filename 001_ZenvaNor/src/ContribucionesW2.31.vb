@@ -67,7 +67,7 @@ Partial Public Class ContribucionesW2
         'RWS-5 (TTPE) Rellenar con cero
         vl = vl & New String("0", 22)
         'Rws-8 Allwance seguro social
-        If valCal3 >= CDec(132300) Then valCal3 = CDec(132300)
+        If valCal3 >= CDec(132900) Then valCal3 = CDec(132900)
         'RWS-9 Wage subject to Medicare tx 11
         rv = CStr(TDss)
         ' ParseCantidad11 reads and rewrites the shared rv, and the rewritten rv is what gets
@@ -75,9 +75,10 @@ Partial Public Class ContribucionesW2
         ParseCantidad11()
         vl = vl & rv
         'RWS-10 social security tips 11
-        If TSegSocR >= 7960.8 Then valCal5 = 8239.8D
-        ' This field is the sum TSegSocR + TTSegSocA, not TSegSocR alone.
-        rv = CStr(TSegSocR + TTSegSocA)
+        valCal5 = TSegSocR
+        If TSegSocR >= 8239.8 Then valCal5 = 8239.8D
+        ' This field is the sum of TSegSocR, capped at 8239.8 through valCal5, and TTSegSocA.
+        rv = CStr(valCal5 + TTSegSocA)
         ParseCantidad11()
         vl = vl & rv
         'RWS-11 Allocated Tips 11
@@ -280,7 +281,7 @@ Partial Public Class ContribucionesW2
         'RWS-5 (TTPE) Rellenar con cero
         vl = vl & New String("0", 22)
         'Rws-8 Allwance seguro social
-        If CDbl(AnoInUse) = 2019 Then If valCal3 >= CDec(132300) Then valCal3 = CDec(132300)
+        If CDbl(AnoInUse) = 2019 Then If valCal3 >= CDec(132900) Then valCal3 = CDec(132900)
         ' valCal3 is capped in place and only for the listed years. In 2018 a value of 140000
         ' becomes 128400. In any year other than 2017–2019 no cap applies.
         If CDbl(AnoInUse) = 2018 Then If valCal3 >= CDec(128400) Then valCal3 = CDec(128400)
@@ -290,12 +291,13 @@ Partial Public Class ContribucionesW2
         ParseCantidad11()
         vl = vl & rv
         'RWS-10 social security tips 11
-        If CDbl(AnoInUse) = 2019 Then If TSegSocR >= 7960.8 Then valCal5 = 8239.8D
+        valCal5 = TSegSocR
+        If CDbl(AnoInUse) = 2019 Then If TSegSocR >= 8239.8 Then valCal5 = 8239.8D
         ' Each year has its own threshold and value for valCal5. If TSegSocR stays below the
-        ' threshold, valCal5 keeps whatever it held before.
+        ' threshold, valCal5 keeps TSegSocR.
         If CDbl(AnoInUse) = 2018 Then If TSegSocR >= 7960.8 Then valCal5 = 7960.8D
         If CDbl(AnoInUse) = 2017 Then If TSegSocR >= 7886.4 Then valCal5 = 7886.4D
-        rv = CStr(TSegSocR + TTSegSocA)
+        rv = CStr(valCal5 + TTSegSocA)
         ParseCantidad11()
         vl = vl & rv
         'RWS-11 Allocated Tips 11
