@@ -117,14 +117,16 @@ Partial Public Class ContribucionesW2
     End Sub
     Private Sub ub3_Click(sender As System.Object, e As System.EventArgs) Handles ub3.Click
 
+        Dim fs As FileStream = Nothing
         Try
-            Dim fs As New FileStream(AppDir & "InfoX\" & "W2PersonaCont.nm17", FileMode.OpenOrCreate)
+            fs = New FileStream(AppDir & "InfoX\" & "W2PersonaCont.nm17", FileMode.OpenOrCreate)
             Dim formatter As New BinaryFormatter
             Dim dataContainer As W2PersonaDatos
             dataContainer = CType(formatter.Deserialize(fs), W2PersonaDatos)
             W2PerCont = dataContainer
             fs.Close()
         Catch
+            If fs IsNot Nothing Then fs.Close()
             Exit Sub
         End Try
 
