@@ -90,7 +90,7 @@ Partial Public Class ContribucionesW2
         Application.DoEvents()
         ' flagi is read after DoEvents so that a pending request can stop the export before the
         ' progress dialog appears.
-        If flagi = True Then Exit Sub
+        If flagi = True Then GoTo 410
 
         ProcessDialog.ShowProcess()
 
@@ -140,7 +140,7 @@ Partial Public Class ContribucionesW2
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             Variables.answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:
@@ -149,7 +149,7 @@ Partial Public Class ContribucionesW2
         ' workbook failed.
         Try
             ProcessDialog.Dispose()
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
 
             oExcel.quit()
