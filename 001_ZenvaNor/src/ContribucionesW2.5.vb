@@ -146,9 +146,10 @@ Partial Public Class ContribucionesW2
         ' AS and AU hold the same sum, for example 20000+500+1000+0 gives 21,500.00.
         oSheet.Range("AS" & CStr(i3)).Value = FormatNumber(TPagos + TPropinas + TComisiones + TConcesiones, 2)
 
-        If TSegSocR >= 10453.2 Then valCal5 = 10453.2
+        Dim segSocR = TSegSocR
+        If segSocR >= 10453.2 Then segSocR = 10453.2
 
-        oSheet.Range("AT" & CStr(i3)).Value = FormatNumber(TSegSocR + TTSegSocA, 2)
+        oSheet.Range("AT" & CStr(i3)).Value = FormatNumber(segSocR + TTSegSocA, 2)
 
 
 
