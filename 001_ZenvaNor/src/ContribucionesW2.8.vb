@@ -89,7 +89,7 @@ Partial Public Class ContribucionesW2
         FileToSave = v
         i3 = 16
         Application.DoEvents()
-        If flagi Then Exit Sub
+        If flagi Then GoTo 410
 
         ProcessDialog.ShowProcess()
 
@@ -148,7 +148,7 @@ Partial Public Class ContribucionesW2
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' answer is set to 5 after an exception in the loop.
             answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:
@@ -157,11 +157,11 @@ Partial Public Class ContribucionesW2
         End If
 
         ' The workbook is closed before Excel quits, and the COM object is released so that no
-        ' Excel process stays behind; the empty Catch ignores failures such as an oBook that was
-        ' never opened.
+        ' Excel process stays behind; the empty Catch ignores failures such as an Excel that was
+        ' never started.
         Try
             ProcessDialog.Dispose()
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
             oExcel.quit()
             Marshal.ReleaseComObject(oExcel)
