@@ -107,8 +107,9 @@ Partial Class ContribucionesW2
         c = TrimToSpace(valor1, 10) : vl += c
         vl &= "2"
         ' SelectedIndex plus one selects the code: index 0 gives "A" through index 4 giving "O".
-        ' With no selection, none of the tests match and valor1 keeps its earlier value.
+        ' With no selection, none of the tests match and valor1 stays one space.
         b = cbs2.SelectedIndex : b += 1
+        valor1 = " "
         If b = 1 Then valor1 = "A"
         If b = 2 Then valor1 = "L"
         If b = 3 Then valor1 = "S"
