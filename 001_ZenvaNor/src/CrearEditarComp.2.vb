@@ -3,6 +3,8 @@ Imports MySqlConnector
 Partial Public Class CrearEditarComp
     Inherits System.Windows.Forms.Form
 
+    Private activatedOnce As Boolean = False
+
     Private Sub CrearEditarComp_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleCreated
         ReSize1.Enabled = True
     End Sub
@@ -11,8 +13,11 @@ Partial Public Class CrearEditarComp
         Variables.UseForm = "CrearComp"
         Me.WindowState = FormWindowState.Maximized
         ResetTabStop()
-        SendKeys.Send("{TAB}")
-        tbNomCom.Focus()
+        If Not activatedOnce Then
+            activatedOnce = True
+            SendKeys.Send("{TAB}")
+            tbNomCom.Focus()
+        End If
         Variables.FlagStart = False
         Me.ResumeLayout()
     End Sub
@@ -111,15 +116,15 @@ Partial Public Class CrearEditarComp
         ' from it in this method.
         Variables.pBono = 10000
 
-        ' Str puts a leading space before non-negative numbers, and the appended zeros pad the
-        ' decimals. For example, a(1) = "6.2" gives pSE 6.2 and the text " 6.2000".
-        tbPorcSSE.Text = Str(Variables.pSE) & "000"
-        tbPorcSSP.Text = Str(Variables.pSP) & "000"
-        ' Only two zeros are appended here, so "1.45" becomes " 1.4500".
-        tbPorcMedE.Text = Str(Variables.pME) & "00"
-        tbPorcMedP.Text = Str(Variables.pMP) & "000"
-        tbPorcIncE.Text = Str(Variables.pIE) & "000"
-        tbPorcIncP.Text = Str(Variables.pIP) & "000"
+        ' Format with "0.0000" pads the rates to four decimals. For example, a(1) = "6.2" gives
+        ' pSE 6.2 and the text "6.2000".
+        tbPorcSSE.Text = Format(Variables.pSE, "0.0000")
+        tbPorcSSP.Text = Format(Variables.pSP, "0.0000")
+        ' Here "1.45" becomes "1.4500".
+        tbPorcMedE.Text = Format(Variables.pME, "0.0000")
+        tbPorcMedP.Text = Format(Variables.pMP, "0.0000")
+        tbPorcIncE.Text = Format(Variables.pIE, "0.0000")
+        tbPorcIncP.Text = Format(Variables.pIP, "0.0000")
         ' Format with "0.0000" always gives four decimals and no leading space, so 0.5 becomes
         ' "0.5000".
         tbPorcDesE.Text = Format(Variables.pDE, "0.0000")
