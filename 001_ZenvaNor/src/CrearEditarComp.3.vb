@@ -161,9 +161,23 @@ Partial Public Class CrearEditarComp
                 ' The VALUES order must match the column list. pSC goes into PMPSch before PDesEst
                 ' and PDesFed, and the four caps follow in the same order as their columns.
                 sql = "INSERT INTO PMDat (PMFecha,PMPssE,PMPssP,PMPMeE,PMPMeP,PMPIcE,PMPIcP,PMPSch,PDesEst,PDesFed,PMMSSo,PMMDes,PMMInc,PMMBono) " &
-                      "VALUES('" & valor & "','" & pSE & "','" & pSP & "','" & pME & "','" & pMP & "','" & pIE & "','" & pIP & "','" & pSC & "','" & pDE & "','" & pDF & "','" & pMaxSS & "','" & pMaxDes & "','" & pMaxInc & "','" & pBono & "')"
+                      "VALUES(@PMFecha,@PMPssE,@PMPssP,@PMPMeE,@PMPMeP,@PMPIcE,@PMPIcP,@PMPSch,@PDesEst,@PDesFed,@PMMSSo,@PMMDes,@PMMInc,@PMMBono)"
 
                 Using Command As New MySqlCommand(sql, LocalConnection)
+                    Command.Parameters.AddWithValue("@PMFecha", valor)
+                    Command.Parameters.AddWithValue("@PMPssE", pSE)
+                    Command.Parameters.AddWithValue("@PMPssP", pSP)
+                    Command.Parameters.AddWithValue("@PMPMeE", pME)
+                    Command.Parameters.AddWithValue("@PMPMeP", pMP)
+                    Command.Parameters.AddWithValue("@PMPIcE", pIE)
+                    Command.Parameters.AddWithValue("@PMPIcP", pIP)
+                    Command.Parameters.AddWithValue("@PMPSch", pSC)
+                    Command.Parameters.AddWithValue("@PDesEst", pDE)
+                    Command.Parameters.AddWithValue("@PDesFed", pDF)
+                    Command.Parameters.AddWithValue("@PMMSSo", pMaxSS)
+                    Command.Parameters.AddWithValue("@PMMDes", pMaxDes)
+                    Command.Parameters.AddWithValue("@PMMInc", pMaxInc)
+                    Command.Parameters.AddWithValue("@PMMBono", pBono)
                     Command.ExecuteNonQuery()
                 End Using
             End Using
@@ -600,7 +614,11 @@ Partial Public Class CrearEditarComp
             Exit Sub
         End If
 
-        DeleteDatabase(UCom)   'Borra la base de datos Usuario
+        Try
+            DeleteDatabase(UCom)   'Borra la base de datos Usuario
+        Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.Critical, "Atención")
+        End Try
 
         ' DeleteDatabase clears UCom only after every step succeeds, so an empty UCom here means
         ' the delete finished. A refused admin check leaves UCom set, and then no success message
