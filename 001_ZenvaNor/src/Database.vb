@@ -133,7 +133,12 @@ Module Database
         ' Open and ExecuteReader sit outside the Try. A connection or query failure therefore
         ' reaches the caller as an exception instead of setting Answer.
         cn.Open()
-        rd = cmd.ExecuteReader()
+        Try
+            rd = cmd.ExecuteReader()
+        Catch
+            cn.Dispose()
+            Throw
+        End Try
         Try
             ' Only the first row is read. An empty SysData table leaves SysDatos untouched and
             ' Answer at 0.
@@ -331,8 +336,9 @@ Module Database
     Public Function CheckSiHayNominas()
         ' The method never declares a return type and returns a Boolean through the function name.
         ' Every path below, including failures, gives either True or False.
+        Dim cnNom As MySqlConnection = Nothing
         Try
-            Dim cnNom As New MySqlConnection(GetMariaDBConnString())
+            cnNom = New MySqlConnection(GetMariaDBConnString())
             Dim cmNom As MySqlCommand = cnNom.CreateCommand()
             ' EXISTS returns 1 or 0 without counting rows, so the check stays cheap on a large
             ' Nominas table.
@@ -356,6 +362,7 @@ Module Database
         Catch
             ' A connection error, a missing table or any other exception reports "no payrolls"
             ' instead of raising.
+            If cnNom IsNot Nothing Then cnNom.Dispose()
             CheckSiHayNominas = False
             Exit Function
         End Try
@@ -376,7 +383,13 @@ Module Database
         cn.Open()
         ' Open and ExecuteReader are outside the Try, so connection or SQL errors propagate to the
         ' caller.
-        Dim rd As MySqlDataReader = cmd.ExecuteReader()
+        Dim rd As MySqlDataReader = Nothing
+        Try
+            rd = cmd.ExecuteReader()
+        Catch
+            cn.Dispose()
+            Throw
+        End Try
         Try
             ' An aggregate with no GROUP BY always returns one row. When no rows match, every SUM
             ' is NULL, so each target keeps its previous value. Calling ClearRegVar beforehand
@@ -531,6 +544,9 @@ Module Database
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             Answer = 255
+            rd.Close()
+            cn.Close()
+            cn.Dispose()
             Exit Sub
         End Try
         ' A zero total paid is reported the same way as a failure. For example, a period with no
