@@ -119,8 +119,9 @@ Partial Public Module EFile
         If SysDatos.sTipoEnt = 1 Then ' Propietario unico
             ' For a sole proprietor, the owner's name from the form becomes the business name and
             ' the company name, if present, becomes the trade name. The name control is derived
-            ' only when a trade name exists; otherwise valor keeps whatever it held before.
+            ' only when a trade name exists; otherwise valor stays empty.
             valor1 = ""
+            valor = ""
             myWriter.WriteLine("<BusinessName>")
             c = Trim(frm.tbDuenoRep.Text)
             ' EFileCharRelease takes no arguments and runs while c holds the name, so any change
@@ -205,14 +206,14 @@ Partial Public Module EFile
         If frm.rbF2.Checked Then
             valor99 = Trim(frm.tbDuenoRep.Text)
         End If
-        myWriter.WriteLine("<TaxpayerNm>" & valor99 & "</TaxpayerNm>")
+        myWriter.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(valor99) & "</TaxpayerNm>")
         If frm.rbF1.Checked Then
             valor99 = Trim(frm.tbPerPos.Text)
         End If
         If frm.rbF2.Checked Then
             valor99 = Trim(frm.tbDuenoTit.Text)
         End If
-        myWriter.WriteLine("<Title>" & valor99 & "</Title>")
+        myWriter.WriteLine("<Title>" & System.Security.SecurityElement.Escape(valor99) & "</Title>")
         myWriter.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
         myWriter.WriteLine("<EFIN>" & CStr(appSysOrg) & "</EFIN>")
         myWriter.WriteLine("<PractitionerPIN>" & b1 & "</PractitionerPIN>")
@@ -226,7 +227,7 @@ Partial Public Module EFile
             myWriter.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
             If frm.rbPd1.Checked Then b = Trim(frm.tbPerCont.Text)
             If frm.rbPd2.Checked Then b = Trim(frm.tbDuenoRep.Text)
-            myWriter.WriteLine("<ThirdPartyDesigneeNm>" & b & "</ThirdPartyDesigneeNm>")
+            myWriter.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(b) & "</ThirdPartyDesigneeNm>")
             If frm.rbPd1.Checked Then b = Trim(frm.mTelPCont.Text)
             If frm.rbPd2.Checked Then b = Trim(frm.mDuenoTel.Text)
             myWriter.WriteLine("<ThirdPartyDesigneePhoneNum>" & b & "</ThirdPartyDesigneePhoneNum>")
@@ -241,7 +242,7 @@ Partial Public Module EFile
         If frm.rbE2.Checked = True Then
             myWriter.WriteLine("<PaidPreparerInformationGrp>")
 
-            myWriter.WriteLine("<PreparerPersonNm>" & Trim(DatosPrep.EspNom) & "</PreparerPersonNm>")
+            myWriter.WriteLine("<PreparerPersonNm>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspNom)) & "</PreparerPersonNm>")
             myWriter.WriteLine("<SignatureDt>" & fecha & "</SignatureDt>")
 
             If DatosPrep.EspCProp = True Then
@@ -257,15 +258,15 @@ Partial Public Module EFile
             End If
 
             myWriter.WriteLine("<PreparerFirmName>")
-            myWriter.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            myWriter.WriteLine("<BusinessNameLine1Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             myWriter.WriteLine("</PreparerFirmName>")
 
             myWriter.WriteLine("<PreparerUSAddress>")
-            myWriter.WriteLine("<AddressLine1Txt>" & Trim(DatosPrep.EspDir1) & "</AddressLine1Txt>")
+            myWriter.WriteLine("<AddressLine1Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspDir1)) & "</AddressLine1Txt>")
             If Trim(DatosPrep.EspDir2) <> "" Then
-                myWriter.WriteLine("<AddressLine2Txt>" & Trim(DatosPrep.EspDir2) & "</AddressLine2Txt>")
+                myWriter.WriteLine("<AddressLine2Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspDir2)) & "</AddressLine2Txt>")
             End If
-            myWriter.WriteLine("<CityNm>" & Trim(DatosPrep.EspMun) & "</CityNm>")
+            myWriter.WriteLine("<CityNm>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspMun)) & "</CityNm>")
             myWriter.WriteLine("<StateAbbreviationCd>" & Trim(DatosPrep.EspPais) & "</StateAbbreviationCd>")
             myWriter.WriteLine("<ZIPCd>" & Trim(DatosPrep.EspZip) & "</ZIPCd>")
             myWriter.WriteLine("</PreparerUSAddress>")
