@@ -7,6 +7,7 @@ Imports System.Xml
 Imports System.Xml.XPath
 Imports System.Xml.Serialization
 Imports System.Security.Cryptography
+Imports System.Security
 
 Partial Module EFile
 
@@ -122,6 +123,7 @@ Partial Module EFile
         If SysDatos.sTipoEnt = 1 Then
 
             valor1 = ""
+            valor = ""
 
             objWriter.WriteLine("<BusinessName>")
             c = Trim(frm.tbDuenoRep.Text)
@@ -180,7 +182,7 @@ Partial Module EFile
         If c.Length > 35 Then c = c.Substring(0, 35)
         objWriter.WriteLine("<AddressLine1Txt>" & c & "</AddressLine1Txt>")
 
-        objWriter.WriteLine("<CityNm>" & SysDatos.sCiudadP & "</CityNm>")
+        objWriter.WriteLine("<CityNm>" & SecurityElement.Escape(SysDatos.sCiudadP) & "</CityNm>")
         objWriter.WriteLine("<StateAbbreviationCd>" & SysDatos.sPaisP & "</StateAbbreviationCd>")
         objWriter.WriteLine("<ZIPCd>" & SysDatos.sZipP & "</ZIPCd>")
         objWriter.WriteLine("</USAddress>")
@@ -204,12 +206,12 @@ Partial Module EFile
         ' empty.
         If frm.rbF1.Checked Then FieldOrig = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked Then FieldOrig = Trim(frm.tbDuenoRep.Text)
-        objWriter.WriteLine("<TaxpayerNm>" & FieldOrig & "</TaxpayerNm>")                                  'Responsible Owner name
+        objWriter.WriteLine("<TaxpayerNm>" & SecurityElement.Escape(FieldOrig) & "</TaxpayerNm>")                                  'Responsible Owner name
         ' FieldOrig is reused for the title, so it keeps the name chosen above unless one of the
         ' two options replaces it.
         If frm.rbF1.Checked Then FieldOrig = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked Then FieldOrig = Trim(frm.tbDuenoTit.Text)
-        objWriter.WriteLine("<Title>" & FieldOrig & "</Title>")                                            'Responsible Postion
+        objWriter.WriteLine("<Title>" & SecurityElement.Escape(FieldOrig) & "</Title>")                                            'Responsible Postion
         objWriter.WriteLine("<TaxpayerSignatureDt>" & DateToday1 & "</TaxpayerSignatureDt>")                 'Signature Date
 
         objWriter.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")                                                 'EFile Number
@@ -223,7 +225,7 @@ Partial Module EFile
         If frm.ck3.Checked And Trim(frm.tbPerCont.Text) <> "" Then
             objWriter.WriteLine("<DiscussWithThirdPartyYesGrp>")
             objWriter.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")           'Can discuss with third party Plus PIN
-            objWriter.WriteLine("<ThirdPartyDesigneeNm>" & Trim(frm.tbPerCont.Text) & "</ThirdPartyDesigneeNm>")
+            objWriter.WriteLine("<ThirdPartyDesigneeNm>" & SecurityElement.Escape(Trim(frm.tbPerCont.Text)) & "</ThirdPartyDesigneeNm>")
             objWriter.WriteLine("<ThirdPartyDesigneePhoneNum>" & Trim(frm.mTelPCont.Text) & "</ThirdPartyDesigneePhoneNum>")
             ' The designee PIN comes from the same mPerPin text box used for TaxpayerPIN above.
             objWriter.WriteLine("<ThirdPartyDesigneePIN>" & Trim(frm.mPerPin.Text) & "</ThirdPartyDesigneePIN>")
@@ -237,7 +239,7 @@ Partial Module EFile
         If frm.rbE2.Checked Then
 
             objWriter.WriteLine("<PaidPreparerInformationGrp>")                                                               'Preparer Information
-            objWriter.WriteLine("<PreparerPersonNm>" & Trim(DatosPrep.EspNom) & "</PreparerPersonNm>")
+            objWriter.WriteLine("<PreparerPersonNm>" & SecurityElement.Escape(Trim(DatosPrep.EspNom)) & "</PreparerPersonNm>")
             objWriter.WriteLine("<SignatureDt>" & DateToday1 & "</SignatureDt>")                                       'Date of Signature
 
             If DatosPrep.EspCProp = True Then objWriter.WriteLine("<SelfEmployedInd>X</SelfEmployedInd>")             'Self Employeed Preparer
@@ -248,7 +250,7 @@ Partial Module EFile
             If Trim(frm.tbNumPtin.Text) = "" Then objWriter.WriteLine("<PreparerSSN>" & Trim(DatosPrep.EspSSPatr) & "</PreparerSSN>")
 
             objWriter.WriteLine("<PreparerFirmName>")
-            objWriter.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            objWriter.WriteLine("<BusinessNameLine1Txt>" & SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             objWriter.WriteLine("</PreparerFirmName>")
 
             objWriter.WriteLine("<PreparerUSAddress>")                                                                        'Address of Preparer Single or Firm
@@ -256,7 +258,7 @@ Partial Module EFile
             ' The second address line and the email further down are optional, so they are left
             ' out when blank rather than written empty.
             If Trim(DatosPrep.EspDir2) <> "" Then objWriter.WriteLine("<AddressLine2Txt>" & Trim(DatosPrep.EspDir2) & "</AddressLine2Txt>")
-            objWriter.WriteLine("<CityNm>" & Trim(DatosPrep.EspMun) & "</CityNm>")
+            objWriter.WriteLine("<CityNm>" & SecurityElement.Escape(Trim(DatosPrep.EspMun)) & "</CityNm>")
             objWriter.WriteLine("<StateAbbreviationCd>" & Trim(DatosPrep.EspPais) & "</StateAbbreviationCd>")
             objWriter.WriteLine("<ZIPCd>" & Trim(DatosPrep.EspZip) & "</ZIPCd>")
             objWriter.WriteLine("</PreparerUSAddress>")
@@ -327,7 +329,7 @@ Partial Module EFile
         If Val(b) > 0 Then objWriter.WriteLine("<TotalTaxBeforeAdjustmentAmt>" & b & "</TotalTaxBeforeAdjustmentAmt>")
 
         b = frm.un35.Value
-        If Val(b) > 0 Then
+        If Val(b) <> 0 Then
             objWriter.WriteLine("<CurrentYearAdjustmentAmt>" & b & "</CurrentYearAdjustmentAmt>")
         End If
         b = frm.un36.Value
