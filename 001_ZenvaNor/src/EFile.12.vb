@@ -131,9 +131,8 @@ Partial Public Module EFile
         W1.WriteLine("<EIN>" & c & "</EIN>")
 
         ' For type 1, the legal name comes from the form's owner field and sNombrePat becomes the
-        ' trade name. The name control is then taken from valor3 after ParseNombrePropio2. When
-        ' sNombrePat is empty, valor is not assigned in this branch and keeps whatever it held
-        ' before.
+        ' trade name. The name control is then taken from valor3 after ParseNombrePropio2. This
+        ' is done whether or not sNombrePat is empty.
         If SysDatos.sTipoEnt = 1 Then       '1 Individual
             valor1 = ""
             W1.WriteLine("<BusinessName>")
@@ -150,10 +149,10 @@ Partial Public Module EFile
                 W1.WriteLine("<TradeName>")
                 W1.WriteLine("<BusinessNameLine1Txt>" & c & "</BusinessNameLine1Txt>")
                 W1.WriteLine("</TradeName>")
-                ParseNombrePropio2()
-                c = ChangeChar(valor3, " ", "")
-                valor = Mid(c, 1, 4)
             End If
+            ParseNombrePropio2()
+            c = ChangeChar(valor3, " ", "")
+            valor = Mid(c, 1, 4)
         Else
             valor1 = ""
             W1.WriteLine("<BusinessName>")
@@ -221,10 +220,10 @@ Partial Public Module EFile
         ' and title fields. Each pair of If lines sets scha just before it is written.
         If frm.rbF1.Checked Then scha = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked Then scha = Trim(frm.tbDuenoRep.Text)
-        W1.WriteLine("<TaxpayerNm>" & scha & "</TaxpayerNm>")
+        W1.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(scha) & "</TaxpayerNm>")
         If frm.rbF1.Checked Then scha = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked Then scha = Trim(frm.tbDuenoTit.Text)
-        W1.WriteLine("<Title>" & scha & "</Title>")
+        W1.WriteLine("<Title>" & System.Security.SecurityElement.Escape(scha) & "</Title>")
         W1.WriteLine("<TaxpayerSignatureDt>" & fechasched & "</TaxpayerSignatureDt>")
         'Cambios para efile 2019
         W1.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
@@ -240,7 +239,7 @@ Partial Public Module EFile
         If (frm.ck3.Checked = True And (Trim(frm.tbPerCont.Text) <> "")) Then
             W1.WriteLine("<DiscussWithThirdPartyYesGrp>")
             W1.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
-            W1.WriteLine("<ThirdPartyDesigneeNm>" & Trim(frm.tbPerCont.Text) & "</ThirdPartyDesigneeNm>")
+            W1.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(Trim(frm.tbPerCont.Text)) & "</ThirdPartyDesigneeNm>")
             W1.WriteLine("<ThirdPartyDesigneePhoneNum>" & Trim(frm.mTelPCont.Text) & "</ThirdPartyDesigneePhoneNum>")
             W1.WriteLine("<ThirdPartyDesigneePIN>" & Trim(frm.mPerPin.Text) & "</ThirdPartyDesigneePIN>")
             W1.WriteLine("</DiscussWithThirdPartyYesGrp>")
@@ -260,7 +259,7 @@ Partial Public Module EFile
                 W1.WriteLine("<PreparerSSN>" & Trim(DatosPrep.EspSSPatr) & "</PreparerSSN>")
             End If
             W1.WriteLine("<PreparerFirmName>")
-            W1.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            W1.WriteLine("<BusinessNameLine1Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             W1.WriteLine("</PreparerFirmName>")
             W1.WriteLine("<PreparerUSAddress>")
             W1.WriteLine("<AddressLine1Txt>" & Trim(DatosPrep.EspDir1) & "</AddressLine1Txt>")
@@ -321,8 +320,8 @@ Partial Public Module EFile
         '    <SocialSecurityTaxCashWagesAmt>604</SocialSecurityTaxCashWagesAmt>
         b = frm.un28.Value
         ' Val is 0 for blank or non-numeric text, so such amounts are left out. Negative amounts
-        ' are left out too; for example, an adjustment of -37 gives Val below 0, so no element is
-        ' written.
+        ' are left out too, except the current-year adjustment, which is written whenever it is
+        ' not zero.
         If Val(b) > 0 Then W1.WriteLine("<SocialSecurityTaxCashWagesAmt>" & b & "</SocialSecurityTaxCashWagesAmt>")
 
         '    <SocialSecurityTaxAmt>44</SocialSecurityTaxAmt>
@@ -362,7 +361,7 @@ Partial Public Module EFile
 
         '    <CurrentYearAdjustmentAmt>37</CurrentYearAdjustmentAmt>
         b = frm.un35.Value
-        If Val(b) > 0 Then W1.WriteLine("<CurrentYearAdjustmentAmt>" & b & "</CurrentYearAdjustmentAmt>")
+        If Val(b) <> 0 Then W1.WriteLine("<CurrentYearAdjustmentAmt>" & b & "</CurrentYearAdjustmentAmt>")
 
         '    <TotalTaxAfterAdjustmentAmt>381</TotalTaxAfterAdjustmentAmt>
         b = frm.un36.Value
