@@ -185,14 +185,14 @@ Partial Public Module EFile
         If frm.rbF1.Checked = True Then NomOficial = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked = True Then NomOficial = Trim(frm.tbDuenoRep.Text)
 
-        Output1.WriteLine("<TaxpayerNm>" & NomOficial & "</TaxpayerNm>")
+        Output1.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(NomOficial) & "</TaxpayerNm>")
 
         ' NomOficial is reused for the title. If neither option is checked, it still holds the
         ' name written just above, so that name is repeated as the Title.
         If frm.rbF1.Checked = True Then NomOficial = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked = True Then NomOficial = Trim(frm.tbDuenoTit.Text)
 
-        Output1.WriteLine("<Title>" & NomOficial & "</Title>")
+        Output1.WriteLine("<Title>" & System.Security.SecurityElement.Escape(NomOficial) & "</Title>")
         Output1.WriteLine("<TaxpayerSignatureDt>" & strFechaTransm & "</TaxpayerSignatureDt>")
         Output1.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
         Output1.WriteLine("<PractitionerPIN>" & FilesDef.DatosPrep.EspPPrac & "</PractitionerPIN>")
@@ -216,7 +216,7 @@ Partial Public Module EFile
             ' The whole paid-preparer group is written only when rbE2 is checked; otherwise the
             ' header goes straight to its closing tag.
             Output1.WriteLine("<PaidPreparerInformationGrp>")
-            Output1.WriteLine("<PreparerPersonNm>" & Trim(FilesDef.DatosPrep.EspNom) & "</PreparerPersonNm>")
+            Output1.WriteLine("<PreparerPersonNm>" & System.Security.SecurityElement.Escape(Trim(FilesDef.DatosPrep.EspNom)) & "</PreparerPersonNm>")
             Output1.WriteLine("<SignatureDt>" & strFechaTransm & "</SignatureDt>")
             ' SelfEmployedInd is emitted only when EspCProp is True; there is no false form of the
             ' element.
@@ -227,7 +227,7 @@ Partial Public Module EFile
             Output1.WriteLine("<PreparerFirmEIN>" & FilesDef.DatosPrep.EspSSPatr & "</PreparerFirmEIN>") 'CM FEIN rep.bseFIRMAssocEIN
 
             Output1.WriteLine("<PreparerFirmName>")
-            Output1.WriteLine("<BusinessNameLine1Txt>" & Trim(FilesDef.DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            Output1.WriteLine("<BusinessNameLine1Txt>" & System.Security.SecurityElement.Escape(Trim(FilesDef.DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             Output1.WriteLine("</PreparerFirmName>")
             Output1.WriteLine("<PreparerUSAddress>")
             Output1.WriteLine("<AddressLine1Txt>" & Trim(FilesDef.DatosPrep.EspDir1) & "</AddressLine1Txt>")
@@ -349,7 +349,7 @@ Partial Public Module EFile
 
         '7 CURRENT YEAR ADJ.
         Variables.b = frm.un35.Value
-        If Val(Variables.b) > 0 Then
+        If Val(Variables.b) <> 0 Then
             Output1.WriteLine("<CurrentYearAdjustmentAmt>" & Variables.b & "</CurrentYearAdjustmentAmt>")
         End If
 
