@@ -177,13 +177,12 @@ Partial Public Module EFile
                 SW.WriteLine("<TradeName>")
                 SW.WriteLine("<BusinessNameLine1Txt>" & c & "</BusinessNameLine1Txt>")
                 SW.WriteLine("</TradeName>")
-                ' Here the name control comes from ParseNombrePropio2's valor3, with spaces
-                ' removed and cut to four characters. If sNombrePat is empty, valor is not
-                ' assigned in this branch and keeps its earlier value.
-                ParseNombrePropio2()
-                c = ChangeChar(valor3, " ", "")
-                valor = Mid(c, 1, 4)
             End If
+            ' Here the name control comes from ParseNombrePropio2's valor3, with spaces
+            ' removed and cut to four characters, whether or not sNombrePat is empty.
+            ParseNombrePropio2()
+            c = ChangeChar(valor3, " ", "")
+            valor = Mid(c, 1, 4)
         Else
             valor1 = ""
             SW.WriteLine("<BusinessName>")
@@ -236,10 +235,10 @@ Partial Public Module EFile
         ' elements are written empty.
         If frm.rbF1.Checked = True Then Firmante = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked = True Then Firmante = Trim(frm.tbDuenoRep.Text)
-        SW.WriteLine("<TaxpayerNm>" & Firmante & "</TaxpayerNm>")
+        SW.WriteLine("<TaxpayerNm>" & SecurityElement.Escape(Firmante) & "</TaxpayerNm>")
         If frm.rbF1.Checked = True Then Firmante = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked = True Then Firmante = Trim(frm.tbDuenoTit.Text)
-        SW.WriteLine("<Title>" & Firmante & "</Title>")
+        SW.WriteLine("<Title>" & SecurityElement.Escape(Firmante) & "</Title>")
         SW.WriteLine("<TaxpayerSignatureDt>" & FechaDoc & "</TaxpayerSignatureDt>")
         SW.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
         SW.WriteLine("<PractitionerPIN>" & b1 & "</PractitionerPIN>")
@@ -255,7 +254,7 @@ Partial Public Module EFile
             SW.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
             If frm.rbPd1.Checked = True Then b = Trim(frm.tbPerCont.Text)
             If frm.rbPd2.Checked = True Then b = Trim(frm.tbDuenoRep.Text)
-            SW.WriteLine("<ThirdPartyDesigneeNm>" & b & "</ThirdPartyDesigneeNm>")
+            SW.WriteLine("<ThirdPartyDesigneeNm>" & SecurityElement.Escape(b) & "</ThirdPartyDesigneeNm>")
             If frm.rbPd1.Checked = True Then b = Trim(frm.mTelPCont.Text)
             If frm.rbPd2.Checked = True Then b = Trim(frm.mDuenoTel.Text)
             SW.WriteLine("<ThirdPartyDesigneePhoneNum>" & b & "</ThirdPartyDesigneePhoneNum>")
@@ -276,7 +275,7 @@ Partial Public Module EFile
                 SW.WriteLine("<PreparerSSN>" & Trim(DatosPrep.EspSSPatr) & "</PreparerSSN>")
             End If
             SW.WriteLine("<PreparerFirmName>")
-            SW.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            SW.WriteLine("<BusinessNameLine1Txt>" & SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             SW.WriteLine("</PreparerFirmName>")
 
             SW.WriteLine("<PreparerUSAddress>")
