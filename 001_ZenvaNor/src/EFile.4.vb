@@ -145,8 +145,7 @@ Partial Public Module EFile
 
             c = sysDatos.sNombrePat
             EFileCharRelease()
-            ' With no trade name, valor is not assigned in this branch, so the name control
-            ' written below keeps its earlier value.
+            ' With no trade name, valor is set empty, so no earlier name control is written.
             If c <> "" Then
                 sw.WriteLine("<TradeName>")
                 sw.WriteLine("<BusinessNameLine1Txt>" & c & "</BusinessNameLine1Txt>")
@@ -160,6 +159,8 @@ Partial Public Module EFile
                 ' "BLUE RIVER" becomes "BLUERIVER" and then "BLUE".
                 valor = Mid$(c, 1, 4)
 
+            Else
+                valor = ""
             End If
         Else
             valor1 = ""
@@ -216,10 +217,10 @@ Partial Public Module EFile
         ' title.
         If frm.rbF1.Checked = True Then s = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked = True Then s = Trim(frm.tbDuenoRep.Text)
-        sw.WriteLine("<TaxpayerNm>" & s & "</TaxpayerNm>")
+        sw.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(s) & "</TaxpayerNm>")
         If frm.rbF1.Checked = True Then s = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked = True Then s = Trim(frm.tbDuenoTit.Text)
-        sw.WriteLine("<Title>" & s & "</Title>")
+        sw.WriteLine("<Title>" & System.Security.SecurityElement.Escape(s) & "</Title>")
         sw.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
         sw.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
         sw.WriteLine("<PractitionerPIN>" & b1 & "</PractitionerPIN>")
@@ -236,7 +237,7 @@ Partial Public Module EFile
 
             If frm.rbPd1.Checked = True Then b = Trim(frm.tbPerCont.Text)
             If frm.rbPd2.Checked = True Then b = Trim(frm.tbDuenoRep.Text)
-            sw.WriteLine("<ThirdPartyDesigneeNm>" & b & "</ThirdPartyDesigneeNm>")
+            sw.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(CStr(b)) & "</ThirdPartyDesigneeNm>")
             If frm.rbPd1.Checked = True Then b = Trim(frm.mTelPCont.Text)
             If frm.rbPd2.Checked = True Then b = Trim(frm.mDuenoTel.Text)
             sw.WriteLine("<ThirdPartyDesigneePhoneNum>" & b & "</ThirdPartyDesigneePhoneNum>")
@@ -251,7 +252,7 @@ Partial Public Module EFile
         If frm.rbE2.Checked = True Then
             sw.WriteLine("<PaidPreparerInformationGrp>")
 
-            sw.WriteLine("<PreparerPersonNm>" & Trim(DatosPrep.EspNom) & "</PreparerPersonNm>")
+            sw.WriteLine("<PreparerPersonNm>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspNom)) & "</PreparerPersonNm>")
             sw.WriteLine("<SignatureDt>" & fecha & "</SignatureDt>")
             If DatosPrep.EspCProp = True Then sw.WriteLine("<SelfEmployedInd>X</SelfEmployedInd>")
             ' A PTIN on the form wins and gets a "P" prefix; otherwise the preparer's stored SSN
@@ -262,13 +263,13 @@ Partial Public Module EFile
                 sw.WriteLine("<PreparerSSN>" & Trim(DatosPrep.EspSSPatr) & "</PreparerSSN>")
             End If
             sw.WriteLine("<PreparerFirmName>")
-            sw.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            sw.WriteLine("<BusinessNameLine1Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             sw.WriteLine("</PreparerFirmName>")
 
             sw.WriteLine("<PreparerUSAddress>")
-            sw.WriteLine("<AddressLine1Txt>" & Trim(DatosPrep.EspDir1) & "</AddressLine1Txt>")
-            If Trim(DatosPrep.EspDir2) <> "" Then sw.WriteLine("<AddressLine2Txt>" & Trim(DatosPrep.EspDir2) & "</AddressLine2Txt>")
-            sw.WriteLine("<CityNm>" & Trim(DatosPrep.EspMun) & "</CityNm>")
+            sw.WriteLine("<AddressLine1Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspDir1)) & "</AddressLine1Txt>")
+            If Trim(DatosPrep.EspDir2) <> "" Then sw.WriteLine("<AddressLine2Txt>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspDir2)) & "</AddressLine2Txt>")
+            sw.WriteLine("<CityNm>" & System.Security.SecurityElement.Escape(Trim(DatosPrep.EspMun)) & "</CityNm>")
             sw.WriteLine("<StateAbbreviationCd>" & Trim(DatosPrep.EspPais) & "</StateAbbreviationCd>")
             sw.WriteLine("<ZIPCd>" & Trim(DatosPrep.EspZip) & "</ZIPCd>")
             sw.WriteLine("</PreparerUSAddress>")
