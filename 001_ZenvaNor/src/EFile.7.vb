@@ -106,6 +106,7 @@ Partial Module EFile
         ' written, c passes through EFileCharRelease.
         If SysDatos.sTipoEnt = 1 Then
             valor1 = ""
+            valor = ""
 
             fnumXML1.WriteLine("<BusinessName>")
             c = Trim(frm.tbDuenoRep.Text)
@@ -206,12 +207,12 @@ Partial Module EFile
         If frm.rbF2.Checked = True Then strNomPers = Trim(frm.tbDuenoRep.Text)
 
 
-        fnumXML1.WriteLine("<TaxpayerNm>" & strNomPers & "</TaxpayerNm>")
+        fnumXML1.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(strNomPers) & "</TaxpayerNm>")
 
         If frm.rbF1.Checked = True Then strNomPers = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked = True Then strNomPers = Trim(frm.tbDuenoTit.Text)
 
-        fnumXML1.WriteLine("<Title>" & strNomPers & "</Title>")
+        fnumXML1.WriteLine("<Title>" & System.Security.SecurityElement.Escape(strNomPers) & "</Title>")
         fnumXML1.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
 
 
@@ -240,7 +241,7 @@ Partial Module EFile
 
             fnumXML1.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
 
-            fnumXML1.WriteLine("<ThirdPartyDesigneeNm>" & Trim(frm.tbPerCont.Text) & "</ThirdPartyDesigneeNm>")
+            fnumXML1.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(Trim(frm.tbPerCont.Text)) & "</ThirdPartyDesigneeNm>")
             fnumXML1.WriteLine("<ThirdPartyDesigneePhoneNum>" & Trim(frm.mTelPCont.Text) & "</ThirdPartyDesigneePhoneNum>")
             fnumXML1.WriteLine("<ThirdPartyDesigneePIN>" & Trim(frm.mPerPin.Text) & "</ThirdPartyDesigneePIN>")
 
