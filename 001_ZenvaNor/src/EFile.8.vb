@@ -108,10 +108,10 @@ Partial Public Module EFile
         ' elements are written empty.
         If frm.rbF1.Checked Then email = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked Then email = Trim(frm.tbDuenoRep.Text)
-        Document.WriteLine("<TaxpayerNm>" & email & "</TaxpayerNm>")
+        Document.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(email) & "</TaxpayerNm>")
         If frm.rbF1.Checked Then email = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked Then email = Trim(frm.tbDuenoTit.Text)
-        Document.WriteLine("<Title>" & email & "</Title>")
+        Document.WriteLine("<Title>" & System.Security.SecurityElement.Escape(email) & "</Title>")
         Document.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
         ' This repeats the EFIN from OriginatorGrp, so both elements always carry the same
         ' appSysOrg value.
@@ -124,7 +124,7 @@ Partial Public Module EFile
         If frm.ck8.Checked And frm.tbPerCont.Text <> "" Then
             Document.WriteLine("<DiscussWithThirdPartyYesGrp>")
             Document.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
-            Document.WriteLine("<ThirdPartyDesigneeNm>" & Trim(frm.tbPerCont.Text) & "</ThirdPartyDesigneeNm>")
+            Document.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(Trim(frm.tbPerCont.Text)) & "</ThirdPartyDesigneeNm>")
             Document.WriteLine("<ThirdPartyDesigneePhoneNum>" & Trim(frm.mTelPCont.Text) & "</ThirdPartyDesigneePhoneNum>")
             Document.WriteLine("<ThirdPartyDesigneePIN>" & Trim(frm.mPerPin.Text) & "</ThirdPartyDesigneePIN>")
             Document.WriteLine("</DiscussWithThirdPartyYesGrp>")
@@ -142,7 +142,7 @@ Partial Public Module EFile
             Document.WriteLine("<PTIN>P" & Trim(frm.tbNumPtin.Text) & "</PTIN>")
             Document.WriteLine("<PreparerFirmEIN>" & DatosPrep.EspSSPatr & "</PreparerFirmEIN>")
             Document.WriteLine("<PreparerFirmName>")
-            Document.WriteLine("<BusinessNameLine1Txt>" & DatosPrep.EspNomPatr & "</BusinessNameLine1Txt>")
+            Document.WriteLine("<BusinessNameLine1Txt>" & System.Security.SecurityElement.Escape(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
             Document.WriteLine("</PreparerFirmName>")
             Document.WriteLine("<PreparerUSAddress>")
             Document.WriteLine("<AddressLine1Txt>" & Trim(DatosPrep.EspDir1) & "</AddressLine1Txt>")
