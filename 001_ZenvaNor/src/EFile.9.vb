@@ -134,10 +134,10 @@ Public Module EFile
         F944.WriteLine("<EIN>" & c & "</EIN>")
         ' With sTipoEnt = 1, the owner text box supplies the legal business name and sNombrePat
         ' becomes the trade name. The name control is then taken from valor3 after
-        ' ParseNombrePropio2, and only when a trade name exists. Otherwise valor keeps whatever
-        ' value it held before.
+        ' ParseNombrePropio2, and only when a trade name exists. Otherwise valor stays empty.
         If SysDatos.sTipoEnt = 1 Then
             valor1 = ""
+            valor = ""
             F944.WriteLine("<BusinessName>")
             c = Trim(frm.tbDuenoRep.Text)
             ' EFileCharRelease is called after the value is loaded and before it is copied and
@@ -219,12 +219,12 @@ Public Module EFile
         ' radio buttons drives the name, the title and the designee fields below.
         If frm.rbF1.Checked = True Then tbNombre2 = Microsoft.VisualBasic.Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked = True Then tbNombre2 = Microsoft.VisualBasic.Trim(frm.tbDuenoRep.Text)
-        F944.WriteLine("<TaxpayerNm>" & tbNombre2 & "</TaxpayerNm>")
+        F944.WriteLine("<TaxpayerNm>" & SecurityElement.Escape(tbNombre2) & "</TaxpayerNm>")
 
         '-----
         If frm.rbF1.Checked = True Then tbNombre2 = Microsoft.VisualBasic.Trim(frm.tbPerPos.Text) '---- Cargo del Contacto 
         If frm.rbF2.Checked = True Then tbNombre2 = Microsoft.VisualBasic.Trim(frm.tbDuenoTit.Text) 'Cargo del Representante
-        F944.WriteLine("<Title>" & tbNombre2 & "</Title>")
+        F944.WriteLine("<Title>" & SecurityElement.Escape(tbNombre2) & "</Title>")
         F944.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
         F944.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
         F944.WriteLine("<PractitionerPIN>" & b1 & "</PractitionerPIN>")
@@ -243,7 +243,7 @@ Public Module EFile
             '----Contacto del Patrono y Telefono ------
             If frm.rbF1.Checked = True Then b = Microsoft.VisualBasic.Trim(frm.tbPerCont.Text)
             If frm.rbF2.Checked = True Then b = Microsoft.VisualBasic.Trim(frm.tbDuenoRep.Text)
-            F944.WriteLine("<ThirdPartyDesigneeNm>" & b & "</ThirdPartyDesigneeNm>")
+            F944.WriteLine("<ThirdPartyDesigneeNm>" & SecurityElement.Escape(b) & "</ThirdPartyDesigneeNm>")
 
             If frm.rbF1.Checked = True Then b = Microsoft.VisualBasic.Trim(frm.mTelPCont.Text)
             If frm.rbF2.Checked = True Then b = Microsoft.VisualBasic.Trim(frm.mDuenoTel.Text)
@@ -271,7 +271,7 @@ Public Module EFile
                 F944.WriteLine("<PreparerSSN>" & Trim(DatosPrep.EspSSPatr) & "</PreparerSSN>")
             End If
             F944.WriteLine("<PreparerFirmName>")
-            F944.WriteLine("<BusinessNameLine1Txt>" & Trim(DatosPrep.EspNomPatr) & "</BusinessNameLine1Txt>")
+            F944.WriteLine("<BusinessNameLine1Txt>" & SecurityElement.Escape(Trim(DatosPrep.EspNomPatr)) & "</BusinessNameLine1Txt>")
             F944.WriteLine("</PreparerFirmName>")
             F944.WriteLine("<PreparerUSAddress>")
             F944.WriteLine("<AddressLine1Txt>" & Trim(DatosPrep.EspDir1) & "</AddressLine1Txt>")
@@ -446,8 +446,13 @@ Public Module EFile
             F944.WriteLine("<BusinessClosedGrp>")
             F944.WriteLine("<FutureFilingNotRequiredInd>X</FutureFilingNotRequiredInd>")
             ' Accepts an eight-digit or a six-digit date, so "03152026" becomes "2026-03-15". Text
-            ' in neither format throws FormatException.
-            c = Date.ParseExact(frm.mFechaOpe.Text.Trim, {"MMddyyyy", "MMddyy"}, CultureInfo.InvariantCulture, DateTimeStyles.None).ToString("yyyy-MM-dd")
+            ' in neither format stops the export with a message.
+            Dim fFinal As Date
+            If Not Date.TryParseExact(frm.mFechaOpe.Text.Trim, {"MMddyyyy", "MMddyy"}, CultureInfo.InvariantCulture, DateTimeStyles.None, fFinal) Then
+                RenvoDor.Show("944: fecha de salarios finales no válida: " & frm.mFechaOpe.Text, MsgBoxStyle.OkOnly, "Atención")
+                F944.Close() : answer = 162 : Exit Sub
+            End If
+            c = fFinal.ToString("yyyy-MM-dd")
             F944.WriteLine("<FinalWagesPaidDt>" & c & "</FinalWagesPaidDt>")
             F944.WriteLine("</BusinessClosedGrp>")
         End If
