@@ -45,7 +45,7 @@ Partial Public Module EFile
 
         Variables.c = Format(Today, "MM/dd/yyyy")
 
-        Variables.c = Date2Julian(CDate(Variables.c))
+        Variables.c = Date2Julian(Today)
 
         sbn = appSysOrg & Variables.c & nu
 
