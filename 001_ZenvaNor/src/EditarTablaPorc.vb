@@ -457,16 +457,24 @@ Public Class EditarTablaPorc
 
     ''' <summary>
     ''' Removes all PMDat rows through ExecuteSQLCmd, then inserts one row per grid row on a
-    ''' separate connection, reusing one command. No transaction covers both the delete and the
-    ''' inserts, so if a conversion or an insert fails partway, PMDat keeps only the rows inserted
-    ''' before the failure.
+    ''' separate connection, reusing one command. Every value cell is converted before the delete.
+    ''' No transaction covers both the delete and the inserts, so if an insert fails partway, PMDat
+    ''' keeps only the rows inserted before the failure.
     ''' </summary>
     Private Sub SaveNewPorcientos()
+
+        ' Every value cell is converted before anything is deleted, so text that CDec rejects
+        ' leaves PMDat untouched.
+        For Each urow As UltraGridRow In UltraGrid1.Rows
+            For col As Integer = 1 To 10
+                p01 = CDec(urow.Cells.Item(col).Value)
+            Next
+        Next
 
         sql = "DELETE FROM PMDat"
         ExecuteSQLCmd(sql)
 
-        Dim connection As New MySqlConnection(ConnString)
+        Using connection As New MySqlConnection(ConnString)
         connection.Open()
         Dim command As MySqlCommand = connection.CreateCommand()
 
@@ -513,6 +521,7 @@ Public Class EditarTablaPorc
 
         Next
         connection.Close()
+        End Using
 
     End Sub
 
@@ -695,9 +704,8 @@ Public Class EditarTablaPorc
 
     Private Sub ub2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ub2.Click
 
-        ' Cleared at the start and set True again only after the grid has been refilled from the
-        ' downloaded list.
-        Flage = False
+        ' Cleared only once the download has succeeded, and set True again after the grid has
+        ' been refilled from the downloaded list.
 
         ' Portal access is checked before the user is asked to confirm, so the confirmation only
         ' appears when a download can be tried.
@@ -722,6 +730,7 @@ Public Class EditarTablaPorc
 
         ' The grid and its schema are rebuilt before the list is loaded; the database stays
         ' unchanged until "Salvar Cambios" is pressed.
+        Flage = False
         SetDatosPorcGrid()
         FillGridDesdeLista(TempPMDatList)
 
