@@ -137,9 +137,11 @@ Public Module EmailManager
 
                 Dim appdb10 As New MySqlConnection(ConnString)
                 Dim appcommand10 As MySqlCommand = appdb10.CreateCommand
+                Dim trdr10 As MySqlDataReader = Nothing
+                Try
                 appdb10.Open()
                 appcommand10.CommandText = "SELECT * FROM ComprobanteConf"
-                Dim trdr10 As MySqlDataReader = appcommand10.ExecuteReader()
+                trdr10 = appcommand10.ExecuteReader()
 
                 Do While trdr10.Read
                     cuy = CType(Val(trdr10("comTPos").ToString()), Integer) + x1
@@ -150,8 +152,10 @@ Public Module EmailManager
 
                 Loop
 
-                trdr10.Dispose()
+                Finally
+                If trdr10 IsNot Nothing Then trdr10.Dispose()
                 appdb10.Close()
+                End Try
 
                 Imprimir.SavePDF()
                 ImprimirCkComp.ProgressBar1.PerformStep()
@@ -183,7 +187,14 @@ again:
     Public Sub AWS(ByVal emailDestino As String, ByVal pdfFile As String)
 
         Dim emailServidor As String = "noreply@contoso.example"
-        Dim mailto As New System.Net.Mail.MailAddress(emailDestino)
+        Dim mailto As System.Net.Mail.MailAddress = Nothing
+        Try
+            mailto = New System.Net.Mail.MailAddress(emailDestino)
+        Catch ex As Exception
+            System.IO.File.AppendAllText(AppDir & "email_errors.log",
+            System.DateTime.Now.ToString() & " - " & emailDestino & " - " & ex.Message & Environment.NewLine)
+            Exit Sub
+        End Try
         Dim mailMsg As New System.Net.Mail.MailMessage()
 
         mailMsg.To.Add(mailto)
@@ -230,9 +241,12 @@ again:
             mailClient.Credentials = nCredential
 
             answer = 0
-            mailClient.Send(mailMsg)
+            Try
+                mailClient.Send(mailMsg)
+            Finally
+                mailClient.Dispose()
+            End Try
 
-            mailClient.Dispose()
             mailMsg.Dispose()
 
         Catch ex As Exception
@@ -284,6 +298,9 @@ again:
         Catch ex As Exception
             System.IO.File.AppendAllText(AppDir & "email_errors.log",
  System.DateTime.Now.ToString() & " - " & emailDestino & " - " & ex.Message & Environment.NewLine)
+        Finally
+            mailClient.Dispose()
+            mailMsg.Dispose()
         End Try
 
     End Sub
