@@ -623,13 +623,14 @@ Partial Public Class Empleados
             End If
 
 
-            ' Any exception in the block goes to the empty Catch. TTr is cleared afterwards either
-            ' way.
+            ' Any exception in the block is shown and leaves TTr set. TTr is cleared only after a
+            ' successful save.
             ListBox1.SetSelected(0, False)
             tbCodigoS.Text = ""
 
-        Catch
-
+        Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.Critical, "Atención")
+            Exit Sub
         End Try
         TTr = False
     End Sub
@@ -700,18 +701,37 @@ Partial Public Class Empleados
             Dim nuevoCodigoSql As String = MySqlConnector.MySqlHelper.EscapeString(tbNuevoCod.Text)
             Dim codigoActualSql As String = MySqlConnector.MySqlHelper.EscapeString(CodigoActual)
 
-            sql = "UPDATE Empleados SET codigo='" + nuevoCodigoSql + "' WHERE codigo='" + codigoActualSql + "'"
-            ExecuteSQLCmd(sql)
+            ' The four statements run in one transaction; any exception leaves it uncommitted and
+            ' disposing it rolls back.
+            Using cn As New MySqlConnector.MySqlConnection(Database.GetMariaDBConnString())
+                cn.Open()
+                Using tr = cn.BeginTransaction()
+                    Using cmd = cn.CreateCommand()
+                        cmd.Transaction = tr
 
-            sql = "UPDATE Nominas SET codigoNm='" + nuevoCodigoSql + "' WHERE codigoNm='" + codigoActualSql + "'"
-            ExecuteSQLCmd(sql)
+                        sql = "UPDATE Empleados SET codigo='" + nuevoCodigoSql + "' WHERE codigo='" + codigoActualSql + "'"
+                        cmd.CommandText = sql
+                        cmd.ExecuteNonQuery()
 
-            sql = "UPDATE W3Correccion SET Codigo='" + nuevoCodigoSql + "' WHERE Codigo='" + codigoActualSql + "'"
-            ExecuteSQLCmd(sql)
+                        sql = "UPDATE Nominas SET codigoNm='" + nuevoCodigoSql + "' WHERE codigoNm='" + codigoActualSql + "'"
+                        cmd.CommandText = sql
+                        cmd.ExecuteNonQuery()
 
-            sql = "UPDATE W2NumSerieAnual SET CodigoEmp='" + nuevoCodigoSql + "' WHERE CodigoEmp='" + codigoActualSql + "'"
-            ExecuteSQLCmd(sql)
-        Catch
+                        sql = "UPDATE W3Correccion SET Codigo='" + nuevoCodigoSql + "' WHERE Codigo='" + codigoActualSql + "'"
+                        cmd.CommandText = sql
+                        cmd.ExecuteNonQuery()
+
+                        sql = "UPDATE W2NumSerieAnual SET CodigoEmp='" + nuevoCodigoSql + "' WHERE CodigoEmp='" + codigoActualSql + "'"
+                        cmd.CommandText = sql
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    tr.Commit()
+                End Using
+            End Using
+        Catch ex As Exception
+            answer = 0
+            RenvoDor.Show(ex.Message, MsgBoxStyle.Critical, "Atención")
+            Exit Sub
         End Try
 
         answer = 0
