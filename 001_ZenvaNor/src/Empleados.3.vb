@@ -114,20 +114,22 @@ Partial Public Class Empleados
 
         ' Leer el archivo ClaFondo.nmpr y llenar el combo
         Using txt As New StreamReader(FileTemp)
-            ' ReadLine returns Nothing at end of file, which ends the loop. Each line must hold at
-            ' least three "|"-separated fields, or LineSplit(1) or LineSplit(2) throws. For
+            ' ReadLine returns Nothing at end of file, which ends the loop. A line with fewer than
+            ' three "|"-separated fields is skipped. For
             ' "A|B|C|D", Clasificacion is "A", Clave is "B" and Grupo is "C", while "D" survives
             ' only in Original.
             Dim Line = txt.ReadLine()
             Dim LineSplit() As String
             While Not Line Is Nothing
                 LineSplit = Split(Line, "|")
+                If LineSplit.Length >= 3 Then
                 cb1.Items.Add(New ClaFondoItem With {
                                   .Original = Line,
                                     .Clasificacion = LineSplit(0),
                                   .Clave = LineSplit(1),
                                   .Grupo = LineSplit(2)
                               })
+                End If
                 Line = txt.ReadLine()
             End While
         End Using
@@ -202,8 +204,7 @@ Partial Public Class Empleados
         ListBox1.Items.Clear()
         If TotEmpActive = 0 Then
             TotEmpActive = 0
-            Exit Sub
-        End If
+        Else
 
 
         ' ConActiveList must hold at least TotEmpActive entries, or the indexer fails.
@@ -214,6 +215,7 @@ Partial Public Class Empleados
         If ListBox1.Items.Count > 0 Then
             ' tbCodigoS is only ever enabled here, never disabled.
             tbCodigoS.Enabled = True
+        End If
         End If
 
         '-------------------------------------------------
