@@ -185,7 +185,11 @@ Partial Public Class Empleados
                 "Prestamo2Id='" & Prestamo2IdActual & "'," &
                 "Prestamo2FechaIni='" & Prestamo2FechaIniActual & "' " &
                 "WHERE Codigo='" & Variables.CodigoActual & "'"
+            ' ExecuteSQLCmd swallows a database error and only leaves answer at 137, so answer is
+            ' cleared first and a failed save is reported.
+            answer = 0
             ExecuteSQLCmd(Database.sql)
+            If answer = 137 Then MsgId = "ErrorSystemaEmp" : ShowErrorDialog(Me) : Exit Sub
             ChangePagosWithNewNames()
             SetPanelContOff()
             FilesDef.CompdataXmlSaveNormal()
@@ -200,6 +204,7 @@ Partial Public Class Empleados
             Variables.valor2 = Trim(tbInicial.Text)
             Variables.valor3 = Trim(tbApePat.Text)
             Variables.valor4 = Trim(tbApeMat.Text)
+            answer = 0
             Database.sql = "UPDATE Nominas SET " & "Nombre='" & Variables.valor1.Replace("'", "''") & "' WHERE codigoNm='" & nc & "'"
             ExecuteSQLCmd(Database.sql)
             Database.sql = "UPDATE Nominas SET " & "Inicial='" & Variables.valor2.Replace("'", "''") & "' WHERE codigoNm='" & nc & "'"
@@ -208,7 +213,10 @@ Partial Public Class Empleados
             ExecuteSQLCmd(Database.sql)
             Database.sql = "UPDATE Nominas SET " & "ApellidoMat='" & Variables.valor4.Replace("'", "''") & "' WHERE codigoNm='" & nc & "'"
             ExecuteSQLCmd(Database.sql)
-        Catch
+            ' A failed update is seen only as answer 137, which ExecuteSQLCmd leaves.
+            If answer = 137 Then MsgId = "ErrorSystemaEmp" : ShowErrorDialog(Me)
+        Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
     End Sub
     '
