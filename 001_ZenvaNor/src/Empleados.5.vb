@@ -18,11 +18,11 @@ Partial Public Class Empleados
         ' text.
         command1.Parameters.AddWithValue("@Codigo", CodigoActual)
         connection1.Open()
-        rd = command1.ExecuteReader
         ' Any exception raised between here and the Catch jumps straight to the handler. That
         ' includes a missing column, a DBNull assigned to a Text property or a failed conversion.
         ' Controls filled before the failing line keep their new values.
         Try
+            rd = command1.ExecuteReader
             rd.Read()
             IDNumber = rd("EmpSort")
             tbCodigo.Text = rd("codigo")
@@ -251,9 +251,11 @@ Partial Public Class Empleados
                 End If
             End If
 30:         rd.Close()
-            ' The reader is closed and the connection disposed only on this success path.
+            ' The reader is closed and the connection disposed on this success path and in the handler.
             connection1.Dispose()
         Catch ex As Exception
+            If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+            connection1.Dispose()
             ' On failure the exception text is shown with the title "Atención" and answer is set
             ' to 255. The method then returns before the panel and focus steps below.
             FlagStart = False
