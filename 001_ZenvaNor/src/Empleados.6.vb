@@ -281,18 +281,27 @@ Partial Public Class Empleados
             command.CommandText = "SELECT * FROM Empleados ORDER BY `" & Replace(valor, "`", "``") & "`"
             connection.Open()
             ' All codes are collected first and the reader is closed before any UPDATE runs, so
-            ' the renumbering below never works over an open reader. A read error sets answer to
-            ' 255 and leaves the method at once.
-            rd = command.ExecuteReader
+            ' the renumbering below never works over an open reader. A read error closes the
+            ' reader and connection, sets answer to 255, restores the screen and leaves the method.
+            rd = Nothing
             Try
+                rd = command.ExecuteReader
                 While rd.Read
                     WorkList.Add(rd("codigo"))
                 End While
                 rd.Close()
                 connection.Dispose()
             Catch exrd As Exception
+                If rd IsNot Nothing Then rd.Close()
+                connection.Dispose()
                 RenvoDor.Show(exrd.Message, MsgBoxStyle.OkOnly, "Atención")
                 answer = 255
+                ProgressBar1.Value = 0
+                ProgressBar1.Visible = False
+                Panel3.Visible = False
+                SetControlOn()
+                ListBox1.Enabled = True
+                tbCodigoS.Focus()
                 Exit Sub
             End Try
 
@@ -347,6 +356,7 @@ Partial Public Class Empleados
         ' i is a shared field that serves both as the arrow-key cursor and as the loop variable of
         ' the prefix search below, so arrows continue from the last match.
         If ListBox1.Items.Count - 1 > -1 Then ListBox1.SetSelected(0, False)
+        If (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) AndAlso ListBox1.Items.Count = 0 Then Exit Sub
 
         ' Down and Up move the highlight one row and clamp at the ends. At the last row, Down
         ' keeps i on Count - 1. cdb and cog record the row and code that Enter will open.
@@ -381,7 +391,7 @@ Partial Public Class Empleados
                         ListBox1.SelectedIndex = -1
                     End If
                 Else
-                    ListBox1.SetSelected(0, False)
+                    If ListBox1.Items.Count > 0 Then ListBox1.SetSelected(0, False)
                     ' Prefix search. The first item whose first Len(text) characters equal the
                     ' typed text is highlighted and stored in cog. If nothing matches, cog is
                     ' cleared and i is left at Items.Count, so the next Down clamps to the last
@@ -420,9 +430,10 @@ Partial Public Class Empleados
                 Else
                     lbDep.SetSelected(0, False)
                     ' Highlights the first department starting with the typed text and keeps it in
-                    ' cog. When nothing matches, cog keeps whatever value it already had. cog is
+                    ' cog. When nothing matches, cog is cleared. cog is
                     ' shared with the code, project and category searches.
                     valx = Len(tbDep.Text)
+                    cog = ""
 
                     If DepList.Count - 1 > -1 Then
                         For i = 0 To lbDep.Items.Count - 1
@@ -482,6 +493,7 @@ Partial Public Class Empleados
                     ' Same prefix search as the department box, but over projects. Enter moves on
                     ' to the category box.
                     valx = Len(tbProy.Text)
+                    cog = ""
 
                     If ProyList.Count - 1 > -1 Then
                         For i = 0 To lbProy.Items.Count - 1
@@ -546,6 +558,7 @@ Partial Public Class Empleados
                 End If
 
                 valx = Len(tbCat.Text)
+                cog = ""
 
                 If CatList.Count - 1 > -1 Then
                     For i = 0 To lbCat.Items.Count - 1
