@@ -15,15 +15,18 @@ Partial Public Class Empleados
         conn.Open()
 
         rd = comm.ExecuteReader
-        ' If reading the maximum fails, the exception is swallowed and Fb keeps the value it
-        ' already held.
+        ' If reading the maximum fails, the reader and connection are closed, the error is shown
+        ' and nothing is renumbered.
         Try
             rd.Read()
             Fb = rd("Fb")
             rd.Close()
             conn.Dispose()
         Catch ex As Exception
-
+            rd.Close()
+            conn.Dispose()
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            Exit Sub
         End Try
 
         ' The wait cursor is reset on both the success path and the error path below.
@@ -439,8 +442,8 @@ DirErr:
         comm.Parameters.AddWithValue("@SegSoc", ib)
         conn.Open()
 
-        ' If no employee has this SegSoc, reading Codigo throws. The catch only closes the reader
-        ' and connection, and the list selection is not restored.
+        ' If no employee has this SegSoc, reading Codigo throws. The catch closes the reader and
+        ' connection and clears cog, and the list selection is not restored.
         rd = comm.ExecuteReader
         Try
             rd.Read()
@@ -467,6 +470,7 @@ DirErr:
         Catch ex As Exception
             rd.Close()
             conn.Dispose()
+            cog = ""
         End Try
     End Sub
 
