@@ -104,8 +104,8 @@ Partial Public Class Empleados
         oSheet.range("U1").Value = "Clasificacion Fondo"
         oSheet.range("V1").Value = "Fecha Ingreso"
         oSheet.range("W1").Value = "Fecha Nacimiento"
-        oSheet.range("Y1").Value = "Fecha Cese"
-        oSheet.range("X1").Value = "Fecha Vence Vac"
+        oSheet.range("Y1").Value = "Fecha Vence Vac"
+        oSheet.range("X1").Value = "Fecha Cese"
         oSheet.range("Z1").Value = "Fecha Vence Enf"
         oSheet.range("AA1").Value = "Departamento"
         oSheet.range("AB1").Value = "Proyecto"
@@ -136,6 +136,7 @@ Partial Public Class Empleados
         Dim cn As New MySqlConnector.MySqlConnection(ConnString)
         Dim cmd As MySqlConnector.MySqlCommand = cn.CreateCommand
         cmd.CommandText = "SELECT * FROM Empleados WHERE Activo=0 ORDER BY EmpSort"
+        Try
         cn.Open()
         rd = cmd.ExecuteReader()
 
@@ -193,9 +194,8 @@ Partial Public Class Empleados
         cmd.CommandText = "SELECT * FROM Empleados WHERE Activo=1 ORDER BY EmpSort"
         cn.Open()
         rd = cmd.ExecuteReader()
-        ' This Try covers the active pass, the save and the shutdown of Excel. Any error there
+        ' This Try covers both passes, the save and the shutdown of Excel. Any error there
         ' hides the progress controls, shows the message, sets answer to 5 and leaves the method.
-        Try
             Do While rd.Read
                 eCodigo = Trim(rd("Codigo"))
                 eNombre = Trim(rd("Nombre"))
@@ -241,7 +241,7 @@ Partial Public Class Empleados
             rd.Close()
             cn.Close()
 
-            ProgressBar1.Value = ProgressBar1.Maximum
+            ProgressBar2.Value = ProgressBar2.Maximum
 
             ' SaveAs writes to the path checked above. If the user chose answer 1, the old file
             ' was already deleted, so the name is free.
@@ -259,6 +259,10 @@ Partial Public Class Empleados
             ' extension.
             System.Diagnostics.Process.Start(FileToSave)
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
+            cn.Close()
+            If oBook IsNot Nothing Then oBook.Close(False) : oBook = Nothing
+            If oExcel IsNot Nothing Then oExcel.Quit() : oExcel = Nothing
             ProgressBar2.Visible = False : Label118.Visible = False
             RenvoDor.Show(ex.Message, , "Atención")
             answer = 5
