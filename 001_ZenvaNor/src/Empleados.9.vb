@@ -68,11 +68,13 @@ Partial Public Class Empleados
             oSheet.Range("AJ" & i3, Missing.Value).Value = eSuelBSem
             oSheet.Range("AK" & i3, Missing.Value).Value = eSueldQui
             oSheet.Range("AL" & i3, Missing.Value).Value = eSueldMen
-            ' The row and the progress bar advance only after every cell is written, so if any
-            ' write throws, the Catch skips both and the next call writes to the same row again.
+        Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+        Finally
+            ' The row and the progress bar advance even if a write throws, so the next call
+            ' always writes to a new row.
             i3 = i3 + 1
             ProgressBar2.PerformStep()
-        Catch
         End Try
 
     End Sub
