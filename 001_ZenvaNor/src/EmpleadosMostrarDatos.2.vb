@@ -135,6 +135,7 @@ Partial Public Class EmpleadosMostrarDatos
         End If
         ' Down steps i forward and clamps it at the last index. With 5 codes and i = 3, i becomes
         ' 4, which fails the test i < 4, so index 4 is selected through the clamp branch.
+        If (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) And lbCodigos.Items.Count = 0 Then Exit Sub
         If e.KeyCode = Keys.Down Then
             i += 1
             If i < lbCodigos.Items.Count - 1 Then
@@ -162,7 +163,7 @@ Partial Public Class EmpleadosMostrarDatos
         ' Clearing the text leaves no code highlighted, because item 0 was already deselected
         ' above.
         If tbCodigos.Text = "" Then Exit Sub
-        lbCodigos.SetSelected(0, False)
+        If lbCodigos.Items.Count > 0 Then lbCodigos.SetSelected(0, False)
         valx = Len(tbCodigos.Text)
         If lbCodigos.Items.Count - 1 > -1 Then
 
