@@ -30,6 +30,7 @@ Partial Public Class EmpleadosMostrarDatos
         'Done - get rid of these
         G.Dispose()
         bm.Dispose()
+        lbFont.Dispose()
 
         ' The SizeF height is converted to Integer by rounding to the nearest value, with ties
         ' going to even, so 15.5 becomes 16. The same number is kept in lh and returned; with no
