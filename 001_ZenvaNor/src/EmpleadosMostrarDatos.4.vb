@@ -173,6 +173,7 @@ Partial Public Class EmpleadosMostrarDatos
         ' One connection and one command serve all three employees. The connection is opened once
         ' and closed only after the third reader is closed.
         Dim cn1 As New MySqlConnection(ConnString)
+        Try
         Dim cmd As MySqlCommand = cn1.CreateCommand
         cmd.CommandText = sql
         cmd.Parameters.AddWithValue("@Codigo", Codigo1)
@@ -380,9 +381,9 @@ Partial Public Class EmpleadosMostrarDatos
         If ck11.Checked = True Then
             row38.Item("Descripción") = "Exención y Concesiones"
             ' Exencion codes C, M and N map to Completa, Mitad and Ninguna. Any other code leaves
-            ' texto1 holding whatever it held before, which at this point is the emergency phone
-            ' text.
+            ' texto1 empty.
             texto = rd.Item("Exencion")
+            texto1 = ""
             If texto = "C" Then texto1 = "Completa"
             If texto = "M" Then texto1 = "Mitad"
             If texto = "N" Then texto1 = "Ninguna"
@@ -659,9 +660,9 @@ Partial Public Class EmpleadosMostrarDatos
         End If
 
         If ck11.Checked = True Then
-            ' The same C/M/N mapping applies. An unknown code reuses texto1 from the emergency
-            ' phone step of this pass.
+            ' The same C/M/N mapping applies. An unknown code leaves texto1 empty.
             texto = rd.Item("Exencion")
+            texto1 = ""
             If texto = "C" Then texto1 = "Completa"
             If texto = "M" Then texto1 = "Mitad"
             If texto = "N" Then texto1 = "Ninguna"
@@ -920,9 +921,9 @@ Partial Public Class EmpleadosMostrarDatos
         End If
 
         If ck11.Checked = True Then
-            ' The same exemption mapping applies. An unrecognized code keeps the previous texto1
-            ' value.
+            ' The same exemption mapping applies. An unrecognized code leaves texto1 empty.
             texto = rd.Item("Exencion")
+            texto1 = ""
             If texto = "C" Then texto1 = "Completa"
             If texto = "M" Then texto1 = "Mitad"
             If texto = "N" Then texto1 = "Ninguna"
@@ -1004,9 +1005,11 @@ Partial Public Class EmpleadosMostrarDatos
 
         End If
 
+        Finally
         ' Reader first, then connection, in the order the driver requires.
-        rd.Close()
+        If rd IsNot Nothing Then rd.Close()
         cn1.Close()
+        End Try
 
         ' The grid is bound only after all three columns are filled, so the user never sees a
         ' partly filled table.
