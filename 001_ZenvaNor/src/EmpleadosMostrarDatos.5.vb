@@ -181,6 +181,7 @@ Partial Public Class EmpleadosMostrarDatos
         ' at a time.
         Dim cnn As MySqlConnection = New MySqlConnection(ConnString)
         Dim cmd As MySqlCommand = cnn.CreateCommand
+        Try
         cmd.CommandText = sql
         cmd.Parameters.AddWithValue("@Codigo", Codigo1)
         cnn.Open()
@@ -418,6 +419,7 @@ Partial Public Class EmpleadosMostrarDatos
         If ck11.Checked = True Then
             ' Exencion maps the letters C, M and N to Completa, Mitad and Ninguna.
             rowa14.Item("Descripción") = "Exención y Concesiones"
+            c = ""
             b = rd("Exencion")
             If b = "C" Then
                 c = "Completa"
@@ -683,6 +685,7 @@ Partial Public Class EmpleadosMostrarDatos
             rowa13.Item("Empleado 2") = FormatNumber(rd("PlanNoCua1"), 2) & " " & rd("NombPlnNCua1")
         End If
         If ck11.Checked = True Then
+            c = ""
             b = rd("Exencion")
             If b = "C" Then
                 c = "Completa"
@@ -926,6 +929,7 @@ Partial Public Class EmpleadosMostrarDatos
 
         ' The same C, M, N mapping and Concesiones rule apply to the third employee.
         If ck11.Checked = True Then
+            c = ""
             b = rd("Exencion")
             If b = "C" Then
                 c = "Completa"
@@ -1012,7 +1016,10 @@ Partial Public Class EmpleadosMostrarDatos
         ' from dataTable2.
         rd.Close()
 
-        cnn.Close()
+        Finally
+            If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+            cnn.Close()
+        End Try
 
         ' dataTable2 becomes the grid's source, and DataBind shows its rows in the order they were
         ' added.
