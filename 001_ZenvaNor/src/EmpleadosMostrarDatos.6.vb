@@ -38,7 +38,7 @@ Partial Public Class EmpleadosMostrarDatos
                 Codigo3 = Codigo2
             End If
             ' i6 records the index of the third slot in this group.
-            i6 = ij + 2
+            i6 = Math.Min(ij + 2, ii)
             ShowDatosEmpleados3()
             UltraGrid2.Refresh()
             ' Lets the grid finish refreshing before its rows are sent to the printer, and keeps
