@@ -64,9 +64,14 @@ Partial Public Class EmpleadosMostrarNom
         comm.Parameters.AddWithValue("@CodigoNM", CStr(Cod))
         comm.Parameters.AddWithValue("@pID", CStr(Tran))
         comm.Parameters.AddWithValue("@FechaNM", CStr(f))
-        conn.Open()
-        ' rd is a class-level reader. It stays open until one of the two Close paths below runs.
-        rd = comm.ExecuteReader
+        Try
+            conn.Open()
+            ' rd is a class-level reader. It stays open until one of the two Close paths below runs.
+            rd = comm.ExecuteReader
+        Catch ex As Exception
+            conn.Close()
+            Throw
+        End Try
 
         Try
 
