@@ -200,6 +200,7 @@ Partial Public Class EmpleadosMostrarNom
     Private Sub SumSelectedRows()
         'variables iniciales.
         ReDim Vlr(21)
+        Variables.i4 = 0
         ' The previous summary row is removed before the new one is built.
         ClearGridSelectActivo()
         Cursor = Cursors.WaitCursor
