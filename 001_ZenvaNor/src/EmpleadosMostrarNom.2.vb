@@ -51,12 +51,12 @@ Partial Public Class EmpleadosMostrarNom
         Panel2.Left = 3
         Panel2.Top = 72
 
-        ' Centres the panel horizontally on half the form width plus the form's Left. For example,
-        ' Width 1200, Left 0 and Panel3.Width 400 give 600 + 0 - 200 = 400.
-        Panel3.Left = Me.Width / 2 + Me.Left - Panel3.Width / 2
+        ' Centres the panel horizontally on half the form width. For example,
+        ' Width 1200 and Panel3.Width 400 give 600 - 200 = 400.
+        Panel3.Left = Me.Width / 2 - Panel3.Width / 2
         Panel3.Top = 5
 
-        Panel5.Left = Me.Width / 2 + Me.Left - Panel5.Width / 2
+        Panel5.Left = Me.Width / 2 - Panel5.Width / 2
         Panel5.Top = Me.Height / 2 + Me.Top - Panel5.Height / 2
         Panel5.Top = 20
 
@@ -225,6 +225,7 @@ Partial Public Class EmpleadosMostrarNom
     ''' </summary>
     Private Sub tbCodigoS_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbCodigoS.KeyUp
         i = ListBox1.SelectedIndex
+        If (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up) And ListBox1.Items.Count = 0 Then Exit Sub
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
             If ListBox1.SelectedIndex = -1 Then
                 Exit Sub
@@ -295,14 +296,14 @@ Partial Public Class EmpleadosMostrarNom
                     Case Asc("A") To Asc("Z")
                         'do nothing
                     Case Else
-                        ' A rejected character causes the last character to be cut, using the
-                        ' length measured before the loop. For example, typing "AB3a" leaves
-                        ' "AB3". The caret is set to MaxLength, which places it at the end. The
-                        ' assignment raises TextChanged again, so this handler re-runs on the
-                        ' shortened text.
+                        ' A rejected character is cut out at its position x. For example,
+                        ' typing "AB3a" leaves "AB3". The caret is set to MaxLength, which places
+                        ' it at the end. The assignment raises TextChanged again, so this handler
+                        ' re-runs on the shortened text and this loop stops.
                         b = sender.text
-                        sender.text = b.Substring(0, StrLength - 1) 'remove past #
+                        sender.text = b.Remove(CInt(x) - 1, 1) 'remove past #
                         sender.SelectionStart = sender.MaxLength
+                        Exit For
                 End Select
             Next
         End If
@@ -415,10 +416,10 @@ Partial Public Class EmpleadosMostrarNom
         comDist.CommandText = sql
         ' The employee code is passed as a parameter instead of being joined into the SQL text.
         comDist.Parameters.AddWithValue("@Cod", Cod)
-        conDist.Open()
-        rd = comDist.ExecuteReader()
-
         Try
+            conDist.Open()
+            rd = comDist.ExecuteReader()
+
             While rd.Read
                 ' The first four characters of each payroll date are taken as the year. For
                 ' example, "20230115" gives "2023". Because the query sorts dates descending,
@@ -433,10 +434,13 @@ Partial Public Class EmpleadosMostrarNom
             End While
             rd.Close()
             conDist.Close()
-        Catch
+        Catch ex As Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            Exit Sub
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            conDist.Close()
         End Try
-        rd.Close()
-        conDist.Close()
 
         'NOW THAT LISTANOS IS FILLED WITHOUT DOUBLES
         FlagStart = True
