@@ -74,13 +74,13 @@ Partial Public Class EmpleadosMostrarNom
         cmd22.Parameters.AddWithValue("@Cod", Cod)
         cmd22.Parameters.AddWithValue("@ac", ac)
         cmd22.Parameters.AddWithValue("@at", at)
-        conn22.Open()
-        ' The reader and connection are closed only after the last row is added, near the end of
-        ' the Try block.
-        rd = cmd22.ExecuteReader
-
-        Dim x As DataRow
         Try
+            conn22.Open()
+            ' The reader and connection are closed in the Finally block, once the rows are added
+            ' or an error occurs.
+            rd = cmd22.ExecuteReader
+
+            Dim x As DataRow
             While rd.Read
 
                 If ck1.Checked = True Then
@@ -399,13 +399,12 @@ Partial Public Class EmpleadosMostrarNom
             ' change or at the start of the method.
             CleanTTotVar()
 
-            ' Reached only when the Try block finishes without an exception.
-            rd.Close()
-            conn22.Close()
-
         Catch ex As Exception
-
-
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+        Finally
+            ' Runs whether or not an exception occurred.
+            If rd IsNot Nothing Then rd.Close()
+            conn22.Close()
         End Try
 
         ' Binding happens after the Try block, so the grid shows whatever rows were added before
