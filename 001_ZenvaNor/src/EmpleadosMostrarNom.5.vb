@@ -56,10 +56,10 @@ Partial Public Class EmpleadosMostrarNom
         If Val(Mid(mFechaI.Text, 1, 2)) <> 0 And Val(Mid(mFechaT.Text, 1, 2)) <> 0 Then
             aTmp = Val(Mid(mFechaI.Text, 7, 4))
             bTmp = Val(Mid(mFechaT.Text, 7, 4))
-            ' dTmp is the start month and day joined as MMDD, for example "03/01/2022" gives
+            ' dTmp is the start month joined with "01" as MMDD, for example "03/15/2022" gives
             ' "0301". Only keys ending in 01 are tested, so the chain below starts at the start
-            ' date's month when that date is the first of a month.
-            dTmp = Mid(mFechaI.Text, 1, 2) & Mid(mFechaI.Text, 4, 2)
+            ' date's month whatever its day.
+            dTmp = Mid(mFechaI.Text, 1, 2) & "01"
             ' Only the year of mFechaT bounds this loop, so the last year is processed through
             ' December. For example, 03/01/2022 to 06/15/2023 runs March to December of 2022, then
             ' all twelve months of 2023.
