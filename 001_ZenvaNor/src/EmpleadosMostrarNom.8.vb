@@ -74,7 +74,7 @@ Partial Public Class EmpleadosMostrarNom
                 End If
 
                 cux = 56
-                cuy = cuy + 2
+                If y = 5 Then cuy = cuy + 2
                 Imprimir.PrintReduceText(y)
                 If y = 5 Then cuy = cuy - 2
 
