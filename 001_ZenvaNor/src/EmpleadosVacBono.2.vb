@@ -15,13 +15,16 @@ Partial Public Class EmpleadosVacBono
 
     ''' <summary>
     ''' Activated fires every time the form regains focus, not just once. Each time, the payroll
-    ''' date range is queried again and ComboBox1 is rebuilt and reset to the newest year. UseForm
+    ''' date range is queried again and ComboBox1 is rebuilt; a year the user had chosen is chosen
+    ''' again and put back in AnoInUse, else the newest year is selected. UseForm
     ''' gets this same fixed value in both modes, and FlagStart is True only while the reload runs.
     ''' </summary>
     Private Sub _Activated(sender As Object, e As EventArgs) Handles Me.Activated
         FlagStart = True
         UseForm = "EmpleadosVacEnf"
+        Dim Ano As Object = ComboBox1.SelectedItem
         GetAnoMasReciente()
+        If Ano IsNot Nothing AndAlso ComboBox1.Items.Contains(Ano) Then ComboBox1.SelectedItem = Ano : AnoInUse = Ano
 
         ReSize1.Enabled = False
         FlagStart = False
@@ -115,6 +118,8 @@ Partial Public Class EmpleadosVacBono
             Catch ex As Exception
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                 answer = 255
+                rd.Close()
+                Conn.Close()
                 Exit Sub
             End Try
 
@@ -189,7 +194,7 @@ Partial Public Class EmpleadosVacBono
             End If
 
         Else
-            lbCodigos.SetSelected(0, False)
+            If lbCodigos.Items.Count > 0 Then lbCodigos.SetSelected(0, False)
             valx = Len(tbCodigo.Text)
             If lbCodigos.Items.Count - 1 > -1 Then
                 ' Example: typing "12" against the items "105", "123", "127" deselects "105",
