@@ -168,8 +168,8 @@ Partial Public Class EmpleadosVacBono
                 ' Every payroll adds to ToV, but only payrolls with a positive bonus get a grid
                 ' row. For example, bonuses of 0, 350 and 0 give a total of 350 and one row.
                 valcal = Val(Reader("BonoNavidad"))
-                ib = Reader("NumeroCheque")
-                b1 = Reader("ComBonoNav")
+                ib = Reader("NumeroCheque").ToString()
+                b1 = Reader("ComBonoNav").ToString()
                 ToV += Convert.ToDouble(valcal)
                 If valcal > 0 Then
                     rv = Reader("FechaNM")
@@ -449,6 +449,7 @@ Partial Public Class EmpleadosVacBono
         lh = h
         g.Dispose()
         bmp.Dispose()
+        Fnt.Dispose()
 
         Return lh
 
