@@ -472,7 +472,7 @@ Salir:
             Fech2 = ComboBox1.Text & "0930"
             Temp = 0
 
-            Dim cn As MySqlConnection
+            Dim cn As MySqlConnection = Nothing
             Dim cm As MySqlCommand
             Try
                 ' Counts employees whose pay dates inside the window span more than 182 days from
@@ -495,6 +495,8 @@ Salir:
                 rd.Close()
                 cn.Close()
             Catch ex As Exception
+                If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+                If cn IsNot Nothing Then cn.Close()
                 ' When the count query fails, the message is shown, answer is set to 255 and the
                 ' run jumps to Salir, so no employee is calculated.
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
