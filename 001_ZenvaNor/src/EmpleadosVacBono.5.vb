@@ -466,6 +466,13 @@ Partial Public Class EmpleadosVacBono
                 End If
             End With
         Catch ex As Exception
+            Try
+                If oBook IsNot Nothing Then oBook.Close(False)
+                If oExcel IsNot Nothing Then oExcel.quit()
+            Catch
+            End Try
+            oBook = Nothing
+            oExcel = Nothing
             ' On any export error the progress UI is hidden and answer = 5 marks the failure
             ' before leaving.
             Me.ProgressBar1.Visible = 0
