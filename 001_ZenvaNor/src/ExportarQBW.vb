@@ -32,8 +32,8 @@ Public Class ExportarQBW
     ''' </summary>
     Dim Cname As String
     ''' <summary>
-    ''' Bank account read from SysData by CheckCuentaEnSysDat; every check is drawn on this value,
-    ''' and it is written back to SysData after an export.
+    ''' Bank account read from SysData by CheckCuentaEnSysDat or chosen in ComboBox1; every check
+    ''' is drawn on this value, and it is written back to SysData after an export.
     ''' </summary>
     Dim ctaBanco As String
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class ExportarQBW
     ''' <summary>
     ''' Carries progress between runs of ProcesarInterfase: 33 means the check-number scan found no
     ''' duplicates, and 44 means the user pressed Usar, so the next run jumps straight to account
-    ''' setup and check writing; ub3 sets it back to 0.
+    ''' setup and check writing; ub3 and the end of each run set it back to 0.
     ''' </summary>
     Dim Paso As SByte
     Dim Nn As String
@@ -54,8 +54,7 @@ Public Class ExportarQBW
     Dim v As String
     ''' <summary>
     ''' Payroll date of the clicked list entry, as FechaInvertE returns it. SalvarLosCheques
-    ''' replaces it with a typed posting date when one is given, and this value is what gets saved
-    ''' as exported.
+    ''' replaces it with a typed posting date when one is given.
     ''' </summary>
     Dim FchTr As String
     ''' <summary>
@@ -104,7 +103,7 @@ Public Class ExportarQBW
             rb1.Checked = True
         Else
             If Compdata.ExpQoP = 1 Then rb1.Checked = True
-            If Compdata.ExpQoP = 2 Then rb1.Checked = True
+            If Compdata.ExpQoP = 2 Then rb2.Checked = True
         End If
         '-------------------------------------------------Para la Interfase de Nóminas
         ShowFechas()
@@ -173,9 +172,9 @@ finLB1:
     ''' </summary>
     Private Sub CheckCuentaEnSysDat()
         'Coger las Nóminas Ordenadas por Fecha
+        Dim ConnN As New MySqlConnection(ConnString)
         Try
             sql = "SELECT * FROM SysData"
-            Dim ConnN As New MySqlConnection(ConnString)
             Dim comm As MySqlCommand = ConnN.CreateCommand
             ConnN.Open()
             comm.CommandText = sql
@@ -192,6 +191,8 @@ finLB1:
             rd.Close()
             ConnN.Close()
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
+            ConnN.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
         End Try
@@ -232,6 +233,7 @@ finLB1:
             Objsearch1.Reset()
             Objsearch1.QueryType = ObjsearchQueryTypes.qbAccountQuery
             Objsearch1.Search()
+            ComboBox1.Items.Clear()
             For i As Integer = 0 To Objsearch1.Results.Count - 1
                 Account1.Reset()
                 ' Each search result is loaded into Account1 through its response aggregate, so
@@ -254,12 +256,13 @@ finLB1:
     End Sub
     ''' <summary>
     ''' Saves the chosen bank account to SysData as soon as the selection changes. The UPDATE has no
-    ''' WHERE clause, so every SysData row gets the new CuentaBco; ctaBanco is not changed here.
+    ''' WHERE clause, so every SysData row gets the new CuentaBco; ctaBanco takes the same value.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Try
             Dim ConnN As New MySqlConnection(ConnString)
             Dim comm As MySqlCommand = ConnN.CreateCommand
+            ctaBanco = Me.ComboBox1.SelectedItem.ToString
             sql = "UPDATE SysData SET CuentaBco=@cuenta"
             ConnN.Open()
             comm.CommandText = sql
@@ -320,7 +323,11 @@ finLB1:
                     If rd("FechaTrasla") = FchTr Then
                         MsgId = "FechaYaTrasladada"
                         ErrMsgDialog.ShowDialog()
-                        If answer = 0 Then GoTo saltito1
+                        If answer = 0 Then
+                            rd.Close()
+                            ConnN.Close()
+                            GoTo saltito1
+                        End If
                         Exit Do
                     End If
                 End If
@@ -329,6 +336,7 @@ finLB1:
             ConnN.Close()
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ResetToNormal()
             answer = 255
             Exit Sub
         End Try
@@ -373,14 +381,14 @@ Salta:
         EntradaDeJornal()
         'Salvar La Fecha en la Base de Datos
         Try
-            ' Records FchTr as exported. When a posting date was typed, this is the posting date,
+            ' Records FchIn, the payroll date, as exported even when a posting date was typed,
             ' and it is what the already-exported check compares against on the next run.
             sql = "INSERT INTO OtraInfo (FechaTrasla) VALUES(@fecha)"
             Dim connN As New MySqlConnection(ConnString)
             Dim comm1 As MySqlCommand = connN.CreateCommand
             connN.Open()
             comm1.CommandText = sql
-            comm1.Parameters.AddWithValue("@fecha", FchTr)
+            comm1.Parameters.AddWithValue("@fecha", FchIn)
             comm1.ExecuteNonQuery()
             connN.Close()
         Catch ex As Exception
@@ -388,8 +396,8 @@ Salta:
         End Try
         'Salvar La Cuenta de Banco Original en la Base de Datos
         Try
-            ' Writes ctaBanco, the value CheckCuentaEnSysDat loaded when the date was clicked,
-            ' back to SysData.
+            ' Writes ctaBanco, the value CheckCuentaEnSysDat loaded when the date was clicked or
+            ' the account chosen since in ComboBox1, back to SysData.
             sql = "UPDATE SysData SET CuentaBco=@cuenta"
             Dim connN As New MySqlConnection(ConnString)
             Dim comm1 As MySqlCommand = connN.CreateCommand
@@ -406,6 +414,7 @@ Salta:
 saltito1:
         ' Cleanup reached both on success and by every cancel that jumps here. Employee1 is
         ' disposed, which is why VerificarExistanEmp wraps its Reset in a Try.
+        Paso = 0
         Check1.Reset()
         Objsearch1.Reset()
         Employee1.Dispose()
@@ -453,10 +462,14 @@ saltito1:
         conn.Open()
         rd = comm.ExecuteReader
         Try
-            ' Only the first OtraInfo row is read. When there is no row, or NombreComp is null,
-            ' the read throws and the Catch treats it as no company saved yet.
+            ' Rows are read in turn until one holds the current name. When there is no row, or the
+            ' first NombreComp is null, the read throws and the Catch treats it as no company saved
+            ' yet.
             rd.Read()
             f = rd("NombreComp")
+            Do While f <> c AndAlso rd.Read()
+                If IsDBNull(rd("NombreComp")) = False Then f = rd("NombreComp")
+            Loop
             rd.Close()
             conn.Close()
         Catch ex As Exception
@@ -936,7 +949,11 @@ SigueCk1:       'Modified 10-29-2018
                 a = 305
                 Me.ProgressBar1.PerformStep()
             End While
+            rd.Close()
+            Connz.Close()
         Catch ex As Exception
+            rd.Close()
+            Connz.Close()
             ' One specific InQB error number shows QBWExpClosingDate and sets answer to 6; any
             ' other error shows its message and sets 255. Both stop the run before the journal
             ' entry.
@@ -1129,7 +1146,12 @@ SigueCk1:       'Modified 10-29-2018
                 Journalentry1.JournalLines(i4).Amount = Rv        'Modified 09-26-2018
             End If
             ' A single Add posts all the lines together as one entry.
-            .Add()
+            Try
+                .Add()
+            Catch ex As Exception
+                RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+                Exit Sub
+            End Try
             Me.ProgressBar1.PerformStep()
         End With
     End Sub
