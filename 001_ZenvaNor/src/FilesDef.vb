@@ -248,7 +248,7 @@ Public Module FilesDef
         ' First we have to know which folder to save to
 
         Directory.CreateDirectory(Udir)
-        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.Create)
 
         Dim bFormatter As New BinaryFormatter
         Compdata = New CompDat
@@ -262,7 +262,7 @@ Public Module FilesDef
         Udir = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\ZenvaNorData"
 
         Directory.CreateDirectory(Udir)
-        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.Create)
 
         Dim bFormatter As New BinaryFormatter
         bFormatter.Serialize(DataFile, Compdata)
@@ -271,7 +271,7 @@ Public Module FilesDef
 
     Public Sub CompdataXmlSaveNormal()
 
-        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.Create)
 
         Dim bFormatter As New BinaryFormatter
         bFormatter.Serialize(DataFile, Compdata)
@@ -288,6 +288,7 @@ Public Module FilesDef
     End Sub
     Public Sub SetPrivateSystem()
         Dim DataFile As New FileStream(AppDir & "AimPFiles\ImpFil.dll", FileMode.OpenOrCreate)
+        DataFile.Close()
     End Sub
     Public Sub W2PersonaDefaultSave()
         Dim DataFile As New FileStream(AppDir & "InfoX\W2PersonaCont.nma", FileMode.OpenOrCreate)
@@ -422,7 +423,7 @@ Public Module FilesDef
 
     Public Sub SetLastFile()
 
-        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim DataFile As New FileStream(AppDir & "compdata.nma", FileMode.Create)
 
         Dim bFormatter As New BinaryFormatter
         Compdata.cUDir = Udir
@@ -433,7 +434,7 @@ Public Module FilesDef
     End Sub
 
     Public Sub UnzipFile(ByVal sDir As String, ByVal sFile As String)
-        Dim zbackup As New ZipFile(sDir)
+        Using zbackup As New ZipFile(sDir)
         Dim ubackup As String = AppDir & If(sDir.Contains("CalmeNex"), "VelvaRa", "AimPr")
         If Not File.Exists(sDir) Then
             MsgId = "ZipFaltaArchivoForma"
@@ -443,7 +444,7 @@ Public Module FilesDef
         End If
         For Each e As ZipEntry In zbackup
             answer = 255
-            If e.Info.Contains(sFile) Then
+            If e.FileName.Contains(sFile) Then
                 If File.Exists(ubackup & "\" & sFile) Then
                     answer = 0
                     Exit Sub
@@ -459,6 +460,7 @@ Public Module FilesDef
             End If
 
         Next
+        End Using
     End Sub
 
     Public Sub DeleteDirectory(ByVal path As String)
@@ -492,12 +494,13 @@ Public Module FilesDef
                 Return Activator.CreateInstance(newType)
             End If
 
-            Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open)
+            Using fs As New System.IO.FileStream(filename, System.IO.FileMode.Open)
             Dim o As Object
             o = CType(Load(fs, newType), Object)
             fs.Close()
 
             Return CType(o, Object)
+            End Using
         Catch
         End Try
     End Function
