@@ -22,6 +22,8 @@ Public Class GetComputerInfo
             DeviceID = mo("UUID").ToString()
             Exit For
         Next
+        resultProduct.Dispose()
+        mosProduct.Dispose()
 
         ' HDD Serial
         Dim cimobject1 As New ManagementObjectSearcher("select * from Win32_DiskDrive")
@@ -33,6 +35,8 @@ Public Class GetComputerInfo
                 Exit For
             End If
         Next
+        moc.Dispose()
+        cimobject1.Dispose()
 
 
         devIdFull = DeviceID & strHDDSerial
