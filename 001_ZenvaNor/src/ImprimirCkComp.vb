@@ -49,8 +49,8 @@ Public Class ImprimirCkComp
         Else
             ResetToPrintCheques()
         End If
-        ' ImpSort 0 to 5 selects rb1, rb2, rb3, rb4, rb5, rb6. Value 4, the saved file order, also
-        ' disables the filter panel. Setting Checked in code does not raise Click, so the rb
+        ' ImpSort 0 to 5 selects rb1, rb2, rb3, rb4, rb5, rb6. Values 4 and 5, the saved file and
+        ' code orders, also disable the filter panel. Setting Checked in code does not raise Click, so the rb
         ' handlers do not reload anything here.
         If Compdata.ImpSort = 0 Then rb1.Checked = True
         If Compdata.ImpSort = 1 Then rb2.Checked = True
@@ -60,7 +60,10 @@ Public Class ImprimirCkComp
             rb5.Checked = True
             Panel2.Enabled = False
         End If
-        If Compdata.ImpSort = 5 Then rb6.Checked = True
+        If Compdata.ImpSort = 5 Then
+            rb6.Checked = True
+            Panel2.Enabled = False
+        End If
         ' ImpDebI 0 to 3 selects rbd1 to rbd4. For 1 to 3, ListBox4 is filled with the
         ' departments, projects or categories, the sort goes back to rb1, and the first entry
         ' becomes the filter value valor1.
@@ -69,6 +72,7 @@ Public Class ImprimirCkComp
             rbd2.Checked = True
             rb1.Checked = True
             i2 = 0
+            ListBox4.Items.Clear()
             For i = 0 To DepList.Count() - 1
                 ListBox4.Items.Add(DepList(i2))
                 i2 = i2 + 1
@@ -90,7 +94,7 @@ Public Class ImprimirCkComp
             i2 = 0
             ListBox4.Items.Clear()
             For i = 0 To ProyList.Count() - 1
-                ListBox4.Items.Add(ProyList(i2))
+                If ProyList(i2) <> "&SNP" Then ListBox4.Items.Add(ProyList(i2))
                 i2 = i2 + 1
             Next
             If ListBox4.Items.Count - 1 = -1 Then
@@ -108,7 +112,7 @@ Public Class ImprimirCkComp
             i2 = 0
             ListBox4.Items.Clear()
             For i = 0 To CatList.Count() - 1
-                ListBox4.Items.Add(CatList(i2))
+                If CatList(i2) <> "&SNC" Then ListBox4.Items.Add(CatList(i2))
                 i2 = i2 + 1
             Next
             If ListBox4.Items.Count - 1 = -1 Then
@@ -128,15 +132,17 @@ Public Class ImprimirCkComp
 
 noscrol:
         ShowFechas()
-        ' Assumes ShowFechas found at least one date. The newest date, first because of the DESC
+        ' When ShowFechas found at least one date, the newest date, first because of the DESC
         ' order, becomes the default.
-        mbFecha.Text = ListBox1.Items(0)
-        ' valor8 holds the date converted back by FechaInvertE into the form stored in FechaNm.
-        ' Every query compares against it.
-        valor8 = FechaInvertE(ListBox1.Items(0))
-        ' rb5 needs the join with Empleados for its EmpSort order; every other choice goes through
-        ' CreateSQL.
-        If rb5.Checked = True Then CreateSQLSegunArchivo() Else Call CreateSQL()
+        If ListBox1.Items.Count > 0 Then
+            mbFecha.Text = ListBox1.Items(0)
+            ' valor8 holds the date converted back by FechaInvertE into the form stored in FechaNm.
+            ' Every query compares against it.
+            valor8 = FechaInvertE(ListBox1.Items(0))
+        End If
+        ' rb5 and rb6 need the join with Empleados for their EmpSort and code orders; every other
+        ' choice goes through CreateSQL.
+        If rb5.Checked = True Then CreateSQLSegunArchivo() Else If rb6.Checked = True Then CreateSQLSegunCodigo() Else Call CreateSQL()
         Call GetEmpleados()
         FlagStart = False
         Me.Cursor = Cursors.Default
@@ -338,11 +344,12 @@ noscrol:
     ''' employees with the query that matches the current sort.
     ''' </summary>
     Private Sub ListBox1_Click(sender As Object, e As EventArgs) Handles ListBox1.Click, ListBox5.Click
+        If sender Is ListBox5 Then Exit Sub
         b = ListBox1.SelectedItem
         mbFecha.Text = b
         tbCodigoS.Text = ""
         valor8 = FechaInvertE(b)
-        If rb5.Checked = True Then CreateSQLSegunArchivo() Else Call CreateSQL()
+        If rb5.Checked = True Then CreateSQLSegunArchivo() Else If rb6.Checked = True Then CreateSQLSegunCodigo() Else Call CreateSQL()
         GetEmpleados()
     End Sub
     ''' <summary>
@@ -450,8 +457,8 @@ noscrol:
     End Sub
     ''' <summary>
     ''' Allows space (32), codes 44 to 57 (comma, hyphen, period, slash and digits) and A to Z (65
-    ''' to 90). The box already uppercases letters. On any other character the last character is cut
-    ''' off, on the basis that it was just typed: "JUAN#" becomes "JUAN". Setting Text raises this
+    ''' to 90). The box already uppercases letters. On any other character that character is cut
+    ''' out: "JUAN#" becomes "JUAN". Setting Text raises this
     ''' handler again on the shorter text. SelectionStart at MaxLength puts the caret at the end.
     ''' </summary>
     Private Sub SetChars2(ByVal sender As Object, ByVal e As EventArgs) Handles tbCodigoS.TextChanged
@@ -467,8 +474,9 @@ noscrol:
             If code >= 44 And code <= 57 Then Continue For
             If code < 65 Or code > 90 Then
                 b = sender.text
-                sender.text = b.Substring(0, ll - 1)
+                sender.text = b.Remove(x - 1, 1)
                 sender.SelectionStart = sender.MaxLength
+                Exit For
             End If
         Next
     End Sub
@@ -488,7 +496,7 @@ noscrol:
     ''' <summary>
     ''' Selects the first name in ListBox2 that starts with the typed text; typing "MA" picks the
     ''' first name beginning with MA. The first equal name in ListBox3 is selected too. Enter or Tab
-    ''' clears the search. Only the selections change here; CkCompTPrn is rebuilt by setCkCompList.
+    ''' clears the search. A match also rebuilds CkCompTPrn through setCkCompList.
     ''' </summary>
     Private Sub tbCodigoS_KeyUp(sender As Object, e As KeyEventArgs) Handles tbCodigoS.KeyUp
         If tbCodigoS.Text = "" Then Exit Sub
@@ -511,6 +519,7 @@ noscrol:
                             Exit For
                         End If
                     Next
+                    Call setCkCompList()
                     Exit Sub
                 End If
             Next
@@ -550,6 +559,7 @@ noscrol:
     Private Sub rb1_Click(sender As Object, e As EventArgs) Handles rb1.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 0
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
@@ -564,6 +574,7 @@ noscrol:
     Private Sub rb2_Click(sender As Object, e As EventArgs) Handles rb2.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 1
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
@@ -578,6 +589,7 @@ noscrol:
     Private Sub rb3_Click(sender As Object, e As EventArgs) Handles rb3.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 2
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
@@ -592,6 +604,7 @@ noscrol:
     Private Sub rb4_Click(sender As Object, e As EventArgs) Handles rb4.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 3
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
@@ -609,6 +622,7 @@ noscrol:
     Private Sub rb5_Click(sender As Object, e As EventArgs) Handles rb5.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 4
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
@@ -627,6 +641,7 @@ noscrol:
     Private Sub rb6_Click(sender As Object, e As EventArgs) Handles rb6.Click
         If FlagStart = True Then Exit Sub
         Compdata.ImpSort = 5
+        Compdata.ImpDebI = 0
         CompdataXmlSaveNormal()
         ListBox4.Visible = False
         ListBox4.Items.Clear()
