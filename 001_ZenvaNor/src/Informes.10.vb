@@ -133,7 +133,7 @@ Partial Public Class Informes
                     oExcel.quit()
                     oExcel = Nothing
                     ProgressBar1.Visible = False
-                    Label8.Visible = False
+                    Label6.Visible = False
 
                     Process.Start(Variables.FileToSave)
 
@@ -144,7 +144,18 @@ Partial Public Class Informes
             ' error. It sets answer to 5 and returns, skipping the completion message and the
             ' shared cleanup.
             ProgressBar1.Visible = False
-            Label8.Visible = False
+            Label6.Visible = False
+            If oBook IsNot Nothing Then
+                Try
+                    oBook.Close(False)
+                Catch
+                End Try
+                oBook = Nothing
+            End If
+            If oExcel IsNot Nothing Then
+                oExcel.quit()
+                oExcel = Nothing
+            End If
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             Variables.answer = 5
             Exit Sub
@@ -157,7 +168,7 @@ Partial Public Class Informes
 410:    ProgressBar1.Visible = False
         ' This is the shared exit reached after a successful export and through the GoTo 410 jumps
         ' from the lock warning or a declined overwrite.
-        Label8.Visible = False
+        Label6.Visible = False
 
         Me.Refresh()
 
