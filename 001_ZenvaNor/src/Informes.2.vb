@@ -157,6 +157,8 @@ Partial Public Class Informes
         Catch ex As Exception
             ' On failure the method leaves early, with answer set to 255. The pickers keep their
             ' previous items and FontDef is not rebuilt.
+            rd.Close()
+            connection.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
             Exit Sub
