@@ -308,8 +308,8 @@ Partial Public Class Informes
 
     Private Sub ShowTotalAnual()
         ' An employee whose accumulated Total de Pagos is zero gets no subtotal row. In that case
-        ' vc is also not reset here.
-        If vc(3) = 0 Then Exit Sub  '3. Total de Pagos...
+        ' vc is still reset here.
+        If vc(3) = 0 Then vc = New Decimal(12) {} : Exit Sub  '3. Total de Pagos...
         Dim row As DataRow = dataTable.NewRow()
         row.Item("Nombre Empleado") = "       Total de este Empleado"
         row.Item("T.PagTri") = FormatNumber(vc(1), 2)    '1. Total Pagos Tributable
