@@ -305,7 +305,7 @@ FinBusqueda:
         Try
             ' A new connection is opened for each call and closed after the reader on the normal
             ' path.
-            Dim connection As New MySqlConnection(ConnString)
+            Using connection As New MySqlConnection(ConnString)
             Dim cmd As MySqlCommand = connection.CreateCommand
             connection.Open()
             '-----------------------------------------------------------------------------------------------
@@ -404,6 +404,7 @@ FinBusqueda:
             ' On the normal path the reader and connection are closed before returning, so each
             ' month or employee query starts with a fresh connection.
             connection.Close()
+            End Using
         Catch ex As Exception
             ' The message includes the failing SQL text, and answer is set to 255, the same value
             ' ProcesarInformeDedNomina checks to stop before querying.
@@ -416,7 +417,7 @@ FinBusqueda:
     ''' without a row when vc(1), the summed Total Pagos, is zero.
     ''' </summary>
     Private Sub ShowTotalDedMes()
-        If vc(1) = 0 Then Return
+        If vc(1) = 0 Then ReDim vc(12) : Return
         Dim row5 As DataRow
         row5 = dataTable.NewRow
         ' The leading spaces indent the label so it stands apart from the employee rows above it.
