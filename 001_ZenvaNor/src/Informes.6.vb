@@ -225,9 +225,9 @@ Partial Public Class Informes
 
     Private Sub ShowTotalRetMes()
 
-        ' Returns without adding a row, or resetting the accumulators, when the payment total is
+        ' Resets the accumulators and returns without adding a row when the payment total is
         ' zero.
-        If vc(1) = 0 Then Return
+        If vc(1) = 0 Then ReDim vc(12) : Return
 
         Dim row As DataRow = dataTable.NewRow
 
