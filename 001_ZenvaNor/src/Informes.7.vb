@@ -92,11 +92,11 @@ Partial Public Class Informes
 
         dataRow("Tipo Nómina") = d
 
-        ' A month total is printed only when the new check falls in the month right after the last
+        ' A month total is printed only when the new check falls in a month other than the last
         ' one summed (ib) and that month's sum is non-zero. Example: January checks of 300 and 200
         ' leave vc(1) = 500 and ib = "1". The first February check (v = 2) then inserts "Total de
-        ' Mes 500.00" before its own row. A jump from January to March matches no branch, and no
-        ' branch handles a December total.
+        ' Mes 500.00" before its own row. A jump from January to March, or from December to
+        ' January, is handled by the last branch.
         If Me.ck2.Checked = True Then ' Show Totals
             If v = 2 And vc(1) <> 0 And ib = "1" Then
                 ShowTotalMensualOneLine()
@@ -129,6 +129,9 @@ Partial Public Class Informes
                 ShowTotalMensualOneLine()
             End If
             If v = 12 And vc(11) <> 0 And ib = "11" Then
+                ShowTotalMensualOneLine()
+            End If
+            If ib <> "" AndAlso CInt(ib) <> v AndAlso CInt(ib) <> v - 1 AndAlso vc(CInt(ib)) <> 0 Then
                 ShowTotalMensualOneLine()
             End If
         End If
