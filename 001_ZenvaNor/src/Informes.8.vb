@@ -513,9 +513,10 @@ Partial Public Class Informes
 
     Private Sub ub6_Click(sender As Object, e As EventArgs) Handles ub6.Click, ub8.Click
         'Botón Run in EXCEL
+        If sender Is ub8 Then Exit Sub
         If Variables.ExcelExt = "" Then
             ' Excel export needs ExcelExt to be set. A click on ub8 lands in this handler as well
-            ' as in ub8_Click. FlagM 5 and 6 have no export branch here, so after the check
+            ' but leaves it above. FlagM 5 and 6 have no export branch here, so after the check
             ' nothing more happens for them.
             Variables.MsgId = "ExcelNoExiste"
             ErrMsgDialog.ShowDialog()
@@ -728,9 +729,11 @@ Partial Public Class Informes
     End Sub
 
     Private Sub OpcionesEmpleados_Click(sender As Object, e As EventArgs) Handles rbP1.Click, rbP2.Click, rbP3.Click, rbE1.Click, rbE2.Click, rbE3.Click
-        ' Runs together with each status or grouping button's own handler. It forces ub2 to
-        ' rebuild the grid, clearing wk first so the click is not swallowed.
+        ' Runs together with each status or grouping button's own handler. Outside fund
+        ' classification (FlagM 5) it forces ub2 to rebuild the grid, clearing wk first so the
+        ' click is not swallowed.
         If Variables.FlagStart = True Then Exit Sub
+        If Variables.FlagM = 5 Then Exit Sub
         wk = False
         ub2.PerformClick() ' Reload the grid!
     End Sub
