@@ -127,13 +127,17 @@ Partial Public Class Informes
                     oExcel.quit()
                     oExcel = Nothing
                     ProgressBar1.Visible = False
-                    Label8.Visible = False
+                    Label6.Visible = False
                     Process.Start(Variables.FileToSave)
                 End If
             End With
         Catch ex As Exception
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oBook = Nothing
+            If oExcel IsNot Nothing Then oExcel.quit()
+            oExcel = Nothing
             ProgressBar1.Visible = False
-            Label8.Visible = False
+            Label6.Visible = False
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' The error path returns early, so the completion message and the cleanup under
             ' Exit_procesar_Info do not run, and Variables.answer is left at 5.
@@ -148,7 +152,7 @@ Exit_procesar_Info:
 410:    ProgressBar1.Visible = False
         ' Both the cancel paths and a finished export reach this point, where the progress
         ' indicator is hidden.
-        Label8.Visible = False
+        Label6.Visible = False
         Refresh()
 
     End Sub
