@@ -167,12 +167,13 @@ Public Class MainScreen
         ' With no payrolls the query is skipped and lb1 keeps "No hay Nóminas".
         If HayNom = False Then Exit Sub
         'Obtener la ultima fecha de nómina trabajada en la compañía
+        Dim cn As MySqlConnection = Nothing
         Try
             ' Max returns one row even on an empty table, with a NULL value that the IsDBNull
             ' check below leaves untouched.
             sql = "SELECT Max(FechaNM) AS FechaMayor FROM Nominas"
 
-            Dim cn As New MySqlConnection(ConnString)
+            cn = New MySqlConnection(ConnString)
             Dim cmd As MySqlCommand = cn.CreateCommand()
 
             cmd.CommandText = sql
@@ -199,6 +200,9 @@ Public Class MainScreen
             ' Any failure while connecting or reading falls back to the same text as the
             ' no-payroll case.
             lb1.Text = "No hay Nóminas"
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
 
     End Sub
