@@ -141,7 +141,7 @@ Partial Public Class MdiMain
         FilesDef.Compdata.cUFormaUsada = Variables.UseForm
 
         ' First we serialize compdata back to a binary file
-        Dim compfile As New FileStream(Variables.AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim compfile As New FileStream(Variables.AppDir & "compdata.nma", FileMode.Create)
         Dim serializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
         serializer.Serialize(compfile, FilesDef.Compdata)
         compfile.Close()
