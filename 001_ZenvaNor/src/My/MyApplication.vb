@@ -141,6 +141,8 @@ Partial Class MyApplication
                     Process.Start(New ProcessStartInfo(patchPath) With {.UseShellExecute = True})
                 Catch ex As Exception
                     If File.Exists(flagFile) Then File.Delete(flagFile)
+                    UpdateCheckPending = True
+                    Return False
                 End Try
                 Return True
             End If
