@@ -414,9 +414,9 @@ Module NomProcess
                 Amt = 0
             ElseIf c2 <= 541.7 Then
                 Amt = 0
-            ElseIf c2 > 541.7 And c2 <= 1956.7 Then
+            ElseIf c2 > 541.7 And c2 <= 1916.7 Then
                 Amt = (c2 * 0.07) - 37.9
-            ElseIf c2 > 1956.7 And c2 <= 3441.7 Then
+            ElseIf c2 > 1916.7 And c2 <= 3441.7 Then
                 Amt = (c2 * 0.14) - 172.1
             ElseIf c2 > 3441.7 And c2 <= 5108.3 Then
                 Amt = (c2 * 0.25) - 550.7
@@ -645,7 +645,7 @@ Module NomProcess
         ReDim Nbre(8)
         Try
             sql = "SELECT * FROM Empleados WHERE Codigo=@Codigo"
-            Dim con As New MySqlConnector.MySqlConnection(ConnString)
+            Using con As New MySqlConnector.MySqlConnection(ConnString)
             Dim cmd As MySqlCommand = con.CreateCommand()
 
             con.Open()
@@ -671,6 +671,7 @@ Module NomProcess
             ' Salary is converted to hours only when both values are positive. For example, 800 of
             ' salaries at a TipoHora1 of 10 adds 80 hours to valcal.
             If tt > 0 AndAlso Tipo1 > 0 Then valcal = valcal + Math.Round(tt / Tipo1, 2)
+            End Using
 
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
@@ -854,7 +855,11 @@ Module NomProcess
     ''' Fb and rv pick the row, and TotTmp and TMat must still describe the payroll being removed.
     ''' </summary>
     Public Sub RestarPagoNow()
+        Dim prevAnswer = answer
+        answer = 0
         GetTotalesEnTabla()
+        If answer = &H61 Then Exit Sub
+        answer = prevAnswer
 
         'Totales en contra
         TotBal(0) = Val(TotBal(0)) - Val(TotTmp(0))
@@ -976,6 +981,7 @@ Module NomProcess
             MyCommand.CommandText = "SELECT * FROM Totales WHERE Tipo=@Tipo AND AnoMes=@AnoMes"
             MyCommand.Parameters.AddWithValue("@Tipo", rv & "")
             MyCommand.Parameters.AddWithValue("@AnoMes", Fb & "")
+            Using MyConnection
             MyConnection.Open()
             rd = MyCommand.ExecuteReader
             rd.Read()
@@ -1022,6 +1028,7 @@ Module NomProcess
             If Not IsDBNull(rd("TMedReA")) Then TotBal(39) = Val(rd("TMedReA"))
             rd.Close()
             MyConnection.Close()
+            End Using
         Catch ex As Exception
             answer = &H61
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
@@ -1183,6 +1190,7 @@ Module NomProcess
             MyCommand.ExecuteNonQuery()
             MyConnection.Close()
         Catch ex As Exception
+            MyConnection.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = &H61
             Exit Sub
@@ -1195,7 +1203,11 @@ Module NomProcess
     ''' the same slot-to-column mapping as SaveNew.
     ''' </summary>
     Private Sub SaveOld()
+        Dim prevAnswer = answer
+        answer = 0
         GetTotalesEnTabla()
+        If answer = &H61 Then Exit Sub
+        answer = prevAnswer
         SetSumaTotales()
         Dim MyConnection As MySqlConnection
         Dim MyCommand As MySqlCommand
@@ -1254,6 +1266,7 @@ Module NomProcess
             MyCommand.ExecuteNonQuery()
             MyConnection.Close()
         Catch ex As Exception
+            MyConnection.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = &H61
             Exit Sub
@@ -1535,6 +1548,8 @@ Module NomProcess
             Loop
             rd.Close()
         Catch ex As Exception
+            rd.Close()
+            MyConnection.Close()
             RenvoDor.Show(ex.Message & vbNewLine & "ReadEmpleados Part 1", MsgBoxStyle.OkOnly, "Atención")
             answer = &HFF
             Exit Sub
@@ -2215,6 +2230,7 @@ Module NomProcess
             rd.Close()
             MyConnection.Close()
         Catch ex As Exception
+            MyConnection.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = &HFF
             Exit Sub
