@@ -108,6 +108,10 @@ Public Class NominaBorrar
             Loop
         Catch ex As Exception
             RenvoDor.Show(ex.Message + vbCrLf + "Most Nominas Show Fech", MsgBoxStyle.OkOnly, "Atención")
+        Finally
+            rd.Dispose()
+            comm.Dispose()
+            conn.Dispose()
         End Try
 
     End Sub
