@@ -61,7 +61,7 @@ Partial Public Class NominasMostrar
         Me.Cursor = Cursors.WaitCursor
 
         ' FlagStart stays True while the detail loads and is reset at the end. The Exit Sub paths
-        ' below return before that reset.
+        ' below, except a failed record read, return before that reset.
         FlagStart = True
 
         With UltraGrid1.Selected
@@ -167,11 +167,11 @@ Partial Public Class NominasMostrar
                     ' stored on the record returns no row.
                     comm.Parameters.AddWithValue("@FechaNM", FechaEnUso)
                     comm.Parameters.AddWithValue("@pID", valor2)
-                    conn.Open()
-                    ' rd is a form-level reader. Its fields are read by column name throughout the
-                    ' block below.
-                    rd = comm.ExecuteReader()
                     Try
+                        conn.Open()
+                        ' rd is a form-level reader. Its fields are read by column name throughout the
+                        ' block below.
+                        rd = comm.ExecuteReader()
                         ' Only the first matching record is read.
                         rd.Read()
 
@@ -622,23 +622,25 @@ Partial Public Class NominasMostrar
                         dataTable2.Rows.Add(fila53)
 
                     Catch ex As Exception
-                        ' Any error while reading a field or formatting a value ends here. The
-                        ' reader and connection are closed, the message names this routine, and
-                        ' the method exits with the panels left as they were.
-                        rd.Close()
+                        ' Any error while opening the connection, reading a field or formatting a
+                        ' value ends here. The reader and connection are closed, the message names
+                        ' this routine, and the method exits with the panels left as they were.
+                        If rd IsNot Nothing Then rd.Close()
                         conn.Close()
                         Call RenvoDor.Show(ex.Message & vbNewLine & "Select activo Most Nominas", MsgBoxStyle.OkOnly, "Atención")
                         Me.Cursor = Cursors.Default
+                        FlagStart = False
                         Exit Sub
                     End Try
+                    rd.Close()
+                    conn.Close()
                     With Me.UltraGrid2
-                        ' Auto-sizing to the visible rows runs before the new DataSource is
-                        ' assigned.
-                        .DisplayLayout.PerformAutoResizeColumns(True, Infragistics.Win.UltraWinGrid.PerformAutoSizeType.VisibleRows)
                         .DataSource = dataTable2
                     End With
                     ' DataBind refreshes UltraGrid2 from dataTable2 after the source is set.
                     UltraGrid2.DataBind()
+                    ' Auto-sizing to the visible rows runs after the new DataSource is bound.
+                    UltraGrid2.DisplayLayout.PerformAutoResizeColumns(True, Infragistics.Win.UltraWinGrid.PerformAutoSizeType.VisibleRows)
 
                     ' The main panels and UltraGrid1 are disabled so that only Panel3 can be used.
                     ' Nothing in this method enables them again.
