@@ -24,11 +24,11 @@ Partial Public Class NominasMostrar
         oSheet.Range("A" & 2, "A" & i2).Cells.ColumnWidth = 32
         oSheet.Range("B" & 2, "C" & i2).Cells.ColumnWidth = 11
         oSheet.Range("D" & 2, "L" & i2).Cells.ColumnWidth = 11
-        oSheet.Range("M" & 2, "N" & i2).Cells.ColumnWidth = 15
+        oSheet.Range("M" & 2, "O" & i2).Cells.ColumnWidth = 15
 
         ' The two-decimal format starts at column C, so the cheque number column gets it as well
         ' as the amounts.
-        oSheet.Range("C2", "N" & i2).Cells.NumberFormat = "##,###,###.00"
+        oSheet.Range("C2", "O" & i2).Cells.NumberFormat = "##,###,###.00"
 
         oSheet.Name = "Nóminas"
 
@@ -131,6 +131,10 @@ Partial Public Class NominasMostrar
 
         Catch ex As Exception
 
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oBook = Nothing
+            If oExcel IsNot Nothing Then oExcel.quit()
+            oExcel = Nothing
             ProgressBar1.Visible = False
             Label8.Visible = False
             RenvoDor.Show(ex.Message, vbOKOnly, "Atención")
