@@ -52,12 +52,12 @@ Partial Public Class NominasMostrar
         oSheet.Name = "Nóminas3"
 
         oSheet.Range("A1").value = "Código Empleado"
+        oSheet.Range("B1").value = "Sorteo"
         If rb1.Checked = True Then oSheet.Range("B1").value = "Sin Sorteo"
         If rb2.Checked = True Then oSheet.Range("B1").value = "Departamento"
         If rb3.Checked = True Then oSheet.Range("B1").value = "Proyecto"
         If rb4.Checked = True Then oSheet.Range("B1").value = "Categoría"
         If rb5.Checked = True Then oSheet.Range("B1").value = "Entidad"
-        oSheet.Range("B1").value = "Sorteo"
         oSheet.Range("C1").value = "Num Ck"
         oSheet.Range("D1").value = "Hrs Senc 0"
         oSheet.Range("E1").value = "Hrs Senc 1"
@@ -129,6 +129,14 @@ Partial Public Class NominasMostrar
         Catch ex As Exception
             ProgressBar1.Visible = False
             Label8.Visible = False
+            If oBook IsNot Nothing Then
+                oBook.Close(False)
+                oBook = Nothing
+            End If
+            If oExcel IsNot Nothing Then
+                oExcel.quit()
+                oExcel = Nothing
+            End If
 
             ' On any error the progress controls are hidden, the message shown, answer set to 5
             ' and the method left early, so the completion dialog below does not appear.
