@@ -138,7 +138,7 @@ Public Class EmpleadosMostrarHoras
             Exit Sub
         End If
 
-        lbCodigos.SetSelected(0, False)
+        If lbCodigos.Items.Count > 0 Then lbCodigos.SetSelected(0, False)
 
         ' valx is the typed length, used as the prefix length. For example, typing "GA" compares
         ' the first 2 characters of each entry. tbCodigo forces upper case and Mid compares
@@ -238,6 +238,7 @@ Public Class EmpleadosMostrarHoras
 
         graph.Dispose()
         prueba.Dispose()
+        f.Dispose()
         Return lh
     End Function
 
@@ -1128,6 +1129,13 @@ redo:
 
             ProgressBar1.Visible = False
             Label8.Visible = False
+            Try
+                If oBook IsNot Nothing Then oBook.Close(False)
+                If oExcel IsNot Nothing Then oExcel.quit()
+            Catch
+            End Try
+            oBook = Nothing
+            oExcel = Nothing
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' On failure, answer is set to 5 and the folder message is skipped.
             answer = 5

@@ -182,7 +182,7 @@ Partial Public Class NominasMostrar
                     lbCodigos.SelectedIndex = -1
                 End If
             Else
-                lbCodigos.SetSelected(0, False)
+                If lbCodigos.Items.Count > 0 Then lbCodigos.SetSelected(0, False)
 
                 ' valx is the typed length, and Mid(c, 1, valx) takes that many leading characters
                 ' of each item. For example, typed "ab" against items "XA01" then "AB12": "XA"

@@ -17,13 +17,13 @@ Partial Public Class NominasMostrarTotNom
             Objsearch1.Reset()
             Objsearch1.QueryType = ObjsearchQueryTypes.qbtBankAccountQuery
             Objsearch1.Search()
+            ComboBox2.Items.Clear()
             ' Each result's aggregate is loaded into Account1 so its type and name can be read.
             ' Account1 is reset first so no field from the previous result carries over.
             For i = 0 To Objsearch1.Results.Count - 1
                 Account1.Reset()
                 Account1.QBResponseAggregate = Objsearch1.Results(i).Aggregate
-                ' Only accounts of bank type are added. Names are appended to whatever ComboBox2
-                ' already holds.
+                ' Only accounts of bank type are added.
                 If Account1.AccountType = AccountTypeTypes.atyBank Then
                     ComboBox2.Items.Add(Account1.AccountName)
                 End If
@@ -96,8 +96,11 @@ Partial Public Class NominasMostrarTotNom
             ' When OtraInfo has no rows, Read returns False and the Item access throws. An empty
             ' table therefore lands in the Catch that handles the first export.
             rd.Read()
-            ' Only the first row's NombreComp is used.
+            ' Rows are read in turn until one's NombreComp holds the current name.
             f = rd.Item("NombreComp")
+            Do While f <> c AndAlso rd.Read()
+                If IsDBNull(rd("NombreComp")) = False Then f = rd("NombreComp")
+            Loop
             rd.Close()
             conn.Close()
         Catch ex As Exception

@@ -205,6 +205,7 @@ Partial Module PrintForms
                 End While
                 FileClose(Variables.FileInUse)
             Catch ex As Exception
+                FileClose(Variables.FileInUse)
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             End Try
             .PrintNow()
@@ -253,6 +254,7 @@ Partial Module PrintForms
                 End While
                 FileClose(Variables.FileInUse)
             Catch ex As Exception
+                FileClose(Variables.FileInUse)
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             End Try
             .PrintNow()

@@ -117,7 +117,7 @@ Module FileDefinition
     ''' path separator for the file to land inside that folder.
     ''' </summary>
     Public Sub CompdataXmlSaveNormal() 'New 2009
-        Dim fs As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim fs As New FileStream(AppDir & "compdata.nma", FileMode.Create)
         Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
         formatter.Serialize(fs, Compdata)
         ' Close flushes the serialized bytes and releases the file, so a later save can open it
@@ -129,7 +129,7 @@ Module FileDefinition
     ''' cUDir and cUCom so that the last folder and command are saved along with the other settings.
     ''' </summary>
     Public Sub SetLastFile()
-        Dim fs As New FileStream(AppDir & "compdata.nma", FileMode.OpenOrCreate)
+        Dim fs As New FileStream(AppDir & "compdata.nma", FileMode.Create)
         Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
         Compdata.cUDir = Udir : Compdata.cUCom = UserCommand
         formatter.Serialize(fs, Compdata)
