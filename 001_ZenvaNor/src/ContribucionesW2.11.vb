@@ -141,8 +141,8 @@ Partial Public Class ContribucionesW2
         End If
         oSheet.Range("AO" & i3).Value = FormatNumber(TDss, 2)
 
-        ' valCal5 is overwritten only when TSegSocR reaches that year's limit. Otherwise it keeps
-        ' whatever value it already had.
+        ' valCal5 starts from TSegSocR and is capped when TSegSocR reaches that year's limit.
+        valCal5 = TSegSocR
         If AnoInUse = 2021 Then
             If Convert.ToDouble(TSegSocR) < 8853.6 Then
             Else
@@ -157,8 +157,8 @@ Partial Public Class ContribucionesW2
 
         End If
 
-        ' Column AP holds the sum of the two totals, not either total alone.
-        oSheet.Range("AP" & i3).Value = FormatNumber(TSegSocR + TTSegSocA, 2)
+        ' Column AP holds the sum of the capped valCal5 and TTSegSocA.
+        oSheet.Range("AP" & i3).Value = FormatNumber(valCal5 + TTSegSocA, 2)
         oSheet.Range("AQ" & i3).Value = FormatNumber(TPagos + TPropinas, 2)
         oSheet.Range("AR" & i3).Value = FormatNumber(TMedicaR, 2)
         oSheet.Range("AS" & i3).Value = FormatNumber(TPropinas, 2)

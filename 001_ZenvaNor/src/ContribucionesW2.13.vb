@@ -133,10 +133,12 @@ Partial Public Class ContribucionesW2
         End If
         oSheet.Range("AN" & CStr(i3)).Value = FormatNumber(TDss, 2)
 
+        valCal5 = TSegSocR
         If CDbl(TSegSocR) >= 8239.80 Then valCal5 = 8239.8
 
-        ' AO combines TSegSocR with TTSegSocA, and AP combines TPagos with TPropinas.
-        oSheet.Range("AO" & CStr(i3)).Value = FormatNumber(TSegSocR + TTSegSocA, 2)
+        ' AO combines TSegSocR, capped through valCal5, with TTSegSocA, and AP combines TPagos with
+        ' TPropinas.
+        oSheet.Range("AO" & CStr(i3)).Value = FormatNumber(valCal5 + TTSegSocA, 2)
         oSheet.Range("AP" & CStr(i3)).Value = FormatNumber(TPagos + TPropinas, 2)
         oSheet.Range("AQ" & CStr(i3)).Value = FormatNumber(TMedicaR, 2)
         oSheet.Range("AR" & CStr(i3)).Value = FormatNumber(TPropinas, 2)

@@ -134,11 +134,12 @@ Partial Public Class ContribucionesW2
             valCal3 = 128400
         End If
         oSheet.Range("AM" & i3).Value = FormatNumber(TDss, 2)  'DSS Responsable por retener
+        valCal5 = TSegSocR
         If TSegSocR >= 7960.8 Then
             valCal5 = 7960.8D
         End If
-        ' AN holds the sum of TSegSocR and TTSegSocA, not either one alone.
-        oSheet.Range("AN" & i3).Value = FormatNumber(TSegSocR + TTSegSocA, 2) 'Seguro Social Responsable por Retener
+        ' AN holds the sum of TSegSocR, capped through valCal5, and TTSegSocA, not either one alone.
+        oSheet.Range("AN" & i3).Value = FormatNumber(valCal5 + TTSegSocA, 2) 'Seguro Social Responsable por Retener
         oSheet.Range("AO" & i3).Value = FormatNumber(TPagos + TPropinas, 2) 'Porciento
         oSheet.Range("AP" & i3).Value = FormatNumber(TMedicaR, 2) 'Medicare Responsable por retener
         oSheet.Range("AQ" & i3).Value = FormatNumber(TPropinas, 2) 'Tips

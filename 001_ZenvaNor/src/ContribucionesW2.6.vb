@@ -97,7 +97,7 @@ Partial Public Class ContribucionesW2
         Application.DoEvents()
 
         If flagi Then
-            Exit Sub
+            GoTo 410
         End If
 
         ProcessDialog.ShowProcess()
@@ -175,10 +175,9 @@ Partial Public Class ContribucionesW2
         Catch ex As Exception
 
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
-            ' answer 5 marks the failure and the method returns at once, not through the cleanup
-            ' label.
+            ' answer 5 marks the failure and the method then goes through the cleanup label.
             answer = 5
-            Exit Sub
+            GoTo 410
         End Try
 
 410:
@@ -192,7 +191,7 @@ Partial Public Class ContribucionesW2
 
             ProcessDialog.Dispose()
 
-            oBook.Close()
+            If oBook IsNot Nothing Then oBook.Close()
             oBook = Nothing
             oExcel.quit()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)

@@ -231,10 +231,11 @@ Partial Public Class ContribucionesW2
         oSheet.Range("AS" & i3, System.Reflection.Missing.Value).Value = FormatNumber(TDss, 2)
 
         'AT  SE LLENA CON 3371/3372 NO LLENAR ESTE CAMPO2
+        valCal5 = TSegSocR
         If TSegSocR >= 9932.4 Then
             valCal5 = 9932.4
         End If
-        oSheet.Range("AT" & i3, System.Reflection.Missing.Value).Value = FormatNumber(TSegSocR + TTSegSocA, 2)
+        oSheet.Range("AT" & i3, System.Reflection.Missing.Value).Value = FormatNumber(valCal5 + TTSegSocA, 2)
 
         'AU
         oSheet.Range("AU" & i3, System.Reflection.Missing.Value).Value = FormatNumber(TPagos + TPropinas, 2)

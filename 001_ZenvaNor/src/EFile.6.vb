@@ -155,6 +155,7 @@ Partial Module EFile
         ' shared variable c, so each call comes after c is assigned and before c is written.
         If SysDatos.sTipoEnt = 1 Then
             valor1 = ""
+            valor = ""
             EFileWriter.WriteLine("<BusinessName>")
             c = Trim(frm.tbDuenoRep.Text)
             EFileCharRelease()
@@ -171,7 +172,7 @@ Partial Module EFile
                 c = ChangeChar(valor3, " ", "")
                 ' The name control is the first four characters after all spaces are removed. For
                 ' example, valor3 "ACME SUPPLY" becomes "ACMESUPPLY" and then "ACME". If
-                ' sNombrePat is empty, this branch leaves valor as it was.
+                ' sNombrePat is empty, valor stays empty.
                 valor = Mid(c, 1, 4)
             End If
         Else
@@ -232,10 +233,10 @@ Partial Module EFile
         ' starts as "".
         If frm.rbF1.Checked = True Then perCont = Trim(frm.tbPerCont.Text)
         If frm.rbF2.Checked = True Then perCont = Trim(frm.tbDuenoRep.Text)
-        EFileWriter.WriteLine("<TaxpayerNm>" & perCont & "</TaxpayerNm>")
+        EFileWriter.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(perCont) & "</TaxpayerNm>")
         If frm.rbF1.Checked = True Then perCont = Trim(frm.tbPerPos.Text)
         If frm.rbF2.Checked = True Then perCont = Trim(frm.tbDuenoTit.Text)
-        EFileWriter.WriteLine("<Title>" & perCont & "</Title>")
+        EFileWriter.WriteLine("<Title>" & System.Security.SecurityElement.Escape(perCont) & "</Title>")
 
         EFileWriter.WriteLine("<TaxpayerSignatureDt>" & todayString & "</TaxpayerSignatureDt>")
         EFileWriter.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")
@@ -251,7 +252,7 @@ Partial Module EFile
         If frm.ck8.Checked = True And frm.tbPerCont.Text <> "" Then
             EFileWriter.WriteLine("<DiscussWithThirdPartyYesGrp>")
             EFileWriter.WriteLine("<DiscussWithThirdPartyYesInd>X</DiscussWithThirdPartyYesInd>")
-            EFileWriter.WriteLine("<ThirdPartyDesigneeNm>" & Trim(frm.tbPerCont.Text) & "</ThirdPartyDesigneeNm>")
+            EFileWriter.WriteLine("<ThirdPartyDesigneeNm>" & System.Security.SecurityElement.Escape(Trim(frm.tbPerCont.Text)) & "</ThirdPartyDesigneeNm>")
             EFileWriter.WriteLine("<ThirdPartyDesigneePhoneNum>" & Trim(frm.mTelPCont.Text) & "</ThirdPartyDesigneePhoneNum>")
             EFileWriter.WriteLine("<ThirdPartyDesigneePIN>" & Trim(frm.mPerPin.Text) & "</ThirdPartyDesigneePIN>")
             EFileWriter.WriteLine("</DiscussWithThirdPartyYesGrp>")
