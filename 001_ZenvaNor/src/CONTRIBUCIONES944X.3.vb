@@ -189,13 +189,14 @@ Partial Public Class Contribuciones944X
     Private Sub tbPerCont_Enter(sender As Object, e As EventArgs) Handles tbPerCont.Enter
         ' Each Enter/Leave pair works the same way. Enter records the trimmed text in an
         ' ActualValor slot, but only when it is non-empty. Leave saves only if the text differs
-        ' from that slot, then updates the slot. If a field was empty on entry, the slot keeps its
+        ' from that slot or the last save failed, then updates the slot. A phone number is saved
+        ' only when it is empty or complete. If a field was empty on entry, the slot keeps its
         ' older value. Leaving it still empty then compares "" with that value and saves whenever
         ' the old value was non-empty.
         If Trim(tbPerCont.Text) <> "" Then ActualValor1 = Trim(tbPerCont.Text)
     End Sub
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -204,7 +205,7 @@ Partial Public Class Contribuciones944X
         If Trim(tbPerPos.Text) <> "" Then ActualValor3 = Trim(tbPerPos.Text)
     End Sub
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -213,7 +214,7 @@ Partial Public Class Contribuciones944X
         If Trim(mTelPCont.Text) <> "" Then ActualValor5 = Trim(mTelPCont.Text)
     End Sub
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -222,7 +223,7 @@ Partial Public Class Contribuciones944X
         If Trim(mPerPin.Text) <> "" Then ActualValor8 = Trim(mPerPin.Text)
     End Sub
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -231,7 +232,7 @@ Partial Public Class Contribuciones944X
         If Trim(tbDuenoRep.Text) <> "" Then ActualValor2 = Trim(tbDuenoRep.Text)
     End Sub
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -240,7 +241,7 @@ Partial Public Class Contribuciones944X
         If Trim(tbDuenoTit.Text) <> "" Then ActualValor6 = Trim(tbDuenoTit.Text)
     End Sub
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -249,7 +250,7 @@ Partial Public Class Contribuciones944X
         If Trim(mDuenoTel.Text) <> "" Then ActualValor7 = Trim(mDuenoTel.Text)
     End Sub
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -265,11 +266,13 @@ Partial Public Class Contribuciones944X
             ActualValor4 = Trim(tbNumPtin.Text)
         End If
     End Sub
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes all seven contact and signer fields in one UPDATE, whichever field changed, so every
     ''' Leave handler can call it. The UPDATE has no WHERE clause, so it sets these columns on every
     ''' SysData row. The SysDatos copies are assigned only after ExecuteNonQuery succeeds, so on an
-    ''' error they keep their previous values.
+    ''' error they keep their previous values and the next Leave of a contact field saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
         Dim cn1 = New MySqlConnection(ConnString)
@@ -295,12 +298,14 @@ Partial Public Class Contribuciones944X
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
 
         Catch ex As Exception
             ' The error is shown after the connection is closed, and the connection is closed
             ' again after the Try on both paths.
             cn1.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
         cn1.Close()
     End Sub
@@ -372,14 +377,14 @@ Partial Public Class Contribuciones944X
 
         ' The numeric keypad plus key empties the phone field. Otherwise the text goes through the
         ' shared c to VerNumTelefono, which reports failure with answer = 255. On failure the
-        ' field is emptied and focus goes to mTelPCont, even when the key came from mDuenoTel.
+        ' field is emptied and focus goes back to it.
         If e.KeyCode = Keys.Add Then sender.text = "" : Exit Sub
 
         c = sender.text
         VerNumTelefono()
         If answer = 255 Then
             sender.text = ""
-            mTelPCont.Focus()
+            sender.Focus()
         End If
     End Sub
     Private Sub CheckTelComplete(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles mDuenoTel.Validating, mTelPCont.Validating

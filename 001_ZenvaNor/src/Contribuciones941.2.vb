@@ -17,6 +17,7 @@ Partial Public Class Contribuciones941
     Dim ec As Boolean = False
     Dim archivo As String = My.Settings.ZenvorioPath("DicRouting.pub")
     Dim HaySospechososAgricolas As Boolean = False
+    Dim PantallaCargada As Boolean = False
 
 #Region "Initialize"
     ''' <summary>
@@ -84,17 +85,17 @@ Partial Public Class Contribuciones941
         lbNumSomN.Text = ""
         lbSometida.Visible = False
 
-        ' Load ends with FlagStart False, and Activated sets it back to True, so code that reads
-        ' it sees False only between Load and the first activation.
+        ' Load ends with FlagStart False, and the first activation sets it back to True, so code
+        ' that reads it sees False only between Load and the first activation.
         FlagStart = False
         ub4.Focus()
 
     End Sub
 
     ''' <summary>
-    ''' Activated runs every time the form regains focus, not only once. Everything here, including
-    ''' ClearScreen, the refill from settings and the restart of Timer1, repeats on each return to
-    ''' the form.
+    ''' Activated runs every time the form regains focus, not only once. ClearScreen, the refill
+    ''' from settings and the start of Timer1 run only on the first activation; a later return only
+    ''' takes back the shown year into the shared AnoInUse, which other screens change.
     ''' </summary>
     Private Sub _Activated( _
        ByVal sender As Object, _
@@ -103,6 +104,11 @@ Partial Public Class Contribuciones941
 
         ReSize1.Enabled = True
         UseForm = "ContribucionesPagMen"
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
         FlagStart = True
 
         ClearScreen()
@@ -201,8 +207,8 @@ Partial Public Class Contribuciones941
         ByVal e As System.EventArgs) _
         Handles Timer1.Tick
 
-        ' The timer is disabled before loading, so it acts as a one-shot delay. Each activation
-        ' re-enables it, so the saved data loads once per activation.
+        ' The timer is disabled before loading, so it acts as a one-shot delay. Only the first
+        ' activation enables it, so the saved data loads once.
         Timer1.Enabled = False
         LoadInformation()
 

@@ -13,6 +13,7 @@ Partial Public Class ContribucionesDesInc
     ''' VB array bounds are inclusive, so nb(5) holds six elements, indexes 0 through 5.
     ''' </summary>
     Private nb(5) As String
+    Private PantallaCargada As Boolean
 
     ''' <summary>
     ''' ReSize1.HostContainer is set after InitializeComponent so that it points at the form once
@@ -37,11 +38,17 @@ Partial Public Class ContribucionesDesInc
         Me.WindowState = FormWindowState.Maximized
     End Sub
     ''' <summary>
-    ''' Sets the current-form marker and rebuilds the screen from stored data every time the form is
-    ''' activated.
+    ''' Sets the current-form marker every time the form is activated, but rebuilds the screen from
+    ''' stored data only on the first activation; a later one only takes back the shown year into
+    ''' the shared AnoInUse, which other screens change.
     ''' </summary>
     Private Sub _Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Variables.UseForm = "ContribucionesDesInc"
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
 
         Variables.FlagStart = True
 
@@ -105,7 +112,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
-        ' Disabling the timer first makes each activation run LoadInformation only once.
+        ' Disabling the timer first makes LoadInformation run only once.
         Timer1.Enabled = False
         LoadInformation()
     End Sub

@@ -25,11 +25,12 @@ Partial Public Class ContribucionesDesInc
     End Sub
     ''' <summary>
     ''' SavePersonaContacto writes all seven owner and contact fields at once, so a change in any
-    ''' one of them also saves the current text of the others.
+    ''' one of them also saves the current text of the others. After a failed save the next Leave
+    ''' saves again, and a phone number is saved only when it is empty or complete.
     ''' </summary>
     Private Sub tbPerCont_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbPerCont.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -42,7 +43,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
     Private Sub tbPerPos_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbPerPos.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -56,7 +57,7 @@ Partial Public Class ContribucionesDesInc
 
     Private Sub mTelPCont_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles mTelPCont.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -69,7 +70,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -82,7 +83,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -95,7 +96,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -108,7 +109,7 @@ Partial Public Class ContribucionesDesInc
     End Sub
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
         'Compare the actual value against the one stored when entering the field
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -133,10 +134,12 @@ Partial Public Class ContribucionesDesInc
         End If
 
     End Sub
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' The SysDatos copies are refreshed only after ExecuteNonQuery returns. If the update throws,
-    ''' they keep their old values and only the message is shown. The connection is closed on both
-    ''' the error and normal paths.
+    ''' they keep their old values, the message is shown and the next Leave of a contact field
+    ''' saves again. The connection is closed on both the error and normal paths.
     ''' </summary>
     Private Sub SavePersonaContacto()
         Dim cnn As New MySqlConnection(ConnString)
@@ -162,10 +165,12 @@ Partial Public Class ContribucionesDesInc
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
 
         Catch ex As Exception
             cnn.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         End Try
         cnn.Close()
     End Sub
@@ -229,8 +234,8 @@ Partial Public Class ContribucionesDesInc
 
     ''' <summary>
     ''' The numeric keypad plus key clears whichever phone box raised the event. Any other key hands
-    ''' the text to VerNumTelefono through the shared c. A 255 result clears the sender, but focus
-    ''' always goes to mTelPCont, even when the sender was mDuenoTel.
+    ''' the text to VerNumTelefono through the shared c. A 255 result clears the sender and puts
+    ''' focus back on it.
     ''' </summary>
     Private Sub mTelPCont_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mTelPCont.KeyUp, mDuenoTel.KeyUp
         If e.KeyCode = Keys.Add Then
@@ -240,7 +245,7 @@ Partial Public Class ContribucionesDesInc
             VerNumTelefono()
             If answer = 255 Then
                 sender.text = ""
-                mTelPCont.Focus()
+                sender.Focus()
             End If
         End If
     End Sub

@@ -9,8 +9,8 @@ Partial Public Class ContribucionesFondo
     End Sub
 
     Private Sub tbDuenoTit_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDuenoTit.Leave
-        ' Unchanged text skips the database write entirely.
-        If Trim(tbDuenoTit.Text) = ActualValor6 Then
+        ' Unchanged text skips the database write, unless the last save failed.
+        If Trim(tbDuenoTit.Text) = ActualValor6 And Not ContactoPendiente Then
             Return
         End If
         ' Saves every owner and contact field, not only the title, so edits made in the other
@@ -25,7 +25,7 @@ Partial Public Class ContribucionesFondo
     End Sub
 
     Private Sub mDuenoTel_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) = ActualValor7 Then
+        If Trim(mDuenoTel.Text) = ActualValor7 And Not ContactoPendiente Then
             Return
         End If
         SavePersonaContacto()
@@ -40,6 +40,8 @@ Partial Public Class ContribucionesFondo
             ActualValor4 = Trim(tbNumPtin.Text)
         End If
     End Sub
+
+    Private ContactoPendiente As Boolean
 
     ''' <summary>
     ''' Writes all seven owner and contact values in one UPDATE, then copies them into SysDatos so
@@ -73,10 +75,12 @@ Partial Public Class ContribucionesFondo
             SysDatos.sPerPosi = Trim(tbPerPos.Text)
             SysDatos.sTelPCont = Trim(mTelPCont.Text)
             SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             ' Errors are shown and swallowed, so the Leave handlers still go on to update their
-            ' ActualValor snapshot.
+            ' ActualValor snapshot; ContactoPendiente makes the next Leave save again.
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            ContactoPendiente = True
         Finally
             Sysdata.Close()
         End Try

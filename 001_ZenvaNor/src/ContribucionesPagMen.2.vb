@@ -4,6 +4,8 @@ Imports Infragistics.Win.UltraWinToolbars
 Partial Public Class ContribucionesPagMen
     Inherits System.Windows.Forms.Form
 
+    Private PantallaCargada As Boolean
+
     ''' <summary>
     ''' Maximizes the window once its handle exists and enables ReSize1.
     ''' </summary>
@@ -13,13 +15,19 @@ Partial Public Class ContribucionesPagMen
     End Sub
 
     ''' <summary>
-    ''' Runs on every activation, not just the first, so each return to this form wipes the entry
-    ''' lines and reloads the years. FlagStart stays True until Timer1_Tick finishes, which keeps
-    ''' Generic_Enter and ComboBox1_SelectedValueChanged from reacting while the year list is
-    ''' rebuilt.
+    ''' Runs on every activation, but wipes the entry lines and loads the years only on the first;
+    ''' a later return keeps the lines and only takes back the shown year into the shared
+    ''' AnoInUse, which other screens change. FlagStart stays True until Timer1_Tick finishes,
+    ''' which keeps Generic_Enter and ComboBox1_SelectedValueChanged from reacting while the year
+    ''' list is built.
     ''' </summary>
     Private Sub _Activated(sender As Object, e As EventArgs) Handles Me.Activated
         UseForm = "ContribucionesPM"
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
         FlagStart = True
 
         ClearScreen() 'cuando se pilla una opcion
@@ -35,8 +43,8 @@ Partial Public Class ContribucionesPagMen
     End Sub
 
     ''' <summary>
-    ''' The timer switches itself off first, so the load runs once per activation and only after the
-    ''' activation handler has returned.
+    ''' The timer switches itself off first, so the load runs once, and only after the activation
+    ''' handler has returned.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Me.Timer1.Enabled = False
@@ -223,7 +231,7 @@ Partial Public Class ContribucionesPagMen
 
     ''' <summary>
     ''' Changing the year discards the current lines. It also stores the new year in AnoDefault, so
-    ''' the next activation reselects it.
+    ''' the next opening reselects it.
     ''' </summary>
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged
         If FlagStart Then Exit Sub

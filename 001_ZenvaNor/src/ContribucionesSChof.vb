@@ -4,7 +4,7 @@ Imports System.ComponentModel
 Imports MySqlConnector
 
 ''' <summary>
-''' Drives the quarterly chauffeur-insurance screen. On activation it restores the saved print
+''' Drives the quarterly chauffeur-insurance screen. On first activation it restores the saved print
 ''' choices and signer details, then a one-shot timer fills the year list from the payroll dates.
 ''' Picking a quarter runs PrepararSChoferil, which counts distinct employees per month, sums each
 ''' month's DedSegChof deductions into TSChofR and the amount due, counts payroll dates, loads any
@@ -93,6 +93,7 @@ Public Class ContribucionesSChof
     ''' tbRefe_Leave updates instead of inserting.
     ''' </summary>
     Dim flage As Boolean
+    Dim PantallaCargada As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -107,11 +108,17 @@ Public Class ContribucionesSChof
     End Sub
 
     ''' <summary>
-    ''' Activated fires every time the form regains focus, so results are cleared and saved options
-    ''' reloaded each time, not only on first show.
+    ''' Activated fires every time the form regains focus, but results are cleared and saved options
+    ''' loaded only on first show; a later return only takes back the shown year into the shared
+    ''' AnoInUse, which other screens change.
     ''' </summary>
     Private Sub _Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ReSize1.Enabled = True
+        If PantallaCargada Then
+            If ComboBox1.Text <> "" Then AnoInUse = ComboBox1.Text
+            Exit Sub
+        End If
+        PantallaCargada = True
 
         ClearScreen()
 
@@ -156,7 +163,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' Disabling the timer first makes this a single tick per activation.
+        ' Disabling the timer first makes this a single tick.
         Timer1.Enabled = False
         LoadInformation()
     End Sub
@@ -357,8 +364,9 @@ Public Class ContribucionesSChof
 
     Private Sub tbPerCont_Leave(sender As Object, e As EventArgs) Handles tbPerCont.Leave
         ' Any change, clearing the field included, saves all seven signer fields together through
-        ' SavePersonaContacto.
-        If Trim(tbPerCont.Text) <> ActualValor1 Then
+        ' SavePersonaContacto; so does the next Leave after a failed save. The phone boxes save
+        ' only an empty or complete number.
+        If Trim(tbPerCont.Text) <> ActualValor1 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor1 = Trim(tbPerCont.Text)
         End If
@@ -370,7 +378,7 @@ Public Class ContribucionesSChof
 
     Private Sub tbPerPos_Leave(sender As Object, e As EventArgs) Handles tbPerPos.Leave
 
-        If Trim(tbPerPos.Text) <> ActualValor3 Then
+        If Trim(tbPerPos.Text) <> ActualValor3 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor3 = Trim(tbPerPos.Text)
         End If
@@ -381,7 +389,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub mTelPCont_Leave(sender As Object, e As EventArgs) Handles mTelPCont.Leave
-        If Trim(mTelPCont.Text) <> ActualValor5 Then
+        If (Trim(mTelPCont.Text) <> ActualValor5 Or ContactoPendiente) And (mTelPCont.Text.Length = 0 Or mTelPCont.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor5 = Trim(mTelPCont.Text)
         End If
@@ -396,7 +404,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub mPerpin_Leave(sender As Object, e As EventArgs) Handles mPerPin.Leave, mNum4.Leave
-        If Trim(mPerPin.Text) <> ActualValor8 Then
+        If Trim(mPerPin.Text) <> ActualValor8 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor8 = Trim(mPerPin.Text)
         End If
@@ -407,7 +415,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub tbDuenoRep_Leave(sender As Object, e As EventArgs) Handles tbDuenoRep.Leave
-        If Trim(tbDuenoRep.Text) <> ActualValor2 Then
+        If Trim(tbDuenoRep.Text) <> ActualValor2 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor2 = Trim(tbDuenoRep.Text)
         End If
@@ -418,7 +426,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub tbDuenoTit_Leave(sender As Object, e As EventArgs) Handles tbDuenoTit.Leave
-        If Trim(tbDuenoTit.Text) <> ActualValor6 Then
+        If Trim(tbDuenoTit.Text) <> ActualValor6 Or ContactoPendiente Then
             SavePersonaContacto()
             ActualValor6 = Trim(tbDuenoTit.Text)
         End If
@@ -429,7 +437,7 @@ Public Class ContribucionesSChof
     End Sub
 
     Private Sub mDuenoTel_Leave(sender As Object, e As EventArgs) Handles mDuenoTel.Leave
-        If Trim(mDuenoTel.Text) <> ActualValor7 Then
+        If (Trim(mDuenoTel.Text) <> ActualValor7 Or ContactoPendiente) And (mDuenoTel.Text.Length = 0 Or mDuenoTel.Text.Length >= 10) Then
             SavePersonaContacto()
             ActualValor7 = Trim(mDuenoTel.Text)
         End If
@@ -450,9 +458,12 @@ Public Class ContribucionesSChof
         End If
     End Sub
 
+    Private ContactoPendiente As Boolean
+
     ''' <summary>
     ''' Writes all seven signer fields in one statement, then mirrors them into FilesDef.SysDatos
-    ''' only after the update succeeds, so on error the in-memory copy keeps its previous values.
+    ''' only after the update succeeds, so on error the in-memory copy keeps its previous values
+    ''' and the next Leave of a signer field saves again.
     ''' </summary>
     Private Sub SavePersonaContacto()
         Try
@@ -479,8 +490,10 @@ Public Class ContribucionesSChof
             FilesDef.SysDatos.sPerPosi = Trim(tbPerPos.Text)
             FilesDef.SysDatos.sTelPCont = Trim(mTelPCont.Text)
             FilesDef.SysDatos.sPerPin = Trim(mPerPin.Text)
+            ContactoPendiente = False
         Catch ex As Exception
             RenvoDor.Show(ex.Message, , "Atención")
+            ContactoPendiente = True
             Exit Sub
         End Try
     End Sub
