@@ -113,15 +113,22 @@ Partial Public Class Informes
                     oExcel.quit()
                     oExcel = Nothing
                     ProgressBar1.Visible = False
-                    Label8.Visible = False
+                    Label6.Visible = False
                     ' The saved workbook is opened with whatever program the shell associates with
                     ' the file type.
                     Process.Start(Variables.FileToSave)
                 End If
             End With
         Catch _err As Exception
+            Try
+                If oBook IsNot Nothing Then oBook.Close(False)
+                If oExcel IsNot Nothing Then oExcel.quit()
+            Catch
+            End Try
+            oBook = Nothing
+            oExcel = Nothing
             ProgressBar1.Visible = False
-            Label8.Visible = False
+            Label6.Visible = False
             Call RenvoDor.Show(_err.Message, MsgBoxStyle.OkOnly, "Atención")
             Variables.answer = 5
             Exit Sub
@@ -135,7 +142,7 @@ Partial Public Class Informes
         ' Reached after a normal finish as well as after a jump to 410, so the progress UI is
         ' always hidden on these paths.
         ProgressBar1.Visible = False
-        Label8.Visible = False
+        Label6.Visible = False
         Refresh()
     End Sub
 

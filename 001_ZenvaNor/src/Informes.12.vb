@@ -112,13 +112,20 @@ Partial Public Class Informes
                     oExcel.quit()
                     oExcel = Nothing
                     ProgressBar1.Visible = False
-                    Label8.Visible = False
+                    Label6.Visible = False
                     Process.Start(FileToSave)
                 End If
             End With
         Catch ex As Exception
+            Try
+                If oBook IsNot Nothing Then oBook.Close(False)
+                If oExcel IsNot Nothing Then oExcel.quit()
+            Catch
+            End Try
+            oBook = Nothing
+            oExcel = Nothing
             ProgressBar1.Visible = False
-            Label8.Visible = False
+            Label6.Visible = False
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 5
             Exit Sub
@@ -127,7 +134,7 @@ Partial Public Class Informes
         MsgId = "FinExpExcel"
         ErrMsgDialog.ShowDialog()
 410:    ProgressBar1.Visible = False
-        Label8.Visible = False
+        Label6.Visible = False
         Me.Refresh()
     End Sub
     ''' <summary>
