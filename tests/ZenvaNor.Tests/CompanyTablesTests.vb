@@ -30,6 +30,12 @@ Public Class CompanyTablesTests
             F.UltraGrid1.Rows(1).Cells.Item(8).Value = "184,500.00"
             F.ub3.PerformClick()
             Assert.Equal({"TablaPorcLineaVacia", "CambiosTablaPorcCompletado"}, Seen.ToArray())
+            ' A typo in a value cell (letter O for zero): the save stops and the stored table stays whole.
+            F.UltraGrid1.Rows(0).Cells.Item(8).Value = "176,1OO.00"
+            Try
+                F.ub3.PerformClick()
+            Catch ex As InvalidCastException
+            End Try
         End Using
         Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.PMDat")))
         Assert.Equal(176100.0, CDbl(Scalar("SELECT PMMSSo FROM `" & Db & "`.PMDat WHERE PMFecha='20250101'")))

@@ -52,4 +52,36 @@ Public Class EFileTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Quarter941WithAnAmpersandInTheSignersTitleIsAccepted()
+        NewTaxCompany()
+        Exec("UPDATE `" & TaxDb & "`.SysData SET PerPosicion='CONTABILIDAD & NOMINAS'")
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260109", 1000D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.flg941 = 0
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones941)("tool941PR")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0, 10), "the year list was not filled")
+                F.rbT1.PerformClick()
+                F.mPerPin.Text = "12345"
+                F.ub12.PerformClick()
+                Assert.True(F.ub9.Enabled AndAlso F.Panel3.Visible, "the transmission panel did not open; messages: " & String.Join(" | ", Seen))
+                F.ub9.PerformClick()
+                Application.DoEvents()
+                ' The title goes into the return escaped, so the relay can read the XML and accepts it.
+                Assert.True(F.lbSum2ID.Text <> "", "no receipt; messages: " & String.Join(" | ", Seen))
+                Dim Sent As String = File.ReadAllText(Path.Combine(ServersData(), "irs", "ATS", EFile.sbn, "submission.xml"))
+                Assert.Contains("<Title>CONTABILIDAD &amp; NOMINAS</Title>", Sent)
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -127,6 +127,14 @@ Public Class EmployeeTests
         Dim Seen As New List(Of String)
         Using F As New Empleados(), R = Reply(Seen, "Si", "Sí")
             F.Show()
+            ' Renaming P1 to I1, a code already taken, is refused with the error and P1 keeps its payroll.
+            ClickItem(F.ListBox1, "P1")
+            F.ub2.PerformClick()
+            F.tbNuevoCod.Text = "I1"
+            F.ub10.PerformClick()
+            Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM `" & Db & "`.Nominas WHERE CodigoNM='P1'")))
+            Assert.StartsWith("RenvoDor", Assert.Single(Seen))
+            Seen.Clear()
             ' Inactivate I1 (ub8, "Si").
             ClickItem(F.ListBox1, "I1")
             Assert.True(F.Panel2.Visible)

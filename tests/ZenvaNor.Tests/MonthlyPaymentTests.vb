@@ -66,6 +66,38 @@ Public Class MonthlyPaymentTests
         End Using
     End Sub
 
+    ' Tabbing into a filled bank box (caret at its start) leaves its bank; only typed letters complete it.
+    <Fact>
+    Public Sub EnteringAFilledBankBoxKeepsItsBank()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260109", 1000D)
+        Exec("INSERT INTO `" & TaxDb & "`.BankNames (BankName) VALUES ('BANCO UNO'), ('COOP DOS')")
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesPagMen)("toolPagosMenTriAn")
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count = 1, 10), "the year list was not filled")
+                F.rbT1.PerformClick()
+                F.rb1.PerformClick()
+
+                F.mFec01.Text = "02152026" : F.cb01.Text = "ENERO" : F.tbNB01.Text = "COOP DOS" : F.tbCk01.Text = "1001"
+                F.un01.Value = 500D : Validate(F.un01)
+                F.tbNB01.SelectionStart = 0
+                GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.tbNB01, {New KeyEventArgs(Keys.Tab)})
+                Assert.Equal("COOP DOS", F.tbNB01.Text)
+
+                F.ub4.PerformClick()
+                Assert.Equal({"PagosSalvados"}, Seen.ToArray())
+                Assert.Equal("COOP DOS", CStr(Scalar("SELECT Banco FROM `" & TaxDb & "`.PagosPlanillas WHERE CkNumero='1001'")))
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub IncompleteLineOrWrongMonthIsRefusedAndNothingSaved()
         NewTaxCompany()

@@ -12,6 +12,7 @@ Public Class PayStubMailTests
         NewPayrollCompany()
         AddTwoPayrollEmployees()
         Dim Address As String = "a1." & NewId() & "@empleado.example"
+        Dim Second As String = "a2." & NewId() & "@empleado.example"
         Exec("UPDATE `" & PayDb & "`.Empleados SET Email=@e WHERE Codigo='A1'", "@e", Address)
         For Each Ln As Object() In {New Object() {24, 5, "Nombre Empleado"}, New Object() {150, 190, "Total Neto"}}
             Exec("INSERT INTO `" & PayDb & "`.ComprobanteConf (comTPos, comLPos, comNomCampo) VALUES (@t, @l, @n)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
@@ -41,6 +42,13 @@ Public Class PayStubMailTests
                 P.ub6.PerformClick()
                 Missing = P.ListBox5.Items.Cast(Of Object)().Select(Function(O) CStr(O)).ToArray()
                 Listed = P.Panel6.Visible
+                ' An address typed without "@" for the first employee: the next one still gets his stub.
+                Exec("UPDATE `" & PayDb & "`.Empleados SET Email='a1.empleado.example' WHERE Codigo='A1'")
+                Exec("UPDATE `" & PayDb & "`.Empleados SET Email=@e WHERE Codigo='A2'", "@e", Second)
+                P.ub5.PerformClick()
+                P.tbEmailFrom.Text = "nomina@taller.example"
+                P.tbSubject.Text = "Comprobante " & Second
+                P.ub6.PerformClick()
             End Using
         Finally
             ClosePayProgram()
@@ -55,6 +63,7 @@ Public Class PayStubMailTests
         Assert.Contains("EMPA1 RIVERA", Stub)
         Assert.Contains("492.54", Stub)
         Assert.DoesNotContain("EMPA2", Stub)
+        Assert.NotNull(MailTo(Second))
     End Sub
 
     ''' <summary>The text of the message's PDF attachment (its base64 part decoded, read with pdftotext).</summary>

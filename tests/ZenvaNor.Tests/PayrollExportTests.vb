@@ -95,4 +95,50 @@ Public Class PayrollExportTests
         Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
     End Sub
 
+    ' The bank account picked in the combo after the date is clicked is the one the cheques are drawn
+    ' on and the one kept in SysData; with a posting date typed, the payroll date is what is remembered
+    ' as exported, so the next run of that date is warned about.
+    <Fact>
+    Public Sub QuickBooksExportUsesTheChosenAccountAndRemembersThePayrollDate()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.SysData SET CuentaBco='BANCO UNO'")
+        Exec("INSERT INTO `" & PayDb & "`.OtraInfo (NombreComp) VALUES ('TALLER NOMINA INC')")
+        Dim QbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qb-" & Guid.NewGuid().ToString("N") & ".jsonl")
+        IO.File.WriteAllLines(QbFile, {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}",
+                                       "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}",
+                                       "{""Type"":""Account"",""AccountName"":""BANCO DOS"",""AccountType"":""Bank""}",
+                                       "{""Type"":""OtherName"",""Name"":""EMPA1 RIVERA""}",
+                                       "{""Type"":""OtherName"",""Name"":""EMPA2 RIVERA""}"})
+        Dim Before As String = Environment.GetEnvironmentVariable("INQB_DATA")
+        Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Dim Q As ExportarQBW = PayRibbon(Of ExportarQBW)("toolCorrerQuickbooks")
+                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q, {EventArgs.Empty})
+                Q.ListBox1.SelectedIndex = Q.ListBox1.Items.IndexOf("01/09/2026")
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q.ListBox1, {EventArgs.Empty})
+                Q.ComboBox1.SelectedItem = "BANCO DOS"
+                Q.mbFecImp.Text = "01122026"
+                Q.ub1.PerformClick()
+                Application.DoEvents()
+            End Using
+        Finally
+            ClosePayProgram()
+            Environment.SetEnvironmentVariable("INQB_DATA", Before)
+        End Try
+        Assert.Empty(Seen)
+        Dim Records = IO.File.ReadAllLines(QbFile).Select(Function(L) JObject.Parse(L)).ToList()
+        IO.File.Delete(QbFile)
+        Dim Checks = Records.Where(Function(R) CStr(R("Type")) = "Check").ToList()
+        Assert.Equal(2, Checks.Count)
+        Assert.All(Checks, Sub(R) Assert.Equal("BANCO DOS", CStr(R("AccountName"))))
+        Assert.Equal("BANCO DOS", CStr(Scalar("SELECT CuentaBco FROM `" & PayDb & "`.SysData")))
+        Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
+    End Sub
+
 End Class

@@ -37,6 +37,8 @@ Public Class PayrollRulesTests
         Assert.Equal(48.36D, Tax(AddressOf NomProcess.CalQuincenalCmd, 1200, "2026", civil:="C", exenc:="M"))
         ' Monthly, married, full exemption, 2 dependents and veteran: 3000 - 416 - 583 - 125 = 1876, 7 % - 52.50.
         Assert.Equal(78.82D, Tax(AddressOf NomProcess.CalMensualCMD, 3000, "2026", depen:=2, civil:="C", exenc:="C", veterano:=-1))
+        ' Up to 2012 the older monthly table: 1940 is past its 1916.70 edge, 14 % - 172.10.
+        Assert.Equal(99.5D, Tax(AddressOf NomProcess.CalMensualCMD, 1940, "2012"))
         ' Annual, married, full exemption and one concession: 30000 - 7000 - 500 = 22500, 7 % - 630.
         Assert.Equal(945D, Tax(AddressOf NomProcess.CalAnualCmd, 30000, "2026", civil:="C", exenc:="C", conces:=1))
         ' An employee marked Mssrr is not withheld.

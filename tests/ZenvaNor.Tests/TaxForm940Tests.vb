@@ -9,16 +9,23 @@ Public Class TaxForm940Tests
         NewTaxCompany()
         AddEmployee("E1", "ANA", "PEREZ", "581000001")
         AddEmployee("E2", "JOSE", "DIAZ", "581000002")
-        ' E1 passes the 7,000 unemployment base in the second quarter; E2 is paid in the third.
-        AddPayroll("E1", "20260115", 5000D)
-        AddPayroll("E1", "20260415", 4000D, sujDS:=2000D)
-        AddPayroll("E2", "20260715", 1500D)
-        AddPayroll("E2", "20251215", 3000D)
-
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen)
             Try
                 Variables.AnoDefault = ""
+                ' With employees but no payroll yet, the form opens with no year to show.
+                Dim F0 = OpenFromRibbon(Of Contribuciones940)("tool940PRFUTA")
+                Assert.NotNull(F0)
+                Assert.True(WaitFor(Function() Not F0.Timer1.Enabled, 10), "the 940 did not finish opening")
+                Application.DoEvents()
+                Assert.Equal(0, F0.ComboBox1.Items.Count)
+                F0.Dispose()
+
+                ' E1 passes the 7,000 unemployment base in the second quarter; E2 is paid in the third.
+                AddPayroll("E1", "20260115", 5000D)
+                AddPayroll("E1", "20260415", 4000D, sujDS:=2000D)
+                AddPayroll("E2", "20260715", 1500D)
+                AddPayroll("E2", "20251215", 3000D)
                 Dim F = OpenFromRibbon(Of Contribuciones940)("tool940PRFUTA")
                 Assert.NotNull(F)
                 Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")

@@ -49,6 +49,12 @@ Public Class TaxForm941Tests
                 Assert.Equal(CDec(F.un24.Value) + CDec(F.un25.Value) + CDec(F.un26.Value), CDec(F.un27.Value))
                 Assert.True(Printed(Pdf, CDec(F.un24.Value)))
                 Assert.True(Printed(Pdf, CDec(F.un27.Value)))
+
+                ' The quarter's row is saved already; choosing the specialist (rbE2) and then editing an
+                ' amount saves that choice too.
+                F.rbE2.Checked = True
+                GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.un49, {New KeyEventArgs(Keys.D0)})
+                Assert.Equal("1", CStr(Scalar("SELECT p9Esp FROM `" & TaxDb & "`.F941PR WHERE p9TrmAno='12026'")))
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()

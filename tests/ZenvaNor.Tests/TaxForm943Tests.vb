@@ -38,10 +38,25 @@ Public Class TaxForm943Tests
                 Assert.True(Printed(Pdf, Ss))
                 Assert.True(Printed(Pdf, CDec(F.un34.Value)))
                 Assert.Empty(Seen)
+
+                ' Deposits past the tax leave an overpayment. Apply to the next return is chosen, and keying in
+                ' another deposit keeps that choice.
+                F.un01.Value = CDec(F.un34.Value) + 100D : KeyUp(F.un01)
+                Assert.Equal(100D, CDec(F.un39.Value))
+                F.rbA1.PerformClick()
+                F.un02.Value = 5D : KeyUp(F.un02)
+                Assert.Equal(105D, CDec(F.un39.Value))
+                Assert.True(F.rbA1.Checked)
+                Assert.False(F.rbA2.Checked)
             Finally
                 CloseProgram()
             End Try
         End Using
+    End Sub
+
+    ' A key released in the box, as typing in it does.
+    Private Shared Sub KeyUp(box As Control)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.D5)})
     End Sub
 
 End Class

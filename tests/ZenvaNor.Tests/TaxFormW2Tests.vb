@@ -129,6 +129,88 @@ Public Class TaxFormW2Tests
         End Using
     End Sub
 
+    ' 2017: E1, born in 1995, is a young worker (16 to 26) paid 90,000; only the pay above the 40,000 exemption
+    ' (50,000) is taxable, and the RO record's wage fields carry it.
+    <Fact>
+    Public Sub ElectronicW2For2017TaxesAYoungWorkersPayAboveTheExemption()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET FechaNac='19950115' WHERE Codigo='E1'")
+        AddPayroll("E1", "20170630", 90000D)
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpRegular=FirstButton")
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+                F.ComboBox1.Text = "2017"
+                F.ub14.PerformClick()
+                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 1, 5), "the year's employees were not listed")
+                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                F.ug2.ActiveRow = F.ug2.Rows(0)
+                RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
+                F.ub11.PerformClick()
+                FillEmployerPanel(F)
+                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2017", "W2_TALLER PRUEBA INC.txt")
+                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
+                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen))
+                Dim Ro = IO.File.ReadAllLines(Txt).Single(Function(L) L.StartsWith("RO"))
+                Assert.Contains("00005000000", Ro)
+                Assert.DoesNotContain("00004000000", Ro)
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
+    ' 2021: E1's payroll withheld 9,300 of Social Security, over the year's maximum (8,853.60), which the RW record
+    ' reports; the employer's RE record carries the contact's fax number.
+    <Fact>
+    Public Sub ElectronicW2For2021CapsSocialSecurityTaxAndWritesTheContactFax()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddPayroll("E1", "20210630", 150000D)
+        AddPayroll("E2", "20210315", 30000D)
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpRegular=FirstButton", "FinExpExcel=FirstButton")
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+                F.ComboBox1.Text = "2021"
+                F.ub14.PerformClick()
+                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
+                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                For R As Integer = 0 To 1
+                    F.ug2.ActiveRow = F.ug2.Rows(R)
+                    RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
+                Next
+                ' The SURI workbook caps the Social Security tax too (column AP).
+                F.ub10.PerformClick()
+                FillEmployerPanel(F)
+                Dim Xlsx As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelExport", "TALLER PRUEBA INC", "2021", "W2-TALLER PRUEBA INC-2021.xlsx")
+                If IO.File.Exists(Xlsx) Then IO.File.Delete(Xlsx)
+                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Assert.Equal("8853.6", SheetRows(Xlsx, "Empleados")(0)("AP"))
+                F.ub29.PerformClick()
+                FillEmployerPanel(F)
+                F.mPerFax.Text = "7875559999"
+                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2021", "W2_TALLER PRUEBA INC.txt")
+                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
+                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen))
+                Dim Lines = IO.File.ReadAllLines(Txt)
+                Assert.All(Lines, Sub(L) Assert.Equal(512, L.Length))
+                Assert.Contains("00000885360", Lines.Single(Function(L) L.StartsWith("RW") AndAlso L.Contains("581000001")))
+                Assert.Contains("7875559999", Lines.Single(Function(L) L.StartsWith("RE")))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The employer panel's fields the EFW2 file and the SURI workbook need, as the user types them.</summary>
     Private Shared Sub FillEmployerPanel(F As ContribucionesW2)
         F.mNumPat.Text = "660123456"
