@@ -160,12 +160,13 @@ Partial Public Class ContribucionesW2
         End If
         oSheet.Range("AR" & Convert.ToString(i3)).Value = FormatNumber(TDss, 2)
 
+        valCal5 = TSegSocR
         If (Convert.ToDouble(TSegSocR) >= 9114) Then
             valCal5 = 9114
         End If
-        ' Column AS is the sum of TSegSocR and TTSegSocA. Column AT is the sum of TPagos and
-        ' TPropinas, each formatted to two decimals.
-        oSheet.Range("AS" & Convert.ToString(i3)).Value = FormatNumber(TSegSocR + TTSegSocA, 2)
+        ' Column AS is the sum of TSegSocR, capped through valCal5, and TTSegSocA. Column AT is the
+        ' sum of TPagos and TPropinas, each formatted to two decimals.
+        oSheet.Range("AS" & Convert.ToString(i3)).Value = FormatNumber(valCal5 + TTSegSocA, 2)
         oSheet.Range("AT" & Convert.ToString(i3)).Value = FormatNumber(TPagos + TPropinas, 2)
         oSheet.Range("AU" & Convert.ToString(i3)).Value = FormatNumber(TMedicaR, 2)
 
