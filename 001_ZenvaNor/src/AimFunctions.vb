@@ -566,6 +566,23 @@ Partial Module AimFunctions
         Return 16
     End Function
 
+    ''' <summary>
+    ''' After an export fails: closes the workbook without saving and quits Excel, each failure
+    ''' ignored (as when Excel never started or already went away), and clears both references.
+    ''' </summary>
+    Public Sub CerrarExcelSinSalvar(ByRef oBook As Microsoft.Office.Interop.Excel.Workbook, ByRef oExcel As Object)
+        Try
+            If oBook IsNot Nothing Then oBook.Close(False)
+        Catch
+        End Try
+        oBook = Nothing
+        Try
+            If oExcel IsNot Nothing Then oExcel.quit()
+        Catch
+        End Try
+        oExcel = Nothing
+    End Sub
+
     ''' <summary>True when this computer has a network connection up.</summary>
     Public Function InternetAvialable() As Boolean
         Return Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()

@@ -261,8 +261,7 @@ Partial Public Class Empleados
         Catch ex As Exception
             If rd IsNot Nothing Then rd.Close()
             cn.Close()
-            If oBook IsNot Nothing Then oBook.Close(False) : oBook = Nothing
-            If oExcel IsNot Nothing Then oExcel.Quit() : oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar2.Visible = False : Label118.Visible = False
             RenvoDor.Show(ex.Message, , "Atención")
             answer = 5

@@ -1129,13 +1129,7 @@ redo:
 
             ProgressBar1.Visible = False
             Label8.Visible = False
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             ' On failure, answer is set to 5 and the folder message is skipped.
             answer = 5

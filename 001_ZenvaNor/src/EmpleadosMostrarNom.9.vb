@@ -161,13 +161,7 @@ Partial Public Class EmpleadosMostrarNom
             Label8.Visible = False
             ' On failure the progress controls are hidden and answer is set to 5. The sub then
             ' exits before the completion message.
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 5
             Exit Sub

@@ -466,13 +466,7 @@ Partial Public Class EmpleadosVacBono
                 End If
             End With
         Catch ex As Exception
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ' On any export error the progress UI is hidden and answer = 5 marks the failure
             ' before leaving.
             Me.ProgressBar1.Visible = 0

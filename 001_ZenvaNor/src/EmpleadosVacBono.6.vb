@@ -117,13 +117,7 @@ Partial Public Class EmpleadosVacBono
             ' set to 5 before leaving, so the completion message and the code at 410 are skipped.
             ProgressBar1.Visible = False
             Label8.Visible = False
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             RenvoDor.Show(ex.Message, , "Atención")
             answer = 5
             Exit Sub

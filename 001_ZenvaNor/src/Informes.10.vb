@@ -145,17 +145,7 @@ Partial Public Class Informes
             ' shared cleanup.
             ProgressBar1.Visible = False
             Label6.Visible = False
-            If oBook IsNot Nothing Then
-                Try
-                    oBook.Close(False)
-                Catch
-                End Try
-                oBook = Nothing
-            End If
-            If oExcel IsNot Nothing Then
-                oExcel.quit()
-                oExcel = Nothing
-            End If
+            CerrarExcelSinSalvar(oBook, oExcel)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             Variables.answer = 5
             Exit Sub

@@ -120,13 +120,7 @@ Partial Public Class Informes
                 End If
             End With
         Catch _err As Exception
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label6.Visible = False
             Call RenvoDor.Show(_err.Message, MsgBoxStyle.OkOnly, "Atención")

@@ -117,13 +117,7 @@ Partial Public Class Informes
                 End If
             End With
         Catch ex As Exception
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label6.Visible = False
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")

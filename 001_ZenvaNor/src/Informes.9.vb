@@ -132,10 +132,7 @@ Partial Public Class Informes
                 End If
             End With
         Catch ex As Exception
-            If oBook IsNot Nothing Then oBook.Close(False)
-            oBook = Nothing
-            If oExcel IsNot Nothing Then oExcel.quit()
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label6.Visible = False
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")

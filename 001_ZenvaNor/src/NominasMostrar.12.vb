@@ -161,13 +161,7 @@ Partial Public Class NominasMostrar
             Catch ex As Exception
                 ' Any failure from Excel or the grid ends the routine here. This skips both the
                 ' final message and Salga.
-                Try
-                    If oBook IsNot Nothing Then oBook.Close(False)
-                    If oExcel IsNot Nothing Then oExcel.quit()
-                Catch
-                End Try
-                oBook = Nothing
-                oExcel = Nothing
+                CerrarExcelSinSalvar(oBook, oExcel)
                 ProgressBar1.Visible = False
                 Label8.Visible = False
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")

@@ -131,10 +131,7 @@ Partial Public Class NominasMostrar
 
         Catch ex As Exception
 
-            If oBook IsNot Nothing Then oBook.Close(False)
-            oBook = Nothing
-            If oExcel IsNot Nothing Then oExcel.quit()
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label8.Visible = False
             RenvoDor.Show(ex.Message, vbOKOnly, "Atención")

@@ -174,13 +174,7 @@ Partial Public Class NominasMostrar
                 ProgressBar1.Visible = False
                 Label8.Visible = False
 
-                Try
-                    If oBook IsNot Nothing Then oBook.Close(False)
-                    If oExcel IsNot Nothing Then oExcel.quit()
-                Catch
-                End Try
-                oBook = Nothing
-                oExcel = Nothing
+                CerrarExcelSinSalvar(oBook, oExcel)
 
                 RenvoDor.Show(ex.Message, vbOKOnly, "Atención")
                 answer = 5

@@ -123,16 +123,7 @@ Partial Public Class NominasMostrar
 
         Catch ex As Exception
             ' On any exception the workbook is closed unsaved and Excel is quit.
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-            Catch
-            End Try
-            oBook = Nothing
-            Try
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ' On any exception the progress display is hidden, the message is shown, answer is set
             ' to 5, and Exit Sub skips the completion dialog below.
             ProgressBar1.Visible = False

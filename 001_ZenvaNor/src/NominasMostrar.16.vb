@@ -155,16 +155,7 @@ Partial Public Class NominasMostrar
     Catch ex As Exception
       ' On any error, hides the progress display, shows the message, sets answer to 5 and exits
       ' without the completion dialog.
-      Try
-        If oBook IsNot Nothing Then oBook.Close(False)
-      Catch
-      End Try
-      oBook = Nothing
-      Try
-        If oExcel IsNot Nothing Then oExcel.quit()
-      Catch
-      End Try
-      oExcel = Nothing
+      CerrarExcelSinSalvar(oBook, oExcel)
       Me.ProgressBar1.Visible = False
       Label8.Visible = False
       RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")

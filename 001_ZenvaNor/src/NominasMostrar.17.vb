@@ -129,14 +129,7 @@ Partial Public Class NominasMostrar
         Catch ex As Exception
             ProgressBar1.Visible = False
             Label8.Visible = False
-            If oBook IsNot Nothing Then
-                oBook.Close(False)
-                oBook = Nothing
-            End If
-            If oExcel IsNot Nothing Then
-                oExcel.quit()
-                oExcel = Nothing
-            End If
+            CerrarExcelSinSalvar(oBook, oExcel)
 
             ' On any error the progress controls are hidden, the message shown, answer set to 5
             ' and the method left early, so the completion dialog below does not appear.

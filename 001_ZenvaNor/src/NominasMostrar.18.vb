@@ -141,13 +141,7 @@ Partial Public Class NominasMostrar
         Catch ex As Exception
             ' Any error while filling or saving hides the progress controls, shows the message,
             ' sets answer to 5 and leaves without showing the completion message.
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label8.Visible = False
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")

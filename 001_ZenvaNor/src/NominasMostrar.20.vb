@@ -173,13 +173,7 @@ Partial Public Class NominasMostrar
         Catch proc As Exception
             ' Any failure while exporting hides the progress display, shows the exception text,
             ' sets answer to 5 and returns without the completion message.
-            Try
-                If oBook IsNot Nothing Then oBook.Close(False)
-                If oExcel IsNot Nothing Then oExcel.quit()
-            Catch
-            End Try
-            oBook = Nothing
-            oExcel = Nothing
+            CerrarExcelSinSalvar(oBook, oExcel)
             ProgressBar1.Visible = False
             Label8.Visible = False
             RenvoDor.Show(proc.Message, MsgBoxStyle.OkOnly, "Atención")
