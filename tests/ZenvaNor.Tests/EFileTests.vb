@@ -17,6 +17,8 @@ Public Class EFileTests
     <Fact>
     Public Sub Quarter941IsTransmittedAndItsReceiptStamped()
         NewTaxCompany()
+        ' An ampersand in the signer's title goes into the return escaped, so the relay can read it.
+        Exec("UPDATE `" & TaxDb & "`.SysData SET PerPosicion='CONTABILIDAD & NOMINAS'")
         AddEmployee("E1", "ANA", "PEREZ", "581000001")
         AddPayroll("E1", "20260109", 1000D)
         AddPayroll("E1", "20260206", 1000D)
@@ -42,41 +44,10 @@ Public Class EFileTests
                 Dim Sent As String = File.ReadAllText(Path.Combine(ServersData(), "irs", "ATS", Sbn, "request.json"))
                 Assert.Contains("""formType"": ""941""", Sent.Replace("""formType"":""941""", """formType"": ""941"""))
                 Assert.Contains("000123456", Sent)
+                Assert.Contains("<Title>CONTABILIDAD &amp; NOMINAS</Title>", File.ReadAllText(Path.Combine(ServersData(), "irs", "ATS", Sbn, "submission.xml")))
                 Assert.Equal(F.lbSum2ID.Text, CStr(Scalar("SELECT pNumConf FROM `" & TaxDb & "`.F941PR WHERE p9TrmAno='12026'")))
                 Assert.Equal(Sbn, CStr(Scalar("SELECT pNumSub FROM `" & TaxDb & "`.F941PR WHERE p9TrmAno='12026'")))
                 Assert.True(File.Exists(Path.Combine(Variables.AppDir, "EIrsTransmit", Sbn & ".xml")))
-                Assert.Empty(Seen)
-            Finally
-                CloseProgram()
-            End Try
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Quarter941WithAnAmpersandInTheSignersTitleIsAccepted()
-        NewTaxCompany()
-        Exec("UPDATE `" & TaxDb & "`.SysData SET PerPosicion='CONTABILIDAD & NOMINAS'")
-        AddEmployee("E1", "ANA", "PEREZ", "581000001")
-        AddPayroll("E1", "20260109", 1000D)
-
-        Dim Seen As New List(Of String)
-        Using NoteMessages(Seen)
-            Try
-                Variables.flg941 = 0
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of Contribuciones941)("tool941PR")
-                Assert.NotNull(F)
-                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0, 10), "the year list was not filled")
-                F.rbT1.PerformClick()
-                F.mPerPin.Text = "12345"
-                F.ub12.PerformClick()
-                Assert.True(F.ub9.Enabled AndAlso F.Panel3.Visible, "the transmission panel did not open; messages: " & String.Join(" | ", Seen))
-                F.ub9.PerformClick()
-                Application.DoEvents()
-                ' The title goes into the return escaped, so the relay can read the XML and accepts it.
-                Assert.True(F.lbSum2ID.Text <> "", "no receipt; messages: " & String.Join(" | ", Seen))
-                Dim Sent As String = File.ReadAllText(Path.Combine(ServersData(), "irs", "ATS", EFile.sbn, "submission.xml"))
-                Assert.Contains("<Title>CONTABILIDAD &amp; NOMINAS</Title>", Sent)
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()

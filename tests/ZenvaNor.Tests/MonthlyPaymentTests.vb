@@ -18,6 +18,7 @@ Public Class MonthlyPaymentTests
         AddEmployee("E1", "ANA", "PEREZ", "581000001")
         AddPayroll("E1", "20250110", 1000D)
         AddPayroll("E1", "20260109", 1000D)
+        Exec("INSERT INTO `" & TaxDb & "`.BankNames (BankName) VALUES ('BANCO UNO'), ('COOP DOS')")
 
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen)
@@ -33,8 +34,12 @@ Public Class MonthlyPaymentTests
 
                 F.mFec01.Text = "02152026" : F.cb01.Text = "ENERO" : F.tbNB01.Text = "BANCO UNO" : F.tbCk01.Text = "1001"
                 F.un01.Value = 1234.56D : Validate(F.un01)
-                F.mFec02.Text = "03132026" : F.cb02.Text = "FEBRERO" : F.tbNB02.Text = "BANCO UNO" : F.tbCk02.Text = "1002"
+                F.mFec02.Text = "03132026" : F.cb02.Text = "FEBRERO" : F.tbNB02.Text = "COOP DOS" : F.tbCk02.Text = "1002"
                 F.un02.Value = 765.44D : Validate(F.un02)
+                ' Tabbing into a filled bank box (caret at its start) leaves its bank; only typed letters complete it.
+                F.tbNB02.SelectionStart = 0
+                Raise(F.tbNB02, GetType(Control), "OnKeyUp", New KeyEventArgs(Keys.Tab))
+                Assert.Equal("COOP DOS", F.tbNB02.Text)
                 Assert.Equal(2000D, CDec(F.un17.Value))
 
                 F.ub4.PerformClick()
@@ -43,6 +48,7 @@ Public Class MonthlyPaymentTests
                 Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM `" & TaxDb & "`.PagosPlanillas WHERE Forma='1' AND Ano='2026' AND Trim='1'")))
                 Assert.Equal(2000D, CDec(Scalar("SELECT SUM(Cantidad) FROM `" & TaxDb & "`.PagosPlanillas WHERE Forma='1' AND Ano='2026'")))
                 Assert.Equal("20260215", CStr(Scalar("SELECT FechaPago FROM `" & TaxDb & "`.PagosPlanillas WHERE CkNumero='1001'")))
+                Assert.Equal("COOP DOS", CStr(Scalar("SELECT Banco FROM `" & TaxDb & "`.PagosPlanillas WHERE CkNumero='1002'")))
                 ' Another quarter shows no lines; going back to the first brings the saved ones again.
                 F.rb2.PerformClick()
                 Assert.Equal(0D, CDec(F.un17.Value))
@@ -60,38 +66,6 @@ Public Class MonthlyPaymentTests
                 Assert.True(Printed(Pdf, 2000D))
                 Assert.Contains("BANCO UNO", Pdf)
                 Assert.Empty(Seen)
-            Finally
-                CloseProgram()
-            End Try
-        End Using
-    End Sub
-
-    ' Tabbing into a filled bank box (caret at its start) leaves its bank; only typed letters complete it.
-    <Fact>
-    Public Sub EnteringAFilledBankBoxKeepsItsBank()
-        NewTaxCompany()
-        AddEmployee("E1", "ANA", "PEREZ", "581000001")
-        AddPayroll("E1", "20260109", 1000D)
-        Exec("INSERT INTO `" & TaxDb & "`.BankNames (BankName) VALUES ('BANCO UNO'), ('COOP DOS')")
-
-        Dim Seen As New List(Of String)
-        Using NoteMessages(Seen)
-            Try
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of ContribucionesPagMen)("toolPagosMenTriAn")
-                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count = 1, 10), "the year list was not filled")
-                F.rbT1.PerformClick()
-                F.rb1.PerformClick()
-
-                F.mFec01.Text = "02152026" : F.cb01.Text = "ENERO" : F.tbNB01.Text = "COOP DOS" : F.tbCk01.Text = "1001"
-                F.un01.Value = 500D : Validate(F.un01)
-                F.tbNB01.SelectionStart = 0
-                GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.tbNB01, {New KeyEventArgs(Keys.Tab)})
-                Assert.Equal("COOP DOS", F.tbNB01.Text)
-
-                F.ub4.PerformClick()
-                Assert.Equal({"PagosSalvados"}, Seen.ToArray())
-                Assert.Equal("COOP DOS", CStr(Scalar("SELECT Banco FROM `" & TaxDb & "`.PagosPlanillas WHERE CkNumero='1001'")))
             Finally
                 CloseProgram()
             End Try

@@ -51,39 +51,7 @@ Public Class PayrollExportTests
     ' one journal entry for the run; the exported date is remembered so it is not sent twice.
     <Fact>
     Public Sub QuickBooksExportWritesOneChequePerLineForItsNet()
-        NewPayrollCompany()
-        AddTwoPayrollEmployees()
-        Exec("UPDATE `" & PayDb & "`.SysData SET CuentaBco='BANCO UNO'")
-        Exec("INSERT INTO `" & PayDb & "`.OtraInfo (NombreComp) VALUES ('TALLER NOMINA INC')")
-        Dim QbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qb-" & Guid.NewGuid().ToString("N") & ".jsonl")
-        IO.File.WriteAllLines(QbFile, {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}",
-                                       "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}",
-                                       "{""Type"":""OtherName"",""Name"":""EMPA1 RIVERA""}",
-                                       "{""Type"":""OtherName"",""Name"":""EMPA2 RIVERA""}"})
-        Dim Before As String = Environment.GetEnvironmentVariable("INQB_DATA")
-        Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
-        Dim Seen As New List(Of String)
-        Try
-            Using Msg = PayMessages(Seen)
-                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
-                MakeTwoEmployeePayroll(F)
-                F.Close()
-                Dim Q As ExportarQBW = PayRibbon(Of ExportarQBW)("toolCorrerQuickbooks")
-                Assert.NotNull(Q)
-                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q, {EventArgs.Empty})
-                Q.ListBox1.SelectedIndex = Q.ListBox1.Items.IndexOf("01/09/2026")
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q.ListBox1, {EventArgs.Empty})
-                Assert.Equal("BANCO UNO", Q.ComboBox1.Text)
-                Q.ub1.PerformClick()
-                Application.DoEvents()
-            End Using
-        Finally
-            ClosePayProgram()
-            Environment.SetEnvironmentVariable("INQB_DATA", Before)
-        End Try
-        Assert.Empty(Seen)
-        Dim Records = IO.File.ReadAllLines(QbFile).Select(Function(L) JObject.Parse(L)).ToList()
-        IO.File.Delete(QbFile)
+        Dim Records = ExportToQuickBooks({"BANCO UNO"}, Sub(Q) Assert.Equal("BANCO UNO", Q.ComboBox1.Text))
         Dim Checks = Records.Where(Function(R) CStr(R("Type")) = "Check").ToList()
         Assert.Equal(2, Checks.Count)
         Dim A1 = Checks.Single(Function(R) CStr(R("PayeeName")).ToUpper() = "EMPA1 RIVERA")
@@ -100,16 +68,33 @@ Public Class PayrollExportTests
     ' as exported, so the next run of that date is warned about.
     <Fact>
     Public Sub QuickBooksExportUsesTheChosenAccountAndRemembersThePayrollDate()
+        Dim Records = ExportToQuickBooks({"BANCO UNO", "BANCO DOS"}, Sub(Q)
+                                                                    Q.ComboBox1.SelectedItem = "BANCO DOS"
+                                                                    Q.mbFecImp.Text = "01122026"
+                                                                End Sub)
+        Dim Checks = Records.Where(Function(R) CStr(R("Type")) = "Check").ToList()
+        Assert.Equal(2, Checks.Count)
+        Assert.All(Checks, Sub(R) Assert.Equal("BANCO DOS", CStr(R("AccountName"))))
+        Assert.Equal("BANCO DOS", CStr(Scalar("SELECT CuentaBco FROM `" & PayDb & "`.SysData")))
+        Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
+    End Sub
+
+    ''' <summary>
+    ''' The two-employee payroll of 01/09/2026 exported from its ribbon tool, with SysData's account
+    ''' BANCO UNO, to a QuickBooks company file holding the company, the given bank accounts and both
+    ''' payees: the date is clicked, choose acts on the form, ub1 runs the export. No message may show;
+    ''' the file's records are returned.
+    ''' </summary>
+    Private Shared Function ExportToQuickBooks(accounts As String(), choose As Action(Of ExportarQBW)) As List(Of JObject)
         NewPayrollCompany()
         AddTwoPayrollEmployees()
         Exec("UPDATE `" & PayDb & "`.SysData SET CuentaBco='BANCO UNO'")
         Exec("INSERT INTO `" & PayDb & "`.OtraInfo (NombreComp) VALUES ('TALLER NOMINA INC')")
         Dim QbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qb-" & Guid.NewGuid().ToString("N") & ".jsonl")
-        IO.File.WriteAllLines(QbFile, {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}",
-                                       "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}",
-                                       "{""Type"":""Account"",""AccountName"":""BANCO DOS"",""AccountType"":""Bank""}",
-                                       "{""Type"":""OtherName"",""Name"":""EMPA1 RIVERA""}",
-                                       "{""Type"":""OtherName"",""Name"":""EMPA2 RIVERA""}"})
+        Dim Company As New List(Of String) From {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}"}
+        Company.AddRange(accounts.Select(Function(A) "{""Type"":""Account"",""AccountName"":""" & A & """,""AccountType"":""Bank""}"))
+        Company.AddRange({"{""Type"":""OtherName"",""Name"":""EMPA1 RIVERA""}", "{""Type"":""OtherName"",""Name"":""EMPA2 RIVERA""}"})
+        IO.File.WriteAllLines(QbFile, Company)
         Dim Before As String = Environment.GetEnvironmentVariable("INQB_DATA")
         Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
         Dim Seen As New List(Of String)
@@ -119,11 +104,11 @@ Public Class PayrollExportTests
                 MakeTwoEmployeePayroll(F)
                 F.Close()
                 Dim Q As ExportarQBW = PayRibbon(Of ExportarQBW)("toolCorrerQuickbooks")
-                GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q, {EventArgs.Empty})
+                Assert.NotNull(Q)
+                Raise(Q, GetType(Form), "OnActivated")
                 Q.ListBox1.SelectedIndex = Q.ListBox1.Items.IndexOf("01/09/2026")
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Q.ListBox1, {EventArgs.Empty})
-                Q.ComboBox1.SelectedItem = "BANCO DOS"
-                Q.mbFecImp.Text = "01122026"
+                RaiseClick(Q.ListBox1)
+                choose(Q)
                 Q.ub1.PerformClick()
                 Application.DoEvents()
             End Using
@@ -134,11 +119,7 @@ Public Class PayrollExportTests
         Assert.Empty(Seen)
         Dim Records = IO.File.ReadAllLines(QbFile).Select(Function(L) JObject.Parse(L)).ToList()
         IO.File.Delete(QbFile)
-        Dim Checks = Records.Where(Function(R) CStr(R("Type")) = "Check").ToList()
-        Assert.Equal(2, Checks.Count)
-        Assert.All(Checks, Sub(R) Assert.Equal("BANCO DOS", CStr(R("AccountName"))))
-        Assert.Equal("BANCO DOS", CStr(Scalar("SELECT CuentaBco FROM `" & PayDb & "`.SysData")))
-        Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
-    End Sub
+        Return Records
+    End Function
 
 End Class

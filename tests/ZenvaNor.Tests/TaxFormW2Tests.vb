@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports ZenvaNor
 
 ' The W-2 (499R-2/W-2PR) electronic file: the ribbon's W2 opens ContribucionesW2, the year lists the year's
@@ -21,25 +20,10 @@ Public Class TaxFormW2Tests
         ' The reminder to review the returns first and the closing notice are expected.
         Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpRegular=FirstButton")
             Try
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
-                Assert.NotNull(F)
-                F.ComboBox1.Text = "2026"
-                F.ub14.PerformClick()
-                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
-                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-                For R As Integer = 0 To 1
-                    F.ug2.ActiveRow = F.ug2.Rows(R)
-                    RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
-                Next
+                Dim F = OpenW2("2026", 2)
                 Assert.Equal(2, F.ug3.Rows.Count)
 
-                F.ub29.PerformClick()
-                FillEmployerPanel(F)
-                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2026", "W2_TALLER PRUEBA INC.txt")
-                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
-                ' ub27 sits on the employer panel, which PerformClick does not reach here: the click is raised as a mouse click raises it.
-                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Dim Txt As String = WriteFromPanel(F, F.ub29, "W2-Magnetico", "2026", "W2_TALLER PRUEBA INC.txt")
                 Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen) & " " & String.Join(" | ", F.ListBox4.Items.Cast(Of Object)()))
                 Assert.All(IO.File.ReadAllLines(Txt), Sub(L) Assert.Equal(512, L.Length))
                 Dim Rw = IO.File.ReadAllLines(Txt).Where(Function(L) L.StartsWith("RW")).ToList()
@@ -80,16 +64,7 @@ Public Class TaxFormW2Tests
                 Assert.Equal(7960.8D + 62D, SumNominas("DedSegSoc", "20180101", "20181231"))
                 Assert.Equal(1885D + 14.5D, SumNominas("DedMedicare", "20180101", "20181231"))
 
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
-                F.ComboBox1.Text = "2018"
-                F.ub14.PerformClick()
-                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
-                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-                For R As Integer = 0 To 1
-                    F.ug2.ActiveRow = F.ug2.Rows(R)
-                    RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
-                Next
+                Dim F = OpenW2("2018", 2)
 
                 ClearPrintOutput()
                 F.tbNumConf.Text = "A1234567890"
@@ -100,24 +75,15 @@ Public Class TaxFormW2Tests
                 Assert.Matches("(?<![0-9])800000101(?![0-9])", Pdf)
 
                 ' The second run takes the control numbers the first one kept.
-                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2018", "W2_TALLER PRUEBA INC.txt")
                 Dim Runs As New List(Of String())
                 For Run As Integer = 1 To 2
-                    F.ub11.PerformClick()
-                    FillEmployerPanel(F)
-                    If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
-                    RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
-                    Runs.Add(IO.File.ReadAllLines(Txt))
+                    Runs.Add(IO.File.ReadAllLines(WriteFromPanel(F, F.ub11, "W2-Magnetico", "2018", "W2_TALLER PRUEBA INC.txt")))
                 Next
                 Assert.All(Runs(1), Sub(L) Assert.Equal(512, L.Length))
                 Assert.Equal(Runs(0), Runs(1))
                 Assert.Contains("00012840000", Runs(1).Single(Function(L) L.StartsWith("RW") AndAlso L.Contains("581000001")))
 
-                F.ub10.PerformClick()
-                FillEmployerPanel(F)
-                Dim Xlsx As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelExport", "TALLER PRUEBA INC", "2018", "W2-TALLER PRUEBA INC-2018.xlsx")
-                If IO.File.Exists(Xlsx) Then IO.File.Delete(Xlsx)
-                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Dim Xlsx As String = WriteFromPanel(F, F.ub10, "ExcelExport", "2018", "W2-TALLER PRUEBA INC-2018.xlsx")
                 Assert.True(IO.File.Exists(Xlsx), "no workbook; messages: " & String.Join(" | ", Seen))
                 Dim Rows = SheetRows(Xlsx, "Empleados")
                 Assert.Equal({"581000001", "581000002"}, Rows.Select(Function(W) W("B")).ToArray())
@@ -140,19 +106,8 @@ Public Class TaxFormW2Tests
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpRegular=FirstButton")
             Try
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
-                F.ComboBox1.Text = "2017"
-                F.ub14.PerformClick()
-                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 1, 5), "the year's employees were not listed")
-                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-                F.ug2.ActiveRow = F.ug2.Rows(0)
-                RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
-                F.ub11.PerformClick()
-                FillEmployerPanel(F)
-                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2017", "W2_TALLER PRUEBA INC.txt")
-                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
-                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Dim F = OpenW2("2017", 1)
+                Dim Txt As String = WriteFromPanel(F, F.ub11, "W2-Magnetico", "2017", "W2_TALLER PRUEBA INC.txt")
                 Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen))
                 Dim Ro = IO.File.ReadAllLines(Txt).Single(Function(L) L.StartsWith("RO"))
                 Assert.Contains("00005000000", Ro)
@@ -176,29 +131,11 @@ Public Class TaxFormW2Tests
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpRegular=FirstButton", "FinExpExcel=FirstButton")
             Try
-                Variables.AnoDefault = ""
-                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
-                F.ComboBox1.Text = "2021"
-                F.ub14.PerformClick()
-                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
-                Dim RaiseClick = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-                For R As Integer = 0 To 1
-                    F.ug2.ActiveRow = F.ug2.Rows(R)
-                    RaiseClick.Invoke(F.ug2, New Object() {EventArgs.Empty})
-                Next
+                Dim F = OpenW2("2021", 2)
                 ' The SURI workbook caps the Social Security tax too (column AP).
-                F.ub10.PerformClick()
-                FillEmployerPanel(F)
-                Dim Xlsx As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelExport", "TALLER PRUEBA INC", "2021", "W2-TALLER PRUEBA INC-2021.xlsx")
-                If IO.File.Exists(Xlsx) Then IO.File.Delete(Xlsx)
-                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Dim Xlsx As String = WriteFromPanel(F, F.ub10, "ExcelExport", "2021", "W2-TALLER PRUEBA INC-2021.xlsx")
                 Assert.Equal("8853.6", SheetRows(Xlsx, "Empleados")(0)("AP"))
-                F.ub29.PerformClick()
-                FillEmployerPanel(F)
-                F.mPerFax.Text = "7875559999"
-                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "W2-Magnetico", "TALLER PRUEBA INC", "2021", "W2_TALLER PRUEBA INC.txt")
-                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
-                RaiseClick.Invoke(F.ub27, New Object() {EventArgs.Empty})
+                Dim Txt As String = WriteFromPanel(F, F.ub29, "W2-Magnetico", "2021", "W2_TALLER PRUEBA INC.txt", Sub() F.mPerFax.Text = "7875559999")
                 Assert.True(IO.File.Exists(Txt), "no W-2 file; messages: " & String.Join(" | ", Seen))
                 Dim Lines = IO.File.ReadAllLines(Txt)
                 Assert.All(Lines, Sub(L) Assert.Equal(512, L.Length))
@@ -210,6 +147,40 @@ Public Class TaxFormW2Tests
             End Try
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Opens the W-2 screen from the ribbon on the year and moves its employees, as many as given, from
+    ''' ug2 to ug3 by clicking each.
+    ''' </summary>
+    Private Shared Function OpenW2(year As String, employees As Integer) As ContribucionesW2
+        Variables.AnoDefault = ""
+        Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+        Assert.NotNull(F)
+        F.ComboBox1.Text = year
+        F.ub14.PerformClick()
+        Assert.True(WaitFor(Function() F.ug2.Rows.Count = employees, 5), "the year's employees were not listed")
+        For R As Integer = 0 To employees - 1
+            F.ug2.ActiveRow = F.ug2.Rows(R)
+            RaiseClick(F.ug2)
+        Next
+        Return F
+    End Function
+
+    ''' <summary>
+    ''' One output written as the user writes it: the button opens the employer panel, which is filled in
+    ''' (fill then changes what it needs), the earlier file is deleted and ub27 is clicked; ub27 sits on
+    ''' that panel, which PerformClick does not reach here, so the click is raised as a mouse click
+    ''' raises it. Returns the file's path, Udir\folder\TALLER PRUEBA INC\year\file.
+    ''' </summary>
+    Private Shared Function WriteFromPanel(F As ContribucionesW2, button As Infragistics.Win.Misc.UltraButton, folder As String, year As String, file As String, Optional fill As Action = Nothing) As String
+        button.PerformClick()
+        FillEmployerPanel(F)
+        If fill IsNot Nothing Then fill()
+        Dim Output As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), folder, "TALLER PRUEBA INC", year, file)
+        If IO.File.Exists(Output) Then IO.File.Delete(Output)
+        RaiseClick(F.ub27)
+        Return Output
+    End Function
 
     ''' <summary>The employer panel's fields the EFW2 file and the SURI workbook need, as the user types them.</summary>
     Private Shared Sub FillEmployerPanel(F As ContribucionesW2)
