@@ -708,22 +708,14 @@ Partial Public Class Empleados
                 Using tr = cn.BeginTransaction()
                     Using cmd = cn.CreateCommand()
                         cmd.Transaction = tr
-
-                        sql = "UPDATE Empleados SET codigo='" + nuevoCodigoSql + "' WHERE codigo='" + codigoActualSql + "'"
-                        cmd.CommandText = sql
-                        cmd.ExecuteNonQuery()
-
-                        sql = "UPDATE Nominas SET codigoNm='" + nuevoCodigoSql + "' WHERE codigoNm='" + codigoActualSql + "'"
-                        cmd.CommandText = sql
-                        cmd.ExecuteNonQuery()
-
-                        sql = "UPDATE W3Correccion SET Codigo='" + nuevoCodigoSql + "' WHERE Codigo='" + codigoActualSql + "'"
-                        cmd.CommandText = sql
-                        cmd.ExecuteNonQuery()
-
-                        sql = "UPDATE W2NumSerieAnual SET CodigoEmp='" + nuevoCodigoSql + "' WHERE CodigoEmp='" + codigoActualSql + "'"
-                        cmd.CommandText = sql
-                        cmd.ExecuteNonQuery()
+                        For Each sentencia As String In {
+                            "UPDATE Empleados SET codigo='" + nuevoCodigoSql + "' WHERE codigo='" + codigoActualSql + "'",
+                            "UPDATE Nominas SET codigoNm='" + nuevoCodigoSql + "' WHERE codigoNm='" + codigoActualSql + "'",
+                            "UPDATE W3Correccion SET Codigo='" + nuevoCodigoSql + "' WHERE Codigo='" + codigoActualSql + "'",
+                            "UPDATE W2NumSerieAnual SET CodigoEmp='" + nuevoCodigoSql + "' WHERE CodigoEmp='" + codigoActualSql + "'"}
+                            cmd.CommandText = sentencia
+                            cmd.ExecuteNonQuery()
+                        Next
                     End Using
                     tr.Commit()
                 End Using

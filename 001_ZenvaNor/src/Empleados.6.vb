@@ -282,7 +282,8 @@ Partial Public Class Empleados
             connection.Open()
             ' All codes are collected first and the reader is closed before any UPDATE runs, so
             ' the renumbering below never works over an open reader. A read error closes the
-            ' reader and connection, sets answer to 255, restores the screen and leaves the method.
+            ' reader and connection, sets answer to 255 and goes on to the outer Catch, which shows
+            ' it; the screen is then restored below.
             rd = Nothing
             Try
                 rd = command.ExecuteReader
@@ -294,15 +295,8 @@ Partial Public Class Empleados
             Catch exrd As Exception
                 If rd IsNot Nothing Then rd.Close()
                 connection.Dispose()
-                RenvoDor.Show(exrd.Message, MsgBoxStyle.OkOnly, "Atención")
                 answer = 255
-                ProgressBar1.Value = 0
-                ProgressBar1.Visible = False
-                Panel3.Visible = False
-                SetControlOn()
-                ListBox1.Enabled = True
-                tbCodigoS.Focus()
-                Exit Sub
+                Throw
             End Try
 
             b = WorkList.Count
