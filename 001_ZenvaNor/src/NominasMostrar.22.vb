@@ -82,7 +82,7 @@ Partial Public Class NominasMostrar
     Private Sub lbCodigos_Click(sender As Object, e As EventArgs) Handles lbCodigos.Click
         i = lbCodigos.SelectedIndex
         cog = lbCodigos.Items(i).ToString
-        lbCodigos.SetSelected(0, False)
+        lbCodigos.SetSelected(i, False)
         CodigoEnUso = cog
         tbCodigo.Text = cog
         SetCodigoToShow()
