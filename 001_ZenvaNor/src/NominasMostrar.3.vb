@@ -343,12 +343,16 @@ Partial Public Class NominasMostrar
         If ComboBox1.SelectedIndex = 4 Then ShoPagosYDeducciones()
     End Sub
     ''' <summary>
-    ''' Shared handler for the three EmpAgrNS options; it rebuilds the query through SetSqlForReport
-    ''' with the current grouping and redraws.
+    ''' Shared handler for the three EmpAgrNS options; it rebuilds the query for the current
+    ''' grouping (SqlReportByArchivoEmp for rb6, SetSqlForReport otherwise) and redraws.
     ''' </summary>
     Private Sub rb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbP3.Click, rbP1.Click, rbP2.Click
         If FlagStart Or answer = 156 Then Return
-        SetSqlForReport()
+        If rb6.Checked Then
+            SqlReportByArchivoEmp()
+        Else
+            SetSqlForReport()
+        End If
         If answer = 97 Then Return
         If ComboBox1.SelectedIndex = 0 Then ShowRegularRep()
         If ComboBox1.SelectedIndex = 1 Then ShowRegularFA()
@@ -363,7 +367,11 @@ Partial Public Class NominasMostrar
     Private Sub cb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb1.Click
         'totales
         If FlagStart Or answer = 156 Then Return
-        SetSqlForReport()
+        If rb6.Checked Then
+            SqlReportByArchivoEmp()
+        Else
+            SetSqlForReport()
+        End If
         If answer = 97 Then Return
         If ComboBox1.SelectedIndex = 0 Then ShowRegularRep()
         If ComboBox1.SelectedIndex = 1 Then ShowRegularFA()
@@ -443,8 +451,8 @@ Partial Public Class NominasMostrar
             End If
         End If
         If rb5.Checked Then
-            ListBox2.Items.Add("TODOS")
             If EntList.Count - 1 > -1 Then
+                ListBox2.Items.Add("TODOS")
                 For i = 0 To EntList.Count - 1
                     ListBox2.Items.Add(EntList(i))
                 Next
@@ -464,21 +472,24 @@ Partial Public Class NominasMostrar
     Private Sub ShowFechas()
         ListBox1.Items.Clear()
 
-        Dim Conn As New MySqlConnection(Me.ConnString)
-        Dim cmd As MySqlCommand = Conn.CreateCommand
-        cmd.CommandText = "SELECT DISTINCT FechaNm FROM Nominas ORDER BY FechaNm DESC"
+        Using Conn As New MySqlConnection(Me.ConnString)
+            Dim cmd As MySqlCommand = Conn.CreateCommand
+            cmd.CommandText = "SELECT DISTINCT FechaNm FROM Nominas ORDER BY FechaNm DESC"
 
-        Conn.Open()
-        rd = cmd.ExecuteReader
-        Try
-            Do While rd.Read = True
-                f = rd("FechaNm")
-                f = FechaInvertBackE(f)
-                ListBox1.Items.Add(f)
-            Loop
-        Catch ex As Exception
-            RenvoDor.Show(ex.Message & vbCrLf & "Most Nominas Show Fech", MsgBoxStyle.OkOnly, "Atención")
-        End Try
+            Conn.Open()
+            rd = cmd.ExecuteReader
+            Try
+                Do While rd.Read = True
+                    f = rd("FechaNm")
+                    f = FechaInvertBackE(f)
+                    ListBox1.Items.Add(f)
+                Loop
+            Catch ex As Exception
+                RenvoDor.Show(ex.Message & vbCrLf & "Most Nominas Show Fech", MsgBoxStyle.OkOnly, "Atención")
+            Finally
+                rd.Close()
+            End Try
+        End Using
 
     End Sub
     Private Sub SetColumnsForRep()
