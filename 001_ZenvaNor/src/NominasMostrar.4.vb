@@ -41,12 +41,12 @@ Partial Public Class NominasMostrar
         Dim conn As New MySqlConnection(ConnString)
         Dim Cmd As MySqlCommand = conn.CreateCommand
         Cmd.CommandText = Sql
-        conn.Open()
-        rd = Cmd.ExecuteReader
         Dim rowT As DataRow
         Dim rowB As DataRow
         Dim rowT1 As DataRow
         Try
+            conn.Open()
+            rd = Cmd.ExecuteReader
             While rd.Read
                 ' A subtotal is only considered once a group is open, because SumBy is empty until
                 ' the first employee row sets it. The first record therefore never produces a
@@ -302,7 +302,7 @@ Brinca1:
         Catch ex As Exception
             ' On any error, the reader and connection are closed and the message is shown. The
             ' method then returns before binding, so the rows built so far never reach the grid.
-            rd.Close()
+            If rd IsNot Nothing Then rd.Close()
             conn.Close()
             RenvoDor.Show(ex.Message & vbCrLf & "Get Nominas exist Nom", MsgBoxStyle.OkOnly, "Atención")
             Exit Sub
