@@ -47,16 +47,16 @@ Partial Class NominasMostrar
         ' so a run that ended early cannot leak sums into this one.
         CleanTTotVar()
 
-        ' The reader lives in the form-level rd field and is opened before the Try, so only
-        ' failures while reading rows reach the Catch below.
+        ' The reader lives in the form-level rd field and is opened inside the Try, so failures
+        ' while opening, executing or reading rows reach the Catch below.
         Dim sqlConn As New MySqlConnection(ConnString)
         Dim stmtCmd As MySqlCommand = sqlConn.CreateCommand
         stmtCmd.CommandText = sql
-        sqlConn.Open()
-
-        rd = stmtCmd.ExecuteReader
 
         Try
+            sqlConn.Open()
+
+            rd = stmtCmd.ExecuteReader
 
             While rd.Read
                 '20_06_26 Set every row when param is beteewn in array if to shows
@@ -168,37 +168,36 @@ NotCalculo:
                 ' disability and chauffeur insurance. Val turns a non-numeric field into 0.
                 valcal = Val(rd("DedSegSoc")) + Val(rd("DedMedicare")) + Val(rd("DedIncTax")) + Val(rd("DedIncapac")) + Val(rd("DedSegChof"))
                 rowNewDataf("Total Ret") = valcal
-                ' TSegSocR and the per-deduction T fields below are assigned, not added to, so
-                ' during a row they hold that row's own amounts. The net calculation further down
-                ' relies on those current-row values.
-                TSegSocR = valcal
+                ' TSegSocR and the per-deduction T fields below are added to, so they hold the
+                ' group sums. The net calculation further down reads the current row's values.
+                TSegSocR = TSegSocR + valcal
                 TTSegSocR = TTSegSocR + valcal
                 rowNewDataf("D.Fja 1") = FormatNumber(Val(rd("DedFija1")), 2)
-                TDedFi1 = Val(rd("DedFija1"))
+                TDedFi1 = TDedFi1 + Val(rd("DedFija1"))
                 TTDedFi1 = TTDedFi1 + Val(rd("DedFija1"))
                 rowNewDataf("D.Fja 2") = FormatNumber(Val(rd("DedFija2")), 2)
-                TDedFi2 = Val(rd("DedFija2"))
+                TDedFi2 = TDedFi2 + Val(rd("DedFija2"))
                 TTDedFi2 = TTDedFi2 + Val(rd("DedFija2"))
                 rowNewDataf("D.Fja 3") = FormatNumber(Val(rd("DedFija3")), 2)
-                TDedFi3 = Val(rd("DedFija3"))
+                TDedFi3 = TDedFi3 + Val(rd("DedFija3"))
                 TTDedFi3 = TTDedFi3 + Val(rd("DedFija3"))
                 rowNewDataf("D.Fja 4") = FormatNumber(Val(rd("FondoRetiro")), 2)
-                TFonReT = Val(rd("FondoRetiro"))
+                TFonReT = TFonReT + Val(rd("FondoRetiro"))
                 TTFonReT = TTFonReT + Val(rd("FondoRetiro"))
                 rowNewDataf("D.Adi 1") = FormatNumber(Val(rd("DedAdic1")), 2)
-                TAdici1 = Val(rd("DedAdic1"))
+                TAdici1 = TAdici1 + Val(rd("DedAdic1"))
                 TTAdici1 = TTAdici1 + Val(rd("DedAdic1"))
                 rowNewDataf("D.Adi 2") = FormatNumber(Val(rd("DedAdic2")), 2)
-                TAdici2 = Val(rd("DedAdic2"))
+                TAdici2 = TAdici2 + Val(rd("DedAdic2"))
                 TTAdici2 = TTAdici2 + Val(rd("DedAdic2"))
                 rowNewDataf("D.Adi 3") = FormatNumber(Val(rd("DedAdic3")), 2)
-                TAdici3 = Val(rd("DedAdic3"))
+                TAdici3 = TAdici3 + Val(rd("DedAdic3"))
                 TTAdici3 = TTAdici3 + Val(rd("DedAdic3"))
                 rowNewDataf("Prést 1") = FormatNumber(Val(rd("Prestamo1")), 2)
-                TAdici4 = Val(rd("Prestamo1"))
+                TAdici4 = TAdici4 + Val(rd("Prestamo1"))
                 TTAdici4 = TTAdici4 + Val(rd("Prestamo1"))
                 rowNewDataf("Prést 2") = FormatNumber(Val(rd("Prestamo2")), 2)
-                TAdici5 = Val(rd("Prestamo2"))
+                TAdici5 = TAdici5 + Val(rd("Prestamo2"))
                 TTAdici5 = TTAdici5 + Val(rd("Prestamo2"))
                 'DEDUCIONES PAGOS DE PLANES DE GASTOS CUALIFICADOS 24_06_26 Personalize for DB nomina
                 valcal = Val(rd("DPlanCual1")) + Val(rd("DPlanCual2")) + Val(rd("DPlanNoCua"))
@@ -208,7 +207,7 @@ NotCalculo:
                 TDPlaC1 = TDPlaC1 + valcal
                 TTDPlaC1 = TTDPlaC1 + valcal
                 'NETO PAGOS NO TRIBUTABLES
-                valCal4 = (Val(rd("TotalPagos")) - (TSegSocR + TDedFi1 + TDedFi2 + TDedFi3 + TAdici1 + TAdici2 + TAdici3 + TAdici4 + TAdici5))
+                valCal4 = (Val(rd("TotalPagos")) - (Val(rd("DedSegSoc")) + Val(rd("DedMedicare")) + Val(rd("DedIncTax")) + Val(rd("DedIncapac")) + Val(rd("DedSegChof")) + Val(rd("DedFija1")) + Val(rd("DedFija2")) + Val(rd("DedFija3")) + Val(rd("DedAdic1")) + Val(rd("DedAdic2")) + Val(rd("DedAdic3")) + Val(rd("Prestamo1")) + Val(rd("Prestamo2"))))
                 ' The net subtracts withholdings, the three fixed deductions, the three extra
                 ' deductions and both loans from gross pay; FondoRetiro and plan deductions are
                 ' not part of this subtraction. Example: TotalPagos 1000, withholdings 150,
@@ -291,9 +290,9 @@ NotCalculo:
             CleanTTotVar()
 
         Catch ex As Exception
-            ' On a read error, the reader and the connection are closed and the method exits
+            ' On an error, the reader and the connection are closed and the method exits
             ' before binding, so the grid stays cleared and the panel is not shown.
-            rd.Close()
+            If rd IsNot Nothing Then rd.Close()
             sqlConn.Close()
             RenvoDor.Show(ex.Message & vbNewLine & "Get Nominas exist Nom", MsgBoxStyle.OkOnly, "Atención")
             Exit Sub
