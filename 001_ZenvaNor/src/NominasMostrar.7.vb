@@ -165,14 +165,15 @@ Partial Public Class NominasMostrar
         CleanTTotVar()
         Dim con As New MySqlConnection(ConnString)
         Dim cmd As MySqlCommand = con.CreateCommand
+        Dim TTSenc As Decimal = 0
 
         cmd.CommandText = sql
 
-        ' Opening the connection and running the reader happen outside the Try, so failures here
-        ' are not handled by the Catch below.
-        con.Open()
-        rd = cmd.ExecuteReader
+        ' Opening the connection and running the reader happen inside the Try, so failures here
+        ' are handled by the Catch below.
         Try
+            con.Open()
+            rd = cmd.ExecuteReader
             While rd.Read
 
 
@@ -283,6 +284,7 @@ Partial Public Class NominasMostrar
                 ' 150.75, shown as "150.75".
                 valcal = CDec(Val(rd.Item("TotalSencillo0")) + Val(rd.Item("TotalSencillo1")))
                 dr("Tot Senc") = FormatNumber(valcal, 2)
+                TTSenc = TTSenc + CDec(dr("Tot Senc"))
 
                 dr("Hrs Dobles 0") = FormatNumber(rd.Item("HrsDobles0"), 2)
                 dr("Hrs Dobles 1") = FormatNumber(rd.Item("HrsDobles1"), 2)
@@ -327,13 +329,13 @@ Partial Public Class NominasMostrar
             ' Salario is TTPagos, the sum over every employee row.
             Dim drg As DataRow = dataTable.NewRow()
             drg("Código Empleado") = "Gran Total"
-            drg("Tot Senc") = FormatNumber(TPagos, 2)
+            drg("Tot Senc") = FormatNumber(TTSenc, 2)
             drg("Tot Salario") = FormatNumber(TTPagos, 2)
             dataTable.Rows.Add(drg)
             CleanTTotVar()
 
         Catch ex As Exception
-            rd.Close()
+            If rd IsNot Nothing Then rd.Close()
             con.Close()
             RenvoDor.Show(ex.Message & vbCrLf & "Rep Horas Nominas Nom", MsgBoxStyle.OkOnly, "Atención")
             Exit Sub
