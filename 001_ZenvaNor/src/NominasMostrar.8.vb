@@ -36,9 +36,9 @@ Partial Public Class NominasMostrar
         ' reading a missing field raises an error that the handler catches.
         cmnd.CommandText = Database.sql
 
-        connect.Open()
-        rd = cmnd.ExecuteReader()
         Try
+            connect.Open()
+            rd = cmnd.ExecuteReader()
             Do While rd.Read() = True
                 Dim dst As DataRow = dataTable.NewRow
                 dst.Item("PIDN") = rd("pID")
@@ -151,10 +151,10 @@ Partial Public Class NominasMostrar
             CleanTTotVar()
 
         Catch ex As Exception
-            ' On any error while reading, the reader and connection are closed, a message is
-            ' shown, and the routine returns before binding. The partly filled table is therefore
-            ' not bound and Panel2 is not shown.
-            rd.Close()
+            ' On any error while opening, querying or reading, the reader and connection are
+            ' closed, a message is shown, and the routine returns before binding. The partly
+            ' filled table is therefore not bound and Panel2 is not shown.
+            If rd IsNot Nothing Then rd.Close()
             connect.Close()
             RenvoDor.Show((ex.Message & vbCrLf & "Get Nominas exist Nom"), MsgBoxStyle.OkOnly, "Atención")
             Exit Sub
