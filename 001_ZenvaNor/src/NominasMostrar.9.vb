@@ -40,11 +40,11 @@ Partial Public Class NominasMostrar
             MyCommand = MyConnection.CreateCommand
             MyCommand.CommandText = sql
 
-            MyConnection.Open()
-
-            rd = MyCommand.ExecuteReader()
-
             Try
+                MyConnection.Open()
+
+                rd = MyCommand.ExecuteReader()
+
                 ' Each record fills one row; only the grouping column of the checked radio button
                 ' gets a value, and that value is also kept in b1.
                 While rd.Read
@@ -158,10 +158,13 @@ Partial Public Class NominasMostrar
                     ' totales devengados sin los conceptos no tributables mas los beneficios
                     ' se encuentran los valores por pagos extras por Propinas 
                     valcal = 0
-                    ' Tips count only when both Propinas and PropinasNS are non-null; if either is
+                    ' Each of Propinas and PropinasNS counts when it is non-null; if both are
                     ' null the row shows 0.00.
-                    If (Not IsDBNull(rd.Item("Propinas"))) And (Not IsDBNull(rd.Item("PropinasNS"))) Then
-                        valcal = Val(rd.Item("Propinas")) + Val(rd.Item("PropinasNS"))
+                    If Not IsDBNull(rd.Item("Propinas")) Then
+                        valcal = Val(rd.Item("Propinas"))
+                    End If
+                    If Not IsDBNull(rd.Item("PropinasNS")) Then
+                        valcal = valcal + Val(rd.Item("PropinasNS"))
                     End If
                     myRow.Item("Prop") = FormatNumber(valcal, 2)
                     valCal8 = valCal8 + valcal
@@ -244,9 +247,10 @@ Partial Public Class NominasMostrar
                 dataTable.Rows.Add(rowTOT)
 
             Catch ex As System.Exception
-                ' On any error while reading, the reader and connection are closed, a message is
-                ' shown and the method returns before binding, so Panel2 is not brought forward.
-                rd.Close()
+                ' On any error while opening, querying or reading, the reader and connection are
+                ' closed, a message is shown and the method returns before binding, so Panel2 is
+                ' not brought forward.
+                If rd IsNot Nothing Then rd.Close()
                 MyConnection.Close()
                 Dim strError As String = ex.Message & vbNewLine & "Get Nominas exist Nom"
                 Call RenvoDor.Show(strError, MsgBoxStyle.OkOnly, "Atención")
