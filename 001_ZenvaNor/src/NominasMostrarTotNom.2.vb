@@ -112,6 +112,8 @@ Partial Public Class NominasMostrarTotNom
         Catch ex As System.Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
+            rd.Close()
+            cs.Close()
             Return
         End Try
 
@@ -141,12 +143,13 @@ Partial Public Class NominasMostrarTotNom
         Fech1 = ComboBox1.Text & "0101"
         Fech2 = ComboBox1.Text & "1231"
         FechasMos.Clear()
+        Dim cs As MySqlConnection = Nothing
         Try
             ' The dates are bound as parameters, but the sort direction is joined into the text
             ' because a parameter can't stand for an SQL keyword. DISTINCT gives one entry per run
             ' date.
             sql = "SELECT DISTINCT FechaNM FROM Nominas Where FechaNM BETWEEN @Fech1 AND @Fech2 ORDER BY FechaNM " & Modo
-            Dim cs As MySqlConnection = New MySqlConnection(ConnString)
+            cs = New MySqlConnection(ConnString)
             Dim mycommand As MySqlCommand = cs.CreateCommand
             cs.Open()
             mycommand.CommandText = sql
@@ -161,6 +164,8 @@ Partial Public Class NominasMostrarTotNom
         Catch ex As System.Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
+            If rd IsNot Nothing Then rd.Close()
+            If cs IsNot Nothing Then cs.Close()
         End Try
 
     End Sub
@@ -503,6 +508,10 @@ Partial Public Class NominasMostrarTotNom
             ResetToNormal()
         Else
             CheckCuentaEnSysDat()
+            If Me.UltraGrid1.ActiveRow Is Nothing Then
+                ResetToNormal()
+                Return
+            End If
             ' Copies the fourteen values of UltraGrid1's active row into the Panel4 labels, with
             ' amounts shown to two decimals. For example, "1234.5" becomes "1,234.50" under a
             ' culture that uses those separators.
@@ -587,10 +596,13 @@ Partial Public Class NominasMostrarTotNom
         If rbP1.Checked Then Modo = " ASC"
         If rbP2.Checked Then Modo = " DESC"
 
+        answer = 0
         GetFechasAMos()
         ' A failed date query leaves the grid empty and the buttons hidden.
         If answer = 255 Then
             ResetButtonsAndExtras()
+            Cursor = Cursors.Default
+            FlagStart = False
             Return
         End If
 
@@ -606,7 +618,11 @@ Partial Public Class NominasMostrarTotNom
             'Get Data from Nominas to Display
             ProcessBuscarNominas()
             ' Stops at the first run whose data can't be read.
-            If answer = 255 Then Return
+            If answer = 255 Then
+                Cursor = Cursors.Default
+                FlagStart = False
+                Return
+            End If
             ShowALine()
         Next
         ' Totals are added after every run line, then dataTable is bound to the grid again.
