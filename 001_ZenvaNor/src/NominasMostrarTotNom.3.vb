@@ -87,6 +87,7 @@ Partial Public Class NominasMostrarTotNom
         valCal1 = 0 : valCal2 = 0 : valCal3 = 0 : valCal4 = 0 : valCal5 = 0
         valCal6 = 0 : valCal7 = 0 : valCal8 = 0 : valCal9 = 0 : valCal10 = 0
         valcal11 = 0 : valcal12 = 0 : valcal13 = 0
+        Dim conn As MySqlConnection = Nothing
         Try
             ' COALESCE inside each SUM makes a null column count as zero instead of voiding that
             ' row's whole expression; with no matching rows every SUM is NULL, which the IsDBNull
@@ -108,7 +109,7 @@ Partial Public Class NominasMostrarTotNom
                 & "SUM(COALESCE(TotalNeto,0)) As TNeto " _
                 & "FROM Nominas WHERE FechaNM=@FechaNM"
             ' A fresh connection is created per pay date and closed after its single read.
-            Dim conn As New MySqlConnection(ConnString)
+            conn = New MySqlConnection(ConnString)
             Dim MYcmd As MySqlCommand = conn.CreateCommand
             MYcmd.CommandText = sql
             ' The date is sent as a string parameter, so its text form must match how FechaNM
@@ -144,6 +145,7 @@ Partial Public Class NominasMostrarTotNom
         Catch ex As Exception
             ' On any failure the message is shown and answer is set to 255; fields already read
             ' keep their values.
+            If conn IsNot Nothing Then conn.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
         End Try
