@@ -165,6 +165,7 @@ Partial Public Class NominasMostrarTotNom
             ' then returns before the completion message and the Exi2 cleanup.
             ProgressBar1.Visible = False
             Label8.Visible = False
+            CerrarExcelSinSalvar(oBook, oExcel)
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = vbCancel
             Exit Sub
@@ -259,6 +260,7 @@ Exi2:
             con.Close()
             CtaBanco = ComboBox2.SelectedItem.ToString
         Catch exc As Exception
+            If con IsNot Nothing Then con.Close()
             RenvoDor.Show(exc.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
             Exit Sub
@@ -282,6 +284,7 @@ Exi2:
             cmd.ExecuteNonQuery()
             con.Close()
         Catch exc As Exception
+            If con IsNot Nothing Then con.Close()
             RenvoDor.Show(exc.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = vbNo
             Exit Sub
@@ -313,6 +316,8 @@ Exi2:
             rd.Close()
             con.Close()
         Catch exc As Exception
+            If rd IsNot Nothing Then rd.Close()
+            If con IsNot Nothing Then con.Close()
             RenvoDor.Show(exc.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
             Exit Sub
