@@ -90,7 +90,12 @@ Partial Public Class NominasMostrarTotNom
         ' caller.
         conn.Open()
         cmd.CommandText = sql
-        rd = cmd.ExecuteReader()
+        Try
+            rd = cmd.ExecuteReader()
+        Catch
+            conn.Close()
+            Throw
+        End Try
 
         Try
             ' When OtraInfo has no rows, Read returns False and the Item access throws. An empty
@@ -145,7 +150,7 @@ Partial Public Class NominasMostrarTotNom
 #Region "FUNCIONES QUICKBOOKS"
 
     ''' <summary>
-    ''' Creates the payroll accounts by name: twelve of type other current liability and six of type
+    ''' Creates the payroll accounts by name: fourteen of type other current liability and four of type
     ''' expense. These are the account names that EntradaDeJornal posts to.
     ''' </summary>
     Private Sub VerifyAndSetAccounts()
@@ -215,12 +220,13 @@ Partial Public Class NominasMostrarTotNom
         '*******************************************
 
         Account1.AccountName = "Fondo Retiro"
-        ' The last six accounts use expense type instead of liability.
-        Account1.AccountType = AccountTypeTypes.atyExpense
+        ' Fondo Retiro and Otras Deducciones hold withholdings and are liabilities; the last four
+        ' accounts use expense type instead of liability.
+        Account1.AccountType = AccountTypeTypes.atyOtherCurrentLiability
         Account1.Add()
 
         Account1.AccountName = "Otras Deducciones"
-        Account1.AccountType = AccountTypeTypes.atyExpense
+        Account1.AccountType = AccountTypeTypes.atyOtherCurrentLiability
         Account1.Add()
 
         Account1.AccountName = "Gastos Reembolsables"
