@@ -305,7 +305,7 @@ Partial Module PrintForms
     ''' Formato: FECHA | CÓDIGO | EMPLEADO | MOTIVO
     ''' </summary>
     Sub PrintEmpAgricolaSospechosos(NominasAgricolasSospechosas As System.Collections.Generic.List(Of String))
-        ' Prints the suspicious payroll entries on a single blank template, with one row per
+        ' Prints the suspicious payroll entries on blank template pages, with one row per
         ' distinct date and code pair.
         FileToOpen = "NoBorrarLS.pdf"
         UnzipFile(AppDir & "AimPFiles\ImpEsp.dll", FileToOpen)
@@ -327,8 +327,9 @@ Partial Module PrintForms
         ' Eliminar duplicados: misma fecha + mismo código
         Dim vistos As New System.Collections.Generic.HashSet(Of String)
 
-        ' Each row advances 18 points from the previous one, and no new page is started, so all
-        ' rows go on the page that InitializePDFControl opened.
+        ' Each row advances 18 points from the previous one. The landscape template is 612 points
+        ' high, so when a row would pass y 570 the template is appended as a new page and rows
+        ' continue at y 70 there.
         With Imprimir
             .InitializePDFControl()
 
@@ -358,6 +359,12 @@ Partial Module PrintForms
                 ' "20240315" becomes 03/15/2024. Dates of any other length print unchanged.
                 If Fecha.Length = 8 Then
                     Fecha = Fecha.Substring(4, 2) & "/" & Fecha.Substring(6, 2) & "/" & Fecha.Substring(0, 4)
+                End If
+
+                If cy1 > 570 Then
+                    DirectCast(.PdfPrinter.Document, Gnostice.PDFOne.CstPDFDoc).AppendPagesFrom(FileToSave, CStr(1))
+                    DirectCast(.PdfPrinter.Document, Gnostice.PDFOne.CstPDFDoc).CurrentPageNo += 1
+                    cy1 = 70
                 End If
 
                 b = Fecha : cux = 30 : cuy = cy1 : .PrintText()
