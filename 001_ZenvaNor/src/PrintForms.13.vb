@@ -150,12 +150,14 @@ Partial Module PrintForms
                     regs.Add(rd.Item("FechaNM"))
                     b += 1
                 Loop
-                .ProgressBar1.Maximum = b
+                .ProgressBar1.Maximum = regs.Count
                 .ProgressBar1.Step = 1
                 ' limpiamos
                 rd.Close()
                 conn.Close()
             Catch ex As Exception
+                If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+                conn.Close()
                 RenvoDor.Show(ex.Message, , "Atención")
                 answer = 255
                 Exit Sub
@@ -186,7 +188,7 @@ Partial Module PrintForms
                         ' query.
                         If Val(rd.Item("TotSujSS")) + Val(rd.Item("TotSujMr")) > 0 Then
                             TDedFi1 = TDedFi1 + Val(rd.Item("TotSujSS"))
-                            TDedFi2 = TDedFi2 + Val(rd.Item("TotalPagos"))
+                            TDedFi2 = TDedFi2 + Val(rd.Item("TotSujMr"))
                             TDedFi3 = TDedFi3 + Val(rd.Item("TotSujMr2"))
                         End If
                     Loop
@@ -208,6 +210,8 @@ Partial Module PrintForms
                     Dia = CInt(Mid(c, 7, 2))
                     PrintOneLine()
                 Catch ex As Exception
+                    If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+                    conn.Close()
                     RenvoDor.Show(ex.Message, , "Atención")
                     answer = 255
                     Exit Sub
