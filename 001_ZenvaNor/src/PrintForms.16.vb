@@ -125,6 +125,7 @@ Partial Module PrintForms
             cmd.Parameters.AddWithValue("@Hasta", valor2)
             conn.Open()
             Try
+                b = 0
                 rd = cmd.ExecuteReader
                 While rd.Read
                     Querys.Add(rd("FechaNM"))
@@ -134,6 +135,8 @@ Partial Module PrintForms
                 .ProgressBar1.Step = 1
                 rd.Close() : conn.Close()
             Catch ex As Exception
+                If rd IsNot Nothing Then rd.Close()
+                conn.Dispose()
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                 answer = 255
                 GoTo 999
@@ -161,7 +164,7 @@ Partial Module PrintForms
                         ' list the dates.
                         If Val(reader.Item("TotSujSS")) + Val(reader.Item("TotSujMr")) > 0 Then
                             TDedFi1 += Val(reader.Item("TotSujSS"))
-                            TDedFi2 += Val(reader.Item("TotalPagos"))
+                            TDedFi2 += Val(reader.Item("TotSujMr"))
                             TDedFi3 += Val(reader.Item("TotSujMr2"))
                         End If
                     End While
@@ -184,6 +187,8 @@ Partial Module PrintForms
                     Call PrintOneLine()
                     '=================================================================
                 Catch ex As Exception
+                    If reader IsNot Nothing Then reader.Close()
+                    conn.Dispose()
                     RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                     answer = 255
                     GoTo 999
