@@ -717,6 +717,8 @@ Partial Module PrintForms
                 Catch ex As Exception
                     ' If either stage fails, answer is set to 255 and the procedure exits before
                     ' PrintNow. Nothing is printed, and the progress bar is left where it was.
+                    If rd IsNot Nothing Then rd.Close()
+                    cn.Dispose()
                     RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                     answer = 255
                     Exit Sub
@@ -771,6 +773,8 @@ Partial Module PrintForms
                     Catch ex As Exception
                         RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                         answer = 255
+                        If rd IsNot Nothing Then rd.Close()
+                        cn.Dispose()
                         Exit Sub
                     End Try
 
