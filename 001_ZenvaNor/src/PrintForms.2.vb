@@ -110,8 +110,8 @@ Partial Module PrintForms
         MargR = 0
         MargT = 0
         MargB = 0
-        ' i5 counts the pages still needed. With 3 checks it starts at 2: pages are appended after
-        ' checks 1 and 2, and after check 3 it reaches -1, so no trailing blank page is added.
+        ' i5 counts the pages still needed. With 3 checks it starts at 2; each printed check lowers
+        ' it, and a page is appended before every printed check after the first, so none is blank.
         i5 = CkCompTPrn.Count - 1
 
         ' ------------------- Data and Image Control Init
@@ -175,6 +175,10 @@ Partial Module PrintForms
                 ' A missing row shows a message and skips the pID; no check number is consumed for
                 ' it.
                 If DatosNominaCheque.Rows.Count = 0 Then RenvoDor.Show("No encontró Nominas. pID=" & b, MsgBoxStyle.OkOnly, "Atención") : Continue For
+                If i5 < CkCompTPrn.Count - 1 Then
+                    Imprimir.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
+                    Imprimir.PdfPrinter.Document.CurrentPageNo += 1
+                End If
 
                 ' Overrides the number only in the in-memory row, so field placement prints the
                 ' sequential number.
@@ -244,15 +248,10 @@ Partial Module PrintForms
                     ' and is stored back into valor7.
                     valor7 = Val(valor7) + 1
                 End If
-                ' With exactly one pID selected, the loop ends here, skipping the page append and
-                ' the progress step.
+                ' With exactly one pID selected, the loop ends here, skipping the progress step.
                 If ChqValido = True Then Exit For
 
                 i5 = i5 - 1
-                If i5 > -1 Then
-                    Imprimir.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
-                    Imprimir.PdfPrinter.Document.CurrentPageNo += 1
-                End If
                 Imprimir.ProgressBar1.PerformStep()
                 ' Optional pause between checks, slept in 25 ms slices so the UI still pumps and
                 ' cancellation still works.
