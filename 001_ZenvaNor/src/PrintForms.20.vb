@@ -70,11 +70,12 @@ Partial Module PrintForms
         Dim es1 As String
         es1 = ""
         cn41.Open()
+        Try
         For Each oDataRow0 As DataRow In ds18.Tables(0).Rows
             i2 += 1
             ' Every 20 rows the message loop runs so the process dialog can set flagi. When flagi
             ' is set, the run stops with answer 92 and PrintNow is never reached.
-            If (i2 = 20) Then
+            If (i2 >= 20) Then
                 i2 = 0
                 System.Windows.Forms.Application.DoEvents()
                 If (flagi = True) Then
@@ -154,7 +155,9 @@ Partial Module PrintForms
 L1:
 120:
         Next
-        cn41.Close()
+        Finally
+            cn41.Close()
+        End Try
         ProcessDialog.Dispose()
         Imprimir.PrintNow()
     End Sub
@@ -285,6 +288,12 @@ L1:
             ErrMsgDialog.ShowDialog()
             Exit Sub
         End If
+        If (Flg(1) = False) Then
+            Imprimir.InitializePDFControl()
+        Else
+            Imprimir.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
+            Imprimir.PdfPrinter.Document.CurrentPageNo += 1
+        End If
         PrintDesempleoAPage(frm)
 
         cuy = 90
@@ -306,10 +315,12 @@ L1:
                     cux = 450
                     Imprimir.PrintAlignRight()
                     Temp += 1
-                    ' After 48 rows, Flg(1) is set, the header is drawn again and the row position
-                    ' returns to 90.
+                    ' After 48 rows, Flg(1) is set, a fresh template page is appended, the header is
+                    ' drawn again and the row position returns to 90.
                     If (Temp = 48) Then
                         Flg(1) = True
+                        Imprimir.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
+                        Imprimir.PdfPrinter.Document.CurrentPageNo += 1
                         PrintDesempleoAPage(frm)
                         cuy = 90
                         Temp = 0
