@@ -48,9 +48,9 @@ Partial Module PrintForms
                 ' b first holds the year text from ComboBox1, which is printed above. It is then
                 ' used as a number to build a 07/01 date one year earlier, so 2022 yields a 2021
                 ' start.
-                cuy = 53 : b = "07/01/" & Str(b - 1)
+                cuy = 53 : b = "07/01/" & Trim(Str(b - 1))
                 cux = 530 : .PrintReduceText(5)
-                b = "06/30/" & b
+                b = "06/30/" & frm.ComboBox1.Text
                 cux = 595 : .PrintReduceText(5)
                 c = SysDatos.sTelVoz
                 b = FormatTel(c, 0)
