@@ -167,9 +167,9 @@ Partial Module PrintForms
                     ' rather than a text column.
                     c = "Pago Tributble 3-$" & FormatNumber(Val(rdtNomina("PagoTrib3").ToString), 2)
                 Case "Comentario Pago NO Tb1"
-                    c = rdtNomina("ComPagoNTri2").ToString
+                    c = rdtNomina("ComPagNTri1").ToString
                 Case "Comentario Pago NO Tb2"
-                    c = rdtNomina("ComPagoNTri2").ToString
+                    c = rdtNomina("ComPagNTri2").ToString
                 Case "Comentario Pago NO Tb3"
                     c = rdtNomina("ComPagoNTri3").ToString
                 Case "Comentario Gastos Reembolsables"
@@ -292,9 +292,9 @@ Partial Module PrintForms
                     c = "Fondo de Retiro---$" & FormatNumber(Val(rdtNomina("FondoRetiro").ToString), 2)
                 Case "Deducción Plan Cualificado 1"
                     c = "Plan Cualifcado1--$" & FormatNumber(Val(rdtNomina("DPlanCual1").ToString), 2)
-                Case "Deducción Plan NO Cualificado"
+                Case "Deducción Plan Cualificado 2"
                     c = "Plan Cualifcado2--$" & FormatNumber(Val(rdtNomina("DPlanCual2").ToString), 2)
-                Case "Deducción Plan NO Cualificado "
+                Case "Deducción Plan NO Cualificado"
                     c = "Plan No Cualifica-$" & FormatNumber(Val(rdtNomina("DPlanNoCua").ToString), 2)
                 Case "Total Deducciones"
                     c = "Total Deducciones-$" & FormatNumber(Val(rdtNomina("TotalDed").ToString), 2)
@@ -333,7 +333,7 @@ Partial Module PrintForms
             ' PrintText takes no arguments, so its text is passed through the shared b, assigned
             ' before every call.
             With Imprimir
-                If c = "DireccionToda" Then
+                If f = "DireccionToda" Then
                     b = valor9
                     .PrintText()
                     ' x is the step added to cuy before each following address line, so lines
