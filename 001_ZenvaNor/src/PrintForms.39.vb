@@ -269,7 +269,7 @@ Partial Module PrintForms
             Variables.cux = 493
             frmpdf.PrintText()
             Variables.b = frm.mFechaOpe.Text
-            AimFunctions.FormatFecha(Variables.b)
+            Variables.b = AimFunctions.FormatFecha(Variables.b)
             Variables.cuy = 285
             Variables.cux = 223
             frmpdf.PrintText()
