@@ -200,7 +200,7 @@ Partial Module PrintForms
             cuy = 699
             Frmm.PrintText2()
         End If
-        If frm.ck5c.Checked = True Then
+        If frm.ck5d.Checked = True Then
             b = "X"
             cuy = 735
             Frmm.PrintText2()
