@@ -190,7 +190,7 @@ Partial Module PrintForms
                 cuy = 702
                 .PrintText2()
             End If
-            If frm.ck5c.Checked Then
+            If frm.ck5d.Checked Then
                 b = "X"
                 cuy = 738
                 .PrintText2()
