@@ -29,6 +29,7 @@ Public Class RenvoDor
             frm.Preparar(mensaje, estilo, titulo)
             ' Passing the owner makes the dialog modal to that window; the result is read from
             ' Respuesta exactly as in Show.
+            frm.StartPosition = FormStartPosition.CenterParent
             frm.ShowDialog(owner)
             Return frm.Respuesta
         End Using
