@@ -95,7 +95,12 @@ Public Module DatabaseCu
         Dim cmd As MySqlCommand = conn.CreateCommand()
         cmd.CommandText = "SELECT * FROM SysData"
         conn.Open()
-        rd = cmd.ExecuteReader()
+        Try
+            rd = cmd.ExecuteReader()
+        Catch
+            conn.Dispose()
+            Throw
+        End Try
         Try
             If rd.Read() Then
                 ' Trim on a column value relies on late binding to convert it to String. Fields
@@ -196,9 +201,10 @@ Public Module DatabaseCu
     ''' the function returns Object.
     ''' </summary>
     Public Function CheckSiHayNominas()
+        Dim conn As MySqlConnection = Nothing
         Try
             'MySql, para determinar si existe al menos UN registro en la tabla Nominas, podemos usar una consulta que verifique la existencia de filas. La consulta más eficiente y adecuada para comprobar la existencia es la siguiente:
-            Dim conn As New MySqlConnection(GetMariaDBConnString())
+            conn = New MySqlConnection(GetMariaDBConnString())
             Dim cmd As MySqlCommand = conn.CreateCommand()
             ' EXISTS always yields exactly one row, holding 0 or 1.
             cmd.CommandText = "SELECT EXISTS(SELECT 1 FROM Nominas) AS Cnt"
@@ -219,6 +225,7 @@ Public Module DatabaseCu
             End If
             Return False
         Catch
+            If conn IsNot Nothing Then conn.Dispose()
             Return False
         End Try
     End Function
@@ -233,7 +240,13 @@ Public Module DatabaseCu
         Dim cmd As MySqlCommand = conn.CreateCommand()
         cmd.CommandText = sql
         conn.Open()
-        Dim rd As MySqlDataReader = cmd.ExecuteReader()
+        Dim rd As MySqlDataReader = Nothing
+        Try
+            rd = cmd.ExecuteReader()
+        Catch
+            conn.Dispose()
+            Throw
+        End Try
         Try
             If rd.Read() Then
                 ' SUM over no matching rows returns NULL, and a NULL is skipped here. The variable
@@ -296,6 +309,8 @@ Public Module DatabaseCu
         Catch dbEx As Exception
             RenvoDor.Show(dbEx.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
+            rd.Close()
+            conn.Dispose()
             ' Exit Sub returns right away, so the TPagos check below is skipped and answer stays
             ' 255.
             Exit Sub
