@@ -692,7 +692,7 @@ Partial Public Class ErrMsgDialog
         Msg = "La fecha tiene que ser mes primero, y día después, por ej. 02/17/" & AnoInUse
     End Sub
     Private Sub FechaNacMal()
-        Msg = "Corrija la Fecha de Ingreso de este empleado, el mes va primero y el día después"
+        Msg = "Corrija la Fecha de Nacimiento de este empleado, el mes va primero y el día después"
     End Sub
 
     ''' <summary>
