@@ -58,6 +58,7 @@ Partial Public Class ErrMsgDialog
         Me.ReleaseButton = New Infragistics.Win.Misc.UltraButton
         Me.Label1 = New System.Windows.Forms.Label
         Me.LineShape1 = New Microsoft.VisualBasic.PowerPacks.LineShape
+        Dim ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer = New Microsoft.VisualBasic.PowerPacks.ShapeContainer
         Me.UltraPanel1 = New Infragistics.Win.Misc.UltraPanel
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
         Me.ConversionCheckBox = New System.Windows.Forms.CheckBox
@@ -235,6 +236,14 @@ Partial Public Class ErrMsgDialog
         Me.LineShape1.Y1 = 40
         Me.LineShape1.Y2 = 40
         '
+        'ShapeContainer1
+        '
+        ShapeContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
+        ShapeContainer1.Name = "ShapeContainer1"
+        ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape1})
+        ShapeContainer1.TabStop = False
+        '
         'UltraPanel1
         '
         Appearance9.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
@@ -258,6 +267,7 @@ Partial Public Class ErrMsgDialog
         Me.UltraPanel1.ClientArea.Controls.Add(Me.ReleaseButton)
         Me.UltraPanel1.ClientArea.Controls.Add(Me.SecondButton)
         Me.UltraPanel1.ClientArea.Controls.Add(Me.bt3)
+        Me.UltraPanel1.ClientArea.Controls.Add(ShapeContainer1)
         Me.UltraPanel1.Location = New System.Drawing.Point(5, 7)
         Me.UltraPanel1.Name = "UltraPanel1"
         Me.UltraPanel1.Size = New System.Drawing.Size(878, 473)
