@@ -21,7 +21,7 @@ Partial Public Class NominasMostrar
 
         oSheet = oExcel.worksheets(1)
 
-        oSheet.Range("A1", "R1").Cells.HorizontalAlignment = Excel.Constants.xlCenter
+        oSheet.Range("A1", "T1").Cells.HorizontalAlignment = Excel.Constants.xlCenter
 
         ' These ranges end at row i2 as it stands on entry; the loop below then overwrites i2 with
         ' each grid row index.
@@ -32,7 +32,7 @@ Partial Public Class NominasMostrar
         oSheet.Range("R" & 2, "R" & i2).Cells.ColumnWidth = 14
 
 
-        oSheet.Range("C2", "R" & i2).Cells.NumberFormat = "##,###,###.00"
+        oSheet.Range("C2", "T" & i2).Cells.NumberFormat = "##,###,###.00"
 
         oSheet.Name = "Nóminas5"
 
