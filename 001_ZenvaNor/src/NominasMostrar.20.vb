@@ -80,7 +80,7 @@ Partial Public Class NominasMostrar
         oBook = oExcel.workbooks.add
         oSheet = oExcel.worksheets(1)
 
-        oSheet.Range("A1", "R1").Cells.HorizontalAlignment = Excel.Constants.xlCenter
+        oSheet.Range("A1", "S1").Cells.HorizontalAlignment = Excel.Constants.xlCenter
 
         ' Formats reach down to row i2, which at this point is the last data row.
         oSheet.Range("C2", "R" & i2).Cells.HorizontalAlignment = Excel.Constants.xlRight
@@ -89,7 +89,7 @@ Partial Public Class NominasMostrar
         oSheet.Range("B" & CStr(2), "Q" & CStr(i2)).Cells.ColumnWidth = 12
         oSheet.Range("R" & CStr(2), "R" & CStr(i2)).Cells.ColumnWidth = 14
 
-        oSheet.Range("C2", "R" & i2).Cells.NumberFormat = "##,###,###.00"
+        oSheet.Range("C2", "S" & i2).Cells.NumberFormat = "##,###,###.00"
 
         oSheet.Name = "Nóminas5"
         'Insertion Headers
