@@ -187,11 +187,11 @@ Partial Module PrintForms
         Imprimir.PrintWater()
         cuy = 200
         cux = 410
-        b = "Fecha Radicación: " & frm.lbNumSomN.Text
+        b = "Fecha Radicación: " & frm.lbFechaSom.Text
         .PrintReduceText(6)
         cuy = 210
         cux = 410
-        b = "Número Sumisión EFile: " & frm.lbFechaSom.Text
+        b = "Número Sumisión EFile: " & frm.lbNumSomN.Text
         .PrintReduceText(6)
       End If
 
