@@ -438,7 +438,7 @@ Partial Module PrintForms
                     .PrintText()
 
                     b = frm.mFechaOpe.Text
-                    AimFunctions.FormatFecha(b)
+                    b = AimFunctions.FormatFecha(b)
                     cuy = 305 : cux = 235   'Patron ceased operations
                     .PrintText()
                 End If

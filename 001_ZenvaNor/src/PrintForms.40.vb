@@ -161,7 +161,7 @@ Partial Module PrintForms
             ' When ck0 is checked, a mark is printed together with the date from mFechaOpe.
             If frm.ck0.Checked Then
                 b = "x" : cux = 490 : cuy = 272 : .PrintText()
-                b = frm.mFechaOpe.Text : Call FormatFecha(b) : cux = 241 : cuy = 284 : .PrintText()
+                b = frm.mFechaOpe.Text : b = FormatFecha(b) : cux = 241 : cuy = 284 : .PrintText()
             End If
             ' vlr collects the contact name, phone and title. If neither rbF1 nor rbF2 is checked,
             ' the three entries stay unassigned when they are printed below.

@@ -284,7 +284,7 @@ Partial Module PrintForms
             cuy = 272
             OfDat.PrintText()
             b = frm.mFechaOpe.Text
-            FormatFecha(b)
+            b = FormatFecha(b)
             cux = 241
             cuy = 284
             OfDat.PrintText()
