@@ -315,6 +315,8 @@ Public Class EmpleadosMostrarHoras
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
+            rd.Close()
+            myCon.Close()
             Exit Sub
         End Try
 
