@@ -259,8 +259,8 @@ finLB1:
     ''' WHERE clause, so every SysData row gets the new CuentaBco; ctaBanco takes the same value.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
+        Dim ConnN As New MySqlConnection(ConnString)
         Try
-            Dim ConnN As New MySqlConnection(ConnString)
             Dim comm As MySqlCommand = ConnN.CreateCommand
             ctaBanco = Me.ComboBox1.SelectedItem.ToString
             sql = "UPDATE SysData SET CuentaBco=@cuenta"
@@ -270,6 +270,7 @@ finLB1:
             comm.ExecuteNonQuery()
             ConnN.Close()
         Catch ex As Exception
+            ConnN.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255
         End Try
@@ -460,7 +461,12 @@ saltito1:
         Dim comm As MySqlCommand = conn.CreateCommand
         comm.CommandText = sql
         conn.Open()
-        rd = comm.ExecuteReader
+        Try
+            rd = comm.ExecuteReader
+        Catch
+            conn.Close()
+            Throw
+        End Try
         Try
             ' Rows are read in turn until one holds the current name. When there is no row, or the
             ' first NombreComp is null, the read throws and the Catch treats it as no company saved
@@ -505,9 +511,9 @@ saltito1:
     ''' message and sets answer to 7.
     ''' </summary>
     Private Sub SalvarNombre()
+        Dim conn2 As New MySqlConnection(ConnString)
         Try
             sql = "INSERT INTO OtraInfo (NombreComp) VALUES (@nombre)"
-            Dim conn2 As New MySqlConnection(ConnString)
             Dim comm2 As MySqlCommand = conn2.CreateCommand
             conn2.Open()
             comm2.CommandText = sql
@@ -515,6 +521,7 @@ saltito1:
             comm2.ExecuteNonQuery()
             conn2.Close()
         Catch ex As Exception
+            conn2.Close()
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 7
             Exit Sub
