@@ -537,7 +537,7 @@ Partial Public Class Contribuciones941
                             ' TDedFi1, TDedFi2 and TDedFi3 hold this pay date's own sums, while
                             ' the T totals below accumulate across the whole quarter.
                             TDedFi1 = CDec(reader("TsSS"))
-                            TDedFi2 = CDec(reader("TPagos"))
+                            TDedFi2 = CDec(reader("TDmr"))
                             TDedFi3 = reader("TotSujMr2")
 
                             TPagos += CDec(reader("TPagos"))
@@ -549,7 +549,7 @@ Partial Public Class Contribuciones941
 
                             ' Each pay date's tax is rounded separately, so for SS wages of
                             ' 1000.00 at a rate of 0.05 TTsSS is 50.00; the medicare part is taken
-                            ' on TotalPagos, not on TDmr.
+                            ' on TDmr, the Medicare-subject wages.
                             TTsSS = TDedFi1 * pSSoPat
                             TTsSS = Math.Round(TTsSS, 2)
 
