@@ -7,14 +7,18 @@ Public Class ChequeTests
     ' The cheque layout (CkConf) and the stub layout (ComprobanteConf) as the configuration screen
     ' saves them: the employee's name, the cheque number and the amount; the stub's deductions and net.
     ' A1's cheque is 492.54 and A2's 687.33 (see PayrollTests); numbering starts at 1001.
+    ' The stub also has the whole address and the comment of non-taxable payment 1 (the employee's
+    ' NomPagNoTrib1, saved on the line as ComPagNTri1).
     <Fact>
     Public Sub ChequesAndStubsOfTheRunAreDrawnWithTheLinesAmounts()
         NewPayrollCompany()
         AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.Empleados SET Dire1='CALLE SOL 10', Dire2='APT 3', Ciudad='MAYAGUEZ', ZipCode='00680', NomPagNoTrib1='BONO TRANSPORTE' WHERE Codigo='A1'")
         For Each Ln As Object() In {New Object() {20, 300, "Num Ck"}, New Object() {80, 40, "Nombre Empleado  - - - - - - - -"}, New Object() {80, 290, "100,000.cn"}}
             Exec("INSERT INTO `" & PayDb & "`.CkConf (cksTPos, cksLPos, cksNomCampo, cksDondeVa) VALUES (@t, @l, @n, 1)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
         Next
-        For Each Ln As Object() In {New Object() {24, 5, "Nombre Empleado"}, New Object() {124, 190, "Total Deducciones"}, New Object() {150, 190, "Total Neto"}}
+        For Each Ln As Object() In {New Object() {24, 5, "Nombre Empleado"}, New Object() {124, 190, "Total Deducciones"}, New Object() {150, 190, "Total Neto"},
+                                    New Object() {40, 5, "DireccionToda"}, New Object() {100, 5, "Comentario Pago NO Tb1"}}
             Exec("INSERT INTO `" & PayDb & "`.ComprobanteConf (comTPos, comLPos, comNomCampo) VALUES (@t, @l, @n)", "@t", Ln(0), "@l", Ln(1), "@n", Ln(2))
         Next
         Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AimPr", "AimPR.pdf")
@@ -58,6 +62,13 @@ Public Class ChequeTests
         Assert.Contains("Total Neto--------$492.54", Stubs)
         Assert.Contains("Total Deducciones-$112.67", Stubs)
         Assert.Contains("Total Neto--------$687.33", Stubs)
+        ' The stub's address is printed line by line from the field's left edge (printed as one block,
+        ' its second line began with a space).
+        Dim Lines As String() = Stubs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(L) L.TrimEnd()).ToArray()
+        Dim Street As Integer = Array.IndexOf(Lines, "CALLE SOL 10")
+        Assert.True(Street >= 0, Stubs)
+        Assert.Equal({"CALLE SOL 10", "APT 3", "MAYAGUEZ PR 00680"}, Lines.Skip(Street).Take(3).ToArray())
+        Assert.Contains("BONO TRANSPORTE", Stubs)
     End Sub
 
     ' The whole address (DireccionToda) is one text of three lines: street, second line, town state zip.

@@ -79,6 +79,41 @@ Public Class PayrollExportTests
         Assert.Equal("20260109", CStr(Scalar("SELECT MAX(FechaTrasla) FROM `" & PayDb & "`.OtraInfo")))
     End Sub
 
+    ' The run's journal entry sent from "Totales de Nómina" (ok on the run, then Exportar) first makes the
+    ' payroll accounts it posts to: Fondo Retiro and Otras Deducciones hold what was withheld from the
+    ' employees, so they are made as other current liabilities, not expenses.
+    <Fact>
+    Public Sub TotalsJournalEntryMakesTheWithholdingAccountsLiabilities()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("INSERT INTO `" & PayDb & "`.OtraInfo (NombreComp) VALUES ('TALLER NOMINA INC')")
+        Dim QbFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "qb-" & Guid.NewGuid().ToString("N") & ".jsonl")
+        IO.File.WriteAllLines(QbFile, {"{""Type"":""Company"",""CompanyName"":""Taller Nomina Inc""}", "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}"})
+        Dim Before As String = Environment.GetEnvironmentVariable("INQB_DATA")
+        Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                MakeTwoEmployeePayroll(F)
+                F.Close()
+                Dim T As NominasMostrarTotNom = PayRibbon(Of NominasMostrarTotNom)("toolTotalesNomina")
+                Raise(T, GetType(Form), "OnActivated")
+                T.UltraGrid1.ActiveRow = T.UltraGrid1.Rows(0)
+                T.ub5.PerformClick()
+                T.ub6.PerformClick()
+            End Using
+        Finally
+            ClosePayProgram()
+            Environment.SetEnvironmentVariable("INQB_DATA", Before)
+        End Try
+        Assert.Equal({"ExportFinishDeExpAJuste"}, Seen.ToArray())
+        Dim Accounts = IO.File.ReadAllLines(QbFile).Select(Function(L) JObject.Parse(L)).Where(Function(R) CStr(R("Type")) = "Account").ToList()
+        IO.File.Delete(QbFile)
+        Assert.Equal("OtherCurrentLiability", CStr(Accounts.Single(Function(R) CStr(R("AccountName")) = "Fondo Retiro")("AccountType")))
+        Assert.Equal("OtherCurrentLiability", CStr(Accounts.Single(Function(R) CStr(R("AccountName")) = "Otras Deducciones")("AccountType")))
+    End Sub
+
     ''' <summary>
     ''' The two-employee payroll of 01/09/2026 exported from its ribbon tool, with SysData's account
     ''' BANCO UNO, to a QuickBooks company file holding the company, the given bank accounts and both

@@ -71,6 +71,10 @@ Public Class PayrollTests
         AddTwoPayrollEmployees()
         Dim Seen As New List(Of String)
         Dim Report As DataTable, Year As DataTable
+        ' The QuickBooks company file (the InQB stand-in's) holds a bank account, for the journal step of the totals.
+        Dim QbFile As String = IO.Path.GetTempFileName(), QbBefore As String = Environment.GetEnvironmentVariable("INQB_DATA")
+        IO.File.WriteAllText(QbFile, "{""Type"":""Account"",""AccountName"":""BANCO UNO"",""AccountType"":""Bank""}")
+        Environment.SetEnvironmentVariable("INQB_DATA", QbFile)
         Try
             Using Msg = PayMessages(Seen)
                 Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
@@ -91,9 +95,16 @@ Public Class PayrollTests
                 Assert.NotNull(T)
                 Activate(T)
                 Year = CType(T.UltraGrid1.DataSource, DataTable)
+                ' The journal step ("ok") with no run picked gives the list and both grids back.
+                T.UltraGrid1.ActiveRow = Nothing
+                T.ub5.PerformClick()
+                Assert.True(T.Panel3.Enabled AndAlso T.UltraGrid1.Enabled AndAlso T.UltraGrid2.Enabled)
+                Assert.False(T.Panel4.Visible)
             End Using
         Finally
             ClosePayProgram()
+            Environment.SetEnvironmentVariable("INQB_DATA", QbBefore)
+            IO.File.Delete(QbFile)
         End Try
         Assert.Empty(Seen)
         Dim A2 As DataRow = Report.Select("[Código Empleado]='A2'").Single()

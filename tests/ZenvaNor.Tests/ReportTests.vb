@@ -75,19 +75,29 @@ Public Class ReportTests
     End Function
 
     ' Report 1 (withholdings) with totals (cb1) and report 3 (cheques) of the run: the "Total" and "Gran Total"
-    ' of non-taxable pay (P.No trb) stay the 25.00 of A1's line when the reports are shown again.
+    ' of non-taxable pay (P.No trb) stay the 25.00 of A1's line when the reports are shown again. Both lines
+    ' withhold (A1 82.34 on 40 h x 15.00 and 2 h x 22.50, A2 107.67 on its salary), and the group's "Total Ret" adds
+    ' them. In report 2 (hours) the Gran Total of plain-hours pay (Tot Senc) is the 600.00, not all of A1's 645.00.
     <Fact>
     Public Sub PayrollReportTotalsOfNonTaxablePayStayTheSumOfTheLines()
         NewPayrollCompany()
         AddTwoPayrollEmployees()
         Dim Seen As New List(Of String)
         Dim Shown As New List(Of Decimal)
+        Dim Withheld As New List(Of Decimal)
+        Dim PlainHours As Decimal
         Try
             Using Msg = PayMessages(Seen)
                 Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
                 F.dtFecha.Value = New Date(2026, 1, 9)
                 F.cbTipo.SelectedIndex = 0
-                EnterLine(F, "A1", Sub() F.unPNT1.Value = 25D)
+                EnterLine(F, "A1", Sub()
+                                       F.unHrsS0.Value = 40D
+                                       F.unTH3.Value = 22.5D
+                                       F.unHrsM0.Value = 2D
+                                       F.unPNT1.Value = 25D
+                                   End Sub)
+                EnterLine(F, "A2", Sub() F.unDonativos.Value = 5D)
                 F.Close()
                 Dim M As NominasMostrar = PayRibbon(Of NominasMostrar)("toolMostrarNomina")
                 GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(M, {EventArgs.Empty})
@@ -99,6 +109,12 @@ Public Class ReportTests
                 M.ComboBox1.SelectedIndex = 1
                 ClickDate()
                 Shown.Add(NoTrib("Total")) : Shown.Add(NoTrib("Gran Total"))
+                For Each Label In {"Total", "Gran Total"}
+                    Withheld.Add(CDec(CType(M.UltraGrid1.DataSource, DataTable).Select("[Código Empleado]='" & Label & "'").Single()("Total Ret")))
+                Next
+                M.ComboBox1.SelectedIndex = 2
+                ClickDate()
+                PlainHours = CDec(CType(M.UltraGrid1.DataSource, DataTable).Select("[Código Empleado]='Gran Total'").Single()("Tot Senc"))
                 M.ComboBox1.SelectedIndex = 3
                 ClickDate()
                 Shown.Add(NoTrib("Gran Total"))
@@ -108,6 +124,8 @@ Public Class ReportTests
         End Try
         Assert.Empty(Seen)
         Assert.Equal({25D, 25D, 25D}, Shown)
+        Assert.Equal({190.01D, 190.01D}, Withheld)
+        Assert.Equal(600D, PlainHours)
     End Sub
 
 End Class

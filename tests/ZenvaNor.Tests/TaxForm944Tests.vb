@@ -38,6 +38,15 @@ Public Class TaxForm944Tests
                 Assert.True(Printed(Pdf, Ss))
                 Assert.True(Printed(Pdf, CDec(F.un34.Value)))
                 Assert.Empty(Seen)
+
+                ' In English (ck9), with operations ceased (ck0) on the date typed in mFechaOpe: printed MM/dd/yyyy.
+                F.ck9.Checked = True
+                F.ck0.Checked = True
+                F.mFechaOpe.Text = "03052026"
+                ClearPrintOutput()
+                F.ub1.PerformClick()
+                Assert.Contains("03/05/2026", PrintedText())
+                Assert.Empty(Seen)
             Finally
                 CloseProgram()
             End Try
