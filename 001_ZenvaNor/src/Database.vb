@@ -133,12 +133,7 @@ Module Database
         ' Open and ExecuteReader sit outside the Try. A connection or query failure therefore
         ' reaches the caller as an exception instead of setting Answer.
         cn.Open()
-        Try
-            rd = cmd.ExecuteReader()
-        Catch
-            cn.Dispose()
-            Throw
-        End Try
+        rd = AbrirLector(cmd)
         Try
             ' Only the first row is read. An empty SysData table leaves SysDatos untouched and
             ' Answer at 0.
@@ -313,6 +308,19 @@ Module Database
         cn.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Runs cmd's reader on its open connection. When the query fails, the connection is closed
+    ''' before the error goes on to the caller.
+    ''' </summary>
+    Public Function AbrirLector(ByVal cmd As MySqlCommand) As MySqlDataReader
+        Try
+            Return cmd.ExecuteReader()
+        Catch
+            cmd.Connection.Close()
+            Throw
+        End Try
+    End Function
+
     ' *** Ejecutamos comandos sql desde esta seccion
     Public Sub ExecuteSQLCmd(ByVal sql As String)
         ' Using disposes the command and connection even when execution fails. Every exception is
@@ -383,13 +391,7 @@ Module Database
         cn.Open()
         ' Open and ExecuteReader are outside the Try, so connection or SQL errors propagate to the
         ' caller.
-        Dim rd As MySqlDataReader = Nothing
-        Try
-            rd = cmd.ExecuteReader()
-        Catch
-            cn.Dispose()
-            Throw
-        End Try
+        Dim rd As MySqlDataReader = AbrirLector(cmd)
         Try
             ' An aggregate with no GROUP BY always returns one row. When no rows match, every SUM
             ' is NULL, so each target keeps its previous value. Calling ClearRegVar beforehand

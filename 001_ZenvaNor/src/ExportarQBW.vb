@@ -461,12 +461,7 @@ saltito1:
         Dim comm As MySqlCommand = conn.CreateCommand
         comm.CommandText = sql
         conn.Open()
-        Try
-            rd = comm.ExecuteReader
-        Catch
-            conn.Close()
-            Throw
-        End Try
+        rd = AbrirLector(comm)
         Try
             ' Rows are read in turn until one holds the current name. When there is no row, or the
             ' first NombreComp is null, the read throws and the Catch treats it as no company saved

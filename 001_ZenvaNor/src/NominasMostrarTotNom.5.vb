@@ -90,12 +90,7 @@ Partial Public Class NominasMostrarTotNom
         ' caller.
         conn.Open()
         cmd.CommandText = sql
-        Try
-            rd = cmd.ExecuteReader()
-        Catch
-            conn.Close()
-            Throw
-        End Try
+        rd = AbrirLector(cmd)
 
         Try
             ' When OtraInfo has no rows, Read returns False and the Item access throws. An empty
