@@ -16,9 +16,11 @@ Public Class CloseCompanyTests
         ' Closing the company clears the data folder and keeps that in compdata.nma: both are put back after.
         Dim Saved As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "compdata.nma")
         Dim SavedBytes As Byte() = If(IO.File.Exists(Saved), IO.File.ReadAllBytes(Saved), Nothing)
-        Dim SavedUdir As String = Variables.Udir
+        Dim SavedUdir As String = Nothing
         Try
             F = StartShell()
+            ' The data folder as the start read it from compdata.nma, before the close clears it.
+            SavedUdir = Variables.Udir
             Assert.Equal(Db, Variables.UCom)
             Using Replies(Seen, "No")
                 ClickTool(F, "CerrarCompania")

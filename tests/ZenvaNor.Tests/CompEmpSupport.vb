@@ -5,9 +5,10 @@ Imports ZenvaNor
 ' job runs (so an unexpected error message is seen by the test, not left waiting for a click).
 Module CompEmpSupport
 
-    ''' <summary>What MdiMain's Load sets before any company work: the program folder.</summary>
+    ''' <summary>What MdiMain's Load sets before any company work: the program folder and what compdata.nma holds.</summary>
     Public Sub StartProgram()
         Variables.AppDir = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
+        FilesDef.ReadCompanyDefaults()
         Variables.FlagStart = False
         Variables.answer = 0
     End Sub

@@ -59,7 +59,7 @@ Public Class CompanyPasswordTests
         ' Closing the company clears the data folder and keeps that in compdata.nma: both are put back after.
         Dim Saved As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "compdata.nma")
         Dim SavedBytes As Byte() = If(IO.File.Exists(Saved), IO.File.ReadAllBytes(Saved), Nothing)
-        Dim SavedUdir As String = Variables.Udir
+        Dim SavedUdir As String = Nothing
         Using Msg = Replies(Seen), _
               Give = WhenShown(Of Contrasena)(Sub(D)
                                                   ' Five wrong tries: each is wiped and asked again.
@@ -73,6 +73,8 @@ Public Class CompanyPasswordTests
                                               End Sub)
             Try
                 F = StartShell()
+                ' The data folder as the start read it from compdata.nma, before the close clears it.
+                SavedUdir = Variables.Udir
                 Assert.True(Variables.CompOn)
                 Assert.True(WaitFor(Function() Not Variables.CompOn, 15), "the company stayed open")
                 Assert.True(StayedOpen, "a wrong password did not keep the dialog asking five times")
