@@ -4,7 +4,7 @@ Imports System.Text
 
 ' Date, text, number and format helpers of the program. Dates are kept as "yyyyMMdd" text and
 ' shown as "MM/dd/yyyy". CleanCompanyName, ShowErrorDialog and FechaInvertBackE are in
-' ConvertUtility\AimFunctions.2.vb, which both parts compile.
+' ConvertUtility\AimFunctions.SharedHelpers.vb, which both parts compile.
 Partial Module AimFunctions
 
     Public Enum DateFormatNm27

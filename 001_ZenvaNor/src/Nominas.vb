@@ -7,7 +7,7 @@ Imports MySqlConnector
 ''' NomProcess (Cal*Cmd and the PMDat rates of ReadPorcientosSegunFecha) and the line is saved as one
 ''' Nominas row, whose figures are added to the month's Totales row by SavePagoATotales. A line that is
 ''' redone or deleted is first taken out of Totales by RestarPagoATotales, and its loan payments go back
-''' to the employee's balances. The calculation is in Nominas.2.vb.
+''' to the employee's balances. The calculation is in Nominas.CalculateAndSaveLine.vb.
 ''' </summary>
 Public Class Nominas
     Private ConnString As String = Database.GetMariaDBConnString
