@@ -61,7 +61,7 @@ Public Class ConvertScr
     ''' choose between dropping the new database and keeping it, and ub1 and ub4 use it to decide
     ''' what closing the form means.
     ''' </summary>
-    Dim FTer As Boolean
+    Dim ConversionTerminada As Boolean
 
     ''' <summary>
     ''' Connection to the temporary copy of the selected file, never to the file itself. OpenSQLite
@@ -162,7 +162,7 @@ Public Class ConvertScr
         ck01.Enabled = False
         CancelConversion = False
         Me.Refresh()
-        FTer = False
+        ConversionTerminada = False
 
         ' Locks every button except ub4. ub4_Click reads ub4's caption to decide whether a click
         ' stops the run or exits, so the caption must be the stop text here.
@@ -203,17 +203,17 @@ Public Class ConvertScr
             If CancelConversion Then Exit Sub
             If Not RegistrarCompaniaConvertida() Then Exit Sub
 
-            ' Clearing the flag and setting FTer on success keeps the Finally block from dropping
+            ' Clearing the flag and setting ConversionTerminada on success keeps the Finally block from dropping
             ' the finished database.
             NewCompanyCreated = False
-            FTer = True
+            ConversionTerminada = True
 
         Catch ex As Exception
             ' Unexpected errors land here. The Finally block below still drops the new database if
             ' one was created.
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
-            If Not FTer Then
+            If Not ConversionTerminada Then
                 ' Must run before cnMaria is disposed further down, because it needs the open
                 ' server connection.
                 If NewCompanyCreated Then LimpiarConversionFallida(DatabaseName)
@@ -247,7 +247,7 @@ Public Class ConvertScr
             Panel2.Visible = True
             ub4.Text = "Salir"
             ck01.Enabled = True
-            If Not FTer Then PantallaInicial()
+            If Not ConversionTerminada Then PantallaInicial()
         End Try
     End Sub
 
@@ -1213,7 +1213,7 @@ Public Class ConvertScr
     ''' Conv and FileConverted according to ck01, then closes the form.
     ''' </summary>
     Private Sub ub1_Click(sender As Object, e As EventArgs) Handles ub1.Click
-        If FTer = False Then
+        If ConversionTerminada = False Then
             Variables.LoopCounter4 = 2232
         End If
         Conv = False
@@ -1281,7 +1281,7 @@ Public Class ConvertScr
             CancelConversion = True
             ub4.Enabled = False
         Else
-            If FTer AndAlso ck01.Checked Then
+            If ConversionTerminada AndAlso ck01.Checked Then
                 NameOpen = lbNombreUsar.Text
                 Conv = True
                 Me.Close()

@@ -205,20 +205,20 @@ Public Class RenvoDor
                 ' Walks from the second-to-last line upward, and Continue Do retries the same pair
                 ' without decrementing, so several words can move down before the loop moves on.
                 Do While i >= 0
-                    Dim sp As Integer = actual(i).LastIndexOf(" "c)
-                    If sp >= 0 Then
-                        Dim pM As String = actual(i).Substring(sp + 1)
-                        Dim lineaRecortada As String = actual(i).Substring(0, sp)
-                        Dim lineaSiguiente As String = pM & " " & actual(i + 1)
+                    Dim corte As Integer = actual(i).LastIndexOf(" "c)
+                    If corte >= 0 Then
+                        Dim ultimaPalabra As String = actual(i).Substring(corte + 1)
+                        Dim lineaRecortada As String = actual(i).Substring(0, corte)
+                        Dim lineaSiguiente As String = ultimaPalabra & " " & actual(i + 1)
                         If MedirTexto(lineaSiguiente) <= anchoMax Then
                             ' Example: at widths 700 and 100, moving a word of about 60 pixels
                             ' gives roughly 636 and 165, and since 471 is below 600 the move is
                             ' kept.
-                            Dim esp0 As Integer = Math.Abs(MedirTexto(actual(i)) - MedirTexto(actual(i + 1)))
-                            Dim esp1 As Integer = Math.Abs(MedirTexto(lineaRecortada) - MedirTexto(lineaSiguiente))
+                            Dim distanciaActual As Integer = Math.Abs(MedirTexto(actual(i)) - MedirTexto(actual(i + 1)))
+                            Dim distanciaPropuesta As Integer = Math.Abs(MedirTexto(lineaRecortada) - MedirTexto(lineaSiguiente))
                             ' Requiring a strictly smaller difference stops the loop from swapping
                             ' words back and forth on a tie.
-                            If esp1 < esp0 Then
+                            If distanciaPropuesta < distanciaActual Then
                                 actual(i) = lineaRecortada
                                 actual(i + 1) = lineaSiguiente
                                 Continue Do
