@@ -57,7 +57,7 @@ Partial Public Class Contribuciones
         ' the early return when nothing was deducted, and the normal end.
         Me.UseWaitCursor = True
         FlagStart = True
-        GetItNow()
+        TomarMesComienzo()
 
         ' vx gets 18 slots, 0 to 17, one for each ug2 column written by the totals row below.
         ReDim vx(17)

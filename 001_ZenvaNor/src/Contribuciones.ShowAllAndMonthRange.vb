@@ -156,17 +156,17 @@ Partial Public Class Contribuciones
         qd = CShort(ListBox2.SelectedIndex)
     End Sub
     ''' <summary>
-    ''' All twelve start-month radio buttons share this handler, and the work is done in GetItNow.
+    ''' All twelve start-month radio buttons share this handler, and the work is done in TomarMesComienzo.
     ''' </summary>
     Private Sub GetMesComienzo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbC1.Click, rbC2.Click, rbC3.Click, rbC4.Click, rbC5.Click, rbC6.Click, rbC7.Click, rbC8.Click, rbC9.Click, rbC10.Click, rbC11.Click, rbC12.Click
-        GetItNow()
+        TomarMesComienzo()
     End Sub
 
     ''' <summary>
     ''' Sets MC (1 to 12) and the Spanish month name in valor4 from whichever start button is
     ''' checked. If none is checked, both keep their previous values.
     ''' </summary>
-    Private Sub GetItNow()
+    Private Sub TomarMesComienzo()
         If Me.rbC1.Checked Then
             MC = 1
             valor4 = "Enero"

@@ -557,11 +557,11 @@ Partial Public Class Contribuciones940
             Using ConnDB As New MySqlConnection(ConnString)
                 Using CmdDB As MySqlCommand = ConnDB.CreateCommand
                     CmdDB.CommandText = sql
-                    CmdDB.Parameters.AddWithValue("@pFecRad", CStr(c))
-                    CmdDB.Parameters.AddWithValue("@pNumConf", CStr(ConfirmNum))
-                    CmdDB.Parameters.AddWithValue("@pNumSbn", CStr(sbn))
-                    CmdDB.Parameters.AddWithValue("@pSomPag", CStr(ib))
-                    CmdDB.Parameters.AddWithValue("@pFechaS", CStr(f))
+                    CmdDB.Parameters.AddWithValue("@pFecRad", c)
+                    CmdDB.Parameters.AddWithValue("@pNumConf", ConfirmNum)
+                    CmdDB.Parameters.AddWithValue("@pNumSbn", sbn)
+                    CmdDB.Parameters.AddWithValue("@pSomPag", ib)
+                    CmdDB.Parameters.AddWithValue("@pFechaS", f)
                     CmdDB.Parameters.AddWithValue("@p9Ano", CStr(i9))
                     ConnDB.Open()
                     CmdDB.ExecuteNonQuery()

@@ -241,16 +241,16 @@ Partial Public Class Contribuciones940
         ' Selecting the whole value on entry lets typing replace the amount instead of appending
         ' to it.
         If TypeOf sender Is UltraNumericEditor Then
-            Dim TextBox1 As UltraNumericEditor
-            TextBox1 = CType(sender, UltraNumericEditor)
-            If Not TextBox1 Is Nothing Then
-                TextBox1.Editor.SelectAll()
+            Dim numEditor As UltraNumericEditor
+            numEditor = CType(sender, UltraNumericEditor)
+            If Not numEditor Is Nothing Then
+                numEditor.Editor.SelectAll()
             End If
         ElseIf TypeOf sender Is Infragistics.Win.UltraWinEditors.UltraCurrencyEditor Then
-            Dim TextBox1 As UltraCurrencyEditor
-            TextBox1 = CType(sender, UltraCurrencyEditor)
-            If Not TextBox1 Is Nothing Then
-                TextBox1.Editor.SelectAll()
+            Dim curEditor As UltraCurrencyEditor
+            curEditor = CType(sender, UltraCurrencyEditor)
+            If Not curEditor Is Nothing Then
+                curEditor.Editor.SelectAll()
             End If
         End If
 

@@ -15,7 +15,7 @@ Partial Public Class Contribuciones941
         Using conTest As New MySqlConnector.MySqlConnection(ConnString)
             conTest.Open()
             Using comtest As New MySqlConnector.MySqlCommand(sql, conTest)
-                comtest.Parameters.AddWithValue("@Ano", CStr(AnoInUse))
+                comtest.Parameters.AddWithValue("@Ano", AnoInUse)
                 comtest.Parameters.AddWithValue("@Trim", CStr(i2))
                 Using reader As MySqlConnector.MySqlDataReader = comtest.ExecuteReader()
                     ' Each Read moves one row forward, so these fifteen lines fill the fields in

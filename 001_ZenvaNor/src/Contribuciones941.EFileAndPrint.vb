@@ -282,7 +282,7 @@ TransmitionError:
                 ' and Dia "15".
                 Mes = Mid(c, 5, 2)
                 Dia = Mid(c, 7, 2)
-                Buscarpor()
+                PonerNetoEnDiaAnejoB()
             Catch ex As Exception
                 RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
                 answer = 255

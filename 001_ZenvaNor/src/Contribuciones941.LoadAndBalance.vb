@@ -360,17 +360,17 @@ FF:
 
                             FechaRad = ""
 
-                            Dim mag As String = If(IsDBNull(thisReader("pFecRad")), "", thisReader("pFecRad").ToString())
+                            Dim fecRadTexto As String = If(IsDBNull(thisReader("pFecRad")), "", thisReader("pFecRad").ToString())
                             ' Only a non-empty pFecRad counts as filed. Only then are the
                             ' submission number, confirmation number and converted date shown, and
                             ' lbSometida made visible.
-                            If mag <> "" Then
+                            If fecRadTexto <> "" Then
 
                                 EFile.sbn = If(IsDBNull(thisReader("pNumSub")), "", thisReader("pNumSub").ToString())
 
                                 EFile.ConfirmNum = If(IsDBNull(thisReader("pNumConf")), "", thisReader("pNumConf").ToString())
 
-                                FechaRad = AimFunctions.FechaInvertBackE(mag)
+                                FechaRad = AimFunctions.FechaInvertBackE(fecRadTexto)
 
                                 lbNumSom.Text = EFile.sbn
                                 lbNumSomN.Text = FechaRad

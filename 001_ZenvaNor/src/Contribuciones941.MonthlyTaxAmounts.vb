@@ -11,7 +11,7 @@ Partial Public Class Contribuciones941
     ''' Dia tests exclude one another, so at most one box changes. A Mes outside 1–12 or a Dia
     ''' outside 1–31 writes nothing.
     ''' </summary>
-    Private Sub Buscarpor()
+    Private Sub PonerNetoEnDiaAnejoB()
         Select Case Mes
             Case 1, 4, 7, 10
                 If Dia = 1 Then un1M01.Text = TTNeto

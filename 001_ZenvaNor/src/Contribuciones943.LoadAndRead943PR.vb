@@ -248,7 +248,7 @@ Partial Public Class Contribuciones943
         End If
     End Sub
 
-    Private Sub Focus28(sender As Object, e As System.EventArgs)
+    Private Sub FocusUn35(sender As Object, e As System.EventArgs)
         un35.Focus()
     End Sub
 

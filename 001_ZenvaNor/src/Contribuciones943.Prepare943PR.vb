@@ -19,9 +19,9 @@ Partial Public Class Contribuciones943
         Variables.AnoInUse = Me.ComboBox1.Text.Trim
         Variables.AnoDefault = Variables.AnoInUse
 
-        Dim teSt = Variables.AnoInUse
+        Dim anoTexto = Variables.AnoInUse
         Dim intVal As Integer = 0
-        Dim isInt = Int32.TryParse(teSt, intVal)
+        Dim isInt = Int32.TryParse(anoTexto, intVal)
         If isInt = False Then
             Exit Sub
         End If

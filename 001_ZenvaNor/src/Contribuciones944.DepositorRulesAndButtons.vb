@@ -100,10 +100,9 @@ Partial Public Class Contribuciones944
         Dim obN1 As Dictionary(Of String, Decimal) = GetTotalesPorDia945A(anoN1)
         ' --- 1) Año N-2 
         If obN1.Count = 0 Then
-            ' With no rows for N-2, the year passed in is tested instead, despite the variable's
-            ' name.
-            Dim calc2025 = GetTotalesPorDia945A(ano)
-            If SuperaLimite100k(calc2025) Then
+            ' With no rows for N-2, the year passed in is tested instead.
+            Dim totalesAno = GetTotalesPorDia945A(ano)
+            If SuperaLimite100k(totalesAno) Then
                 Return True
             Else
                 ' If that year never reaches the limit, the answer comes from the stored company

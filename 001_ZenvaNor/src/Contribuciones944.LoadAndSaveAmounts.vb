@@ -244,7 +244,7 @@ Partial Public Class Contribuciones944
         End If
     End Sub
 
-    Private Sub Focus28(sender As Object, e As EventArgs)
+    Private Sub FocusUn35(sender As Object, e As EventArgs)
         un35.Focus()
     End Sub
 

@@ -27,7 +27,7 @@ Partial Public Class ContribucionesDesInc
         valor2 = ""
         TTPagos = 0
         Flag = False
-        Sumby = 0
+        HayEmpleados = 0
         ' Each quarter button sets a pair of year-prefixed day stamps and FMes; for the second
         ' quarter, valor1 is the year followed by 0401, valor2 is the year followed by 0630, and
         ' FMes is the year's last two digits followed by 2.
@@ -98,7 +98,7 @@ Partial Public Class ContribucionesDesInc
                             Me.dataTable.Rows.Add(newRow)
                             ' Marks that at least one employee was read, so an empty quarter gets
                             ' no total row.
-                            Sumby = 1
+                            HayEmpleados = 1
                         Loop
 
                     End Using
@@ -112,7 +112,7 @@ Partial Public Class ContribucionesDesInc
             Exit Sub
         End Try
 
-        If Sumby = 1 Then
+        If HayEmpleados = 1 Then
             ' The total row fills only ApellidoPat and Salario; later code finds it by this label
             ' or treats it as the last grid row.
             Dim newRow As DataRow = dataTable.NewRow

@@ -410,7 +410,7 @@ FinishedUit:
       RenvoDor.Show("Falta el número patronal de desempleo.", MsgBoxStyle.OkOnly, "Atención")
       Exit Sub
     End If
-    Dim carpeta  As String = System.IO.Path.Combine(My.Settings.ZenvorioPath("DocumentsNm27"), "DesempleoElectronica", SysDatos.sNombrePat, AnoInUse.ToString())
+    Dim carpeta  As String = System.IO.Path.Combine(My.Settings.ZenvorioPath("DocumentsNm27"), "DesempleoElectronica", SysDatos.sNombrePat, AnoInUse)
     ' Uses the same underscore rule as the fixed-width file with a .csv extension: 2024 Q3 gives
     ' Wages243_<name>.csv.
     Dim prefijo  As String = If(Val(AnoInUse) >= 2023, "Wages", "Wages_")

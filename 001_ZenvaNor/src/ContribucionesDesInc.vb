@@ -112,9 +112,9 @@ Partial Public Class ContribucionesDesInc
     Dim FMes As String
     Dim vl As String
     ''' <summary>
-    ''' Sumby starts at 0 and both Boolean flags start False each time the form is created.
+    ''' HayEmpleados starts at 0 and both Boolean flags start False each time the form is created.
     ''' </summary>
-    Dim Sumby As Integer
+    Dim HayEmpleados As Integer
     Dim Flag As Boolean
     Dim Flag2 As Boolean
 End Class

@@ -247,7 +247,7 @@ Partial Public Class ContribucionesPagMen
         '
         ' Orden de Variables.vlr: MesCubre / Fecha / Banco / CkNumero / Cantidad
         ' -------------------------------------------------------------------------
-        Dim s As String = Variables.vlr(1).ToString()
+        Dim s As String = Variables.vlr(1)
         ' A text of exactly 8 characters with no slash gets slashes inserted after the 2nd and 4th
         ' characters; for example, 12345678 becomes 12/34/5678. Any other length, or text already
         ' containing a slash, passes through unchanged.
@@ -257,7 +257,7 @@ Partial Public Class ContribucionesPagMen
 
         ' The buffer slot is replaced with the converted text, so the FechaPago parameter below
         ' receives FechaInvertE's result rather than the screen text.
-        Variables.vlr(1) = CStr(AimFunctions.FechaInvertE(s))
+        Variables.vlr(1) = AimFunctions.FechaInvertE(s)
 
         Using cmd As New MySqlCommand(
             "INSERT INTO PagosPlanillas " &

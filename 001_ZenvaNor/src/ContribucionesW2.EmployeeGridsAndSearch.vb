@@ -175,20 +175,20 @@ Partial Public Class ContribucionesW2
     ''' resets dataTable to the single string column that SearchW2s fills.
     ''' </summary>
     Public Sub ShowUltragridForEmpleados()
-        Dim AreasAHorar As UltraWinGrid.UltraGridLayout = ug2.DisplayLayout
-        AreasAHorar.Bands(0).HeaderVisible = False
-        AreasAHorar.Override.RowSelectors = DefaultableBoolean.False
-        AreasAHorar.Override.RowAppearance.BackColor = Color.PowderBlue
-        AreasAHorar.Override.RowAppearance.BorderColor = Color.PowderBlue
-        AreasAHorar.Override.CellAppearance.BorderAlpha = Alpha.Transparent
-        AreasAHorar.Override.SelectedRowAppearance.BackColor = Color.Plum
-        AreasAHorar.Override.SelectedRowAppearance.BackColor2 = Color.Plum
+        Dim gridLayout As UltraWinGrid.UltraGridLayout = ug2.DisplayLayout
+        gridLayout.Bands(0).HeaderVisible = False
+        gridLayout.Override.RowSelectors = DefaultableBoolean.False
+        gridLayout.Override.RowAppearance.BackColor = Color.PowderBlue
+        gridLayout.Override.RowAppearance.BorderColor = Color.PowderBlue
+        gridLayout.Override.CellAppearance.BorderAlpha = Alpha.Transparent
+        gridLayout.Override.SelectedRowAppearance.BackColor = Color.Plum
+        gridLayout.Override.SelectedRowAppearance.BackColor2 = Color.Plum
 
-        AreasAHorar.Override.SelectedRowAppearance.ForeColor = Color.Black
-        AreasAHorar.Override.CellAppearance.TextHAlign = HAlign.Left
-        AreasAHorar.Override.AllowUpdate = DefaultableBoolean.False
-        AreasAHorar.Override.CellClickAction = CellClickAction.RowSelect
-        AreasAHorar = Nothing
+        gridLayout.Override.SelectedRowAppearance.ForeColor = Color.Black
+        gridLayout.Override.CellAppearance.TextHAlign = HAlign.Left
+        gridLayout.Override.AllowUpdate = DefaultableBoolean.False
+        gridLayout.Override.CellClickAction = CellClickAction.RowSelect
+        gridLayout = Nothing
 
         dataTable.Columns.Clear()
         dataTable.Rows.Clear()
@@ -206,20 +206,20 @@ Partial Public Class ContribucionesW2
     ''' later.
     ''' </summary>
     Public Sub ShowUltragridForEmpleadosProcess2019()
-        Dim AreasAHorar As UltraWinGrid.UltraGridLayout = ug3.DisplayLayout
-        AreasAHorar.Bands(0).HeaderVisible = False
-        AreasAHorar.Override.RowSelectors = DefaultableBoolean.False
-        AreasAHorar.Override.RowAppearance.BackColor = Color.PowderBlue
-        AreasAHorar.Override.RowAppearance.BorderColor = Color.PowderBlue
-        AreasAHorar.Override.CellAppearance.BorderAlpha = Alpha.Transparent
-        AreasAHorar.Override.SelectedRowAppearance.BackColor = Color.Plum
-        AreasAHorar.Override.SelectedRowAppearance.BackColor2 = Color.Plum
-        AreasAHorar.Override.CellAppearance.TextHAlign = HAlign.Left
-        AreasAHorar.Override.AllowUpdate = DefaultableBoolean.False
-        AreasAHorar.Override.CellClickAction = CellClickAction.RowSelect
-        AreasAHorar.Override.SelectedRowAppearance.BackColor = Color.Violet
-        AreasAHorar.Override.SelectedRowAppearance.ForeColor = Color.Black
-        AreasAHorar = Nothing
+        Dim gridLayout As UltraWinGrid.UltraGridLayout = ug3.DisplayLayout
+        gridLayout.Bands(0).HeaderVisible = False
+        gridLayout.Override.RowSelectors = DefaultableBoolean.False
+        gridLayout.Override.RowAppearance.BackColor = Color.PowderBlue
+        gridLayout.Override.RowAppearance.BorderColor = Color.PowderBlue
+        gridLayout.Override.CellAppearance.BorderAlpha = Alpha.Transparent
+        gridLayout.Override.SelectedRowAppearance.BackColor = Color.Plum
+        gridLayout.Override.SelectedRowAppearance.BackColor2 = Color.Plum
+        gridLayout.Override.CellAppearance.TextHAlign = HAlign.Left
+        gridLayout.Override.AllowUpdate = DefaultableBoolean.False
+        gridLayout.Override.CellClickAction = CellClickAction.RowSelect
+        gridLayout.Override.SelectedRowAppearance.BackColor = Color.Violet
+        gridLayout.Override.SelectedRowAppearance.ForeColor = Color.Black
+        gridLayout = Nothing
 
         dTable.Columns.Clear()
         dTable.Rows.Clear()
@@ -238,20 +238,20 @@ Partial Public Class ContribucionesW2
     ''' fills that second column only for those years.
     ''' </summary>
     Public Sub ShowUltragridForEmpleadosProcess()
-        Dim AreasAHorar As UltraWinGrid.UltraGridLayout = ug3.DisplayLayout
-        AreasAHorar.Bands(0).HeaderVisible = False
-        AreasAHorar.Override.RowSelectors = DefaultableBoolean.False
-        AreasAHorar.Override.RowAppearance.BackColor = Color.PowderBlue
-        AreasAHorar.Override.RowAppearance.BorderColor = Color.PowderBlue
-        AreasAHorar.Override.CellAppearance.BorderAlpha = Alpha.Transparent
-        AreasAHorar.Override.SelectedRowAppearance.BackColor = Color.Plum
-        AreasAHorar.Override.SelectedRowAppearance.BackColor2 = Color.Plum
-        AreasAHorar.Override.CellAppearance.TextHAlign = HAlign.Left
-        AreasAHorar.Override.AllowUpdate = DefaultableBoolean.False
-        AreasAHorar.Override.CellClickAction = CellClickAction.RowSelect
-        AreasAHorar.Override.SelectedRowAppearance.BackColor = Color.Violet
-        AreasAHorar.Override.SelectedRowAppearance.ForeColor = Color.Black
-        AreasAHorar = Nothing
+        Dim gridLayout As UltraWinGrid.UltraGridLayout = ug3.DisplayLayout
+        gridLayout.Bands(0).HeaderVisible = False
+        gridLayout.Override.RowSelectors = DefaultableBoolean.False
+        gridLayout.Override.RowAppearance.BackColor = Color.PowderBlue
+        gridLayout.Override.RowAppearance.BorderColor = Color.PowderBlue
+        gridLayout.Override.CellAppearance.BorderAlpha = Alpha.Transparent
+        gridLayout.Override.SelectedRowAppearance.BackColor = Color.Plum
+        gridLayout.Override.SelectedRowAppearance.BackColor2 = Color.Plum
+        gridLayout.Override.CellAppearance.TextHAlign = HAlign.Left
+        gridLayout.Override.AllowUpdate = DefaultableBoolean.False
+        gridLayout.Override.CellClickAction = CellClickAction.RowSelect
+        gridLayout.Override.SelectedRowAppearance.BackColor = Color.Violet
+        gridLayout.Override.SelectedRowAppearance.ForeColor = Color.Black
+        gridLayout = Nothing
         dTable.Columns.Clear()
         dTable.Rows.Clear()
         Dim MyDataColumn As New DataColumn

@@ -110,7 +110,7 @@ Partial Public Class ContribucionesW2
             TMedicaR = Val(rd("TMedicaR"))
             TPropinas = Val(rd("TPropinas"))
             If Not IsDBNull(rd("TPropinasNs")) Then
-                TPropinasNs = CDec(CDec(TPropinas) + Val(rd("TPropinasNs")))
+                TPropinasNs = CDec(TPropinas + Val(rd("TPropinasNs")))
             End If
             TGastoRem = Val(rd("TGastoRem"))
             TComisiones = Val(rd("TComisiones"))
@@ -161,7 +161,7 @@ Partial Public Class ContribucionesW2
                 If Not IsDBNull(rd("SalExentos")) Then
                     TSalario = Val(rd("TotalSalario")) + Val(rd("Vacaciones")) + Val(rd("Enfermedad")) +
                         Val(rd("Maternidad")) + Val(rd("BonoNavidad"))
-                    TSalario = CDec(TSalario) + Val(rd("SueldosSem")) + Val(rd("SueldoBSem")) +
+                    TSalario = TSalario + Val(rd("SueldosSem")) + Val(rd("SueldoBSem")) +
                         Val(rd("SueldoQui")) + Val(rd("SueldoMen"))
                     b = rd("SalExentos")
                     If b = 0 Then vv(0) = 0
@@ -236,24 +236,24 @@ Partial Public Class ContribucionesW2
         End If
         ' Only employees who reach this point add to the company totals. Each TT field is a
         ' running sum that callers must zero before the first employee.
-        TTsSS = CDec(TTsSS + valCal1 - valCal6)
-        TTsSA = CDec(TTsSA + (TSegSocR + TTSegSocA))
-        TTMedicaA = CDec(TTMedicaA + (TPagos + TPropinas))
-        TTMedicaR = CDec(TTMedicaR + TMedicaR)
-        TTPropinas = CDec(TTPropinas + TPropinas)
-        TTCubSalT = CDec(TTCubSalT + TCubSalT)
-        TTComisiones = CDec(TTComisiones + TComisiones)
-        TTConcesiones = CDec(TTConcesiones + TConcesiones)
-        TTGastoRem = CDec(TTGastoRem + TGastoRem)
-        TTIncTax = CDec(TTIncTax + TIncTax)
-        TTPlanCua = CDec(TTPlanCua + TPlanCua)
+        TTsSS = TTsSS + valCal1 - valCal6
+        TTsSA = TTsSA + (TSegSocR + TTSegSocA)
+        TTMedicaA = TTMedicaA + (TPagos + TPropinas)
+        TTMedicaR = TTMedicaR + TMedicaR
+        TTPropinas = TTPropinas + TPropinas
+        TTCubSalT = TTCubSalT + TCubSalT
+        TTComisiones = TTComisiones + TComisiones
+        TTConcesiones = TTConcesiones + TConcesiones
+        TTGastoRem = TTGastoRem + TGastoRem
+        TTIncTax = TTIncTax + TIncTax
+        TTPlanCua = TTPlanCua + TPlanCua
         '---------------------------------------------------------
-        ValCalT1 = CDec(ValCalT1 + valCal1)
-        ValCalT2 = CDec(ValCalT2 + (TSegSocR + TTSegSocA))
-        ValCalT3 = CDec(ValCalT3 + (TPagos + TPropinas))
-        ValCalT4 = CDec(ValCalT4 + TMedicaR)
-        ValCalT5 = CDec(ValCalT5 + TPropinas)
-        ValCalT6 = CDec(ValCalT6 + valCal6)
+        ValCalT1 = ValCalT1 + valCal1
+        ValCalT2 = ValCalT2 + (TSegSocR + TTSegSocA)
+        ValCalT3 = ValCalT3 + (TPagos + TPropinas)
+        ValCalT4 = ValCalT4 + TMedicaR
+        ValCalT5 = ValCalT5 + TPropinas
+        ValCalT6 = ValCalT6 + valCal6
     End Sub
 
     ''' <summary>

@@ -23,16 +23,16 @@ Partial Public Class ContribucionesW2
             Exit Sub
         End If
 
-        Dim flchbx As String
+        Dim templatePath As String
 
         ' The template path is built by plain concatenation, so AppDir must already end with a
         ' path separator.
-        flchbx = AppDir + "AimPFiles\F499R-2W-2PR-2021.xlsx"
+        templatePath = AppDir + "AimPFiles\F499R-2W-2PR-2021.xlsx"
         ' MsgId is set before the existence check so the dialog shown on failure reports the
         ' missing template.
         MsgId = "NoExistenTemplate"
 
-        If Not File.Exists(flchbx) Then
+        If Not File.Exists(templatePath) Then
             ErrMsgDialog.ShowDialog()
             Exit Sub
         End If
@@ -78,7 +78,7 @@ Partial Public Class ContribucionesW2
             If answer = 1 Then File.Delete(v)
         End If
 
-        File.Copy(flchbx, v)
+        File.Copy(templatePath, v)
         Dim i1 As Long
         Try
             ' Starts a new Excel instance. Worksheet indexes are 1-based, so 3 is the workbook's
@@ -218,14 +218,14 @@ Partial Public Class ContribucionesW2
             Exit Sub
         End If
 
-        Dim flchbx As String
+        Dim templatePath As String
 
         ' Only this template name differs from the 2021 routine; the export file name takes its
         ' year from AnoInUse, not from the template.
-        flchbx = AppDir + "AimPFiles\F499R-2W-2PR-2020.xlsx"
+        templatePath = AppDir + "AimPFiles\F499R-2W-2PR-2020.xlsx"
         MsgId = "NoExistenTemplate"
 
-        If Not File.Exists(flchbx) Then
+        If Not File.Exists(templatePath) Then
             ErrMsgDialog.ShowDialog()
             Exit Sub
         End If
@@ -268,7 +268,7 @@ Partial Public Class ContribucionesW2
             If answer = 1 Then File.Delete(v)
         End If
 
-        File.Copy(flchbx, v)
+        File.Copy(templatePath, v)
         Dim i1 As Long
         Try
             oExcel = CreateObject("Excel.Application")

@@ -197,7 +197,7 @@ Partial Public Class ContribucionesW2
                         ' The row's Index is used to reach it again through .Rows. Cell 0 goes
                         ' into v so the error message can name the row that failed.
                         Variables.i2 = row.Index
-                        v = .Rows(CInt(Variables.i2)).Cells(0).Value
+                        v = .Rows(Variables.i2).Cells(0).Value
                         ' At most one employee writer runs per row, chosen by AnoInUse. For years
                         ' other than 2023, 2024 and 2025, no employee writer runs.
                         If Variables.AnoInUse = 2025 Then SetCadaEmpleado2025W2()

@@ -73,7 +73,7 @@ Partial Public Class ContribucionesW2
         ParseCantidad11()
         vl = vl & rv
 
-        Dim segSocR As Decimal = CDec(TSegSocR)
+        Dim segSocR As Decimal = TSegSocR
         If AnoInUse = 2024 Then
             If TSegSocR >= 10453.2 Then segSocR = 10453.2D
         End If
@@ -81,14 +81,14 @@ Partial Public Class ContribucionesW2
             If TSegSocR >= 9932.4 Then segSocR = 9932.4D
         End If
         ' The social security field adds TSegSocR, capped at the year's maximum, and TTSegSocA.
-        rv = CStr(segSocR + CDec(TTSegSocA))
+        rv = CStr(segSocR + TTSegSocA)
         ParseCantidad11()
         vl = vl & rv
         ' Wages include tips: TPagos 30000 plus TPropinas 1200 is written as 31200.
-        rv = CStr(CDec(TPagos) + CDec(TPropinas))
+        rv = CStr(TPagos + TPropinas)
         ParseCantidad11()
         vl = vl & rv
-        rv = CStr(CDec(TMedicaR))
+        rv = CStr(TMedicaR)
         ParseCantidad11()
         vl = vl & rv
         rv = TPropinas
@@ -126,7 +126,7 @@ Partial Public Class ContribucionesW2
         vl = vl & New String("0", 22)
         vl = vl & Space(131)
         '1 - IMPORTANTE: Este Campo debe quedar en Positivo Estandar:
-        b = CStr(CDec(valCal1) - CDec(valCal6))
+        b = CStr(valCal1 - valCal6)
         If b < 0 Then b = 0
 
         rv = b
@@ -144,11 +144,11 @@ Partial Public Class ContribucionesW2
         ParseCantidad11()
         vl = vl & rv
 
-        b = CStr(CDec(valCal1) - CDec(valCal6))
+        b = CStr(valCal1 - valCal6)
         If b < 0 Then b = 0
         ' Total is the floored net wage plus commissions, concessions and tips. For example, 22000
         ' + 500 + 0 + 1200 = 23700.
-        b = CStr(((Val(b) + CDec(TComisiones) + CDec(TConcesiones) + CDec(TPropinas))))
+        b = CStr(((Val(b) + TComisiones + TConcesiones + TPropinas)))
         rv = b
         ParseCantidad11()
         vl = vl & rv

@@ -111,8 +111,8 @@ Partial Public Class ContribucionesW2
         Dim con As MySqlConnection = New MySqlConnection(ConnString)
         Dim cmd As MySqlCommand = con.CreateCommand
         cmd.CommandText = sql
-        cmd.Parameters.AddWithValue("@Ano", CStr(AnoInUse))
-        cmd.Parameters.AddWithValue("@NumSerie", CStr(c))
+        cmd.Parameters.AddWithValue("@Ano", AnoInUse)
+        cmd.Parameters.AddWithValue("@NumSerie", c)
         con.Open()
         ' The connection is closed even when the insert fails, and the exception still reaches the
         ' caller.
@@ -336,7 +336,7 @@ Ok:
         con.Open()
         rd = cmd.ExecuteReader()
 
-        Dim TeAu As Decimal
+        Dim TSalario As Decimal
         Dim TRAPr As Integer
         Try
             rd.Read()
@@ -440,7 +440,7 @@ Ok:
             TMedicaR = Val(rd("TMedicaR"))
             TPropinas = Val(rd("TPropinas"))
             If Not IsDBNull(rd("TPropinasNs")) Then
-                TPropinasNs = CDec(TPropinas) + Val(rd("TPropinasNs"))
+                TPropinasNs = TPropinas + Val(rd("TPropinasNs"))
             End If
             TGastoRem = Val(rd("TGastoRem"))
             TComisiones = Val(rd("TComisiones"))
@@ -476,7 +476,7 @@ Ok:
 
         TRAPr = 3354
 
-        TeAu = 0
+        TSalario = 0
         b = 0
 
         Try
@@ -496,36 +496,36 @@ Ok:
                 ' nothing. Each row's pay is the same salary components as TPagos without
                 ' PagoTrib. For example, two code-3 rows of 500 and 700 leave vv(3) at 1200.
                 If Not IsDBNull(rd("SalExentos")) Then
-                    TeAu = Val(rd("TotalSalario")) + Val(rd("Vacaciones")) + Val(rd("Enfermedad")) + Val(rd("Maternidad")) + Val(rd("BonoNavidad"))
-                    TeAu = CDec(TeAu) + Val(rd("SueldosSem")) + Val(rd("SueldoBSem")) + Val(rd("SueldoQui")) + Val(rd("SueldoMen"))
+                    TSalario = Val(rd("TotalSalario")) + Val(rd("Vacaciones")) + Val(rd("Enfermedad")) + Val(rd("Maternidad")) + Val(rd("BonoNavidad"))
+                    TSalario = TSalario + Val(rd("SueldosSem")) + Val(rd("SueldoBSem")) + Val(rd("SueldoQui")) + Val(rd("SueldoMen"))
                     b = rd("SalExentos")
                     c = rd("NumSerieW2")
                     If b = 0 Then
                         vv(0) = 0
                     End If
                     If b = 1 Then
-                        vv(1) = vv(1) + TeAu
+                        vv(1) = vv(1) + TSalario
                     End If
                     If b = 2 Then
-                        vv(2) = vv(2) + TeAu
+                        vv(2) = vv(2) + TSalario
                     End If
                     If b = 3 Then
-                        vv(3) = vv(3) + TeAu
+                        vv(3) = vv(3) + TSalario
                     End If
                     If b = 4 Then
-                        vv(4) = vv(4) + TeAu
+                        vv(4) = vv(4) + TSalario
                     End If
                     If b = 5 Then
-                        vv(5) = vv(5) + TeAu
+                        vv(5) = vv(5) + TSalario
                     End If
                     If b = 6 Then
-                        vv(6) = vv(6) + TeAu
+                        vv(6) = vv(6) + TSalario
                     End If
                     If b = 7 Then
-                        vv(7) = vv(7) + TeAu
+                        vv(7) = vv(7) + TSalario
                     End If
                     If b = 8 Then
-                        vv(8) = vv(8) + TeAu
+                        vv(8) = vv(8) + TSalario
                     End If
                 End If
 

@@ -10,7 +10,7 @@ Partial Public Module EFile
     ''' DatosPrep.
     ''' </summary>
     Public Sub Create941XML2024(frm As Contribuciones941)
-        Dim valor99 As String = ""
+        Dim firmante As String = ""
         Dim fecha As String
         Dim waste1 As Integer
         frm.UseWaitCursor = True
@@ -201,19 +201,19 @@ Partial Public Module EFile
         ' The signer is the contact person when rbF1 is checked or the owner when rbF2 is checked.
         ' With neither checked, both name and title are written empty.
         If frm.rbF1.Checked Then
-            valor99 = Trim(frm.tbPerCont.Text)
+            firmante = Trim(frm.tbPerCont.Text)
         End If
         If frm.rbF2.Checked Then
-            valor99 = Trim(frm.tbDuenoRep.Text)
+            firmante = Trim(frm.tbDuenoRep.Text)
         End If
-        myWriter.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(valor99) & "</TaxpayerNm>")
+        myWriter.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(firmante) & "</TaxpayerNm>")
         If frm.rbF1.Checked Then
-            valor99 = Trim(frm.tbPerPos.Text)
+            firmante = Trim(frm.tbPerPos.Text)
         End If
         If frm.rbF2.Checked Then
-            valor99 = Trim(frm.tbDuenoTit.Text)
+            firmante = Trim(frm.tbDuenoTit.Text)
         End If
-        myWriter.WriteLine("<Title>" & System.Security.SecurityElement.Escape(valor99) & "</Title>")
+        myWriter.WriteLine("<Title>" & System.Security.SecurityElement.Escape(firmante) & "</Title>")
         myWriter.WriteLine("<TaxpayerSignatureDt>" & fecha & "</TaxpayerSignatureDt>")
         myWriter.WriteLine("<EFIN>" & CStr(appSysOrg) & "</EFIN>")
         myWriter.WriteLine("<PractitionerPIN>" & b1 & "</PractitionerPIN>")

@@ -362,7 +362,7 @@ Partial Public Module EFile
         End If
 
         '9a CREDITS
-        Variables.b = CInt(0)
+        Variables.b = 0
         ' The payroll tax credit is always written as 0.
         Output1.WriteLine("<PayrollTaxCreditAmt>" & Variables.b & "</PayrollTaxCreditAmt>")
 

@@ -20,7 +20,7 @@ Partial Public Module EFile
 
         ' Starts empty, so TaxpayerNm and Title are written empty when neither rbF1 nor rbF2 is
         ' checked.
-        Dim scha As String = ""
+        Dim firmante As String = ""
         Dim fechasched As String
 
         ' Local date in yyyy-MM-dd form, used for both the taxpayer and the preparer signature
@@ -217,13 +217,13 @@ Partial Public Module EFile
 
         W1.WriteLine("<TaxpayerPIN>" & b1 & "</TaxpayerPIN>")
         ' rbF1 takes the signer from the contact person and position fields; rbF2 takes the owner
-        ' and title fields. Each pair of If lines sets scha just before it is written.
-        If frm.rbF1.Checked Then scha = Trim(frm.tbPerCont.Text)
-        If frm.rbF2.Checked Then scha = Trim(frm.tbDuenoRep.Text)
-        W1.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(scha) & "</TaxpayerNm>")
-        If frm.rbF1.Checked Then scha = Trim(frm.tbPerPos.Text)
-        If frm.rbF2.Checked Then scha = Trim(frm.tbDuenoTit.Text)
-        W1.WriteLine("<Title>" & System.Security.SecurityElement.Escape(scha) & "</Title>")
+        ' and title fields. Each pair of If lines sets firmante just before it is written.
+        If frm.rbF1.Checked Then firmante = Trim(frm.tbPerCont.Text)
+        If frm.rbF2.Checked Then firmante = Trim(frm.tbDuenoRep.Text)
+        W1.WriteLine("<TaxpayerNm>" & System.Security.SecurityElement.Escape(firmante) & "</TaxpayerNm>")
+        If frm.rbF1.Checked Then firmante = Trim(frm.tbPerPos.Text)
+        If frm.rbF2.Checked Then firmante = Trim(frm.tbDuenoTit.Text)
+        W1.WriteLine("<Title>" & System.Security.SecurityElement.Escape(firmante) & "</Title>")
         W1.WriteLine("<TaxpayerSignatureDt>" & fechasched & "</TaxpayerSignatureDt>")
         'Cambios para efile 2019
         W1.WriteLine("<EFIN>" & appSysOrg & "</EFIN>")

@@ -32,17 +32,17 @@ Partial Module PrintForms
             valor1 = AnoInUse & "1001"
             valor2 = AnoInUse & "1231"
         End If
-        Dim ds18 As DataSet = New DataSet("Empleados")
-        Dim cn41 As New MySqlConnection(ConnString)
-        Dim cmd41 As MySqlCommand = cn41.CreateCommand()
-        cmd41.CommandText = "SELECT * FROM Empleados"
-        cn41.Open()
-        Using da23 As New MySqlDataAdapter
-            da23.SelectCommand = cmd41
-            da23.Fill(ds18)
-            b = ds18.Tables(0).Rows.Count
+        Dim dsEmpleados As DataSet = New DataSet("Empleados")
+        Dim cnEmpleados As New MySqlConnection(ConnString)
+        Dim cmdEmpleados As MySqlCommand = cnEmpleados.CreateCommand()
+        cmdEmpleados.CommandText = "SELECT * FROM Empleados"
+        cnEmpleados.Open()
+        Using daEmpleados As New MySqlDataAdapter
+            daEmpleados.SelectCommand = cmdEmpleados
+            daEmpleados.Fill(dsEmpleados)
+            b = dsEmpleados.Tables(0).Rows.Count
         End Using
-        cn41.Close()
+        cnEmpleados.Close()
         flagi = False
         FileToOpen = "NoBorrar.pdf"
         UnzipFile(AppDir + "AimPFiles\ImpEsp.dll", FileToOpen)
@@ -67,11 +67,11 @@ Partial Module PrintForms
         Dim Lista As New List(Of String)
         cuy = 90
         Temp = 0
-        Dim es1 As String
-        es1 = ""
-        cn41.Open()
+        Dim codigoEmpleado As String
+        codigoEmpleado = ""
+        cnEmpleados.Open()
         Try
-        For Each oDataRow0 As DataRow In ds18.Tables(0).Rows
+        For Each oDataRow0 As DataRow In dsEmpleados.Tables(0).Rows
             i2 += 1
             ' Every 20 rows the message loop runs so the process dialog can set flagi. When flagi
             ' is set, the run stops with answer 92 and PrintNow is never reached.
@@ -80,13 +80,13 @@ Partial Module PrintForms
                 System.Windows.Forms.Application.DoEvents()
                 If (flagi = True) Then
                     answer = 92
-                    cn41.Close()
+                    cnEmpleados.Close()
                     ProcessDialog.Dispose()
                     Exit Sub
                 End If
             End If
-            es1 = oDataRow0.Item("Codigo")
-            ProcessDialog.Label1.Text = es1
+            codigoEmpleado = oDataRow0.Item("Codigo")
+            ProcessDialog.Label1.Text = codigoEmpleado
             ProcessDialog.Refresh()
             System.Windows.Forms.Application.DoEvents()
             Em1 = oDataRow0.Item("Nombre")
@@ -98,15 +98,15 @@ Partial Module PrintForms
             ' employee appears only once. The loop reuses the shared counter i.
             Try
                 For i = 0 To Lista.Count - 1
-                    If Lista.Item(i) = es1 Then GoTo L1
+                    If Lista.Item(i) = codigoEmpleado Then GoTo L1
                 Next i
             Catch
                 GoTo L1
             End Try
-            Lista.Add(es1)
-            Using cm1 As MySqlCommand = cn41.CreateCommand
+            Lista.Add(codigoEmpleado)
+            Using cm1 As MySqlCommand = cnEmpleados.CreateCommand
                 cm1.CommandText = "SELECT SUM(TotalPagos) AS TPagos FROM Nominas WHERE CodigoNM=@codigo AND FechaNM BETWEEN @desde AND @hasta"
-                cm1.Parameters.AddWithValue("@codigo", es1)
+                cm1.Parameters.AddWithValue("@codigo", codigoEmpleado)
                 cm1.Parameters.AddWithValue("@desde", valor1)
                 cm1.Parameters.AddWithValue("@hasta", valor2)
                 rd = cm1.ExecuteReader
@@ -156,7 +156,7 @@ L1:
 120:
         Next
         Finally
-            cn41.Close()
+            cnEmpleados.Close()
         End Try
         ProcessDialog.Dispose()
         Imprimir.PrintNow()

@@ -271,8 +271,7 @@ Partial Module PrintForms
                 b = frm.tbPerCont.Text
                 .PrintText()
                 cux = 450
-                Dim ch1 As Object = FormatTel(frm.mTelPCont.Text, 0)
-                b = ch1
+                b = FormatTel(frm.mTelPCont.Text, 0)
                 .PrintText()
                 cuy = 320
                 cux = 472
@@ -309,8 +308,7 @@ Partial Module PrintForms
                 .PrintText()
                 cuy = 488
                 cux = 444
-                Dim cd As Object = FormatTel(frm.mTelPCont.Text, 0)
-                b = cd
+                b = FormatTel(frm.mTelPCont.Text, 0)
                 .PrintText()
             Else
                 cux = 416
@@ -322,8 +320,7 @@ Partial Module PrintForms
                 .PrintText()
                 cuy = 488
                 cux = 444
-                Dim cb As Object = FormatTel(frm.mDuenoTel.Text, 0)
-                b = cb
+                b = FormatTel(frm.mDuenoTel.Text, 0)
                 .PrintText()
             End If
             .ProgressBar1.Value = 75

@@ -112,7 +112,7 @@ Partial Module PrintForms
             End If
             ' Right-edge x positions of the four day columns that PrintOneLine picks from.
             cu2 = 50 : cu3 = 150 : cu4 = 250 : cu5 = 350
-            Dim Querys As New List(Of String)
+            Dim fechasNomina As New List(Of String)
 
             ' Only dates with a positive subject total are listed, and each distinct date later
             ' fills one cell on the grid, in date order.
@@ -128,7 +128,7 @@ Partial Module PrintForms
                 b = 0
                 rd = cmd.ExecuteReader
                 While rd.Read
-                    Querys.Add(rd("FechaNM"))
+                    fechasNomina.Add(rd("FechaNM"))
                     b += 1
                 End While
                 .ProgressBar1.Maximum = b
@@ -145,9 +145,9 @@ Partial Module PrintForms
             ' Each date gets its own query on the same command; the parameters are cleared first
             ' so that only @Fecha is bound, and the connection closed after the date list is
             ' reopened.
-            For i = 0 To Querys.Count - 1
+            For i = 0 To fechasNomina.Count - 1
                 .ProgressBar1.PerformStep()
-                c = Querys(i)
+                c = fechasNomina(i)
                 ' The three sums are reset per date, so every printed cell holds only that payroll
                 ' date's amounts.
                 TDedFi1 = 0 : TDedFi2 = 0 : TDedFi3 = 0

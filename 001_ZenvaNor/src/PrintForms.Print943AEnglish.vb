@@ -35,7 +35,7 @@ Partial Module PrintForms
             b = SysDatos.sNombrePat
             cux = 50
             .PrintText2()
-            b = CType(SSFormatP(SysDatos.sNumPatSS), String)
+            b = SSFormatP(SysDatos.sNumPatSS)
             cux = 410
             .PrintText2()
             Dim cCol1() As Integer = {39, 133, 218, 304, 392, 489}

@@ -350,8 +350,7 @@ Partial Module PrintForms
 
                 'TELEFONO
 
-                Dim i As Object = FormatTel(frm.mTelPCont.Text, 0)
-                b = i
+                b = FormatTel(frm.mTelPCont.Text, 0)
                 ' cuy is not reset, so the phone number stays at 322, on the same row as the
                 ' contact name.
                 cux = 425
@@ -421,8 +420,7 @@ Partial Module PrintForms
 
                 'TELEFONO
 
-                Dim i As Object = FormatTel(frm.mTelPCont.Text, 0)
-                b = i
+                b = FormatTel(frm.mTelPCont.Text, 0)
                 cuy = 470
                 cux = 450
                 .PrintText()
@@ -444,8 +442,7 @@ Partial Module PrintForms
 
                 'TELEFONO
 
-                Dim i As Object = FormatTel(frm.mDuenoTel.Text, 0)
-                b = i
+                b = FormatTel(frm.mDuenoTel.Text, 0)
                 cuy = 470
                 cux = 450
                 .PrintText()

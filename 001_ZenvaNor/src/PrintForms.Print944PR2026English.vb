@@ -1,6 +1,6 @@
 Partial Module PrintForms
     Public Sub Print944PR2026_EN(ByVal frm As Contribuciones944)
-        Dim str94 As String
+        Dim fechaFirma As String
         Variables.FileToOpen = "Forma 944 EN Page 1 and 2.pdf"
         ' The template PDF is extracted first. Variables.answer is checked right after this call,
         ' so the check must stay directly below it.
@@ -307,14 +307,14 @@ Partial Module PrintForms
             frmpdf.PrintText()
         End If
         ' The date defaults to today. When ck4 is checked, it is replaced by the formatted
-        ' mFechaImp. str94 is printed here and again as the preparer date, so it must be set
+        ' mFechaImp. fechaFirma is printed here and again as the preparer date, so it must be set
         ' before the preparer section.
-        str94 = Format(Today, "MM/dd/yyyy")
+        fechaFirma = Format(Today, "MM/dd/yyyy")
         If frm.ck4.Checked Then
             Variables.c = frm.mFechaImp.Text
-            str94 = AimFunctions.FormatFecha(Variables.c)
+            fechaFirma = AimFunctions.FormatFecha(Variables.c)
         End If
-        Variables.b = str94
+        Variables.b = fechaFirma
         Variables.cuy = 477
         Variables.cux = 151
         frmpdf.PrintText()
@@ -359,7 +359,7 @@ Partial Module PrintForms
         Variables.cux = 130
         frmpdf.PrintText()
 
-        Variables.b = str94
+        Variables.b = fechaFirma
         Variables.cuy = 549
         Variables.cux = 451
         frmpdf.PrintText()
