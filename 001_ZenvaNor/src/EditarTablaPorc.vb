@@ -481,21 +481,21 @@ Public Class EditarTablaPorc
         For i = 0 To UltraGrid1.Rows.Count - 1
             ' Cell values are formatted strings; CDec parses text such as "160,200.00" using the
             ' current culture.
-            f = CStr(UltraGrid1.Rows(CInt(i)).Cells.Item(0).Value)
-            p01 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(1).Value)
-            p02 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(2).Value)
-            p03 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(3).Value)
-            p04 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(4).Value)
-            p05 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(5).Value)
-            p06 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(6).Value)
-            p07 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(7).Value)
-            p08 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(8).Value)
-            p09 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(9).Value)
-            p10 = CDec(UltraGrid1.Rows(CInt(i)).Cells.Item(10).Value)
+            f = CStr(UltraGrid1.Rows(i).Cells.Item(0).Value)
+            p01 = CDec(UltraGrid1.Rows(i).Cells.Item(1).Value)
+            p02 = CDec(UltraGrid1.Rows(i).Cells.Item(2).Value)
+            p03 = CDec(UltraGrid1.Rows(i).Cells.Item(3).Value)
+            p04 = CDec(UltraGrid1.Rows(i).Cells.Item(4).Value)
+            p05 = CDec(UltraGrid1.Rows(i).Cells.Item(5).Value)
+            p06 = CDec(UltraGrid1.Rows(i).Cells.Item(6).Value)
+            p07 = CDec(UltraGrid1.Rows(i).Cells.Item(7).Value)
+            p08 = CDec(UltraGrid1.Rows(i).Cells.Item(8).Value)
+            p09 = CDec(UltraGrid1.Rows(i).Cells.Item(9).Value)
+            p10 = CDec(UltraGrid1.Rows(i).Cells.Item(10).Value)
 
             ' Turns mm/dd/yyyy back into yyyymmdd; for example, "03/15/2024" becomes "2024" & "03"
             ' & "15", giving "20240315", the form FillOneLine reads.
-            f = Mid(CStr(f), 7, 4) & Mid(CStr(f), 1, 2) & Mid(CStr(f), 4, 2)
+            f = Mid(f, 7, 4) & Mid(f, 1, 2) & Mid(f, 4, 2)
 
             ' PDesEst and PDesFed are written as the same literals on every row; they do not come
             ' from the grid. Grid columns 7 to 10 map to PMPSch, PMMSSo, PMMDes and PMMInc.

@@ -544,7 +544,7 @@ Partial Public Class Empleados
             ' with i2 as a parallel index. The Ctrl-drag instructions are restored and flagp is
             ' cleared, which re-enables reordering.
             For i = 0 To TotEmpActive - 1
-                ListBox1.Items.Add(ConActiveList.Item(CInt(i2)))
+                ListBox1.Items.Add(ConActiveList.Item(i2))
                 i2 = i2 + 1
             Next
             ub4.Text = "Listado de Empleados Inactivos"

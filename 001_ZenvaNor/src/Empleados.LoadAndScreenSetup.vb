@@ -66,10 +66,10 @@ Partial Public Class Empleados
         Panel2.Left = 3 : Panel2.Top = 72
         Panel3.Left = 253 : Panel3.Top = 56
         Panel5.Left = 576 : Panel5.Top = 100
-        Panel9.Left = CInt(Me.ClientSize.Width - Panel9.Width) \ 2
-        Panel9.Top = CInt(Me.ClientSize.Height - Panel9.Height) \ 2
-        Panel10.Left = CInt(Me.ClientSize.Width - Panel10.Width) \ 2
-        Panel10.Top = CInt(Me.ClientSize.Height - Panel10.Height) \ 2
+        Panel9.Left = (Me.ClientSize.Width - Panel9.Width) \ 2
+        Panel9.Top = (Me.ClientSize.Height - Panel9.Height) \ 2
+        Panel10.Left = (Me.ClientSize.Width - Panel10.Width) \ 2
+        Panel10.Top = (Me.ClientSize.Height - Panel10.Height) \ 2
 
         Panel3.BringToFront()
         lbDep.BringToFront() : lbProy.BringToFront() : lbCat.BringToFront()
@@ -82,7 +82,7 @@ Partial Public Class Empleados
         ListBox1.ColumnWidth = 250
         ListBox1.AllowDrop = True
 
-        ' En lugar de mandar a "control + m+ , ahora se llama la rutina GetLast para cargar las variables sobre el ult emp 
+        ' GetLastEmp carga las variables sobre el último empleado.
         If (TotEmpActive + TotEmpInactive) > 0 Then GetLastEmp()
 
         '===========
@@ -209,7 +209,7 @@ Partial Public Class Empleados
 
         ' ConActiveList must hold at least TotEmpActive entries, or the indexer fails.
         For i = 0 To TotEmpActive - 1
-            ListBox1.Items.Add(ConActiveList(CInt(i)))
+            ListBox1.Items.Add(ConActiveList(i))
         Next
 
         If ListBox1.Items.Count > 0 Then
@@ -225,7 +225,7 @@ Partial Public Class Empleados
         lbDep.Items.Clear()
 
         For i = 0 To DepList.Count - 1
-            Me.lbDep.Items.Add(DepList(CInt(i)))
+            Me.lbDep.Items.Add(DepList(i))
         Next
 
         If lbDep.Items.Count > 0 Then
@@ -244,8 +244,8 @@ Partial Public Class Empleados
         For i = 0 To ProyList.Count - 1
             ' "&SNP" stays in ProyList but is never listed. ShowBarraAyuda tests ProyList.Count,
             ' so lbProy can open empty when that is the only entry.
-            If ProyList(CInt(i)) <> "&SNP" Then
-                Me.lbProy.Items.Add(ProyList(CInt(i)))
+            If ProyList(i) <> "&SNP" Then
+                Me.lbProy.Items.Add(ProyList(i))
             End If
         Next
         If lbProy.Items.Count > 0 Then
@@ -261,8 +261,8 @@ Partial Public Class Empleados
         For i = 0 To CatList.Count - 1
             ' "&SNC" is filtered the same way for categories, with the same empty-list case in
             ' ShowBarraAyuda.
-            If CatList(CInt(i)) <> "&SNC" Then
-                Me.lbCat.Items.Add(CatList(CInt(i)))
+            If CatList(i) <> "&SNC" Then
+                Me.lbCat.Items.Add(CatList(i))
             End If
         Next
         If lbCat.Items.Count > 0 Then

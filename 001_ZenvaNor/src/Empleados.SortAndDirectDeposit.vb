@@ -57,7 +57,7 @@ Partial Public Class Empleados
                         updComm.CommandText = "UPDATE Empleados SET EmpSort=@EmpSort, TransVer=@TransVer" &
                                               " WHERE codigo=@Codigo"
                         updComm.Parameters.AddWithValue("@EmpSort", IdNum)
-                        updComm.Parameters.AddWithValue("@TransVer", CStr(Fb))
+                        updComm.Parameters.AddWithValue("@TransVer", Fb)
                         updComm.Parameters.AddWithValue("@Codigo", CStr(valor))
                         updComm.ExecuteNonQuery()
                     End Using

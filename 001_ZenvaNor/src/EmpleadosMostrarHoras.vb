@@ -469,9 +469,9 @@ Public Class EmpleadosMostrarHoras
 
         For j As Integer = n To 12
             ' finding complement RadioButton
-            Dim rbTock As RadioButton = DirectCast(Controls.Find("rbt" + j.ToString("00"), True)(0), RadioButton)
+            Dim rbCounterpart As RadioButton = DirectCast(Controls.Find("rbt" + j.ToString("00"), True)(0), RadioButton)
             ' if it is checked, then we have proper selection, so exit
-            If rbTock.Checked Then Exit Sub
+            If rbCounterpart.Checked Then Exit Sub
         Next
         ' if we fell through the selection loop, then choose selected control counterpart in other GroupBox
         DirectCast(Controls.Find("rbt" + n.ToString("00"), True)(0), RadioButton).Checked = True
@@ -497,9 +497,9 @@ Public Class EmpleadosMostrarHoras
 
         For j As Integer = 1 To 12
             ' finding complement RadioButton
-            Dim rbTock As RadioButton = DirectCast(Controls.Find("rbc" + j.ToString("00"), True)(0), RadioButton)
+            Dim rbCounterpart As RadioButton = DirectCast(Controls.Find("rbc" + j.ToString("00"), True)(0), RadioButton)
             ' if the start month is after this end month, the selection is not proper
-            If rbTock.Checked AndAlso n < j Then
+            If rbCounterpart.Checked AndAlso n < j Then
                 ' choose selected control counterpart in other GroupBox
                 DirectCast(Controls.Find("rbt" + j.ToString("00"), True)(0), RadioButton).Checked = True
                 ' The nested CheckedChanged for the moved button has already handled the search,

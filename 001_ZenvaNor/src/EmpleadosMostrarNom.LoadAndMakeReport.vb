@@ -243,26 +243,26 @@ Partial Public Class EmpleadosMostrarNom
             ' clamped to the last index, 4. Only the non-clamping branch updates cdb and cog.
             i = i + 1
             If i < ListBox1.Items.Count - 1 Then
-                ListBox1.SetSelected(CInt(i), True)
+                ListBox1.SetSelected(i, True)
                 cdb = i    'will be used to put green hilite on selected UltraCombo1
                 cog = ListBox1.SelectedItem     'Codigo
                 Exit Sub
             Else
                 i = ListBox1.Items.Count - 1
-                ListBox1.SetSelected(CInt(i), True)
+                ListBox1.SetSelected(i, True)
             End If
         ElseIf e.KeyCode = Keys.Up Then
             ' Moving up stops at the first item. From index 0, or with nothing selected, i drops
             ' below 0 and is clamped back to 0.
             i = i - 1
             If i > -1 Then
-                ListBox1.SetSelected(CInt(i), True)
+                ListBox1.SetSelected(i, True)
                 cdb = i    'will be used to put green hilite on selected UltraCombo1
                 cog = ListBox1.SelectedItem     'Codigo
                 Exit Sub
             Else
                 i = 0
-                ListBox1.SetSelected(CInt(i), True)
+                ListBox1.SetSelected(i, True)
             End If
         End If
     End Sub
@@ -616,7 +616,7 @@ Partial Public Class EmpleadosMostrarNom
 
         layout.Override.SelectedRowAppearance.BackColor = Color.LightYellow
         layout.Override.SelectedRowAppearance.ForeColor = Color.Black
-        layout.Override.AllowRowSummaries = AllowRowSummaries.False   'TIRO-55 USED TO BE TRUE 
+        layout.Override.AllowRowSummaries = AllowRowSummaries.False
         layout = Nothing
 
         ' Clearing dataTable before binding lets this routine rebuild the column set when the Ana*

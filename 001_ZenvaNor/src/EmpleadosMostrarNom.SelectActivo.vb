@@ -61,9 +61,9 @@ Partial Public Class EmpleadosMostrarNom
         comm.CommandText = sql
         ' All three keys are sent as strings. Cod does not come from the grid; it is whatever the
         ' field holds when this method runs.
-        comm.Parameters.AddWithValue("@CodigoNM", CStr(Cod))
-        comm.Parameters.AddWithValue("@pID", CStr(Tran))
-        comm.Parameters.AddWithValue("@FechaNM", CStr(f))
+        comm.Parameters.AddWithValue("@CodigoNM", Cod)
+        comm.Parameters.AddWithValue("@pID", Tran)
+        comm.Parameters.AddWithValue("@FechaNM", f)
         Try
             conn.Open()
             ' rd is a class-level reader. It stays open until one of the two Close paths below runs.

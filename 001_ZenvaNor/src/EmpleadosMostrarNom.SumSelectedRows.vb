@@ -209,13 +209,13 @@ Partial Public Class EmpleadosMostrarNom
         Dim cell As UltraGridCell
         Dim Band As UltraGridBand
         Dim i As Integer
-        Dim xsrs1 As UltraGridRow
-        Dim x4 As Infragistics.Win.UltraWinGrid.Selected
-        x4 = UltraGrid1.Selected
+        Dim selRow As UltraGridRow
+        Dim seleccionados As Infragistics.Win.UltraWinGrid.Selected
+        seleccionados = UltraGrid1.Selected
         ' Every selected row of UltraGrid1 is added into the same totals.
-        If x4.Rows.Count > 0 Then
-            For Each xsrs1 In x4.Rows
-                Variables.i2 = xsrs1.Index
+        If seleccionados.Rows.Count > 0 Then
+            For Each selRow In seleccionados.Rows
+                Variables.i2 = selRow.Index
                 ' Cells are read in sequence starting at cell 3. Each read moves the index on, and
                 ' a column that is switched off does not, so later columns shift left. For
                 ' example, with AnaCom on and AnaCon and AnaPro off, Salar/Sueld comes from cell
@@ -281,7 +281,7 @@ Partial Public Class EmpleadosMostrarNom
                 End Try
             Next
         End If
-        x4 = Nothing
+        seleccionados = Nothing
         ' The summary row is written only when every selected row was added without error.
         ShowSumDataGrid2()
         Variables.FlagStart = False 'Cerrar La Bandera No. 2.

@@ -334,28 +334,28 @@ Partial Public Class EmpleadosVacBono
     ''' automation, saves the file and opens it.
     ''' </summary>
     Private Sub ProcesarMosBonoExcel()
-        Dim CTER As String
+        Dim excelPath As String
 
-        CTER = Udir & "\ExcelBonoVac\"
-        If (Not System.IO.Directory.Exists(CTER)) Then
-            System.IO.Directory.CreateDirectory(CTER)
+        excelPath = Udir & "\ExcelBonoVac\"
+        If (Not System.IO.Directory.Exists(excelPath)) Then
+            System.IO.Directory.CreateDirectory(excelPath)
         End If
 
-        CTER = CTER & SysDatos.sNombrePat & "\" & AnoInUse & "\"
-        Fder = CTER
+        excelPath = excelPath & SysDatos.sNombrePat & "\" & AnoInUse & "\"
+        Fder = excelPath
 
-        If (Not System.IO.Directory.Exists(CTER)) Then
-            System.IO.Directory.CreateDirectory(CTER)
+        If (Not System.IO.Directory.Exists(excelPath)) Then
+            System.IO.Directory.CreateDirectory(excelPath)
         End If
 
-        CTER = CTER & "Bono" & "." & ExcelExt
+        excelPath = excelPath & "Bono" & "." & ExcelExt
 
-        If System.IO.File.Exists(CTER) Then
+        If System.IO.File.Exists(excelPath) Then
             Try
                 ' An exclusive read/write open fails while another process holds the file, and
                 ' that failure is how an open workbook is detected.
                 Dim fn As Short = FreeFile()
-                FileOpen(fn, CTER, OpenMode.Binary, _
+                FileOpen(fn, excelPath, OpenMode.Binary, _
                 OpenAccess.ReadWrite, OpenShare.LockReadWrite)
                 FileClose(fn)
             Catch 'ARCH_ABIERTO
@@ -365,7 +365,7 @@ Partial Public Class EmpleadosVacBono
             End Try
         End If
 
-        If System.IO.File.Exists(CTER) Then
+        If System.IO.File.Exists(excelPath) Then
             MsgId = "W2ExcelFileExiste"
             ErrMsgDialog.ShowDialog()
             ' The dialog leaves the choice in answer: 0 cancels the export, 1 deletes the existing
@@ -374,11 +374,11 @@ Partial Public Class EmpleadosVacBono
                 GoTo seguir
             ElseIf answer = 1 Then
                 '"DELETE"
-                System.IO.File.Delete(CTER)
+                System.IO.File.Delete(excelPath)
             End If
         End If
 
-        FileToSave = CTER
+        FileToSave = excelPath
 
         ' Last sheet row, since row 1 holds headers: 10 grid rows fill sheet rows 2 to 11.
         i2 = ((Me.UltraGrid1.Rows.Count + 1))

@@ -179,7 +179,7 @@ Partial Public Class EmpleadosVacBono
     Private Sub tbCodigo_KeyUp(sender As Object, e As KeyEventArgs) Handles tbCodigo.KeyUp
         If tbCodigo.Text = "" Then Exit Sub
 
-        If e.KeyCode = 13 Or e.KeyCode = 9 Then
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
 
             ' cog is empty when the last typed text matched nothing. In that case Enter clears the
             ' list selection instead of loading an employee.

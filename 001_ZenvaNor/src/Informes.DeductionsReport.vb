@@ -137,7 +137,7 @@ FinBusqueda:
         ' made and no subtotal is shown; Mco is simply reset at the end.
         If Mco = "0101" Then
             Mte = "0131"
-            z1 = "Ene"
+            mesAbrev = "Ene"
             SearchDedEmp()
             Mco = "0201"
             If wk = False Then Return
@@ -151,7 +151,7 @@ FinBusqueda:
         ' whatever the year.
         If Mco = "0201" Then
             Mte = "0229"
-            z1 = "Feb"
+            mesAbrev = "Feb"
             SearchDedEmp()
             Mco = "0301"
             If wk = False Then Return
@@ -165,7 +165,7 @@ FinBusqueda:
         End If
         If Mco = "0301" Then
             Mte = "0331"
-            z1 = "Mar"
+            mesAbrev = "Mar"
             SearchDedEmp()
             Mco = "0401"
             If wk = False Then Return
@@ -178,7 +178,7 @@ FinBusqueda:
 
         If Mco = "0401" Then
             Mte = "0430"
-            z1 = "Abr"
+            mesAbrev = "Abr"
             SearchDedEmp()
             Mco = "0501"
             If wk = False Then Return
@@ -191,7 +191,7 @@ FinBusqueda:
 
         If Mco = "0501" Then
             Mte = "0531"
-            z1 = "May"
+            mesAbrev = "May"
             SearchDedEmp()
             Mco = "0601"
             If wk = False Then Return
@@ -204,7 +204,7 @@ FinBusqueda:
 
         If Mco = "0601" Then
             Mte = "0630"
-            z1 = "Jun"
+            mesAbrev = "Jun"
             SearchDedEmp()
             Mco = "0701"
             If wk = False Then Return
@@ -217,7 +217,7 @@ FinBusqueda:
 
         If Mco = "0701" Then
             Mte = "0731"
-            z1 = "Jul"
+            mesAbrev = "Jul"
             SearchDedEmp()
             Mco = "0801"
             If wk = False Then Return
@@ -230,7 +230,7 @@ FinBusqueda:
 
         If Mco = "0801" Then
             Mte = "0831"
-            z1 = "Ago"
+            mesAbrev = "Ago"
             SearchDedEmp()
             Mco = "0901"
             If wk = False Then Return
@@ -243,7 +243,7 @@ FinBusqueda:
 
         If Mco = "0901" Then
             Mte = "0930"
-            z1 = "Sep"
+            mesAbrev = "Sep"
             SearchDedEmp()
             Mco = "1001"
             If wk = False Then Return
@@ -256,7 +256,7 @@ FinBusqueda:
 
         If Mco = "1001" Then
             Mte = "1031"
-            z1 = "Oct"
+            mesAbrev = "Oct"
             SearchDedEmp()
             Mco = "1101"
             If wk = False Then Return
@@ -269,7 +269,7 @@ FinBusqueda:
 
         If Mco = "1101" Then
             Mte = "1130"
-            z1 = "Nov"
+            mesAbrev = "Nov"
             SearchDedEmp()
             Mco = "1201"
             If wk = False Then Return
@@ -284,7 +284,7 @@ FinBusqueda:
         ' no earlier month.
         If Mco = "1201" Then
             Mte = "1231"
-            z1 = "Dic"
+            mesAbrev = "Dic"
             SearchDedEmp()
             ShowTotalDedMes()
             If wk = False Then Return
@@ -347,7 +347,7 @@ FinBusqueda:
                     ' month abbreviation.
                     dRow.Item("Mes") = "^^^"
                 Else
-                    dRow.Item("Mes") = z1
+                    dRow.Item("Mes") = mesAbrev
                 End If
                 ' Each amount follows the same steps: it is converted with Val into Variables.b,
                 ' formatted to two decimals for the cell, and added to the matching valCal and vc

@@ -268,8 +268,8 @@ Partial Public Class Informes
                     isFullrow = False
                 End If
 
-                Dim t0rFP As String = dr2.Cells(0).Text.Trim
-                Dim isFullRow2 As Boolean = t0rFP = "Total de este Empleado" OrElse t0rFP = "Gran Total"
+                Dim rowLabel As String = dr2.Cells(0).Text.Trim
+                Dim isFullRow2 As Boolean = rowLabel = "Total de este Empleado" OrElse rowLabel = "Gran Total"
                 ' The rule is drawn at the current cuy, before cuy moves down, so it sits between
                 ' the previous row and the total.
                 If isFullRow2 = True Then
@@ -280,7 +280,7 @@ Partial Public Class Informes
                 ' Worked example of spacing. A normal row following a subtotal lands at cuy + 4 +
                 ' 10. A Gran Total row that follows a subtotal lands at cuy + 4 + 4 + 10.
                 If isFullrow = True Then cuy += 4
-                If t0rFP = "Gran Total" Then cuy += 4
+                If rowLabel = "Gran Total" Then cuy += 4
                 cuy = cuy + cy1
                 i3 = i3 + 1
                 b = dr2.Cells(0).Text
@@ -314,7 +314,7 @@ Partial Public Class Informes
 
                 ' After the grand total, the same underscore line is printed at +2 and again at
                 ' +4, giving a double rule.
-                If t0rFP = "Gran Total" Then
+                If rowLabel = "Gran Total" Then
                     b = New String("_"c, 154)
                     cuy += 2
                     cux = cu0
@@ -324,7 +324,7 @@ Partial Public Class Informes
                 End If
                 ' Only an employee subtotal sets the flag. After the grand total the flag is
                 ' cleared.
-                isFullrow = (t0rFP = "Total de este Empleado")
+                isFullrow = (rowLabel = "Total de este Empleado")
             Next
         End With
         Imprimir.PrintNow()

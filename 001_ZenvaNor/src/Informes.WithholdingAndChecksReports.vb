@@ -119,23 +119,23 @@ Partial Public Class Informes
                             ' Columnas retenciones
                             If ck2.Checked Then
                                 ' Characters 5 and 6 of MesClave are taken as the month. If they
-                                ' are 03 the row shows Mar. If no case matches, z1 keeps whatever
+                                ' are 03 the row shows Mar. If no case matches, mesAbrev keeps whatever
                                 ' it held from the previous row.
                                 Select Case Mid(reader("MesClave").ToString(), 5, 2)
-                                    Case "01" : z1 = "Ene"
-                                    Case "02" : z1 = "Feb"
-                                    Case "03" : z1 = "Mar"
-                                    Case "04" : z1 = "Abr"
-                                    Case "05" : z1 = "May"
-                                    Case "06" : z1 = "Jun"
-                                    Case "07" : z1 = "Jul"
-                                    Case "08" : z1 = "Ago"
-                                    Case "09" : z1 = "Sep"
-                                    Case "10" : z1 = "Oct"
-                                    Case "11" : z1 = "Nov"
-                                    Case "12" : z1 = "Dic"
+                                    Case "01" : mesAbrev = "Ene"
+                                    Case "02" : mesAbrev = "Feb"
+                                    Case "03" : mesAbrev = "Mar"
+                                    Case "04" : mesAbrev = "Abr"
+                                    Case "05" : mesAbrev = "May"
+                                    Case "06" : mesAbrev = "Jun"
+                                    Case "07" : mesAbrev = "Jul"
+                                    Case "08" : mesAbrev = "Ago"
+                                    Case "09" : mesAbrev = "Sep"
+                                    Case "10" : mesAbrev = "Oct"
+                                    Case "11" : mesAbrev = "Nov"
+                                    Case "12" : mesAbrev = "Dic"
                                 End Select
-                                row("Mes") = z1
+                                row("Mes") = mesAbrev
                             Else
                                 row("Mes") = "^^^"
                             End If

@@ -39,7 +39,7 @@ Partial Class Informes
     Friend WithEvents ub8 As Infragistics.Win.Misc.UltraButton
 
     Dim SqlE As String
-    Dim z1 As String
+    Dim mesAbrev As String
     ''' <summary>
     ''' The reader is kept as a field, so it outlives any single method; while it stays open,
     ''' MySqlConnector will not run another command on the same connection.

@@ -67,7 +67,7 @@ Public Class NominaBorrar
         If valor = "" Then
             Exit Sub
         End If
-        FechaEnUso = CStr(FechaInvertE(valor))
+        FechaEnUso = FechaInvertE(valor)
         Flaga = False
 
     End Sub
@@ -80,7 +80,7 @@ Public Class NominaBorrar
         If valor = "" Then
             Exit Sub
         End If
-        FechaEnUso = CStr(FechaInvertE(valor))
+        FechaEnUso = FechaInvertE(valor)
         Flaga = False
         mFecImp.Enabled = True
         ' The date box is enabled only once a run is picked; deselec_Click disables it again.
@@ -102,7 +102,7 @@ Public Class NominaBorrar
         Try
             Do While rd.Read
                 f = rd("FechaNm")
-                f = CStr(FechaInvertBackE(f))
+                f = FechaInvertBackE(f)
                 If FlagM = 1 Then ListBox1.Items.Add(f)
                 If FlagM = 2 Then ListBox2.Items.Add(f)
             Loop
@@ -138,7 +138,7 @@ Public Class NominaBorrar
         Me.Cursor = Cursors.WaitCursor
         For i As Integer = 0 To ListBox1.SelectedItems.Count - 1
             valor = CStr(ListBox1.SelectedItems.Item(i))
-            FechaEnUso = CStr(FechaInvertE(valor))
+            FechaEnUso = FechaInvertE(valor)
             ProcessBorrarNomina()
             ' An answer of 97 stops the remaining deletions, but the list is still reloaded below.
             If answer = 97 Then Exit For
@@ -159,12 +159,12 @@ Public Class NominaBorrar
         Me.Cursor = Cursors.WaitCursor
 
         f = FormatFecha(mFecImp.Text)
-        f = CStr(FechaInvertE(f))
+        f = FechaInvertE(f)
 
         ' ListBox2 keeps the default single-item selection mode, so this loop runs at most once.
         For i As Integer = 0 To ListBox2.SelectedItems.Count - 1
             valor = CStr(ListBox2.SelectedItems.Item(i))
-            FechaEnUso = CStr(FechaInvertE(valor))
+            FechaEnUso = FechaInvertE(valor)
             ProcessCambiarFechaNomina()
 
         Next

@@ -9,8 +9,8 @@ Imports Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 Partial Public Class NominasMostrar
     Inherits System.Windows.Forms.Form
 
-    ' The report lines here are written to tux; Imprimir prints b, so tux is b.
-    Private Property tux As Object
+    ' The report lines here are written to LineaImp; Imprimir prints b, so LineaImp is b.
+    Private Property LineaImp As Object
         Get
             Return b
         End Get
@@ -95,19 +95,19 @@ Partial Public Class NominasMostrar
     ''' </summary>
     Private Sub PrintHeadingRepNomEmpRep1()
         cux = 350
-        tux = FilesDef.SysDatos.sNombrePat
+        LineaImp = FilesDef.SysDatos.sNombrePat
         cuy = 30
         Imprimir.PrintAlignCenter2()
 
-        tux = "Nóminas de " & Fech1
+        LineaImp = "Nóminas de " & Fech1
         cuy = 42
         Imprimir.PrintAlignCenter2()
 
-        tux = "Regular Deds Fijas y Deds Adicionales"
+        LineaImp = "Regular Deds Fijas y Deds Adicionales"
         cuy = 54
         Imprimir.PrintAlignCenter2()
 
-        tux = New String("_", 154)
+        LineaImp = New String("_", 154)
         cux = 10
         cuy = 58
         Imprimir.PrintText2()
@@ -115,11 +115,11 @@ Partial Public Class NominasMostrar
         ' The column titles are a single string printed at the cux of 10 left by the rule above.
         ' Spaces inside the string place each title, so moving a data column also means editing
         ' this spacing.
-        tux = "     Código Empleado               Sorteo         Núm Cheque      Total Pagos      SegSoc/Med      Income Tax      Incapacidad      Seg Chof     Ded Adic     Ded Fijas     Ded Otras     Total Ded    Total Neto    Pago no Trib    Total Neto Nomina"
+        LineaImp = "     Código Empleado               Sorteo         Núm Cheque      Total Pagos      SegSoc/Med      Income Tax      Incapacidad      Seg Chof     Ded Adic     Ded Fijas     Ded Otras     Total Ded    Total Neto    Pago no Trib    Total Neto Nomina"
         cuy = 72
         Imprimir.PrintReduceText(7)
 
-        tux = New String("_", 154)
+        LineaImp = New String("_", 154)
         cux = 10
         cuy = 72
         Imprimir.PrintText2()
@@ -169,68 +169,68 @@ Partial Public Class NominasMostrar
 
                     cuy += cy1
                     i3 = i3 + 1
-                    tux = .Rows(i2).Cells(0).Value
-                    tux = Mid(tux, 1, 22)
+                    LineaImp = .Rows(i2).Cells(0).Value
+                    LineaImp = Mid(LineaImp, 1, 22)
                     cux = 10
                     Imprimir.PrintReduceText(6)
 
-                    tux = .Rows(i2).Cells(1).Value
-                    If tux = "" Then tux = "Sin Sortear"
+                    LineaImp = .Rows(i2).Cells(1).Value
+                    If LineaImp = "" Then LineaImp = "Sin Sortear"
                     cux = 105
                     Imprimir.PrintReduceText(6)
 
-                    tux = .Rows(i2).Cells(2).Text
+                    LineaImp = .Rows(i2).Cells(2).Text
                     cux = 165
                     Imprimir.PrintReduceText(6)
 
                     ' Cells 3 to 14 go through PrintAlignRightReduceNum. Cell 3 uses x 154, which
                     ' is less than the 165 of cell 2, so changing either position needs the
                     ' printed output checked.
-                    tux = .Rows(i2).Cells(3).Text
+                    LineaImp = .Rows(i2).Cells(3).Text
                     cux = 154
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(4).Text
+                    LineaImp = .Rows(i2).Cells(4).Text
                     cux = 204
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(5).Text
+                    LineaImp = .Rows(i2).Cells(5).Text
                     cux = 258
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(6).Text
+                    LineaImp = .Rows(i2).Cells(6).Text
                     cux = 309
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(7).Text
+                    LineaImp = .Rows(i2).Cells(7).Text
                     cux = 351
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(8).Text
+                    LineaImp = .Rows(i2).Cells(8).Text
                     cux = 396
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(9).Text
+                    LineaImp = .Rows(i2).Cells(9).Text
                     cux = 436
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(10).Text
+                    LineaImp = .Rows(i2).Cells(10).Text
                     cux = 480
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(11).Text
+                    LineaImp = .Rows(i2).Cells(11).Text
                     cux = 520
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(12).Text
+                    LineaImp = .Rows(i2).Cells(12).Text
                     cux = 565
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(13).Text
+                    LineaImp = .Rows(i2).Cells(13).Text
                     cux = 612
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(14).Text
+                    LineaImp = .Rows(i2).Cells(14).Text
                     cux = 680
                     Imprimir.PrintAlignRightReduceNum(6)
 
@@ -238,7 +238,7 @@ Partial Public Class NominasMostrar
                 '
                 '       Print the grand Total row ...
                 '
-                tux = New String("_", 154)
+                LineaImp = New String("_", 154)
                 ' cuy is not moved first, so this rule sits on the line of the last data row.
                 cux = 10
                 Imprimir.PrintText2()
@@ -248,61 +248,61 @@ Partial Public Class NominasMostrar
 
                 ' The total prints only its label and cells 3 to 14, at the same x values as the
                 ' data rows, so each sum sits under its column.
-                tux = .Rows(i2).Cells(0).Text
+                LineaImp = .Rows(i2).Cells(0).Text
                 cux = 10
                 Imprimir.PrintReduceText(6)
 
-                tux = .Rows(i2).Cells(3).Text
+                LineaImp = .Rows(i2).Cells(3).Text
                 cux = 154
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(4).Text
+                LineaImp = .Rows(i2).Cells(4).Text
                 cux = 204
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(5).Text
+                LineaImp = .Rows(i2).Cells(5).Text
                 cux = 258
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(6).Text
+                LineaImp = .Rows(i2).Cells(6).Text
                 cux = 309
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(7).Text
+                LineaImp = .Rows(i2).Cells(7).Text
                 cux = 351
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(8).Text
+                LineaImp = .Rows(i2).Cells(8).Text
                 cux = 396
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(9).Text
+                LineaImp = .Rows(i2).Cells(9).Text
                 cux = 436
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(10).Text
+                LineaImp = .Rows(i2).Cells(10).Text
                 cux = 480
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(11).Text
+                LineaImp = .Rows(i2).Cells(11).Text
                 cux = 520
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(12).Text
+                LineaImp = .Rows(i2).Cells(12).Text
                 cux = 565
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(13).Text
+                LineaImp = .Rows(i2).Cells(13).Text
                 cux = 612
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(14).Text
+                LineaImp = .Rows(i2).Cells(14).Text
                 cux = 680
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = New String("_", 154)
+                LineaImp = New String("_", 154)
                 ' Two rules, 1 and 3 units below the total line, form a double underline. The
-                ' second rule reuses tux, which still holds the underscores.
+                ' second rule reuses LineaImp, which still holds the underscores.
                 cuy = cuy + 1
                 cux = 10
                 Imprimir.PrintText2()
@@ -323,28 +323,28 @@ Partial Public Class NominasMostrar
     ''' </summary>
     Private Sub PrintHeadingRepNomEmpRep2()
         cux = 350
-        tux = FilesDef.SysDatos.sNombrePat
+        LineaImp = FilesDef.SysDatos.sNombrePat
         cuy = 30
         Imprimir.PrintAlignCenter2()
 
-        tux = "Nóminas de " & Fech1
+        LineaImp = "Nóminas de " & Fech1
         cuy = 42
         Imprimir.PrintAlignCenter2()
 
-        tux = "Deducciones Fijas y Adicionales"
+        LineaImp = "Deducciones Fijas y Adicionales"
         cuy = 54
         Imprimir.PrintAlignCenter2()
 
-        tux = New String("_", 154)
+        LineaImp = New String("_", 154)
         cux = 10
         cuy = 58
         Imprimir.PrintText2()
 
-        tux = "     Código Empleado              Sorteo         Núm Ck     Total Pagos     Tota Ret     Ded Fija 1  Ded Fija 2  Ded Fija 3  Ded Fija 4  Ded Adic 1  Ded Adic 2  Ded Adic 3  Prést 1     Prést 2     Ded Plan  Total Neto  Pag No Trb  Tot Neto Nom"
+        LineaImp = "     Código Empleado              Sorteo         Núm Ck     Total Pagos     Tota Ret     Ded Fija 1  Ded Fija 2  Ded Fija 3  Ded Fija 4  Ded Adic 1  Ded Adic 2  Ded Adic 3  Prést 1     Prést 2     Ded Plan  Total Neto  Pag No Trb  Tot Neto Nom"
         cuy = 72
         Imprimir.PrintReduceText(7)
 
-        tux = New String("_", 154)
+        LineaImp = New String("_", 154)
         cux = 10
         cuy = 72
         Imprimir.PrintText2()
@@ -387,82 +387,82 @@ Partial Public Class NominasMostrar
                     i3 = i3 + 1
                     ' Unlike the first report, the code is read through the cell's displayed Text
                     ' rather than its Value.
-                    tux = .Rows(i2).Cells(0).Text
-                    tux = Mid(tux, 1, 22)
+                    LineaImp = .Rows(i2).Cells(0).Text
+                    LineaImp = Mid(LineaImp, 1, 22)
                     cux = 10
                     Imprimir.PrintReduceText(6)
                     '
                     '  Sorteo - Cell 1 ...
                     '
-                    tux = .Rows(i2).Cells(1).Text
+                    LineaImp = .Rows(i2).Cells(1).Text
                     cux = 100
                     ' The text is cut to 10 characters before the empty check, so a non-empty
                     ' Sorteo is never replaced by "Sin Sortear".
-                    If tux <> "" Then tux = Mid(tux, 1, 10)
-                    If tux = "" Then tux = "Sin Sortear"
+                    If LineaImp <> "" Then LineaImp = Mid(LineaImp, 1, 10)
+                    If LineaImp = "" Then LineaImp = "Sin Sortear"
                     Imprimir.PrintReduceText(6)
 
-                    tux = .Rows(i2).Cells(2).Text
+                    LineaImp = .Rows(i2).Cells(2).Text
                     cux = 160
                     Imprimir.PrintReduceText(6)
 
-                    tux = .Rows(i2).Cells(3).Text
+                    LineaImp = .Rows(i2).Cells(3).Text
                     cux = 136
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(4).Text
+                    LineaImp = .Rows(i2).Cells(4).Text
                     cux = 178
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(5).Text
+                    LineaImp = .Rows(i2).Cells(5).Text
                     cux = 215
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(6).Text
+                    LineaImp = .Rows(i2).Cells(6).Text
                     cux = 255
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(7).Text
+                    LineaImp = .Rows(i2).Cells(7).Text
                     cux = 290
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(8).Text
+                    LineaImp = .Rows(i2).Cells(8).Text
                     cux = 330
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(9).Text
+                    LineaImp = .Rows(i2).Cells(9).Text
                     cux = 370
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(10).Text
+                    LineaImp = .Rows(i2).Cells(10).Text
                     cux = 410
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(11).Text
+                    LineaImp = .Rows(i2).Cells(11).Text
                     cux = 450
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(12).Text
+                    LineaImp = .Rows(i2).Cells(12).Text
                     cux = 490
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(13).Text
+                    LineaImp = .Rows(i2).Cells(13).Text
                     cux = 530
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(14).Text
+                    LineaImp = .Rows(i2).Cells(14).Text
                     cux = 565
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(15).Text
+                    LineaImp = .Rows(i2).Cells(15).Text
                     cux = 605
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(16).Text
+                    LineaImp = .Rows(i2).Cells(16).Text
                     cux = 644
                     Imprimir.PrintAlignRightReduceNum(6)
 
-                    tux = .Rows(i2).Cells(17).Text
+                    LineaImp = .Rows(i2).Cells(17).Text
                     cux = 690
                     Imprimir.PrintAlignRightReduceNum(6)
 
@@ -470,7 +470,7 @@ Partial Public Class NominasMostrar
                 '
                 '       Print the grand Total row ...
                 '
-                tux = New String("_", 154)
+                LineaImp = New String("_", 154)
                 cux = 10
                 Imprimir.PrintText2()
 
@@ -478,71 +478,71 @@ Partial Public Class NominasMostrar
 
                 ' As in the first report, only the label and cells 3 to 17 are printed, at the
                 ' data rows' x values.
-                tux = .Rows(i2).Cells(0).Text
+                LineaImp = .Rows(i2).Cells(0).Text
                 cux = 10
                 Imprimir.PrintReduceText(6)
 
-                tux = .Rows(i2).Cells(3).Text
+                LineaImp = .Rows(i2).Cells(3).Text
                 cux = 136
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(4).Text
+                LineaImp = .Rows(i2).Cells(4).Text
                 cux = 178
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(5).Text
+                LineaImp = .Rows(i2).Cells(5).Text
                 cux = 215
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(6).Text
+                LineaImp = .Rows(i2).Cells(6).Text
                 cux = 255
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(7).Text
+                LineaImp = .Rows(i2).Cells(7).Text
                 cux = 290
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(8).Text
+                LineaImp = .Rows(i2).Cells(8).Text
                 cux = 330
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(9).Text
+                LineaImp = .Rows(i2).Cells(9).Text
                 cux = 370
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(10).Text
+                LineaImp = .Rows(i2).Cells(10).Text
                 cux = 410
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(11).Text
+                LineaImp = .Rows(i2).Cells(11).Text
                 cux = 450
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(12).Text
+                LineaImp = .Rows(i2).Cells(12).Text
                 cux = 490
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(13).Text
+                LineaImp = .Rows(i2).Cells(13).Text
                 cux = 530
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(14).Text
+                LineaImp = .Rows(i2).Cells(14).Text
                 cux = 565
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(15).Text
+                LineaImp = .Rows(i2).Cells(15).Text
                 cux = 605
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(16).Text
+                LineaImp = .Rows(i2).Cells(16).Text
                 cux = 644
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = .Rows(i2).Cells(17).Text
+                LineaImp = .Rows(i2).Cells(17).Text
                 cux = 690
                 Imprimir.PrintAlignRightReduceNum(6)
 
-                tux = New String("_", 154)
+                LineaImp = New String("_", 154)
                 cuy = cuy + 1
                 cux = 10
                 Imprimir.PrintText2()

@@ -439,7 +439,7 @@ Partial Public Class NominasMostrarTotNom
     ''' bound dataTable.
     ''' </summary>
     Private Sub ClearGridMain()
-        Me.UltraGrid1.Selected.Rows.AddRange(CType(CType(Me.UltraGrid1.Rows.All, UltraGridRow()), UltraGridRow()))
+        Me.UltraGrid1.Selected.Rows.AddRange(CType(Me.UltraGrid1.Rows.All, UltraGridRow()))
         Me.UltraGrid1.DeleteSelectedRows(False)
     End Sub
 

@@ -114,7 +114,7 @@ Partial Public Class NominasMostrarTotNom
             MYcmd.CommandText = sql
             ' The date is sent as a string parameter, so its text form must match how FechaNM
             ' compares in the Nominas table.
-            MYcmd.Parameters.AddWithValue("@FechaNM", CStr(Fech1))
+            MYcmd.Parameters.AddWithValue("@FechaNM", Fech1)
             conn.Open()
             rd = MYcmd.ExecuteReader()
             ' An aggregate query with no GROUP BY always returns exactly one row, so the result of

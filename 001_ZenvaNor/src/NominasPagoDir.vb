@@ -559,7 +559,7 @@ Public Class NominasPagoDir
                     Dim imX5 As Long = ListBox2.Items.Count - 1
                     i = 0
                     While i <= imX5
-                        If f = ListBox2.Items(CInt(i)) Then
+                        If f = ListBox2.Items(i) Then
                             GoTo No22
                         End If
                         i = i + 1
@@ -776,7 +776,7 @@ Skip:
                     Dim imX5 As Long = ListBox2.Items.Count - 1
                     i = 0
                     While i <= imX5
-                        If f = ListBox2.Items(CInt(i)) Then
+                        If f = ListBox2.Items(i) Then
                             GoTo NoahC
                         End If
                         i = i + 1
