@@ -176,9 +176,9 @@ Public Class Administracion
 
         ' Remaining company slots are never shown as negative. For example, max_companies 10 with
         ' 12 active companies shows 0, and with 7 active companies shows 3.
-        Dim compAutorizadas As Integer = Math.Max(0, maxComp - usedComp)
+        Dim companiasDisponibles As Integer = Math.Max(0, maxComp - usedComp)
 
-        tbCompDisp.Text = compAutorizadas.ToString()
+        tbCompDisp.Text = companiasDisponibles.ToString()
 
     End Sub
 
@@ -212,9 +212,9 @@ Public Class Administracion
         ' One slot fewer than max_users is offered to 'user' accounts, and only active users are
         ' counted. For example, max_users 5 with 3 active users gives 5 - 1 - 3 = 1. The result is
         ' clamped at 0, and SyncCreateOrEditState reads it back from the text box.
-        Dim usMuser As Integer = Math.Max(0, maxUsers - 1 - usedUsers)
+        Dim usuariosDisponibles As Integer = Math.Max(0, maxUsers - 1 - usedUsers)
 
-        tbMUser.Text = usMuser.ToString()
+        tbMUser.Text = usuariosDisponibles.ToString()
 
     End Sub
 

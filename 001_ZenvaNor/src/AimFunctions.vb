@@ -249,12 +249,12 @@ Partial Module AimFunctions
     ''' digits, space, "-", "(", ")", "#" and "&amp;" (written "&amp;amp;") kept, single spaces.
     ''' </summary>
     Public Sub EFileCharRelease()
-        c = SoloPermitidos(CStr(c), " -()#&").Replace("&", "&amp;")
+        c = SoloPermitidos(c, " -()#&").Replace("&", "&amp;")
     End Sub
 
     ''' <summary>The street line in c made fit for an IRS XML address: letters, digits, space, "-" and "/".</summary>
     Public Sub EFileAddressRelease()
-        c = SoloPermitidos(CStr(c), " -/")
+        c = SoloPermitidos(c, " -/")
     End Sub
 
     ''' <summary>
@@ -263,7 +263,7 @@ Partial Module AimFunctions
     ''' and a leading "THE " dropped when more words follow.
     ''' </summary>
     Public Sub ParseNombrePropio2()
-        Dim s As String = SoloPermitidos(CStr(c).Replace("&amp;", "&"), " -&").ToUpper()
+        Dim s As String = SoloPermitidos(c.Replace("&amp;", "&"), " -&").ToUpper()
         If s.StartsWith("THE ") AndAlso s.Length > 4 Then s = s.Substring(4)
         valor3 = s
     End Sub

@@ -293,18 +293,13 @@ Public Class CalculateHoursDay
       Dim beginTime As New TimeSpan(Convert.ToInt32(starttime.Substring(0, 2)), Convert.ToInt32(starttime.Substring(3, 2)), 0)
       Dim endingTime As New TimeSpan(Convert.ToInt32(Endtime.Substring(0, 2)), Convert.ToInt32(Endtime.Substring(3, 2)), 0)
 
-      Dim timeDif As TimeSpan
-
-      Dim nuevaHora As TimeSpan
       If endingTime < beginTime Then
-         nuevaHora = (endingTime - beginTime).Add(New TimeSpan(12, 0, 0))
-         Return nuevaHora
+         Return (endingTime - beginTime).Add(New TimeSpan(12, 0, 0))
       End If
 
       ' Negating begin minus end equals end minus begin, the plain forward span when no wrap is
       ' needed.
-      timeDif = (beginTime - endingTime).Negate()
-      Return timeDif
+      Return (beginTime - endingTime).Negate()
    End Function
 
    ''' <summary>
@@ -315,7 +310,6 @@ Public Class CalculateHoursDay
    Private Shared Function CalculateDecimalTime(starttime As String, endtime As String) As TimeSpan
       Dim formateo As Func(Of String, TimeSpan) = Function(valor)
                                                       valor = valor.PadLeft(5, "0")
-                                                      Dim res As TimeSpan
                                                       Dim txt() As String = valor.Split(":")
                                                       Dim horas As Integer = Convert.ToInt32(txt(0))
                                                       Dim minutos As Integer = Convert.ToInt32(txt(1))
@@ -337,17 +331,16 @@ Public Class CalculateHoursDay
                                                          Case Else
                                                             minres = CInt(minutos * 0.6)
                                                       End Select
-                                                      res = New TimeSpan(horas, minres, 0)
-                                                      Return res
+                                                      Return New TimeSpan(horas, minres, 0)
                                                    End Function
 
-      Dim slali As TimeSpan = formateo(starttime)
-      Dim emlaslali As TimeSpan = formateo(endtime)
+      Dim inicio As TimeSpan = formateo(starttime)
+      Dim fin As TimeSpan = formateo(endtime)
 
-      If emlaslali < slali Then
-         Return ((emlaslali - slali).Add(TimeSpan.FromHours(12)))
+      If fin < inicio Then
+         Return ((fin - inicio).Add(TimeSpan.FromHours(12)))
       Else
-         Return emlaslali - slali
+         Return fin - inicio
 
       End If
 
@@ -1244,29 +1237,29 @@ Public Class CalculateHoursDay
       Me.UltraGrid1.DataBind()
       Me.UltraGrid1.Layouts.Clear()
 
-      Dim keyId As New DataColumn
+      Dim columnaInforme As New DataColumn
 
-      keyId = New DataColumn("Fecha/Date", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Entrada/Entry", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Salida/Departure", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Entrada1/Entry1", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Salida1/Departure1", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Entrada2/Entry2", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Salida2/Departure2", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Regular", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Extra", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = New DataColumn("Meal_Plty", GetType(String))
-      Me.reportTable.Columns.Add(keyId)
-      keyId = Nothing
+      columnaInforme = New DataColumn("Fecha/Date", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Entrada/Entry", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Salida/Departure", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Entrada1/Entry1", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Salida1/Departure1", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Entrada2/Entry2", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Salida2/Departure2", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Regular", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Extra", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = New DataColumn("Meal_Plty", GetType(String))
+      Me.reportTable.Columns.Add(columnaInforme)
+      columnaInforme = Nothing
 
       Me.UltraGrid1.DisplayLayout.PerformAutoResizeColumns(True, PerformAutoSizeType.VisibleRows)
 

@@ -26,10 +26,10 @@ Partial Public Class ConfigCkComp
         End If
         ' The parent is captured before Dispose, so the main screen can still be shown once this
         ' form is gone.
-        Dim xxx As MdiMain
-        xxx = Me.MdiParent
+        Dim mdiPadre As MdiMain
+        mdiPadre = Me.MdiParent
         Me.Dispose()
-        xxx.MostrarPantallaPrincipal()
+        mdiPadre.MostrarPantallaPrincipal()
     End Sub
 
     ''' <summary>
@@ -43,10 +43,10 @@ Partial Public Class ConfigCkComp
                 Exit Sub
             End If
         End If
-        Dim xxx As MdiMain
-        xxx = Me.MdiParent
+        Dim mdiPadre As MdiMain
+        mdiPadre = Me.MdiParent
         Me.Dispose()
-        xxx.MostrarPantallaPrincipal()
+        mdiPadre.MostrarPantallaPrincipal()
     End Sub
 
     Public Structure CkFileS

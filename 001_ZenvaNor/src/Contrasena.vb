@@ -3,7 +3,7 @@ Public Class Contrasena
     Dim CP As String
     Dim CS As String
     Dim Flg As Boolean
-    Dim tm As Byte ' Contador de Intentos
+    Dim intentos As Byte ' Contador de Intentos
 
     Dim ConnString As String = Database.GetMariaDBConnString
 
@@ -44,7 +44,7 @@ Public Class Contrasena
 
     Private Sub tbCsna1_KeyDown(sender As Object, e As KeyEventArgs) Handles tbCsna1.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If tm = 5 Then Me.Close() : Me.Dispose()
+            If intentos = 5 Then Me.Close() : Me.Dispose()
 
             If FicE = 124 Then
                 CP = Trim(tbCsna1.Text)
@@ -67,7 +67,7 @@ Public Class Contrasena
                     If FicE = 144 Then
                         Me.Close() : Me.Dispose()
                     Else
-                        tm += 1
+                        intentos += 1
                     End If
 
                 End If

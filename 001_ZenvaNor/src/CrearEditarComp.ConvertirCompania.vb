@@ -39,9 +39,9 @@ Partial Public Class CrearEditarComp
             sccf.ShowDialog()
 
             ' The dialog's results are read inside the Using block, before the dialog is disposed.
-            Dim varb As Boolean = sccf.getOpenOrNot()
+            Dim abrirConvertida As Boolean = sccf.getOpenOrNot()
 
-            If varb = True Then
+            If abrirConvertida = True Then
 
                 Dim compa As String = sccf.getNameToOpen()
 

@@ -19,7 +19,7 @@ Public Module EmailManager
         valx = 1
         Try
             For i = 0 To CkCompTPrn.Count - 1
-                b = CkCompTPrn(CType(i, Integer))
+                b = CkCompTPrn(i)
                 sqlx = "SELECT * FROM Nominas WHERE FechaNm=@FechaNm AND pID=@pID"
                 Dim appdb As New MySqlConnection(ConnString)
                 Dim appcommand As MySqlCommand = appdb.CreateCommand
@@ -78,7 +78,7 @@ Public Module EmailManager
         Try
             For i = 0 To CkCompTPrn.Count - 1
 
-                Dim PID As String = CkCompTPrn(CType(i, Integer)).ToString().Trim
+                Dim PID As String = CkCompTPrn(i).ToString().Trim
 
                 Dim sqlNomina As String = "SELECT * FROM Nominas WHERE FechaNm=@FechaNm AND pID=@pID"
                 Dim appdb As New MySqlConnection(ConnString)
@@ -147,7 +147,7 @@ Public Module EmailManager
                     cuy = CType(Val(trdr10("comTPos").ToString()), Integer) + x1
                     cux = CType(Val(trdr10("comLPos").ToString()), Integer)
                     f = trdr10("comNomCampo").ToString().Trim
-                    sqlx = "SELECT * FROM Nominas WHERE FechaNm='" & MySqlHelper.EscapeString(CStr(valor8)) & "' AND pID='" & MySqlHelper.EscapeString(PID) & "'"
+                    sqlx = "SELECT * FROM Nominas WHERE FechaNm='" & MySqlHelper.EscapeString(valor8) & "' AND pID='" & MySqlHelper.EscapeString(PID) & "'"
                     getTransPorEmpleadoComp()
 
                 Loop

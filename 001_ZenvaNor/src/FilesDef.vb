@@ -484,7 +484,7 @@ Public Module FilesDef
         Dim xmlSer As New XmlSerializer(newType)
         Dim o As Object
         o = xmlSer.Deserialize(stream)
-        Return CType(o, Object)
+        Return o
     End Function
 
     Public Function Load(ByVal filename As String, ByVal newType As Type) As Object
@@ -496,10 +496,10 @@ Public Module FilesDef
 
             Using fs As New System.IO.FileStream(filename, System.IO.FileMode.Open)
             Dim o As Object
-            o = CType(Load(fs, newType), Object)
+            o = Load(fs, newType)
             fs.Close()
 
-            Return CType(o, Object)
+            Return o
             End Using
         Catch
         End Try

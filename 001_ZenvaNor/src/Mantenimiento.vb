@@ -15,7 +15,7 @@ Public Class Mantenimiento
     ''' <summary>
     ''' Error count from the last verification; shown in Label8 when the error panel opens.
     ''' </summary>
-    Dim xc As Int64
+    Dim erroresEncontrados As Int64
     ''' <summary>
     ''' pID values of payroll rows already rewritten in the current recalculation. Cleared at the
     ''' start of each RecrearTotales run.
@@ -32,7 +32,7 @@ Public Class Mantenimiento
     ''' 1 when the payroll row's EmpAgrNS is true, otherwise 2; selects which deduction and
     ''' subject-base columns a row uses.
     ''' </summary>
-    Dim Flagz As Byte
+    Dim ClaseEmpleado As Byte
     ''' <summary>
     ''' Year of the previous payroll row processed. When the next row's year differs, the running
     ''' bases restart at zero.
@@ -287,7 +287,7 @@ Public Class Mantenimiento
     ''' </summary>
     Private Sub ProcesarVerificacionDatosEmpleados()
         ListBox1.Items.Clear()
-        Dim D1s As String
+        Dim nombreEmpleado As String
         ConnectMStr = GetMariaDBConnString()
         Dim dSet As New DataSet("Empleados")
         Using conn As New MySqlConnection(ConnectMStr)
@@ -312,8 +312,8 @@ Public Class Mantenimiento
             i2 = 0
             i5 = b / 4
             i5 = Math.Round(i5, 0)
-            D1s = ""
-            xc = 0
+            nombreEmpleado = ""
+            erroresEncontrados = 0
             For Each row As DataRow In dSet.Tables(0).Rows
                 valor = row("Nombre")
                 valor1 = row("Inicial")
@@ -321,58 +321,58 @@ Public Class Mantenimiento
                 valor3 = row("ApellidoMat")
                 ' After this call, valor holds the name used in every message for this employee.
                 ParseNombrePropio(valor, valor1, valor2, valor3)
-                D1s = valor
+                nombreEmpleado = valor
 
                 ' Any social security value shorter than 9 characters is reported.
                 If Len(row("SegSoc")) < 9 Then 'Viene Formatos Legales PR - W2s
-                    ListBox1.Items.Add("El Número de Seg Social de " & D1s & " está incompleto - Error Fatal")
-                    xc += 1
+                    ListBox1.Items.Add("El Número de Seg Social de " & nombreEmpleado & " está incompleto - Error Fatal")
+                    erroresEncontrados += 1
                 End If
                 rv = row("EstCivil")
                 ' Only "C" or "S" is accepted as marital status.
                 If rv <> "C" And rv <> "S" Then
-                    ListBox1.Items.Add("El Estatus Civil de " & D1s & " está incorrecto - Error Viene Inc Tax")
-                    xc += 1
+                    ListBox1.Items.Add("El Estatus Civil de " & nombreEmpleado & " está incorrecto - Error Viene Inc Tax")
+                    erroresEncontrados += 1
                 End If
                 If Trim(row("Departamento")) = "" Then 'Viene Formatos Legales PR 
-                    ListBox1.Items.Add("El Nombre del Departamento " & D1s & " no Existe - Error Fatal")
-                    xc += 1
+                    ListBox1.Items.Add("El Nombre del Departamento " & nombreEmpleado & " no Existe - Error Fatal")
+                    erroresEncontrados += 1
                 End If
                 b = Trim(row("FechaNac"))
                 If b = "" Then 'Viene Calculo Vacaciones
-                    ListBox1.Items.Add("La Fecha de nacimiento de " & D1s & " está errónea, - Error Viene Calculo Vacaciones")
-                    xc += 1
+                    ListBox1.Items.Add("La Fecha de nacimiento de " & nombreEmpleado & " está errónea, - Error Viene Calculo Vacaciones")
+                    erroresEncontrados += 1
                 End If
 
                 ' An hourly rate is flagged only when it has no decimal point and evaluates to
                 ' zero. "0.00" passes, while "0" or an empty value is reported.
                 If InStr(row("TipoHora1"), ".") = 0 And Val(row("TipoHora1")) = 0 Then 'Viene Preparación 
-                    ListBox1.Items.Add("El Tipo por Hora 1 de " & D1s & " está erróneo, - Error Viene Preparación Nóminas")
-                    xc += 1
+                    ListBox1.Items.Add("El Tipo por Hora 1 de " & nombreEmpleado & " está erróneo, - Error Viene Preparación Nóminas")
+                    erroresEncontrados += 1
                 End If
                 If Trim(row("ClaFondo")) = "" Then ' Viene Planilla Fondo
-                    ListBox1.Items.Add("La Clasificación del Fondo de " & D1s & " está incompleta, - Error viene Planilla Fondo")
-                    xc += 1
+                    ListBox1.Items.Add("La Clasificación del Fondo de " & nombreEmpleado & " está incompleta, - Error viene Planilla Fondo")
+                    erroresEncontrados += 1
                 End If
                 If Trim(row("Dire1")) = "" Then ' Viene W2s Append
-                    ListBox1.Items.Add("La Dirección 'línea 1' de " & D1s & " está incompleta, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'línea 1' de " & nombreEmpleado & " está incompleta, - Error viene W2s")
+                    erroresEncontrados += 1
                 End If
                 If Trim(row("Ciudad")) = "" Then 'Viene W2s Apped
-                    ListBox1.Items.Add("La Dirección 'Ciudad' de " & D1s & " está incompleta, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'Ciudad' de " & nombreEmpleado & " está incompleta, - Error viene W2s")
+                    erroresEncontrados += 1
                 End If
                 If Trim(row("Pais")) = "" Then 'Viene W2s Apped
-                    ListBox1.Items.Add("La Dirección 'País' de " & D1s & " está incompleta, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'País' de " & nombreEmpleado & " está incompleta, - Error viene W2s")
+                    erroresEncontrados += 1
                 End If
                 ' A 7-character zip gets two leading zeros to reach 9 characters. Only 5 or 9
                 ' characters go on to ZipChange, whose result must be 5 or 10 characters long.
                 b = row("ZipCode").ToString.Trim
                 If Len(b) = 7 Then b = "00" & b
                 If Len(b) <> 5 AndAlso Len(b) <> 9 Then
-                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & D1s & " está incompleto, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & nombreEmpleado & " está incompleto, - Error viene W2s")
+                    erroresEncontrados += 1
                     ' A bad length is reported once and skips the ZipChange check, but still
                     ' reaches the "000" test below.
                     GoTo sigte
@@ -380,15 +380,15 @@ Public Class Mantenimiento
                     b = ZipChange(b)
                 End If
                 If Len(b) <> 5 AndAlso Len(b) <> 10 Then
-                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & D1s & " está incompleto, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & nombreEmpleado & " está incompleto, - Error viene W2s")
+                    erroresEncontrados += 1
                 End If
 sigte:
                 ' The test uses the stored value, not the padded b. A stored "0612345" starts with
                 ' "061" and passes here.
                 If Mid(row("ZipCode").ToString, 1, 3) = "000" Then
-                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & D1s & " está incompleto, - Error viene W2s")
-                    xc += 1
+                    ListBox1.Items.Add("La Dirección 'Zip Code' de " & nombreEmpleado & " está incompleto, - Error viene W2s")
+                    erroresEncontrados += 1
                 End If
 
                 ProgressBar1.PerformStep()
@@ -413,7 +413,7 @@ sigte:
         ' none, a completion message is shown and the form closes.
         If ListBox1.Items.Count - 1 > -1 Then
             UP1.Visible = True
-            Label8.Text = xc
+            Label8.Text = erroresEncontrados
             CancelNow = True
         Else
             MsgId = "VerificacionTerminada"
@@ -524,7 +524,7 @@ sigte:
                                 valor1 = Trim(rdNm("DepartamentoNM"))
                                 valor2 = Trim(rdNm("ProyectoNM"))
                                 valor3 = Trim(rdNm("CategoriaNM"))
-                                If Convert.ToBoolean(rdNm("EmpAgrNS")) Then Flagz = 1 Else Flagz = 2
+                                If Convert.ToBoolean(rdNm("EmpAgrNS")) Then ClaseEmpleado = 1 Else ClaseEmpleado = 2
                                 ' Called after valor to valor3 hold the row's date, department,
                                 ' project and category. pMaxSSo, pMaxDes and pMaxInc below are
                                 ' shared values not assigned in this class.
@@ -539,26 +539,26 @@ sigte:
                                     If Not IsDBNull(rdNm("TotSujMa2")) Then ValCalT3 = Val(rdNm("TotSujMa2"))
                                 End If
                                 valcal = 0 : valCal1 = 0 : valCal2 = 0 : valCal3 = 0 : valCal4 = 0 : valCal5 = 0
-                                If Flagz = 1 Then
+                                If ClaseEmpleado = 1 Then
                                     valCal1 = Val(rdNm("DedSegSoc"))
                                     valCal3 = Val(rdNm("DedMedicare"))
                                     If Not IsDBNull(rdNm("TRetMeA")) Then valCal5 = Val(rdNm("TRetMeA"))
                                 End If
-                                If Flagz = 2 Then
+                                If ClaseEmpleado = 2 Then
                                     valCal = Val(rdNm("DedSegSoc"))
                                     valCal2 = Val(rdNm("DedMedicare"))
                                     If Not IsDBNull(rdNm("TRetMeR")) Then valCal4 = Val(rdNm("TRetMeR"))
                                 End If
-                                If Flagz = 1 Then
+                                If ClaseEmpleado = 1 Then
                                     TDma = ValCalT1
                                     TDmr = 0
                                 End If
-                                If Flagz = 2 Then
+                                If ClaseEmpleado = 2 Then
                                     TDmr = ValCalT1
                                     TDma = 0
                                 End If
                                 ' Capped base: with a cap of 1000, a prior SS base of 900 and pay
-                                ' of 300 (Flagz = 2), the total of 1200 exceeds the cap, so TDss =
+                                ' of 300 (ClaseEmpleado = 2), the total of 1200 exceeds the cap, so TDss =
                                 ' 1000 − 900 = 100. With a prior base at or above the cap, TDss =
                                 ' 0.
                                 TotBothSsSa = TTotSujSS + TTotSujSA
@@ -567,8 +567,8 @@ sigte:
                                 ElseIf TotBothSsSa + ValCalT1 <= pMaxSSo Then
                                     TDss = ValCalT1
                                 ElseIf TotBothSsSa + ValCalT1 > pMaxSSo Then
-                                    If Flagz = 1 Then TDss = pMaxSSo - TTotSujSA 'Ss = pMaxSSo - Sa
-                                    If Flagz = 2 Then TDss = pMaxSSo - TTotSujSS 'Sa = pMaxSSo - Ss
+                                    If ClaseEmpleado = 1 Then TDss = pMaxSSo - TTotSujSA 'Ss = pMaxSSo - Sa
+                                    If ClaseEmpleado = 2 Then TDss = pMaxSSo - TTotSujSS 'Sa = pMaxSSo - Ss
                                 End If
 40:
                                 ' Same capping for the TotSujDs base against pMaxDes.
@@ -594,15 +594,15 @@ sigte:
                                     TDic = pMaxInc - TTotSujIc
                                 End If
 60:
-                                ' For Flagz = 1, the capped SS base is moved to the SA column and
-                                ' SS is written as 0. For Flagz = 2, it stays in SS and SA is 0.
-                                If Flagz = 1 Then
+                                ' For ClaseEmpleado = 1, the capped SS base is moved to the SA column and
+                                ' SS is written as 0. For ClaseEmpleado = 2, it stays in SS and SA is 0.
+                                If ClaseEmpleado = 1 Then
                                     TTotSujSA += TDss
                                     TDsa = TDss
                                     TDss = 0
                                     TTSujMa2 += ValCalT3
                                 End If
-                                If Flagz = 2 Then
+                                If ClaseEmpleado = 2 Then
                                     TTotSujSS += TDss
                                     TDsa = 0
                                     TTSujMr2 += ValCalT2

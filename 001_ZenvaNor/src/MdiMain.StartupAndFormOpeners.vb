@@ -365,7 +365,7 @@ Partial Public Class MdiMain
     Public Sub CloseAllForms()
         If Not MdiChildren Is Nothing Then
             For Each Ch As Form In MdiChildren
-                If Not Ch.Name = "MainScreen" And Not Ch.Name = "MdiMain" Then CType(Ch, Form).Close()
+                If Not Ch.Name = "MainScreen" And Not Ch.Name = "MdiMain" Then Ch.Close()
             Next
         End If
         ActualizarBarraFormas()
@@ -378,7 +378,7 @@ Partial Public Class MdiMain
     Public Sub CloseAllFormsNone()
         If Not MdiChildren Is Nothing Then
             For Each Ch As Form In MdiChildren
-                CType(Ch, Form).Close()
+                Ch.Close()
             Next
         End If
     End Sub

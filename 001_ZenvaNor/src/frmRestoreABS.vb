@@ -184,15 +184,15 @@ Public Class frmRestoreABS
 
         Dim archivo As String = UltraGrid1.Selected.Rows(0).Cells("Archivo").Value.ToString()
         Dim mensaje As String
-        Dim Button As MsgBoxStyle
+        Dim estilo As MsgBoxStyle
 
         mensaje = "¿Desea restaurar la compañía " & CompanyInUse & "?" & vbCrLf & vbCrLf &
                   "Backup: " & archivo & vbCrLf & vbCrLf &
                   "Se creará primero una copia de recuperación de los datos actuales."
         ' DefaultButton2 makes No the default answer for this destructive action.
-        Button = CType(MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, MsgBoxStyle)
+        estilo = CType(MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, MsgBoxStyle)
 
-        If RenvoDor.ShowOwned(Me, mensaje, Button, "Confirmar restauración") = MsgBoxResult.Yes Then
+        If RenvoDor.ShowOwned(Me, mensaje, estilo, "Confirmar restauración") = MsgBoxResult.Yes Then
             Dim isComplete As Boolean = False
             Try
                 ' Both buttons are disabled while the restore is awaited, so a second restore
@@ -234,10 +234,8 @@ Public Class frmRestoreABS
             ' The form closes after Finally has restored its controls, and the success message is
             ' shown only once the dialog has closed.
             If isComplete Then
-                Dim msg As String
                 Me.Close()
-                msg = "La compañía fue restaurada correctamente."
-                RenvoDor.Show(msg, MsgBoxStyle.Information, "Atención")
+                RenvoDor.Show("La compañía fue restaurada correctamente.", MsgBoxStyle.Information, "Atención")
             End If
         End If
     End Sub
