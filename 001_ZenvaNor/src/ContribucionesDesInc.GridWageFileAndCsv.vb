@@ -607,7 +607,7 @@ FinishedUit:
   Private Function CampoCSVDesempleo(texto As String) As String
     If texto Is Nothing Then Return ""
     texto = texto.Replace("""", """""")
-    If texto.Contains(",") OrElse texto.Contains("""") OrElse texto.Contains(Chr(13)) OrElse texto.Contains(Chr(10)) Then
+    If texto.Contains(",") OrElse texto.Contains("""") OrElse texto.Contains(vbCr) OrElse texto.Contains(vbLf) Then
       Return """" & texto & """"
     End If
     Return texto

@@ -63,7 +63,7 @@ Partial Public Class ContribucionesFondo
             tn.Close()
         End Using
         Catch ex As Exception
-            RenvoDor.Show("SaveDatosFondo:" & Chr(13) & Chr(10) & ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            RenvoDor.Show("SaveDatosFondo:" & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 92
         End Try
 
@@ -119,7 +119,7 @@ Partial Public Class ContribucionesFondo
         tn.Close()
         End Using
         Catch ex As Exception
-            RenvoDor.Show("SaveDatosFondo:" & Chr(13) & Chr(10) & ex.Message, MsgBoxStyle.OkOnly, "Atención")
+            RenvoDor.Show("SaveDatosFondo:" & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 92
         End Try
 

@@ -126,16 +126,16 @@ Partial Public Class ContribucionesPagMen
     ''' longer warn about changes.
     ''' </summary>
     Private Sub ClearScreen()
-        Dim fac As Control
+        Dim ctl As Control
         For Each c As Object In Panel1.Controls
-            fac = CType(c, Control)
-            If TypeOf fac Is UltraNumericEditor Then c.Value = 0
-            If TypeOf fac Is ComboBox Then
+            ctl = CType(c, Control)
+            If TypeOf ctl Is UltraNumericEditor Then c.Value = 0
+            If TypeOf ctl Is ComboBox Then
                 If c.Name = "ComboBox1" Then Continue For 'no clear screen the year
             End If
-            If TypeOf fac Is ComboBox Then c.Text = ""
-            If TypeOf fac Is MaskedTextBox Then c.Text = ""
-            If TypeOf fac Is TextBox Then c.Text = ""
+            If TypeOf ctl Is ComboBox Then c.Text = ""
+            If TypeOf ctl Is MaskedTextBox Then c.Text = ""
+            If TypeOf ctl Is TextBox Then c.Text = ""
         Next
         Flg = False
     End Sub

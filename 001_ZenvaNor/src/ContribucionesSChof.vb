@@ -92,7 +92,7 @@ Public Class ContribucionesSChof
     ''' True when PagosPlanillas already has a reference row for this year, quarter and form, so
     ''' tbRefe_Leave updates instead of inserting.
     ''' </summary>
-    Dim flage As Boolean
+    Dim ExisteFilaRefe As Boolean
     Dim PantallaCargada As Boolean
 
     Public Sub New()
@@ -602,7 +602,7 @@ Public Class ContribucionesSChof
 
     ''' <summary>
     ''' Stores the portal reference for the last processed year and quarter under form 6. It updates
-    ''' when flage says a row exists; otherwise it inserts and sets flage so later leaves update. It
+    ''' when ExisteFilaRefe says a row exists; otherwise it inserts and sets ExisteFilaRefe so later leaves update. It
     ''' runs on every leave, even when the text is unchanged or empty.
     ''' </summary>
     Private Sub tbRefe_Leave(sender As Object, e As EventArgs) Handles tbRefe.Leave
@@ -610,7 +610,7 @@ Public Class ContribucionesSChof
         Try
             Using cnn As New MySqlConnection(ConnString)
                 cnn.Open()
-                If flage = True Then
+                If ExisteFilaRefe = True Then
                     sql = "UPDATE PagosPlanillas SET CkNumero=@CkNumero WHERE Ano=@Ano AND Trim=@Trim AND Forma=@Forma"
                     Using cmd As New MySqlCommand(sql, cnn)
                         cmd.Parameters.AddWithValue("@CkNumero", Trim(tbRefe.Text))
@@ -628,7 +628,7 @@ Public Class ContribucionesSChof
                         cmd.Parameters.AddWithValue("@CkNumero", Trim(tbRefe.Text))
                         cmd.ExecuteNonQuery()
                     End Using
-                    flage = True
+                    ExisteFilaRefe = True
                 End If
             End Using
         Catch ex As Exception
@@ -760,7 +760,7 @@ Public Class ContribucionesSChof
                 mNom.Text = ""
             End If
 
-            ' A missing row and a failed lookup both leave tbRefe blank and flage False, so the
+            ' A missing row and a failed lookup both leave tbRefe blank and ExisteFilaRefe False, so the
             ' next tbRefe_Leave inserts.
             Try
                 Database.sql = "SELECT CkNumero FROM PagosPlanillas " &
@@ -775,16 +775,16 @@ Public Class ContribucionesSChof
                         Dim result As Object = cmd.ExecuteScalar()
                         If result IsNot Nothing AndAlso Not IsDBNull(result) Then
                             tbRefe.Text = result.ToString()
-                            flage = True
+                            ExisteFilaRefe = True
                         Else
                             tbRefe.Text = ""
-                            flage = False
+                            ExisteFilaRefe = False
                         End If
                     End Using
                 End Using
             Catch ex As Exception
                 tbRefe.Text = ""
-                flage = False
+                ExisteFilaRefe = False
             End Try
             ' The Excel export runs after every successful quarter calculation.
             SetDirMagneticoExcel()

@@ -43,11 +43,11 @@ Partial Public Module EFile
     Private Sub Create943A(frm As Contribuciones943)
 
         SetFieldArray()
-        Dim istwx As System.IO.StreamWriter
-        istwx = System.IO.File.AppendText(FileToSave)
+        Dim headerWriter As System.IO.StreamWriter
+        headerWriter = System.IO.File.AppendText(FileToSave)
         Dim y As String = "<IRS943A documentId=" & CChar(Chr(34)) & "B" & CChar(Chr(34)) & ">"
-        istwx.WriteLine(y)
-        istwx.Close()
+        headerWriter.WriteLine(y)
+        headerWriter.Close()
 
         c = 0
         valcal = 0
@@ -175,42 +175,42 @@ Partial Public Module EFile
         Next
         SumaDelMes()
 
-        Dim istww As System.IO.StreamWriter
-        istww = System.IO.File.AppendText(FileToSave)
+        Dim totalsWriter As System.IO.StreamWriter
+        totalsWriter = System.IO.File.AppendText(FileToSave)
         b = frm.un65.Value
-        istww.WriteLine("<TotalTaxLiabilityAmt>" & b & "</TotalTaxLiabilityAmt>")
-        istww.WriteLine("</IRS943A>")
-        istww.Close()
+        totalsWriter.WriteLine("<TotalTaxLiabilityAmt>" & b & "</TotalTaxLiabilityAmt>")
+        totalsWriter.WriteLine("</IRS943A>")
+        totalsWriter.Close()
 
     End Sub
 
     Private Sub SetMes(Mes As String)
-        Dim istw As System.IO.StreamWriter
-        istw = System.IO.File.AppendText(FileToSave)
-        istw.WriteLine("<MonthlyTaxLiabilityGrp>")
-        istw.WriteLine("<MonthCd>" & Mes & "</MonthCd>")
-        istw.Close()
+        Dim groupWriter As System.IO.StreamWriter
+        groupWriter = System.IO.File.AppendText(FileToSave)
+        groupWriter.WriteLine("<MonthlyTaxLiabilityGrp>")
+        groupWriter.WriteLine("<MonthCd>" & Mes & "</MonthCd>")
+        groupWriter.Close()
 
     End Sub
 
     Private Sub SetDiaPorDia()
-        Dim istw As System.IO.StreamWriter
-        istw = System.IO.File.AppendText(FileToSave)
-        istw.WriteLine("<DailyTaxLiabilityDetail>")
-        istw.WriteLine("<DayNum>" & c & "</DayNum>")
-        istw.WriteLine("<TaxLiabilityAmt>" & Val(Fi(CInt(f))) & "</TaxLiabilityAmt>")
-        istw.WriteLine("</DailyTaxLiabilityDetail>")
-        istw.Close()
+        Dim groupWriter As System.IO.StreamWriter
+        groupWriter = System.IO.File.AppendText(FileToSave)
+        groupWriter.WriteLine("<DailyTaxLiabilityDetail>")
+        groupWriter.WriteLine("<DayNum>" & c & "</DayNum>")
+        groupWriter.WriteLine("<TaxLiabilityAmt>" & Val(Fi(CInt(f))) & "</TaxLiabilityAmt>")
+        groupWriter.WriteLine("</DailyTaxLiabilityDetail>")
+        groupWriter.Close()
         valcal += Val(Fi(CInt(f)))
     End Sub
 
     Private Sub SumaDelMes()
-        Dim istww As System.IO.StreamWriter
-        istww = System.IO.File.AppendText(FileToSave)
+        Dim totalsWriter As System.IO.StreamWriter
+        totalsWriter = System.IO.File.AppendText(FileToSave)
         b = valcal
-        istww.WriteLine("<TotalMonthlyLiabilityAmt>" & b & "</TotalMonthlyLiabilityAmt>")
-        istww.WriteLine("</MonthlyTaxLiabilityGrp>")
-        istww.Close()
+        totalsWriter.WriteLine("<TotalMonthlyLiabilityAmt>" & b & "</TotalMonthlyLiabilityAmt>")
+        totalsWriter.WriteLine("</MonthlyTaxLiabilityGrp>")
+        totalsWriter.Close()
     End Sub
 
 End Module

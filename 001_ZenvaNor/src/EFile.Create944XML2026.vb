@@ -61,12 +61,12 @@ Public Module EFile
         F944.WriteLine(c)
 
         ' ── ReturnTs ISO 8601 UTC (requerido por XSD TimestampType) ──
-        Dim _nutc1 = System.DateTime.UtcNow
+        Dim ahoraUtc = System.DateTime.UtcNow
         ' Taken from UtcNow, so the trailing Z is correct. 'T' and 'Z' are not .NET format
         ' specifiers and are copied as literal characters, giving for example
         ' 2026-03-15T14:05:09Z.
-        Dim _sTs1 = _nutc1.ToString("yyyy-MM-ddTHH:mm:ssZ")
-        c = "<ReturnTs>" & _sTs1 & "</ReturnTs>"
+        Dim returnTs = ahoraUtc.ToString("yyyy-MM-ddTHH:mm:ssZ")
+        c = "<ReturnTs>" & returnTs & "</ReturnTs>"
         F944.WriteLine(c)
         c = "<SoftwareId>YOUR_SOFTWARE_ID</SoftwareId>"
         F944.WriteLine(c)

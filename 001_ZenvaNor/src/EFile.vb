@@ -28,7 +28,7 @@ Partial Public Module EFile
     Private tv As Boolean
     Private ConnString As String = Database.GetMariaDBConnString()
 
-    Private ve As Integer = 0
+    Private ackRetries As Integer = 0
 
     '       A partir de etienda Abril 2023
     '       Se queda solo para 2023 solamente
@@ -121,7 +121,7 @@ Partial Public Module EFile
 
     Public Sub GetAcknowledge()
 
-        ve = 0
+        ackRetries = 0
 10:
 
         '        AddNewRoutes
@@ -172,52 +172,52 @@ Partial Public Module EFile
             Dim data As AckResponse = JsonConvert.DeserializeObject(Of AckResponse)(Jresponse.Content)
 
             If data.data.content Is Nothing Then
-                ve = ve + 1
-                If ve = 1 Then
+                ackRetries = ackRetries + 1
+                If ackRetries = 1 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 2 Then
+                If ackRetries = 2 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 3 Then
+                If ackRetries = 3 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 4 Then
+                If ackRetries = 4 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 5 Then
+                If ackRetries = 5 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 6 Then
+                If ackRetries = 6 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 7 Then
+                If ackRetries = 7 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 8 Then
+                If ackRetries = 8 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 9 Then
+                If ackRetries = 9 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 10 Then
+                If ackRetries = 10 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 11 Then
+                If ackRetries = 11 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If
-                If ve = 12 Then
+                If ackRetries = 12 Then
                     Thread.Sleep(10000)
                     GoTo 10
                 End If

@@ -281,8 +281,8 @@ again:
         mailMsg.Attachments.Add(New System.Net.Mail.Attachment(pdfFile))
 
         Dim sb As New System.Text.StringBuilder
-        sb.AppendLine(vlr(2) & Chr(13))
-        sb.AppendLine("CONTOSO LTD" & Chr(13))
+        sb.AppendLine(vlr(2) & vbCr)
+        sb.AppendLine("CONTOSO LTD" & vbCr)
         sb.AppendLine("contoso.example")
         mailMsg.Body = sb.ToString()
 

@@ -683,8 +683,8 @@ Sigui1:
             Exit Sub
         End Try
         If ListBox2.Items.Count - 1 > -1 Then
-            Me.Label25.Text = "Los siguientes números de cheques ya aparecen en Quickbooks" & Chr(13) & Chr(13) &
-                "Si continúa, los mismos se utilizarán nuevamente." & Chr(13) & Chr(13) &
+            Me.Label25.Text = "Los siguientes números de cheques ya aparecen en Quickbooks" & vbCr & vbCr &
+                "Si continúa, los mismos se utilizarán nuevamente." & vbCr & vbCr &
                 "Presione 'Usar' para continuar o puede Cancelar"
             ' With these captions ub2 resumes the export with Paso 44 and ub3 cancels it.
             Me.ub2.Text = "Usar"

@@ -55,7 +55,7 @@ Public Class NominasPagoDir
     Dim DNetoT As String
     Dim cNumPatronal As String
     Dim TotCter As String
-    Dim TotCter1 As String
+    Dim posPunto As String
     Dim Modo As Byte
     Dim Pag As Integer
     Dim CounterT As Integer
@@ -556,9 +556,9 @@ Public Class NominasPagoDir
                 ' A PDOKPreNote of 2 marks an employee whose pre-note is done. Any other employee
                 ' is listed once; the inner scan skips codes already in ListBox2.
                 If rd.Item("PDOKPreNote") <> 2 Then
-                    Dim imX5 As Long = ListBox2.Items.Count - 1
+                    Dim ultimoIndice As Long = ListBox2.Items.Count - 1
                     i = 0
-                    While i <= imX5
+                    While i <= ultimoIndice
                         If f = ListBox2.Items(i) Then
                             GoTo No22
                         End If
@@ -716,13 +716,13 @@ Skip:
         b = Counter / 10
         TotCter = Str(b)
         TotCter = Trim(TotCter)
-        TotCter1 = InStr(TotCter, ".")
-        If TotCter1 <= 1 Then
+        posPunto = InStr(TotCter, ".")
+        If posPunto <= 1 Then
             CounterT = 10 - Counter
             CounterT2 = 10
         Else
-            If Val(Mid(TotCter, TotCter1, 10)) > 0.001 Then
-                CounterT2 = Val(aleft(TotCter, TotCter1 - 1))
+            If Val(Mid(TotCter, posPunto, 10)) > 0.001 Then
+                CounterT2 = Val(aleft(TotCter, posPunto - 1))
                 CounterT2 = (CounterT2 + 1) * 10
                 CounterT = Math.Abs(CounterT2 - Counter)
             End If
@@ -773,9 +773,9 @@ Skip:
                 ElseIf rd.Item("PDOKPreNote") = 1 Then
                     b = 1
                 ElseIf rd.Item("PDOKPreNote") < 1 Then
-                    Dim imX5 As Long = ListBox2.Items.Count - 1
+                    Dim ultimoIndice As Long = ListBox2.Items.Count - 1
                     i = 0
-                    While i <= imX5
+                    While i <= ultimoIndice
                         If f = ListBox2.Items(i) Then
                             GoTo NoahC
                         End If
@@ -910,13 +910,13 @@ NoahC:
         b = Counter / 10
         TotCter = Str(b)
         TotCter = Trim(TotCter)
-        TotCter1 = InStr(TotCter, ".")
-        If TotCter1 <= 1 Then
+        posPunto = InStr(TotCter, ".")
+        If posPunto <= 1 Then
             CounterT = 10 - Counter
             CounterT2 = 10
         Else
-            If Val(Mid(TotCter, TotCter1, 10)) > 0.001 Then
-                CounterT2 = Val(aleft(TotCter, TotCter1 - 1))
+            If Val(Mid(TotCter, posPunto, 10)) > 0.001 Then
+                CounterT2 = Val(aleft(TotCter, posPunto - 1))
                 CounterT2 = (CounterT2 + 1) * 10
                 CounterT = Math.Abs(CounterT2 - Counter)
             End If

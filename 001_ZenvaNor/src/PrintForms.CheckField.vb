@@ -119,13 +119,13 @@ Partial Module PrintForms
 
                 Case "DireccionToda"
 
-                    ' The whole address is one string broken with Chr(13). Line one is valor9.
+                    ' The whole address is one string broken with vbCr. Line one is valor9.
                     ' Line two is valor10 with a leading space, added only when valor10 has text.
                     ' The last line is valor11, valor12 and valor13 joined by spaces, so with
                     ' valor10 empty the block has two lines.
-                    Cadena = valor9 & Chr(13)
+                    Cadena = valor9 & vbCr
                     If valor10 <> "" Then
-                        Cadena = Cadena & " " & valor10 & Chr(13)
+                        Cadena = Cadena & " " & valor10 & vbCr
                     End If
                     Cadena = Cadena & valor11 & " " & valor12 & " " & valor13
                 Case "Dirección #1 - - - - - - - - -"

@@ -28,11 +28,11 @@ Partial Module PrintForms
         MargT = 0
         MargB = 0
 
-        ' OfDat points at the default Imprimir form instance, so the progress bar and printer
+        ' frmImp points at the default Imprimir form instance, so the progress bar and printer
         ' document used here belong to that shared form.
-        Dim OfDat As Imprimir = Imprimir
-        OfDat.InitializePDFControl()
-        OfDat.ProgressBar1.Value = 30
+        Dim frmImp As Imprimir = Imprimir
+        frmImp.InitializePDFControl()
+        frmImp.ProgressBar1.Value = 30
 
         '**************  Set Address   *******************
 
@@ -43,122 +43,122 @@ Partial Module PrintForms
         cuy = 75
         b = Mid(b1, 1, 1)
         cux = 200
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 2, 1)
         cux = 221
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 3, 1)
         cux = 255
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 4, 1)
         cux = 278
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 5, 1)
         cux = 300
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 6, 1)
         cux = 322
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 7, 1)
         cux = 344
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 8, 1)
         cux = 365
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Mid(b1, 9, 1)
         cux = 386
-        OfDat.PrintText()
+        frmImp.PrintText()
         ' The same owner text later fills the signer lines when rbF2 is chosen.
         b = frm.tbDuenoRep.Text    'Dueño name on Forma 944
         cux = 220
         cuy = 93
-        OfDat.PrintText()
+        frmImp.PrintText()
 
         b = SysDatos.sNombrePat
         cux = 141
         cuy = 111
-        OfDat.PrintText()
+        frmImp.PrintText()
         ' Both address lines are trimmed and joined with one space, so "Calle 1 " and " Apt 2"
         ' print as "Calle 1 Apt 2".
         b = Trim(SysDatos.sDir1P) & " " & Trim(SysDatos.sDir2P)
         cux = 93
         cuy = 129
-        OfDat.PrintText()
+        frmImp.PrintText()
         cuy = 159
         b = Trim(SysDatos.sCiudadP)
         cux = 94
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = Trim(SysDatos.sPaisP)
         cux = 286
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = SysDatos.sZipP
         ZipChange(b)
         cux = 329
-        OfDat.PrintText()
+        frmImp.PrintText()
 
         ' Amounts are formatted to two decimals, so 1234.5 prints as 1,234.50 with regional
         ' grouping. They are right-aligned at the column given by cux.
         cux = 490
         b = FormatNumber(frm.TotalPagos944, 2)
         cuy = 272
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         cux = 225
         b = FormatNumber(frm.un28.Value, 2)
         cuy = 362
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         cux = 368
         b = FormatNumber(frm.un30.Value, 2)
         cuy = 362
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         cux = 225
         b = FormatNumber(frm.un31.Value, 2)
         cuy = 413
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         cux = 368
         b = FormatNumber(frm.un33.Value, 2)
         cuy = 413
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         cux = 225
         b = FormatNumber(frm.un55.Value, 2)
         cuy = 442
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         cux = 368
         b = FormatNumber(frm.un57.Value, 2)
         cuy = 442
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         ' This column at x 490 holds the running totals. un34 fills both y 475 and y 502, and un36
         ' fills both y 550 and y 607.
         cux = 490
         b = FormatNumber(frm.un34.Value, 2)
         cuy = 475
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un34.Value, 2)
         cuy = 502
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un35.Value, 2)
         cuy = 525
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un36.Value, 2)
         cuy = 550
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un36.Value, 2)
         cuy = 607
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un27.Value, 2)
         cuy = 635
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
         b = FormatNumber(frm.un38.Value, 2)
         cuy = 661
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         cux = 360
         b = FormatNumber(frm.un39.Value, 2)
         cuy = 689
-        OfDat.PrintAlignRight()
+        frmImp.PrintAlignRight()
 
         ' A choice mark is drawn only when un39 is above zero. With zero, or with neither rbA1 nor
         ' rbA2 checked, nothing appears beside it.
@@ -167,17 +167,17 @@ Partial Module PrintForms
                 b = "x"
                 cux = 499
                 cuy = 695
-                OfDat.PrintText()
+                frmImp.PrintText()
             End If
             If frm.rbA2.Checked Then
                 b = "x"
                 cux = 499
                 cuy = 709
-                OfDat.PrintText()
+                frmImp.PrintText()
             End If
         End If
 
-        OfDat.ProgressBar1.Value = 50
+        frmImp.ProgressBar1.Value = 50
 
         ' Page two comes from a second template in the same archive. If it is missing, the method
         ' exits after page one was drawn but before PrintNow, so nothing prints.
@@ -200,17 +200,17 @@ Partial Module PrintForms
         ' The second template's pages are appended to the document that already holds page one.
         ' Raising CurrentPageNo is what sends every later PrintText onto the new page instead of
         ' page one.
-        OfDat.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
-        OfDat.PdfPrinter.Document.CurrentPageNo += 1
+        frmImp.PdfPrinter.Document.AppendPagesFrom(FileToSave, 1)
+        frmImp.PdfPrinter.Document.CurrentPageNo += 1
 
         b = SysDatos.sNombrePat
         cux = 54
         cuy = 50
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = SSFormatP(SysDatos.sNumPatSS)
         cux = 430
         cuy = 50
-        OfDat.PrintText()
+        frmImp.PrintText()
 
         ' The un36 total picks the schedule box. For example, 2499.99 marks the upper box at y 74
         ' only, while 2500 marks y 87 and fills the monthly grid below.
@@ -218,62 +218,62 @@ Partial Module PrintForms
             b = "x"
             cux = 125
             cuy = 74
-            OfDat.PrintText()
+            frmImp.PrintText()
         Else
             b = "x"
             cux = 125
             cuy = 87
-            OfDat.PrintText()
+            frmImp.PrintText()
 
             ' The grid has columns at x 125, 240, 369 and 491 and rows at y 141, 171 and 201. The
             ' values un41 through un52 run down each column in turn, and un53 goes alone at y 231.
             cux = 125
             b = FormatNumber(frm.un41.Value, 2)
             cuy = 141
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un42.Value, 2)
             cuy = 171
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un43.Value, 2)
             cuy = 201
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
 
             cux = 240
             b = FormatNumber(frm.un44.Value, 2)
             cuy = 141
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un45.Value, 2)
             cuy = 171
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un46.Value, 2)
             cuy = 201
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
 
             cux = 369
             b = FormatNumber(frm.un47.Value, 2)
             cuy = 141
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un48.Value, 2)
             cuy = 171
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un49.Value, 2)
             cuy = 201
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
 
             cux = 491
             b = FormatNumber(frm.un50.Value, 2)
             cuy = 141
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un51.Value, 2)
             cuy = 171
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             b = FormatNumber(frm.un52.Value, 2)
             cuy = 201
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
             cux = 490
             b = FormatNumber(frm.un53.Value, 2)
             cuy = 231
-            OfDat.PrintAlignRight()
+            frmImp.PrintAlignRight()
 
         End If
 
@@ -282,12 +282,12 @@ Partial Module PrintForms
             b = "x"
             cux = 490
             cuy = 272
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = frm.mFechaOpe.Text
             b = FormatFecha(b)
             cux = 241
             cuy = 284
-            OfDat.PrintText()
+            frmImp.PrintText()
         End If
 
         '*  Format the address information
@@ -313,58 +313,58 @@ Partial Module PrintForms
             b = "x"
             cux = 69
             cuy = 357
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = frm.tbPerCont.Text   'Contact Name
             cux = 180
             cuy = 363
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = frm.mTelPCont.Text 'Contact Phone
             b = FormatTel(b, 0)
             cux = 438
             cuy = 363
-            OfDat.PrintText()
+            frmImp.PrintText()
 
             b1 = frm.mPerPin.Text
             cuy = 386
             b = Mid(b1, 1, 1)
             cux = 475
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = Mid(b1, 2, 1)
             cux = 496
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = Mid(b1, 3, 1)
             cux = 518
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = Mid(b1, 4, 1)
             cux = 539
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = Mid(b1, 5, 1)
             cux = 561
-            OfDat.PrintText()
+            frmImp.PrintText()
         Else
             b = "x"
             cux = 68
             cuy = 401
-            OfDat.PrintText()
+            frmImp.PrintText()
         End If
 
         '          ***   Now print Employer information   ***
         b = vlr(0) 'Owner OR manager name
         cux = 123
         cuy = 478
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = vlr(0) 'Owner OR manager name
         cux = 410
         cuy = 471
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = vlr(2) 'Owner title OR manager title
         cux = 410
         cuy = 495
-        OfDat.PrintText()
+        frmImp.PrintText()
         b = vlr(1) 'Owner phone OR manager phone
         cux = 438
         cuy = 519
-        OfDat.PrintText()
+        frmImp.PrintText()
 
         ' Both date branches print at x 122, y 519. ck4 uses today's date and otherwise the date
         ' comes from mFechaImp through FormatFecha.
@@ -376,7 +376,7 @@ Partial Module PrintForms
             c = frm.mFechaImp.Text
             b = FormatFecha(c)
         End If
-        OfDat.PrintText()
+        frmImp.PrintText()
 
         ' With rbE3 checked, the whole paid-preparer block is skipped. Otherwise ReDim replaces
         ' vlr with 19 empty slots, and the signer values are lost, which is fine because they were
@@ -399,7 +399,7 @@ Partial Module PrintForms
                 b = "x"
                 cux = 564
                 cuy = 542
-                OfDat.PrintText()
+                frmImp.PrintText()
             End If
             vlr(13) = DatosPrep.EspDir1 & " " & DatosPrep.EspDir2  'Firm's address
             vlr(14) = DatosPrep.EspMun   'Firm's municipio
@@ -414,11 +414,11 @@ Partial Module PrintForms
             b = vlr(8)   'Preparer's name
             cux = 158
             cuy = 560
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(17)    'Preparer Identification Number PTIN
             cux = 459
             cuy = 560
-            OfDat.PrintText()
+            frmImp.PrintText()
             cux = 459
             cuy = 584
             ' This is the same date rule as the signer date, drawn at the preparer position.
@@ -428,43 +428,43 @@ Partial Module PrintForms
                 c = frm.mFechaImp.Text
                 b = FormatFecha(c)
             End If
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(9)    'Firm's name
             cux = 158
             cuy = 608
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(10)   'SSN
             cux = 459
             cuy = 608
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(13)   'Firm's address
             cux = 158
             cuy = 632
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(11)
             cux = 459
             cuy = 632
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(14)    'Firm's municipio
             cux = 158
             cuy = 656
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(15)   'Firm's country
             cux = 364
             cuy = 656
-            OfDat.PrintText()
+            frmImp.PrintText()
             b = vlr(16)   'Firm's ZIP code
             cux = 459
             cuy = 656
-            OfDat.PrintText()
+            frmImp.PrintText()
         End If
 
-        OfDat.ProgressBar1.Value = 100
-        ' PrintNow sends both pages out. Clearing OfDat only drops this local reference to the
+        frmImp.ProgressBar1.Value = 100
+        ' PrintNow sends both pages out. Clearing frmImp only drops this local reference to the
         ' shared form.
-        OfDat.PrintNow()
+        frmImp.PrintNow()
 
-        OfDat = Nothing
+        frmImp = Nothing
 
     End Sub
 
@@ -485,8 +485,8 @@ Partial Module PrintForms
             Exit Sub
         End If
 
-        Dim OfDat As Imprimir = Imprimir
-        OfDat.InitializePDFControl()
+        Dim frmImp As Imprimir = Imprimir
+        frmImp.InitializePDFControl()
 
         Imprimir.ProgressBar1.Value = 50
 
@@ -498,32 +498,32 @@ Partial Module PrintForms
         If ContribucionesDesInc.rbT4.Checked Then b = "12/31/" & AnoInUse
         cux = 110
         cuy = 185
-        OfDat.PrintText2()
+        frmImp.PrintText2()
 
         cux = 390
         b = ContribucionesDesInc.tbNumPol.Text
-        OfDat.PrintText2()
+        frmImp.PrintText2()
 
         cuy = 273
         cux = 140
         b = Format(Today, "MM/dd/yyyy")
-        OfDat.PrintText2()
+        frmImp.PrintText2()
 
         cux = 110
         cuy = 306
         b = SysDatos.sNombrePat
-        OfDat.PrintText2()
+        frmImp.PrintText2()
 
         ' The address block steps down 10 units per line from y 306. Line two appears only when
         ' sDir2P is not blank, so the city line lands at 326 without it or 336 with it.
         cuy = cuy + 10
         b = SysDatos.sDir1P
-        OfDat.PrintText2()
+        frmImp.PrintText2()
 
         If Trim(SysDatos.sDir2P) <> "" Then
             cuy = cuy + 10
             b = SysDatos.sDir2P
-            OfDat.PrintText2()
+            frmImp.PrintText2()
         End If
 
         b = SysDatos.sZipP
@@ -533,11 +533,11 @@ Partial Module PrintForms
         ' with single spaces.
         b = SysDatos.sCiudadP & " " & SysDatos.sPaisP & " " & c
         cuy = cuy + 10
-        OfDat.PrintText2()
+        frmImp.PrintText2()
         b = ContribucionesDesInc.mNum4.Text       'Numero laboratorio
         cuy = 210
         cux = 560
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
 
 
         ' These amounts are right-aligned at x 580 going down the column. valCal2 is a shared
@@ -545,28 +545,28 @@ Partial Module PrintForms
         cux = 580
         b = FormatNumber(ContribucionesDesInc.un05.Value, 2)
         cuy = 232
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
         b = FormatNumber(ContribucionesDesInc.unb2.Value, 2)
         cuy = 250
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
         b = FormatNumber(ContribucionesDesInc.unb1.Value, 2)
         cuy = 270
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
         b = FormatNumber(valCal2, 2)
         cuy = 288
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
         b = FormatNumber(ContribucionesDesInc.unb3.Value, 2)
         cuy = 303
-        OfDat.PrintAlignRight2()
+        frmImp.PrintAlignRight2()
 
-        OfDat.ProgressBar1.Value = 100
+        frmImp.ProgressBar1.Value = 100
 
-        OfDat.PrintNow()
+        frmImp.PrintNow()
 
         ' The progress bar is reset to zero after printing, so the shared form shows no leftover
         ' progress.
-        OfDat.ProgressBar1.Value = 0
-        OfDat = Nothing
+        frmImp.ProgressBar1.Value = 0
+        frmImp = Nothing
 
     End Sub
 
