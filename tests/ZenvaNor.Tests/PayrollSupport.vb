@@ -11,13 +11,18 @@ Module PayrollSupport
     ''' <summary>The company database of the running test.</summary>
     Public PayDb As String
 
-    ''' <summary>Signs in a new tenant's admin and makes its company with the employer's SysData row.</summary>
+    ''' <summary>
+    ''' Signs in a new tenant's admin and makes its company with the employer's SysData row, its e-mail
+    ''' and physical address filled as the company screen requires them (without them the main
+    ''' window's start-up check shows FaltaDirOEmail some 3 s after it opens).
+    ''' </summary>
     Public Function NewPayrollCompany() As String
         Dim Tenant As String = ""
         Dim User As String = NewTenant(Tenant)
         SignIn(Tenant, User)
         PayDb = NewCompany(Tenant, User)
-        Exec("INSERT INTO `" & PayDb & "`.SysData (SysNomP, SysDir1, SysCiud, SysPais, SysZip, SysNPaF) VALUES ('TALLER NOMINA INC', 'CALLE 1', 'SAN JUAN', 'PR', '00901', '660123456')")
+        Exec("INSERT INTO `" & PayDb & "`.SysData (SysNomP, SysDir1, SysCiud, SysPais, SysZip, SysDiF1, SysCiuF, SysPaiF, SysZipF, SysNPaF, SysEmail) " &
+             "VALUES ('TALLER NOMINA INC', 'CALLE 1', 'SAN JUAN', 'PR', '00901', 'CALLE 1', 'SAN JUAN', 'PR', '00901', '660123456', 'nomina@taller.example')")
         Return PayDb
     End Function
 
