@@ -449,6 +449,8 @@ Partial Public Class Contribuciones941X
         If rbT2.Checked Then i9 = (2 & AnoInUse)
         If rbT3.Checked Then i9 = (3 & AnoInUse)
         If rbT4.Checked Then i9 = (4 & AnoInUse)
+        ' ec belongs to the quarter: one without a saved row has its first save insert it.
+        ec = False
 
         Try
             sql = "SELECT * FROM F941X WHERE pAno='" & i9 & "'"
@@ -456,9 +458,9 @@ Partial Public Class Contribuciones941X
                 con.Open()
                 Using mCommand = New MySqlCommand(sql, con)
                     Using oDR = mCommand.ExecuteReader
-                        ' With no saved row the routine leaves every control as it was and skips
-                        ' setting ec and tv. The Using blocks still dispose the reader and
-                        ' connection on this early exit.
+                        ' With no saved row the routine leaves every control as it was and ec
+                        ' False. The Using blocks still dispose the reader and connection on this
+                        ' early exit.
                         If Not oDR.Read Then Exit Sub
                         mFecError.Text = oDR("pFecDes")
                         If oDR("pCual") = 1 Then rb91.Checked = True
@@ -574,8 +576,8 @@ Partial Public Class Contribuciones941X
                     End Using
                 End Using
             End Using
-            ' ec and tv are set to True only after a row has been read and applied without error.
-            ec = True : tv = True
+            ' ec is set to True only after a row has been read and applied without error.
+            ec = True
         Catch ex As Exception
             RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
             answer = 255 : Exit Sub

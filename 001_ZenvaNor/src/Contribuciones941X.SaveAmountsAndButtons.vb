@@ -11,7 +11,7 @@ Partial Public Class Contribuciones941X
     ''' <summary>
     ''' Builds the row for the chosen quarter from the form, holding the flags in vlr and the date
     ''' text in f. It then either inserts a new F941X row or updates the existing one, depending on
-    ''' ec, tv and a lookup by key. After an insert, answer is 0 on success and 255 on failure.
+    ''' ec and a lookup by key. After an insert, answer is 0 on success and 255 on failure.
     ''' </summary>
     Private Sub saveAmounts()
         'Revisar cual es el trimestre en uso
@@ -71,8 +71,7 @@ Partial Public Class Contribuciones941X
 
         'Es primera entrada?
         If tv = True Then
-            ' The flag is cleared here, so only the one call that follows an update is skipped;
-            ' the call after that saves normally.
+            ' Nothing on this form sets tv any more: every call follows an edit, so none is skipped.
             tv = False
             Exit Sub
         End If
@@ -150,9 +149,6 @@ Actualizar:
           "pTe05='" & MySqlHelper.EscapeString(tbDet05.Text) & "', pTe06='" & MySqlHelper.EscapeString(tbDet06.Text) & "', pTe07='" & MySqlHelper.EscapeString(tbDet07.Text) & "', pTe08='" & MySqlHelper.EscapeString(tbDet08.Text) & "', pTe09='" & MySqlHelper.EscapeString(tbDet09.Text) & "', pTe10='" & MySqlHelper.EscapeString(tbDet10.Text) & "' " &
           "WHERE pAno='" & i9 & "'"
         ExecuteSQLCmd(sql)
-        ' Causes the next call to saveAmounts to return without writing; see the check on tv
-        ' above.
-        tv = True
     End Sub
 
     ''' <summary>

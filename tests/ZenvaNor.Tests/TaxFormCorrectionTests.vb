@@ -193,4 +193,44 @@ Public Class TaxFormCorrectionTests
         End Using
     End Sub
 
+    ' Each edit of a corrected amount is stored as it is made: the first one inserts the quarter's
+    ' row, every later one updates it, also after the quarter is chosen again, and another quarter
+    ' gets its own row.
+    <Fact>
+    Public Sub Correction941XSavesEveryEditOfEachQuarter()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260109", 2000D)
+        AddPayroll("E1", "20260403", 9000D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones941X)("941-X (PR)")
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0, 10), "the year list was not filled")
+                Dim Saved = Function(q As String) CDec(Scalar("SELECT p12b FROM `" & TaxDb & "`.F941X WHERE pAno=@q", "@q", q))
+                F.rbT1.PerformClick()
+                For Each V In {1500D, 1600D, 1700D}
+                    F.unC05.Value = V
+                    KeyUpIn(F.unC05)
+                    Assert.Equal(V, Saved("12026"))
+                Next
+                F.rbT2.PerformClick()
+                F.unC05.Value = 8000D
+                KeyUpIn(F.unC05)
+                Assert.Equal(8000D, Saved("22026"))
+                F.rbT1.PerformClick()
+                Assert.Equal(1700D, CDec(F.unC05.Value))
+                F.unC05.Value = 1800D
+                KeyUpIn(F.unC05)
+                Assert.Equal(1800D, Saved("12026"))
+                Assert.Equal(8000D, Saved("22026"))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
