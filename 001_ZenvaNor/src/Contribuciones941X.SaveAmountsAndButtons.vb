@@ -215,9 +215,9 @@ Actualizar:
         If rbT3.Checked = True Then Word = "3"
         If rbT4.Checked = True Then Word = "4"
 
-        ' AnoInUse 2026 prints with Print941PRX26, while 2024 and 2025 print with Print941PRX24.
-        ' Earlier years print nothing.
-        If AnoInUse = 2026 Then Print941PRX26(Me) Else If AnoInUse >= 2024 Then Print941PRX24(Me)
+        ' AnoInUse 2026 and later prints with Print941PRX26, while 2024 and 2025 print with
+        ' Print941PRX24. Earlier years print nothing.
+        If AnoInUse >= 2026 Then Print941PRX26(Me) Else If AnoInUse >= 2024 Then Print941PRX24(Me)
 
         Exit Sub
     End Sub

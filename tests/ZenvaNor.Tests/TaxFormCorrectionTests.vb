@@ -233,4 +233,33 @@ Public Class TaxFormCorrectionTests
         End Using
     End Sub
 
+    ' A year after 2026 prints on the current form (the 2026 one), as its instructions do.
+    <Fact>
+    Public Sub Correction941XOfALaterYearPrintsTheCurrentForm()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20270108", 3000D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones941X)("941-X (PR)")
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0, 10), "the year list was not filled")
+                Assert.Equal("2027", F.ComboBox1.Text)
+                F.rbT1.PerformClick()
+                F.unC05.Value = 2500D
+                KeyUpIn(F.unC05)
+                F.mFecError.Text = "03152026"
+                ClearPrintOutput()
+                F.ub2.PerformClick()
+                Assert.True(PrintedText() <> "", "no PDF; messages: " & String.Join(" | ", Seen))
+                Assert.Equal("Forma_941x-sp.pdf", Variables.FileToOpen)
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
