@@ -350,13 +350,16 @@ Partial Public Class Contribuciones
         i2 = 0
         ' valor6 is set to "&TOTAL" before the monthly columns are filled.
         valor6 = "&TOTAL"
-        ' If MT is less than MC, this loop body never runs and only the Total column is produced.
-        For i As Integer = MC To MT
-            valor15 = CambiarNumericoAMes(CByte(i), False)
-            ' The dates are built as year, two-digit month and day text. For i = 2, fd1 ends in
+        ' If MT is less than MC, the period runs into the next year: i goes on past 12, and i = 13
+        ' is January of AnoInUse + 1. MC = 11 and MT = 2 give November to February.
+        For i As Integer = MC To MT + If(MT < MC, 12, 0)
+            Dim Mes As Integer = (i - 1) Mod 12 + 1
+            Dim Ano As Integer = AnoInUse + (i - 1) \ 12
+            valor15 = CambiarNumericoAMes(CByte(Mes), False)
+            ' The dates are built as year, two-digit month and day text. For Mes = 2, fd1 ends in
             ' "0201". fd2 ends in "0228", or in "0229" in a leap year.
-            Dim fd1 As String = AnoInUse & i.ToString("00") & "01"
-            Dim fd2 As String = AnoInUse & i.ToString("00") & Date.DaysInMonth(AnoInUse, i).ToString("00")
+            Dim fd1 As String = Ano & Mes.ToString("00") & "01"
+            Dim fd2 As String = Ano & Mes.ToString("00") & Date.DaysInMonth(Ano, Mes).ToString("00")
             FechaEnUso = fd1
             sql = SqlTotalesNominas(fd1, fd2, True)
             GetTotalesFlat()
@@ -376,13 +379,13 @@ Partial Public Class Contribuciones
             End If
             ts += 1
             ' i2 keeps the last month number that the loop went through.
-            i2 = i
+            i2 = Mes
         Next
         valor15 = "Total"
-        ' The Total column queries one range, from the first day of MC to the last day of MT,
-        ' instead of adding up the monthly columns.
+        ' The Total column queries one range, from the first day of MC to the last day of MT (of
+        ' the next year when MT is less than MC), instead of adding up the monthly columns.
         Dim fd10 As String = AnoInUse & MC.ToString("00") & "01"
-        Dim fd22 As String = AnoInUse & MT.ToString("00") & Date.DaysInMonth(AnoInUse, MT).ToString("00")
+        Dim fd22 As String = (AnoInUse + If(MT < MC, 1, 0)) & MT.ToString("00") & Date.DaysInMonth(AnoInUse + If(MT < MC, 1, 0), MT).ToString("00")
         FechaEnUso = fd10
         sql = SqlTotalesNominas(fd10, fd22, True)
         GetTotalesFlat()

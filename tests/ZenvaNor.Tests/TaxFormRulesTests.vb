@@ -144,4 +144,38 @@ Public Class TaxFormRulesTests
         Assert.Empty(Seen)
     End Sub
 
+    ' The payroll adjustment (ub03) of a period from November to February runs into the next year:
+    ' one column a month, then the whole period's total.
+    <Fact>
+    Public Sub PayrollAdjustmentOfAPeriodIntoTheNextYearShowsEachMonthAndTheTotal()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20251031", 9999D)
+        AddPayroll("E1", "20251114", 1000D)
+        AddPayroll("E1", "20251212", 1200D)
+        AddPayroll("E1", "20260116", 1300D)
+        AddPayroll("E1", "20260213", 1400D)
+        AddPayroll("E1", "20260313", 9999D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = "2025"
+                Dim F = OpenFromRibbon(Of Contribuciones)("toolContribucionesMensuales")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not Variables.FlagStart, 10), "the year list was not filled")
+                Assert.Equal("2025", CStr(Variables.AnoInUse))
+                F.rbC11.PerformClick()
+                F.rbT2.PerformClick()
+                F.ub03.PerformClick()
+                Dim Pagos = Function(col As Integer) Convert.ToString(F.ug1.Rows(0).Cells(col).Value)
+                Dim Shown = Function(v As Decimal) FormatNumber(v, 2, TriState.True, TriState.UseDefault, TriState.UseDefault)
+                Assert.Equal({Shown(1000D), Shown(1200D), Shown(1300D), Shown(1400D), Shown(4900D)}, {Pagos(1), Pagos(2), Pagos(3), Pagos(4), Pagos(5)})
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
