@@ -71,8 +71,9 @@ Partial Public Class Contribuciones
         dataTable.Columns.Add(c)
 
         ' Each block below appends one row holding only its DESCRIPCION label. Row position is the
-        ' row's identity: ShowAjusteMensual writes by index through ug1.Rows(n), so inserting or
-        ' moving a row here shifts every value written there.
+        ' row's identity: ShowContMensTodos and ShowContMensUnoSolo write rows 0 to 41 by index
+        ' through ug1.Rows(n), so inserting or moving a row here shifts every value written there.
+        ' (ShowAjusteMensual writes the 26 rows of ShowHeadingForAjusteNomina, not these.)
         c = Nothing
         row = dataTable.NewRow()
         row("DESCRIPCION") = "Total Empleados"
@@ -250,7 +251,7 @@ Partial Public Class Contribuciones
         ug1.DataSource = dataTable
         ug1.DataBind()
         With ug1.DisplayLayout.Bands(0)
-            ' Total column headers start blank. ShowAjusteMensual fills one caption with valor15
+            ' Total column headers start blank. ShowContMensTodos fills one caption with valor6
             ' each time it writes that column's values.
             .Columns("TOTALA").Header.Caption = ""
             .Columns("TOTALB").Header.Caption = ""
@@ -266,7 +267,7 @@ Partial Public Class Contribuciones
         lbPeriodo.Visible = True
         ub05.Visible = True
         ub06.Visible = True
-        ' ts is reset to 0 here. ShowAjusteMensual uses it both as the cell index and to pick the
+        ' ts is reset to 0 here. ShowContMensTodos uses it both as the cell index and to pick the
         ' header, so it must be set to at least 1 before that method runs; index 0 is the
         ' DESCRIPCION column.
         ts = 0
