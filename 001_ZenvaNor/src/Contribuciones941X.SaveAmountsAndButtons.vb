@@ -71,7 +71,7 @@ Partial Public Class Contribuciones941X
 
         'Es primera entrada?
         If tv = True Then
-            ' Nothing on this form sets tv any more: every call follows an edit, so none is skipped.
+            ' Nothing on this form sets tv: every call follows an edit, so none is skipped.
             tv = False
             Exit Sub
         End If
