@@ -1166,10 +1166,10 @@ L4:
 
     ''' <summary>
     ''' Writes a fixed-layout text file, SegChof_&lt;employer&gt;.txt under
-    ''' Udir\SegChof-Magnetico\&lt;employer&gt;\&lt;year&gt;\. It starts with the chauffeur employer
-    ''' number and the employer name padded with spaces and passed through aleft with 75. Each
-    ''' employee then adds the Social Security number, name fields padded to 30, 1, 30 and 30, the
-    ''' license padded to 7, a two-digit week count, the quarter digit and the year.
+    ''' Udir\SegChof-Magnetico\&lt;employer&gt;\&lt;year&gt;\, one line per employee. Each line starts
+    ''' with the chauffeur employer number and the employer name padded with spaces and passed
+    ''' through aleft with 75, then the Social Security number, name fields padded to 30, 1, 30 and
+    ''' 30, the license padded to 7, a two-digit week count, the quarter digit and the year.
     ''' </summary>
     Private Sub SetDirParaMagneticoSC()
         ' answer starts at 255 so an early exit reports failure; it is set to 0 once the file is
@@ -1254,6 +1254,7 @@ L4:
         b1 = FilesDef.SysDatos.sNombrePat + Space(75)
         b1 = aleft(b1, 75)
         vl = vl & b1
+        Dim Encabezado As String = vl
         '---------------------------------------------------------
         ds = New DataSet("Empleados")
 
@@ -1273,6 +1274,7 @@ L4:
         i4 = 10
         '-------------------------------------------------------
         For Each row As DataRow In ds.Tables(0).Rows
+            TSema = 0
             CodigoActual = row.Item("Codigo")
             ProcessDialog.Label1.Text = CodigoActual
             ProcessDialog.Refresh()
@@ -1315,12 +1317,13 @@ L4:
                 GoTo L1
             End Try
 
-            vl = vl & ESs
+            vl = Encabezado & ESs
 
             Em1 = Em1 + Space(30)
             Em1 = aleft(Em1, 30)
             vl = vl & Em1
 
+            Em2 = Em2 + Space(1)
             Em2 = aleft(Em2, 1)
             vl = vl & Em2
 
@@ -1336,15 +1339,15 @@ L4:
             ELi = aleft(ELi, 7)
             vl = vl & ELi
 
-            ' The trimmed Str(TSChofR) is prefixed with 00 and passed through aRight with 2, so a
-            ' value of 9 goes in as 009.
-            f = "00" & Trim(Str(TSChofR))
+            ' The employee's capped week count is prefixed with 00 and passed through aRight with
+            ' 2, so 9 weeks go in as 09.
+            f = "00" & Trim(Str(TSema))
             f = aRight(f, 2)
             vl = vl & f
 
             vl = vl & ib
             vl = vl & AnoInUse
-            Print(Fi, vl)
+            PrintLine(Fi, vl)
 ' Reader and connection are released for every employee, including skipped ones.
 L1:
             rd.Dispose()

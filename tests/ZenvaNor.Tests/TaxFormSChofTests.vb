@@ -47,5 +47,43 @@ Public Class TaxFormSChofTests
             End Try
         End Using
     End Sub
+    ' The quarter's text file for the portal (SetDirParaMagneticoSC): one line per chauffeur, each with
+    ' the employer number and name, the chauffeur's fields, his own weeks (capped at 14), the quarter and
+    ' the year. C1 pays 1.00 in eight weeks (16, capped to 14), C2 0.50 in four (4).
+    <Fact>
+    Public Sub QuarterTextFileHasOneLinePerChauffeurWithHisCappedWeeks()
+        NewTaxCompany()
+        AddEmployee("C1", "RAUL", "SOTO", "581000021", chofer:=1)
+        AddEmployee("C2", "IVAN", "RIOS", "581000022", chofer:=1)
+        For Each D In {"20260702", "20260709", "20260716", "20260723", "20260730", "20260806", "20260813", "20260820"}
+            AddPayroll("C1", D, 600D, segChof:=1D)
+        Next
+        For Each D In {"20260702", "20260709", "20260716", "20260723"}
+            AddPayroll("C2", D, 600D, segChof:=0.5D)
+        Next
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen, "FinExpExcel=FirstButton", "FinExpRegular=FirstButton")
+            Try
+                Dim F = OpenFromRibbon(Of ContribucionesSChof)("toolSeguroChoferil")
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "SegChof-Magnetico", "TALLER PRUEBA INC", "2026", "SegChof_TALLER PRUEBA INC.txt")
+                Dim Xls As String = IO.Path.Combine(IO.Path.GetDirectoryName(Txt).Replace("SegChof-Magnetico", "ExcelSegChof"), "SegChof-TALLER PRUEBA INC-2026-Trim3." & Variables.ExcelExt)
+                For Each Old In {Txt, Xls}
+                    If IO.File.Exists(Old) Then IO.File.Delete(Old)
+                Next
+                F.ComboBox1.Text = "2026"
+                F.rbT3.PerformClick()
+                GetType(ContribucionesSChof).GetMethod("SetDirParaMagneticoSC", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+                Dim Head As String = "7654321" & "TALLER PRUEBA INC".PadRight(75)
+                Dim Lines As String() = IO.File.ReadAllLines(Txt)
+                Assert.Equal(2, Lines.Length)
+                Assert.Equal(Head & "581000021" & "RAUL".PadRight(30) & " " & "SOTO".PadRight(30) & "".PadRight(30) & "LC1".PadRight(7) & "14" & "3" & "2026", Lines(0))
+                Assert.Equal(Head & "581000022" & "IVAN".PadRight(30) & " " & "RIOS".PadRight(30) & "".PadRight(30) & "LC2".PadRight(7) & "04" & "3" & "2026", Lines(1))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
 
 End Class
