@@ -7,9 +7,10 @@ Partial Module PrintForms
     ''' line.
     ''' </summary>
     Public Sub GetContratadoDir()
-        ' Only valor18 is cleared up front. If no row matches, valor9 to valor17 keep whatever
-        ' an earlier call left in them, while valor18 ends empty.
-        valor18 = ""
+        ' All ten are cleared up front, so an employee with no row (or a failed read) ends with
+        ' them empty rather than with an earlier employee's data.
+        valor9 = "" : valor10 = "" : valor11 = "" : valor12 = "" : valor13 = ""
+        valor14 = "" : valor15 = "" : valor16 = "" : valor17 = "" : valor18 = ""
         Dim cn As New MySqlConnector.MySqlConnection(ConnString)
         Dim cmd As MySqlConnector.MySqlCommand = cn.CreateCommand
         Dim dr As MySqlConnector.MySqlDataReader = Nothing

@@ -72,6 +72,7 @@ Public Class ChequeTests
     End Sub
 
     ' The whole address (DireccionToda) is one text of three lines: street, second line, town state zip.
+    ' A2 is taken off the employee list after the run: his cheque prints with no address, not A1's.
     <Fact>
     Public Sub ChequeAddressIsPrintedOnThreeLines()
         NewPayrollCompany()
@@ -86,6 +87,7 @@ Public Class ChequeTests
                 Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
                 MakeTwoEmployeePayroll(F)
                 F.Close()
+                Exec("DELETE FROM `" & PayDb & "`.Empleados WHERE Codigo='A2'")
                 Compdata.ImpCkOComp = False
                 Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
                 Raise(P, GetType(Form), "OnActivated")
@@ -105,6 +107,7 @@ Public Class ChequeTests
         Dim Street As Integer = Array.IndexOf(Lines, "CALLE SOL 10")
         Assert.True(Street >= 0, Cheques)
         Assert.Equal({"CALLE SOL 10", "APT 3", "MAYAGUEZ PR 00680"}, Lines.Skip(Street).Take(3).ToArray())
+        Assert.Equal(1, Lines.Count(Function(L) L = "CALLE SOL 10"))
     End Sub
 
 End Class
