@@ -256,8 +256,8 @@ Partial Module PrintForms
             cuy = 732
             .PrintAlignRight()
 
-            ' With rbD2 checked, the form is filled but PrintNow is skipped, so nothing is
-            ' printed.
+            ' With rbD2 checked, PrintNow is left to PrintIncTaxAnejoB2017, which appends the Annex B
+            ' page to this document and prints both.
             If Not frm.rbD2.Checked Then
                 .PrintNow()
             End If
