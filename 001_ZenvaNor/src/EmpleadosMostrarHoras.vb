@@ -580,7 +580,7 @@ Public Class EmpleadosMostrarHoras
 
                 BuscarPorMes()
                 ' answer 255 means one of BuscarPorMes's queries failed or found no employee
-                ' record. That employee is skipped and gets no row.
+                ' record. That employee is skipped and gets no row; the next call clears it.
                 If answer = 255 Then
                     Continue For
                 End If
@@ -592,9 +592,7 @@ Public Class EmpleadosMostrarHoras
                 If wk = False Then
                     GoTo redo
                 End If
-                ' The totals must go back to zero for each employee. BuscarPorMes only assigns
-                ' sums that are not NULL, so an employee with no payroll rows in the range would
-                ' otherwise show the previous employee's totals.
+                ' The totals go back to zero for each employee; BuscarPorMes sets all nine again.
                 valcal = 0
                 valCal1 = 0
 
@@ -685,6 +683,7 @@ redo:
     ''' ends, into valCal1..valCal9. It then loads that employee's record into Nbre.
     ''' </summary>
     Private Sub BuscarPorMes()
+        answer = 0
         Try
             sql = "SELECT SUM(HrsSencillas0) as TotHorasS0, SUM(HrsSencillas1) as TotHorasS1, SUM(HrsDobles0) as TotHorasD0, SUM(HrsDobles1) as TotHorasD1, SUM(HrsTMedio0) as TotHorasM0, SUM(HrsTMedio1) as TotHorasM1, SUM(HrsVac) as TotHorasVac, SUM(HrsEnf) as TotHorasEnf, SUM(HrsMat) as TotHorasMat FROM Nominas WHERE CodigoNM=@codigo And FechaNm>=@fech1 And FechaNm<=@fech2"
 
@@ -699,17 +698,16 @@ redo:
             rd = command1.ExecuteReader 'Creates the dataReader
             rd.Read()
 
-            ' SUM returns NULL when no payroll row falls in the range. The check leaves the value
-            ' at the zero set by ProcessBusquedaHoras.
-            If Not IsDBNull(rd("TotHorasS0")) Then valCal1 = Val(rd("TotHorasS0"))
-            If Not IsDBNull(rd("TotHorasS1")) Then valCal2 = Val(rd("TotHorasS1"))
-            If Not IsDBNull(rd("TotHorasD0")) Then valCal3 = Val(rd("TotHorasD0"))
-            If Not IsDBNull(rd("TotHorasD1")) Then valCal4 = Val(rd("TotHorasD1"))
-            If Not IsDBNull(rd("TotHorasM0")) Then valCal5 = Val(rd("TotHorasM0"))
-            If Not IsDBNull(rd("TotHorasM1")) Then valCal6 = Val(rd("TotHorasM1"))
-            If Not IsDBNull(rd("TotHorasVac")) Then valCal7 = Val(rd("TotHorasVac"))
-            If Not IsDBNull(rd("TotHorasEnf")) Then valCal8 = Val(rd("TotHorasEnf"))
-            If Not IsDBNull(rd("TotHorasMat")) Then valCal9 = Val(rd("TotHorasMat"))
+            ' SUM returns NULL when no payroll row falls in the range, which gives zero.
+            valCal1 = If(IsDBNull(rd("TotHorasS0")), 0, Val(rd("TotHorasS0")))
+            valCal2 = If(IsDBNull(rd("TotHorasS1")), 0, Val(rd("TotHorasS1")))
+            valCal3 = If(IsDBNull(rd("TotHorasD0")), 0, Val(rd("TotHorasD0")))
+            valCal4 = If(IsDBNull(rd("TotHorasD1")), 0, Val(rd("TotHorasD1")))
+            valCal5 = If(IsDBNull(rd("TotHorasM0")), 0, Val(rd("TotHorasM0")))
+            valCal6 = If(IsDBNull(rd("TotHorasM1")), 0, Val(rd("TotHorasM1")))
+            valCal7 = If(IsDBNull(rd("TotHorasVac")), 0, Val(rd("TotHorasVac")))
+            valCal8 = If(IsDBNull(rd("TotHorasEnf")), 0, Val(rd("TotHorasEnf")))
+            valCal9 = If(IsDBNull(rd("TotHorasMat")), 0, Val(rd("TotHorasMat")))
 
             rd.Close()
             myCon1.Close()

@@ -100,4 +100,33 @@ Public Class EmployeeReportTests
         End Using
     End Sub
 
+    ' E1's record cannot be read (a NULL in Puesto): the user is told and E1 gets no row, but E2, who
+    ' follows and has no payroll in the months, still gets its own row, with no hours.
+    <Fact>
+    Public Sub HoursWorkedGoesOnPastAnEmployeeWhoseRecordCannotBeRead()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET EmpSort=Codigo, Puesto=IF(Codigo='E1', NULL, Puesto)")
+        AddPayroll("E1", "20260109", 600D)
+        Exec("UPDATE `" & TaxDb & "`.Nominas SET HrsSencillas0=40")
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of EmpleadosMostrarHoras)("toolHorasTrabajadas")
+                F.rbc01.Checked = True
+                F.rbt03.Checked = True
+                Seen.Clear()
+                F.ub3.PerformClick()
+                Dim Row = Assert.Single(F.UltraGrid1.Rows)
+                Assert.Equal("Jose Diaz", CStr(Row.Cells("Nombre Empleado").Value))
+                Assert.Equal(0.0, CDbl(Row.Cells("Sencillas 0").Value))
+                Assert.Equal(0.0, CDbl(Row.Cells("Total Trab").Value))
+                Assert.Single(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
