@@ -79,8 +79,7 @@ Public Class EmpleadosMostrarHoras
     ''' </summary>
     Private Sub MostrarHorasEmp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' FlagStart makes the rbP click, ComboBox and month handlers return early while the form
-        ' is set up. In this class it is cleared again only in Load and at the end of
-        ' ProcessBusquedaHoras.
+        ' is set up. It is cleared again at the end of this handler and of ProcessBusquedaHoras.
         FlagStart = True
         UseForm = "MostrarHorasEmp"
 
@@ -105,6 +104,7 @@ Public Class EmpleadosMostrarHoras
         Me.Text = FilesDef.SysDatos.sNombrePat
         Cursor = Cursors.Default
         Me.Focus()
+        FlagStart = False
 
     End Sub
 

@@ -82,6 +82,13 @@ Public Class EmployeeReportTests
             Try
                 Dim F = OpenFromRibbon(Of EmpleadosMostrarHoras)("toolHorasTrabajadas")
                 Assert.NotNull(F)
+                ' First an earlier year, picked before any search: December 2025.
+                F.ComboBox1.SelectedIndex = F.ComboBox1.Items.IndexOf("2025")
+                F.rbc12.Checked = True
+                F.rbt12.Checked = True
+                F.ub3.PerformClick()
+                Assert.Equal("Cubre de Diciembre del 2025 Hasta Diciembre del 2025", F.Label4.Text)
+                Assert.Equal(40.0, CDbl(Assert.Single(F.UltraGrid1.Rows).Cells("Sencillas 0").Value))
                 F.ComboBox1.Text = "2026"
                 F.rbc01.Checked = True
                 F.rbt03.Checked = True
