@@ -43,6 +43,7 @@ Partial Public Class EmpleadosMostrarNom
         Dim aTmp As Integer
         Dim bTmp As Integer
         Dim dTmp As String
+        Dim eTmp As String
         Dim bActivo As Boolean
         aTmp = 0
         bTmp = 0
@@ -60,13 +61,14 @@ Partial Public Class EmpleadosMostrarNom
             ' "0301". Only keys ending in 01 are tested, so the chain below starts at the start
             ' date's month whatever its day.
             dTmp = Mid(mFechaI.Text, 1, 2) & "01"
-            ' Only the year of mFechaT bounds this loop, so the last year is processed through
-            ' December. For example, 03/01/2022 to 06/15/2023 runs March to December of 2022, then
-            ' all twelve months of 2023.
+            ' eTmp is the end date's year and month as yyyyMM; no month after it is processed.
+            ' For example, 03/01/2022 to 06/15/2023 runs March to December of 2022, then January
+            ' to June of 2023.
+            eTmp = Mid(mFechaT.Text, 7, 4) & Mid(mFechaT.Text, 1, 2)
             For x As Integer = aTmp To bTmp
                 ' These are separate Ifs, not ElseIf. Each matched block sets dTmp to the next
                 ' month's key, so the next If also matches and processing falls through to
-                ' December.
+                ' December, or stops after the end date's month.
                 If dTmp = "0101" Then
                     ' ANOCOM and ANOTER must be set, and f labelled, before each
                     ' ShowPagotTotProcess call. For x = 2023 this month runs from "20230101" to
@@ -77,77 +79,77 @@ Partial Public Class EmpleadosMostrarNom
                     ShowPagotTotProcess()
                     dTmp = "0201"
                 End If
-                If dTmp = "0201" Then
+                If dTmp = "0201" And CStr(x) & "02" <= eTmp Then
                     ANOCOM = CStr(x) & "0201"
                     ANOTER = CStr(x) & "0229"
                     f = "Febrero " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0301"
                 End If
-                If dTmp = "0301" Then
+                If dTmp = "0301" And CStr(x) & "03" <= eTmp Then
                     ANOCOM = CStr(x) & "0301"
                     ANOTER = CStr(x) & "0331"
                     f = "Marzo " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0401"
                 End If
-                If dTmp = "0401" Then
+                If dTmp = "0401" And CStr(x) & "04" <= eTmp Then
                     ANOCOM = CStr(x) & "0401"
                     ANOTER = CStr(x) & "0430"
                     f = "Abril " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0501"
                 End If
-                If dTmp = "0501" Then
+                If dTmp = "0501" And CStr(x) & "05" <= eTmp Then
                     ANOCOM = CStr(x) & "0501"
                     ANOTER = CStr(x) & "0531"
                     f = "Mayo " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0601"
                 End If
-                If dTmp = "0601" Then
+                If dTmp = "0601" And CStr(x) & "06" <= eTmp Then
                     ANOCOM = CStr(x) & "0601"
                     ANOTER = CStr(x) & "0630"
                     f = "Junio " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0701"
                 End If
-                If dTmp = "0701" Then
+                If dTmp = "0701" And CStr(x) & "07" <= eTmp Then
                     ANOCOM = CStr(x) & "0701"
                     ANOTER = CStr(x) & "0731"
                     f = "Julio " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0801"
                 End If
-                If dTmp = "0801" Then
+                If dTmp = "0801" And CStr(x) & "08" <= eTmp Then
                     ANOCOM = CStr(x) & "0801"
                     ANOTER = CStr(x) & "0831"
                     f = "Agosto " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "0901"
                 End If
-                If dTmp = "0901" Then
+                If dTmp = "0901" And CStr(x) & "09" <= eTmp Then
                     ANOCOM = CStr(x) & "0901"
                     ANOTER = CStr(x) & "0930"
                     f = "Septiembre " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "1001"
                 End If
-                If dTmp = "1001" Then
+                If dTmp = "1001" And CStr(x) & "10" <= eTmp Then
                     ANOCOM = CStr(x) & "1001"
                     ANOTER = CStr(x) & "1031"
                     f = "Octubre " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "1101"
                 End If
-                If dTmp = "1101" Then
+                If dTmp = "1101" And CStr(x) & "11" <= eTmp Then
                     ANOCOM = CStr(x) & "1101"
                     ANOTER = CStr(x) & "1130"
                     f = "Noviembre " & CStr(x)
                     ShowPagotTotProcess()
                     dTmp = "1201"
                 End If
-                If dTmp = "1201" Then
+                If dTmp = "1201" And CStr(x) & "12" <= eTmp Then
                     ANOCOM = CStr(x) & "1201"
                     ANOTER = CStr(x) & "1231"
                     f = "Diciembre " & CStr(x)

@@ -33,6 +33,13 @@ Public Class EmployeeReportTests
                 Assert.Equal(3, Fechas.Count)
                 Assert.Equal("Gran Total", Fechas.Last())
                 Assert.Equal("2,234.56", CStr(Rows.Last().Cells("Salar/Sueld").Value))
+                ' Monthly totals (ck2) of January to March 2026: three months and their total, not June's pay.
+                F.ck2.Checked = True
+                F.mFechaI.Text = "01/01/2026"
+                F.mFechaT.Text = "03/31/2026"
+                Rows = Enumerable.Range(0, F.UltraGrid1.Rows.Count).Select(Function(I) F.UltraGrid1.Rows(I)).ToList()
+                Assert.Equal({"Enero 2026", "Febrero 2026", "Marzo 2026", "Gran Total"}, Rows.Select(Function(R) CStr(R.Cells("FecOMes").Value)).ToArray())
+                Assert.Equal("1,000.00", CStr(Rows.Last().Cells("Salar/Sueld").Value))
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()
