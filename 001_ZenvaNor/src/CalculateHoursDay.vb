@@ -1133,12 +1133,16 @@ Public Class CalculateHoursDay
       Dim extraSum As TimeSpan = TimeSpan.Zero
       Dim mealSum As TimeSpan = TimeSpan.Zero
 
-      ' The week one and week two extra and meal boxes are parsed as TimeSpan and summed; blank
-      ' boxes are skipped.
-      If Me.txt1stExtra.Text <> "" Then extraSum += TimeSpan.Parse(Me.txt1stExtra.Text)
-      If Me.txt2ndExtra.Text <> "" Then extraSum += TimeSpan.Parse(Me.txt2ndExtra.Text)
-      If Me.txt1stMeal.Text <> "" Then mealSum += TimeSpan.Parse(Me.txt1stMeal.Text)
-      If Me.txt2ndMeal.Text <> "" Then mealSum += TimeSpan.Parse(Me.txt2ndMeal.Text)
+      ' The week one and week two extra and meal boxes are read as whole hours, which may pass
+      ' 24, and minutes, the way the calculation writes them, and summed; blank boxes are skipped.
+      Dim F As Func(Of String, TimeSpan) = Function(texto As String) As TimeSpan
+                                              Dim partes As String() = texto.Split(":"c)
+                                              Return TimeSpan.FromHours(Val(partes(0))) + TimeSpan.FromMinutes(Val(partes(1)))
+                                           End Function
+      If Me.txt1stExtra.Text <> "" Then extraSum += F(Me.txt1stExtra.Text)
+      If Me.txt2ndExtra.Text <> "" Then extraSum += F(Me.txt2ndExtra.Text)
+      If Me.txt1stMeal.Text <> "" Then mealSum += F(Me.txt1stMeal.Text)
+      If Me.txt2ndMeal.Text <> "" Then mealSum += F(Me.txt2ndMeal.Text)
 
       ' Sums are written as zero-padded whole hours and minutes, with an empty string for zero,
       ' the same shape the calculation writes into the boxes.

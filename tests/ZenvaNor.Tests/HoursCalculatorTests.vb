@@ -78,6 +78,41 @@ Public Class HoursCalculatorTests
         Assert.Empty(Seen)
     End Sub
 
+    ' Seven days of 6:00-5:00 (11 hours) are 77 hours: 40 regular and 37 extra, more than a day's
+    ' worth, which the payroll line still gets when the card is accepted.
+    <Fact>
+    Public Sub AWeekWithMoreThan24ExtraHoursIsAccepted()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Extra As String = Nothing
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          For R As Integer = 0 To 6
+                              Punch(C, R, 1, "600") : Punch(C, R, 2, "500")
+                          Next
+                          Extra = C.txt1stExtra.Text
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 0
+                F.ub5.PerformClick()
+                F.ub1.PerformClick()
+                Assert.Equal("37:00", Extra)
+                Assert.Equal(40D, CDec(F.unHrsS0.Value))
+                Assert.Equal(37D, CDec(F.unHrsM0.Value))
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
     ' Saved with the line, the accepted card stays in CalculatorData under the line's IDt; the line opened
     ' again on a fresh payroll screen hands the card back to the calculator.
     <Fact>
