@@ -45,7 +45,7 @@ Public Class NominasPagoDir
     ''' Adds Val(vlr(1)) once per detail line; the sum is written zero-padded to ten digits in both
     ''' control lines.
     ''' </summary>
-    Dim STDi As Integer
+    Dim STDi As Long
     Dim STDig As String
     ''' <summary>
     ''' Running total of TotalNeto over the detail lines. It is kept as a String, so each addition

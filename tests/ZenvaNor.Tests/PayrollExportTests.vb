@@ -46,6 +46,42 @@ Public Class PayrollExportTests
         Assert.All(Lines, Sub(L) Assert.Equal(94, L.Length))
     End Sub
 
+    ' Twelve entries under a nine-digit bank route: the batch and file controls carry the routes' sum,
+    ' 12 x 221500000 = 2658000000, and the run ends without a message.
+    <Fact>
+    Public Sub DirectDepositFileOfTwelveEntriesCarriesTheRouteSum()
+        NewPayrollCompany()
+        For I As Integer = 1 To 12
+            AddPayEmployee("A" & I, CStr(I), "PDCkOAhorro", "1", "PDRutaCuentaE", "021000021", "PDNumCuentaE", "111222333", "PDOKPreNote", "2")
+            Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES (@c, '20260109', 100)", "@c", "A" & I)
+        Next
+        Dim Seen As New List(Of String)
+        Dim Lines() As String = DirectDepositFile("221500000", Seen, Sub(P) P.ub1.PerformClick())
+        Assert.Empty(Seen)
+        Assert.StartsWith("82200000122658000000", Lines(14))
+        Assert.StartsWith("9000001000001000000122658000000", Lines(15))
+    End Sub
+
+    ''' <summary>
+    ''' The Pago Directo screen opened on the company's payrolls with bank BANCO UNO of the given route,
+    ''' act run on it, and the lines of the TraPagD.nmi it wrote; every message shown is noted in seen.
+    ''' </summary>
+    Private Shared Function DirectDepositFile(route As String, seen As List(Of String), act As Action(Of NominasPagoDir)) As String()
+        Exec("UPDATE `" & PayDb & "`.SysData SET BcoNombre1='BANCO UNO', NumRuta1=@r, IDCliente='9988'", "@r", route)
+        Try
+            Using Msg = PayMessages(seen)
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Raise(P, GetType(Form), "OnActivated")
+                Dim Previous As String = (Variables.Udir & "\PagoDirecto\" & SysDatos.sNombrePat & "\2026\TraPagD.nmi").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                If IO.File.Exists(Previous) Then IO.File.Delete(Previous)
+                act(P)
+                Return IO.File.ReadAllLines(Previous)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+    End Function
+
     ' One QuickBooks cheque per line, from the bank account chosen for the company, payable to the
     ' employee for the line's net (A1 492.54 with its 25 loan installment taken off, A2 687.33), and
     ' one journal entry for the run; the exported date is remembered so it is not sent twice.
