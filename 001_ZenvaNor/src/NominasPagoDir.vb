@@ -68,8 +68,8 @@ Public Class NominasPagoDir
     ''' </summary>
     Dim Fi As Integer
     ''' <summary>
-    ''' Source of the effective date for ProcesarBatch: 1 takes mFechaReg; 2 takes the payroll
-    ''' picked in ListBox1 and also hides Panel3 at the end.
+    ''' Source of the effective date for ProcesarBatch: 1 takes mFechaReg; 2 takes mFechaNYT, reads
+    ''' the payroll picked in ListBox1 and also hides Panel3 at the end.
     ''' </summary>
     Dim FlagM As Byte
     Private Sub _HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleCreated
@@ -520,22 +520,20 @@ Public Class NominasPagoDir
             GoTo Skip
         End If
         If FlagM = 1 Then c = mFechaReg.Text
-        If FlagM = 2 Then
-            c = ListBox1.Items(ListBox1.SelectedIndex)
-            c = ParseChar(c, "/")
-        End If
+        If FlagM = 2 Then c = mFechaNYT.Text
         FecEfectividad = c
-        ' For mFechaReg the text is MMDDYYYY, so the last two year digits, then the month, then
-        ' the day give YYMMDD.
+        ' For mFechaReg and mFechaNYT the text is MMDDYYYY, so the last two year digits, then the
+        ' month, then the day give YYMMDD.
         FecEfectividad = Mid(FecEfectividad, 7, 2) & Mid(FecEfectividad, 1, 2) & Mid(FecEfectividad, 3, 2)
         FecCreacion = Format(Now, "MM/dd/yyyy")
         ' Format yields MM/dd/yyyy, so characters 9-10, 1-2 and 4-5 rebuild today's date as
         ' YYMMDD.
         FecCreacion = Mid(FecCreacion, 9, 2) & Mid(FecCreacion, 1, 2) & Mid(FecCreacion, 4, 2)
         Label26.Text = "Procesando el Archivo TraPagD.NMI en estos momentos, Espere por Favor"
-        ' Rows are chosen by Label10, the newest payroll date, which FechaInvertE turns back into
-        ' its stored form.
+        ' Rows are chosen by Label10, the newest payroll date, or with FlagM 2 by the payroll picked
+        ' in ListBox1; FechaInvertE turns it back into its stored form.
         valor1 = Label10.Text
+        If FlagM = 2 Then valor1 = ListBox1.Items(ListBox1.SelectedIndex)
         valor1 = FechaInvertE(valor1)
         'Verificar que todos tengan PreNote
         Try

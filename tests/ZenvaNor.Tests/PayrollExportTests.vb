@@ -46,6 +46,26 @@ Public Class PayrollExportTests
         Assert.All(Lines, Sub(L) Assert.Equal(94, L.Length))
     End Sub
 
+    ' "Nóminas ya Trasladadas": the older payroll picked in the list is rebuilt (A1's one line of 300.00 on
+    ' 01/02/2026, not the newest run's two), effective on the date typed for it (01/15/2026: 260115).
+    <Fact>
+    Public Sub ReprocessedFileHoldsThePickedPayrollOnTheTypedEffectiveDate()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES ('A1', '20260102', 300), ('A1', '20260109', 492.54), ('A2', '20260109', 687.33)")
+        Dim Seen As New List(Of String)
+        Dim Lines() As String = DirectDepositFile("21500000", Seen, Sub(P)
+                                                                       P.ub5.PerformClick()
+                                                                       P.ListBox1.SelectedIndex = P.ListBox1.Items.IndexOf("01/02/2026")
+                                                                       P.mFechaNYT.Text = "01152026"
+                                                                       P.ub8.PerformClick()
+                                                                   End Sub)
+        Assert.Empty(Seen)
+        Assert.Equal("260115", Lines(1).Substring(69, 6))
+        Assert.StartsWith("622021000021111222333        0000030000", Lines(2))
+        Assert.StartsWith("8220000001", Lines(3))
+    End Sub
+
     ' Twelve entries under a nine-digit bank route: the batch and file controls carry the routes' sum,
     ' 12 x 221500000 = 2658000000, and the run ends without a message.
     <Fact>
