@@ -402,7 +402,6 @@ sigte:
                 If CancelNow Then
                     ' 92 is the shared code for an interrupted or failed run.
                     answer = 92
-                    BotonOff()
                     Exit Sub
                 End If
             Next

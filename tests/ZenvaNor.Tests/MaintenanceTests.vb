@@ -86,6 +86,36 @@ Public Class MaintenanceTests
         Assert.Equal(7000D, Base(Db, "20260109", "TotSujDS"))
     End Sub
 
+    ' Cancelar pressed while ten clean records are checked, with the recalculation also ticked: the run
+    ' stops there, no wage base is rewritten, and Salir then closes the dialog.
+    <Fact>
+    Public Sub CancelDuringTheCheckAlsoSkipsTheRecalculation()
+        Dim Db As String = NewPayrollCompany()
+        For I As Integer = 1 To 10
+            AddPayEmployee("A" & I, CStr(I), "EstCivil", "S", "Departamento", "TALLER", "FechaNac", "19800101", "TipoHora1", 15, "ClaFondo", "8810")
+        Next
+        Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, FechaNM, DepartamentoNM, TotalPagos) VALUES ('A1', '20260109', 'TALLER', 9500)")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Work = WhenShown(Of Mantenimiento)(Sub(M)
+                                                         M.ck1.Checked = True : M.ck4.Checked = True
+                                                         M.ck2.Checked = True : M.ck3.Checked = False
+                                                         ' Clicked when the check next lets events through.
+                                                         M.BeginInvoke(New Action(Sub() M.ub1.PerformClick()))
+                                                         M.ub2.PerformClick()
+                                                         If Not M.IsDisposed Then M.ub1.PerformClick()
+                                                     End Sub), _
+                  Guard = Deadline()
+                PayRibbon(Of Form)("toolReconstruirBaseDatos")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal(0D, Base(Db, "20260109", "TotSujDS"))
+    End Sub
+
     ''' <summary>Fails the test from within the ribbon's dialog when it has not returned 15 s on.</summary>
     Private Shared Function Deadline() As IDisposable
         Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 15000}
