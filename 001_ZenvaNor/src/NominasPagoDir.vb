@@ -520,7 +520,10 @@ Public Class NominasPagoDir
             GoTo Skip
         End If
         If FlagM = 1 Then c = mFechaReg.Text
-        If FlagM = 2 Then c = mFechaNYT.Text
+        If FlagM = 2 Then
+            c = mFechaNYT.Text
+            c = ParseChar(c, "/")
+        End If
         FecEfectividad = c
         ' For mFechaReg and mFechaNYT the text is MMDDYYYY, so the last two year digits, then the
         ' month, then the day give YYMMDD.
