@@ -439,6 +439,17 @@ Public Class CalculateHoursDay
 #End Region
 
    ''' <summary>
+   ''' Reads "h:mm" text with Val as whole hours, which may pass 24, and minutes; blank or colon-less
+   ''' text gives zero.
+   ''' </summary>
+   Private Shared Function LeerHoras(texto As String) As TimeSpan
+      If String.IsNullOrWhiteSpace(texto) Then Return TimeSpan.Zero
+      Dim partes As String() = texto.Split(":"c)
+      If partes.Length < 2 Then Return TimeSpan.Zero
+      Return TimeSpan.FromHours(Val(partes(0))) + TimeSpan.FromMinutes(Val(partes(1)))
+   End Function
+
+   ''' <summary>
    ''' Clock difference from fromTime to toTime: when fromTime is later, 12 hours are taken off and
    ''' the sign is flipped. Example: 10:00 to 2:00 gives 8:00 - 12:00 = -4:00, negated to 4:00 and
    ''' returned as "04:00:00".
@@ -712,15 +723,10 @@ Public Class CalculateHoursDay
       ' entry columns stop here after normalising.
       If Me.dgvCalculateHrs.Rows(e.RowIndex).Cells(e.ColumnIndex - 1).Value Is Nothing Then Exit Sub
 
-      ' F reads "h:mm" text from cells and boxes with Val and returns zero for blank or colon-less
-      ' text, so empty cells add nothing to sums. FormateoDecimal writes whole hours, which may
-      ' exceed 24, then minutes, so 41.5 hours becomes "41:30".
-      Dim F As Func(Of String, TimeSpan) = Function(texto As String) As TimeSpan
-                                              If String.IsNullOrWhiteSpace(texto) Then Return TimeSpan.Zero
-                                              Dim partes As String() = texto.Split(":"c)
-                                              If partes.Length < 2 Then Return TimeSpan.Zero
-                                              Return TimeSpan.FromHours(Val(partes(0))) + TimeSpan.FromMinutes(Val(partes(1)))
-                                           End Function
+      ' F (LeerHoras) reads "h:mm" text from cells and boxes, so empty cells add nothing to sums.
+      ' FormateoDecimal writes whole hours, which may exceed 24, then minutes, so 41.5 hours
+      ' becomes "41:30".
+      Dim F As Func(Of String, TimeSpan) = AddressOf LeerHoras
 
       Dim FormateoDecimal As Func(Of TimeSpan, String) = Function(tiempo As TimeSpan) As String
                                                             Return CInt(Math.Floor(tiempo.TotalHours)).ToString.PadLeft(2, "0") & ":" & tiempo.Minutes.ToString.PadLeft(2, "0")
@@ -1133,16 +1139,12 @@ Public Class CalculateHoursDay
       Dim extraSum As TimeSpan = TimeSpan.Zero
       Dim mealSum As TimeSpan = TimeSpan.Zero
 
-      ' The week one and week two extra and meal boxes are read as whole hours, which may pass
-      ' 24, and minutes, the way the calculation writes them, and summed; blank boxes are skipped.
-      Dim F As Func(Of String, TimeSpan) = Function(texto As String) As TimeSpan
-                                              Dim partes As String() = texto.Split(":"c)
-                                              Return TimeSpan.FromHours(Val(partes(0))) + TimeSpan.FromMinutes(Val(partes(1)))
-                                           End Function
-      If Me.txt1stExtra.Text <> "" Then extraSum += F(Me.txt1stExtra.Text)
-      If Me.txt2ndExtra.Text <> "" Then extraSum += F(Me.txt2ndExtra.Text)
-      If Me.txt1stMeal.Text <> "" Then mealSum += F(Me.txt1stMeal.Text)
-      If Me.txt2ndMeal.Text <> "" Then mealSum += F(Me.txt2ndMeal.Text)
+      ' The week one and week two extra and meal boxes are read by LeerHoras, as whole hours,
+      ' which may pass 24, and minutes, and summed; blank boxes are skipped.
+      If Me.txt1stExtra.Text <> "" Then extraSum += LeerHoras(Me.txt1stExtra.Text)
+      If Me.txt2ndExtra.Text <> "" Then extraSum += LeerHoras(Me.txt2ndExtra.Text)
+      If Me.txt1stMeal.Text <> "" Then mealSum += LeerHoras(Me.txt1stMeal.Text)
+      If Me.txt2ndMeal.Text <> "" Then mealSum += LeerHoras(Me.txt2ndMeal.Text)
 
       ' Sums are written as zero-padded whole hours and minutes, with an empty string for zero,
       ' the same shape the calculation writes into the boxes.
