@@ -520,10 +520,7 @@ Public Class NominasPagoDir
             GoTo Skip
         End If
         If FlagM = 1 Then c = mFechaReg.Text
-        If FlagM = 2 Then
-            c = mFechaNYT.Text
-            c = ParseChar(c, "/")
-        End If
+        If FlagM = 2 Then c = mFechaNYT.Text
         FecEfectividad = c
         ' For mFechaReg and mFechaNYT the text is MMDDYYYY, so the last two year digits, then the
         ' month, then the day give YYMMDD.
