@@ -385,7 +385,8 @@ Partial Public Class Contribuciones
         ' The Total column queries one range, from the first day of MC to the last day of MT (of
         ' the next year when MT is less than MC), instead of adding up the monthly columns.
         Dim fd10 As String = AnoInUse & MC.ToString("00") & "01"
-        Dim fd22 As String = (AnoInUse + If(MT < MC, 1, 0)) & MT.ToString("00") & Date.DaysInMonth(AnoInUse + If(MT < MC, 1, 0), MT).ToString("00")
+        Dim AnoFin As Integer = AnoInUse + If(MT < MC, 1, 0)
+        Dim fd22 As String = AnoFin & MT.ToString("00") & Date.DaysInMonth(AnoFin, MT).ToString("00")
         FechaEnUso = fd10
         sql = SqlTotalesNominas(fd10, fd22, True)
         GetTotalesFlat()
