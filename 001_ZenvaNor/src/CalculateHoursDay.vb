@@ -82,10 +82,10 @@ Public Class CalculateHoursDay
       Me.tblMain.Dock = DockStyle.Fill
 
       Me.dgvCalculateHrs.CurrentCell = Me.dgvCalculateHrs.Rows(0).Cells(1)
-      ' The week one boxes only hold text at this point after FillGrid restored an accepted
-      ' session, so the three summary boxes are restored from the slots 286 to 288 that
-      ' SaveCalculatorData writes.
-      If Me.txt1stRegular.Text <> "" Or Me.txt1stExtra.Text <> "" Then
+      ' The week boxes only hold text at this point after FillGrid restored an accepted session
+      ' (a biweekly card may have hours in week two only), so the three summary boxes are
+      ' restored from the slots 286 to 288 that SaveCalculatorData writes.
+      If Me.txt1stRegular.Text <> "" Or Me.txt1stExtra.Text <> "" Or Me.txt2ndRegular.Text <> "" Then
          Me.txtSimple.Text = Variables.vls(286)
          Me.txtDouble.Text = Variables.vls(287)
          Me.txtHalfTime.Text = Variables.vls(288)
@@ -197,12 +197,16 @@ Public Class CalculateHoursDay
          ' Dates are generated, not typed, so the column is made read-only on the table itself.
          dtt.Columns("Fecha/Date").ReadOnly = True
 
-         ' Only week one's regular, extra and meal totals are restored here; the period, mode and
-         ' half-time controls are then set from slots 289 to 291 using the codes
+         ' Both weeks' regular, extra and meal totals are restored from slots 280 to 285, so the
+         ' period sums rebuilt by a later edit or the save still count week two; the period, mode
+         ' and half-time controls are then set from slots 289 to 291 using the codes
          ' SaveCalculatorData writes.
          Me.txt1stRegular.Text = vls(280)
          Me.txt1stExtra.Text = vls(281)
          Me.txt1stMeal.Text = vls(282)
+         Me.txt2ndRegular.Text = vls(283)
+         Me.txt2ndExtra.Text = vls(284)
+         Me.txt2ndMeal.Text = vls(285)
          If vls(289) = "1" Then Me.rbWeekly.Checked = True
          If vls(289) = "2" Then Me.rbBiweekly.Checked = True
          If vls(289) = "3" Then Me.rbMonthly.Checked = True

@@ -158,4 +158,47 @@ Public Class HoursCalculatorTests
         Assert.Equal(First, Again)
     End Sub
 
+    ' A biweekly card with its hours all in week two (day 7, 8:00-6:00: 8 regular, 2 extra and 1 meal
+    ' hour), opened again: accepted as it is, and again with a week-one day of 8:00-4:00 added (8
+    ' regular and 1 meal hour), the payroll line still gets week two's hours.
+    <Fact>
+    Public Sub ABiweeklyCardOpenedAgainKeepsTheSecondWeeksHours()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Shows As Integer = 0
+        Dim Week2 As String() = Nothing
+        Dim Lines As New List(Of Decimal())
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          Shows += 1
+                          If Shows = 1 Then Punch(C, 7, 1, "800") : Punch(C, 7, 2, "600")
+                          If Shows = 2 Then Week2 = {C.txt2ndRegular.Text, C.txt2ndExtra.Text, C.txt2ndMeal.Text, C.txtSimple.Text}
+                          If Shows = 3 Then Punch(C, 0, 1, "800") : Punch(C, 0, 2, "400")
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 1
+                F.ub5.PerformClick()
+                Assert.Equal("A1", F.tbCodigo.Text)
+                For Pass As Integer = 1 To 3
+                    F.ub1.PerformClick()
+                    Lines.Add({CDec(F.unHrsS0.Value), CDec(F.unHrsM0.Value), CDec(F.unHrsM1.Value)})
+                Next
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal({"08:00", "02:00", "01:00", "08:00"}, Week2)
+        Assert.Equal({8D, 2D, 1D}, Lines(0))
+        Assert.Equal({8D, 2D, 1D}, Lines(1))
+        Assert.Equal({16D, 2D, 2D}, Lines(2))
+    End Sub
+
 End Class
