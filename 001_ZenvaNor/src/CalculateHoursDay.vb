@@ -670,8 +670,14 @@ Public Class CalculateHoursDay
          Return
       End If
 
-      ' Text that already contains ':' skips normalisation and is used as typed.
+      ' Text that already contains ':' skips normalisation and is used as typed. A dot, the
+      ' separator the key filter allows here, marks hours and hundredths and is written in that
+      ' "h:dd" form, so "8.5" becomes "8:50".
       Dim cdr As String = Convert.ToString(Me.dgvCalculateHrs.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+      If cdr.Contains(".") Then
+         cdr = Val(cdr).ToString("0.00", Globalization.CultureInfo.InvariantCulture).Replace(".", ":")
+         Me.dgvCalculateHrs.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = cdr
+      End If
 
       If Not (cdr.Contains(":")) Then
          If Not String.IsNullOrEmpty(cdr) Then

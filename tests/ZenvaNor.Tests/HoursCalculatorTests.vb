@@ -201,4 +201,39 @@ Public Class HoursCalculatorTests
         Assert.Equal({16D, 2D, 2D}, Lines(2))
     End Sub
 
+    ' In decimal mode the time is typed with the dot the cell allows: 8.00 to 4.50 is 8:00 to 4:30,
+    ' 8.5 hours, so 8 regular, half an hour extra and the meal hour of a day without a break.
+    <Fact>
+    Public Sub ADecimalTimeTypedWithADotIsTotalled()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Day0 As String() = Nothing
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          C.rdDecimal.Checked = True
+                          Punch(C, 0, 1, "8.00") : Punch(C, 0, 2, "4.50")
+                          Day0 = Enumerable.Range(1, 9).Select(Function(K) Convert.ToString(C.dgvCalculateHrs.Rows(0).Cells(K).Value)).ToArray()
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 0
+                F.ub5.PerformClick()
+                F.ub1.PerformClick()
+                Assert.Equal({"8:00", "4:50", "", "", "", "", "08:00", "00:30", "01:00"}, Day0)
+                Assert.Equal(8D, CDec(F.unHrsS0.Value))
+                Assert.Equal(0.5D, CDec(F.unHrsM0.Value))
+                Assert.Equal(1D, CDec(F.unHrsM1.Value))
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
 End Class
