@@ -561,12 +561,14 @@ Public Class CalculateHoursDay
          If e.RowIndex < 0 OrElse e.ColumnIndex < 1 OrElse e.ColumnIndex > 6 Then Return
          'si es la columna de entrada (columna 1) y el valor es '0', limpiar la fila completa
          Dim cdr = Me.dgvCalculateHrs.Item(e.ColumnIndex, e.RowIndex)
-         ' Clearing cells 1 to 9 also removes that row's results, and later rows are rerun because
-         ' the week's regular total has changed.
+         ' Clearing cells 1 to 9 also removes that row's results; the emptied row is then run from
+         ' its first exit so the week boxes are summed again without it, and later rows are rerun
+         ' because the week's regular total has changed.
          If e.ColumnIndex = 1 AndAlso Convert.ToString(cdr.Value) = "0" Then
             For lin As Integer = 1 To 9
                Me.dgvCalculateHrs.Rows(e.RowIndex).Cells(lin).Value = Nothing
             Next
+            If Me.rdMinutes.Checked Then minuteCalculation(sender, New DataGridViewCellEventArgs(2, e.RowIndex)) Else decimalCalculation(sender, New DataGridViewCellEventArgs(2, e.RowIndex))
             RecalcularFilasPosteriores(e.RowIndex)
             Exit Sub
          End If

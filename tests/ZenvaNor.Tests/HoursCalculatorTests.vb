@@ -236,4 +236,37 @@ Public Class HoursCalculatorTests
         Assert.Empty(Seen)
     End Sub
 
+    ' Two days of 8:00-4:00, then the second one cleared with a 0 in its entry: the week is one day.
+    <Fact>
+    Public Sub ADayClearedWithAZeroLeavesTheWeeksTotals()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Totals As String() = Nothing
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Cards = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          Punch(C, 0, 1, "800") : Punch(C, 0, 2, "400")
+                          Punch(C, 1, 1, "800") : Punch(C, 1, 2, "400")
+                          Punch(C, 1, 1, "0")
+                          Totals = {C.txt1stRegular.Text, C.txt1stMeal.Text, C.txtSimple.Text, C.txtHalfTime.Text, Convert.ToString(C.dgvCalculateHrs.Rows(1).Cells(1).Value)}
+                          C.btnAccept.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 0
+                F.ub5.PerformClick()
+                F.ub1.PerformClick()
+                Assert.Equal({"08:00", "01:00", "08:00", "01:00", ""}, Totals)
+                Assert.Equal(8D, CDec(F.unHrsS0.Value))
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
 End Class
