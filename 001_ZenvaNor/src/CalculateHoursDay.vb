@@ -84,11 +84,13 @@ Public Class CalculateHoursDay
       Me.dgvCalculateHrs.CurrentCell = Me.dgvCalculateHrs.Rows(0).Cells(1)
       ' The week boxes only hold text at this point after FillGrid restored an accepted session
       ' (a biweekly card may have hours in week two only), so the three summary boxes are
-      ' restored from the slots 286 to 288 that SaveCalculatorData writes.
+      ' restored from the slots 286 to 288 that SaveCalculatorData writes (317 to 319 on a
+      ' monthly card, whose cells fill 1 to 310).
+      Dim o As Integer = If(ct = 310, 31, 0)
       If Me.txt1stRegular.Text <> "" Or Me.txt1stExtra.Text <> "" Or Me.txt2ndRegular.Text <> "" Then
-         Me.txtSimple.Text = Variables.vls(286)
-         Me.txtDouble.Text = Variables.vls(287)
-         Me.txtHalfTime.Text = Variables.vls(288)
+         Me.txtSimple.Text = Variables.vls(286 + o)
+         Me.txtDouble.Text = Variables.vls(287 + o)
+         Me.txtHalfTime.Text = Variables.vls(288 + o)
       End If
       Me.Text = FilesDef.SysDatos.sNombrePat
    End Sub
@@ -200,21 +202,22 @@ Public Class CalculateHoursDay
          ' Both weeks' regular, extra and meal totals are restored from slots 280 to 285, so the
          ' period sums rebuilt by a later edit or the save still count week two; the period, mode
          ' and half-time controls are then set from slots 289 to 291 using the codes
-         ' SaveCalculatorData writes.
-         Me.txt1stRegular.Text = vls(280)
-         Me.txt1stExtra.Text = vls(281)
-         Me.txt1stMeal.Text = vls(282)
-         Me.txt2ndRegular.Text = vls(283)
-         Me.txt2ndExtra.Text = vls(284)
-         Me.txt2ndMeal.Text = vls(285)
-         If vls(289) = "1" Then Me.rbWeekly.Checked = True
-         If vls(289) = "2" Then Me.rbBiweekly.Checked = True
-         If vls(289) = "3" Then Me.rbMonthly.Checked = True
+         ' SaveCalculatorData writes. A monthly card has them 31 later, at 311 to 322.
+         Dim o As Integer = If(ct = 310, 31, 0)
+         Me.txt1stRegular.Text = vls(280 + o)
+         Me.txt1stExtra.Text = vls(281 + o)
+         Me.txt1stMeal.Text = vls(282 + o)
+         Me.txt2ndRegular.Text = vls(283 + o)
+         Me.txt2ndExtra.Text = vls(284 + o)
+         Me.txt2ndMeal.Text = vls(285 + o)
+         If vls(289 + o) = "1" Then Me.rbWeekly.Checked = True
+         If vls(289 + o) = "2" Then Me.rbBiweekly.Checked = True
+         If vls(289 + o) = "3" Then Me.rbMonthly.Checked = True
 
-         If vls(290) = "1" Then Me.rdMinutes.Checked = True
-         If vls(290) = "2" Then Me.rdDecimal.Checked = True
+         If vls(290 + o) = "1" Then Me.rdMinutes.Checked = True
+         If vls(290 + o) = "2" Then Me.rdDecimal.Checked = True
 
-         If vls(291) = "1" Then Me.chkTime.Checked = True
+         If vls(291 + o) = "1" Then Me.chkTime.Checked = True
       Catch ex As Exception
          Throw
       End Try
@@ -1190,28 +1193,30 @@ Public Class CalculateHoursDay
       Loop
 
       ' Fixed slots after the grid block: 280-285 week totals, 286-288 summary boxes read back by
-      ' Load, then period, mode and half-time flags in 289-291.
-      vls(280) = Me.txt1stRegular.Text
-      vls(281) = Me.txt1stExtra.Text
-      vls(282) = Me.txt1stMeal.Text
-      vls(283) = Me.txt2ndRegular.Text
-      vls(284) = Me.txt2ndExtra.Text
-      vls(285) = Me.txt2ndMeal.Text
-      vls(286) = Me.txtSimple.Text
-      vls(287) = Me.txtDouble.Text
-      vls(288) = Me.txtHalfTime.Text
+      ' Load, then period, mode and half-time flags in 289-291; a monthly card's cells reach 310,
+      ' so its slots are 31 later, at 311-322.
+      Dim o As Integer = If(ct = 310, 31, 0)
+      vls(280 + o) = Me.txt1stRegular.Text
+      vls(281 + o) = Me.txt1stExtra.Text
+      vls(282 + o) = Me.txt1stMeal.Text
+      vls(283 + o) = Me.txt2ndRegular.Text
+      vls(284 + o) = Me.txt2ndExtra.Text
+      vls(285 + o) = Me.txt2ndMeal.Text
+      vls(286 + o) = Me.txtSimple.Text
+      vls(287 + o) = Me.txtDouble.Text
+      vls(288 + o) = Me.txtHalfTime.Text
 
       ' Codes match FillGrid: 1 weekly, 2 biweekly, 3 monthly; for the mode, 1 minutes and 2
       ' decimal.
-      If Me.rbWeekly.Checked Then vls(289) = "1"
-      If Me.rbBiweekly.Checked Then vls(289) = "2"
-      If Me.rbMonthly.Checked Then vls(289) = "3"
+      If Me.rbWeekly.Checked Then vls(289 + o) = "1"
+      If Me.rbBiweekly.Checked Then vls(289 + o) = "2"
+      If Me.rbMonthly.Checked Then vls(289 + o) = "3"
 
-      If Me.rdMinutes.Checked Then vls(290) = "1"
-      If Me.rdDecimal.Checked Then vls(290) = "2"
+      If Me.rdMinutes.Checked Then vls(290 + o) = "1"
+      If Me.rdDecimal.Checked Then vls(290 + o) = "2"
 
-      vls(291) = ""
-      If Me.chkTime.Checked Then vls(291) = "1"
+      vls(291 + o) = ""
+      If Me.chkTime.Checked Then vls(291 + o) = "1"
 
    End Sub
 #End Region

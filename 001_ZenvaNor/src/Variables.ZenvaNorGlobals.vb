@@ -16,7 +16,7 @@ Partial Module Variables
     Public x1 As Boolean 'print the grid with a coloured header and stripes
     ' Lists of values: vlr() is ReDim'd by its users; vls() holds the fields of a form
     Public vlr() As String
-    Public vls(310) As String
+    Public vls(322) As String
     Public Fi() As Decimal 'daily liabilities of the 943-A (ReDim Fi(366))
     Public Flg(2) As Boolean
     ' Rates of the year in use (PMDat)

@@ -269,4 +269,40 @@ Public Class HoursCalculatorTests
         Assert.Empty(Seen)
     End Sub
 
+    ' A monthly card (31 days, every cell up to index 310 of the card) with a day of 8:00-4:00 and the
+    ' meal hour typed in its own cell, opened again: the first rows' meal cells come back as typed.
+    <Fact>
+    Public Sub AMonthlyCardOpenedAgainKeepsItsMealCells()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "TipoHora1", 15, "EstCivil", "S")
+        Variables.vls(0) = ""
+        Dim Seen As New List(Of String)
+        Dim Cards As New List(Of String())
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Shown = WhenShown(Of CalculateHoursDay)(
+                      Sub(C)
+                          If Cards.Count = 0 Then Punch(C, 0, 1, "800") : Punch(C, 0, 2, "400") : Punch(C, 0, 9, "1:00")
+                          Cards.Add(Enumerable.Range(1, 8).Select(Function(K) Convert.ToString(C.dgvCalculateHrs.Rows(0).Cells(K).Value)).
+                              Concat(Enumerable.Range(0, 12).Select(Function(R) Convert.ToString(C.dgvCalculateHrs.Rows(R).Cells(9).Value))).ToArray())
+                          If Cards.Count = 1 Then C.btnAccept.PerformClick() Else C.btnExit.PerformClick()
+                      End Sub)
+                Dim F As Nominas = PayRibbon(Of Nominas)("toolCrearNomina")
+                F.dtFecha.Value = New Date(2026, 1, 9)
+                F.cbTipo.SelectedIndex = 3
+                F.ub5.PerformClick()
+                Assert.Equal("A1", F.tbCodigo.Text)
+                F.ub1.PerformClick()
+                F.ub1.PerformClick()
+            End Using
+        Finally
+            ClosePayProgram()
+            Variables.vls(0) = ""
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal(2, Cards.Count)
+        Assert.Equal({"800", "400", "", "", "", "", "", "", "1:00", "", "", "", "", "", "", "", "", "", "", ""}, Cards(0))
+        Assert.Equal(Cards(0), Cards(1))
+    End Sub
+
 End Class
