@@ -421,10 +421,11 @@ DB17:   With ug3
 
     ''' <summary>
     ''' Adds the clicked ug2 code to ug3 and advances the starting number. When the box is empty, it
-    ''' is seeded with 800000101.
+    ''' is seeded with 800000101. A click while no row is active adds nothing.
     ''' </summary>
     Private Sub ug2_Click(sender As Object, e As EventArgs) Handles ug2.Click
 
+        If ug2.ActiveRow Is Nothing Then Exit Sub
         If AnoInUse >= 2021 Then NumerSerieGetLast21()
         NSer = Trim(tbNumInic.Text)
         If NSer = "" Then

@@ -148,6 +148,34 @@ Public Class TaxFormW2Tests
         End Using
     End Sub
 
+    ' A click on the year's list before any of its rows is active (an empty spot of the list) adds nobody
+    ' and does not fail; a click on a row then moves that employee as before.
+    <Fact>
+    Public Sub ClickOnTheW2ListBeforeAnyRowIsActiveAddsNobody()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260130", 30000D)
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+                F.ComboBox1.Text = "2026"
+                F.ub14.PerformClick()
+                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 1, 5), "the year's employees were not listed")
+                Assert.Null(F.ug2.ActiveRow)
+                RaiseClick(F.ug2)
+                Assert.Equal(0, F.ug3.Rows.Count)
+                F.ug2.ActiveRow = F.ug2.Rows(0)
+                RaiseClick(F.ug2)
+                Assert.Equal(1, F.ug3.Rows.Count)
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Opens the W-2 screen from the ribbon on the year and moves its employees, as many as given, from
     ''' ug2 to ug3 by clicking each.
