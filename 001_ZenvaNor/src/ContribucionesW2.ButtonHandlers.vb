@@ -374,7 +374,7 @@ stopit:
         End If
 
         If valz1 = 0 Then
-            If AnoInUse = 2025 Then
+            If AnoInUse >= 2025 Then
                 W2MagneticoExcel2025() : GoTo ding
             ElseIf AnoInUse = 2024 Then
                 W2MagneticoExcel2024() : GoTo ding

@@ -176,6 +176,31 @@ Public Class TaxFormW2Tests
         End Using
     End Sub
 
+    ' 2026: "Exportar a Excel" (ub20) fills the current SURI workbook layout, the one 2025 uses, where the
+    ' Social Security tax withheld is column AT and the Medicare wages column AU (the 2020 layout has them
+    ' in AP and AQ).
+    <Fact>
+    Public Sub ExcelW2For2026UsesTheCurrentWorkbookLayout()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260130", 30000D)
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpExcel=FirstButton")
+            Try
+                Dim F = OpenW2("2026", 1)
+                Dim Xlsx As String = WriteFromPanel(F, F.ub20, "ExcelExport", "2026", "W2-TALLER PRUEBA INC-2026.xlsx")
+                Assert.True(IO.File.Exists(Xlsx), "no workbook; messages: " & String.Join(" | ", Seen))
+                Dim Row = SheetRows(Xlsx, "Empleados")(0)
+                Assert.Equal("581000001", Row("B"))
+                Assert.Equal("1860", Row("AT"))
+                Assert.Equal("30000", Row("AU"))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Opens the W-2 screen from the ribbon on the year and moves its employees, as many as given, from
     ''' ug2 to ug3 by clicking each.
