@@ -382,6 +382,8 @@ stopit:
                 W2MagneticoExcel2023() : GoTo ding
             ElseIf AnoInUse = 2022 Then
                 W2MagneticoExcel2022() : GoTo ding
+            ElseIf AnoInUse = 2021 Then
+                W2MagneticoExcel2021() : GoTo ding
             ElseIf AnoInUse >= 2020 Then
                 W2MagneticoExcel2020() : GoTo ding
             ElseIf AnoInUse = 2019 Then
