@@ -70,9 +70,11 @@ Partial Public Class ContribucionesW2
         oSheet.Range("AA" & Variables.i3).Value = FormatNumber(Variables.valCal3, 2)
 
         'Seguro Social tubo tope en 2011 y no esta
-        If (Variables.TSegSocR >= 7886.4) Then Variables.valCal5 = 7886.4
-        ' valCal5 is replaced by 7886.4 only when TSegSocR reaches that amount; otherwise whatever
-        ' valCal5 already held is written.
+        If Variables.AnoInUse = 2019 Then If (Variables.TSegSocR >= 8239.8) Then Variables.valCal5 = 8239.8
+        If Variables.AnoInUse = 2018 Then If (Variables.TSegSocR >= 7960.8) Then Variables.valCal5 = 7960.8
+        If Variables.AnoInUse = 2017 Then If (Variables.TSegSocR >= 7886.4) Then Variables.valCal5 = 7886.4
+        ' valCal5 is replaced by the year's maximum (7886.4 in 2017) only when TSegSocR reaches it;
+        ' otherwise whatever valCal5 already held is written.
         oSheet.Range("AB" & Variables.i3).Value = FormatNumber(Variables.valCal5, 2)
 
         oSheet.Range("AC" & Variables.i3).Value = FormatNumber(Variables.TPagos, 2)
