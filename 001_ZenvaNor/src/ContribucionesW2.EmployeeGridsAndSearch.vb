@@ -573,10 +573,11 @@ DB8:    Try
                 End If
             End With
         Catch ex As System.Exception
+            RenvoDor.Show(ex.Message, MsgBoxStyle.OkOnly, "Atención")
         End Try
 410:    FileClose(Fi)
-        ' Reached at the end of the loop, by either jump, or after a swallowed exception; in each
-        ' case Fi has been closed just before.
+        ' Reached at the end of the loop, by either jump, or after an exception that has just been
+        ' shown; in each case Fi has been closed just before.
         ProcessDialog.Dispose()
     End Sub
 
