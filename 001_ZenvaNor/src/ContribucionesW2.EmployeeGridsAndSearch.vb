@@ -328,8 +328,8 @@ Partial Public Class ContribucionesW2
     End Sub
 
     ''' <summary>
-    ''' Adds valor to ug3 with a control number that no row uses yet. Nothing is added if the code
-    ''' is already listed.
+    ''' Adds valor to ug3, through 2018 with a control number that no row uses yet. Nothing is added
+    ''' if the code is already listed.
     ''' </summary>
     Private Sub TurnCodigoToUG3()
         NSer = tbNumInic.Text
@@ -349,9 +349,10 @@ Partial Public Class ContribucionesW2
 
 ' Scans for a row that already has NSer; on a match it adds one and scans again from the top. With
 ' "101" and "102" taken, a start of "101" becomes "103". The CDbl/CStr step drops leading zeros,
-' so "000000101" + 1 gives "102".
+' so "000000101" + 1 gives "102". From 2019 on ug3 has no control-number column, so the scan is
+' skipped and no number is stored.
 DB17:   With ug3
-            If .Rows.Count > 0 Then
+            If .Rows.Count > 0 And AnoInUse <= 2018 Then
                 For Each r As UltraGridRow In .Rows
                     i5 = r.Index
                     If ug3.Rows(i5).Cells(1).Value = NSer Then
@@ -363,7 +364,7 @@ DB17:   With ug3
         End With
         Dim MyDataRowUG3 As DataRow = dTable.NewRow
         MyDataRowUG3("PROCESAR A") = valor
-        MyDataRowUG3("NUM. CONTROL") = NSer
+        If AnoInUse <= 2018 Then MyDataRowUG3("NUM. CONTROL") = NSer
         Me.tbTotEmpProc.Text = ug3.Rows.Count
         dTable.Rows.Add(MyDataRowUG3)
         FlagStart = False

@@ -176,6 +176,36 @@ Public Class TaxFormW2Tests
         End Using
     End Sub
 
+    ' 2026: after E1 is clicked over, E2 is found by typing its code in the name box and Enter moves it to
+    ' the list to process, which from 2019 on has no control-number column.
+    <Fact>
+    Public Sub W2EmployeeFoundByNameMovesToTheListWithEnter()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddPayroll("E1", "20260130", 30000D)
+        AddPayroll("E2", "20260130", 20000D)
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of ContribucionesW2)("W2")
+                F.ComboBox1.Text = "2026"
+                F.ub14.PerformClick()
+                Assert.True(WaitFor(Function() F.ug2.Rows.Count = 2, 5), "the year's employees were not listed")
+                F.ug2.ActiveRow = F.ug2.Rows(0)
+                RaiseClick(F.ug2)
+                F.tbNombre.Text = "E2"
+                Raise(F.tbNombre, GetType(Control), "OnKeyUp", New KeyEventArgs(Keys.D2))
+                Raise(F.tbNombre, GetType(Control), "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                Assert.Equal({"E1", "E2"}, F.ug3.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Select(Function(R) CStr(R.Cells(0).Value)).ToArray())
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
     ' 2026: "Exportar a Excel" (ub20) fills the current SURI workbook layout, the one 2025 uses, where the
     ' Social Security tax withheld is column AT and the Medicare wages column AU (the 2020 layout has them
     ' in AP and AQ).
