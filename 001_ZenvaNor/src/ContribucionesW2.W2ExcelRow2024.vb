@@ -147,7 +147,10 @@ Partial Public Class ContribucionesW2
         oSheet.Range("AS" & CStr(i3)).Value = FormatNumber(TPagos + TPropinas + TComisiones + TConcesiones, 2)
 
         Dim segSocR = TSegSocR
-        If segSocR >= 10453.2 Then segSocR = 10453.2
+        ' The tax is capped at the year's maximum, as the text-file writers of 2025 and 2026 cap it.
+        If AnoInUse = 2024 AndAlso segSocR >= 10453.2 Then segSocR = 10453.2
+        If AnoInUse = 2025 AndAlso segSocR >= 10918.2 Then segSocR = 10918.2
+        If AnoInUse >= 2026 AndAlso segSocR >= 11439 Then segSocR = 11439
 
         oSheet.Range("AT" & CStr(i3)).Value = FormatNumber(segSocR + TTSegSocA, 2)
 

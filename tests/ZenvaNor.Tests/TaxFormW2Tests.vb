@@ -209,21 +209,25 @@ Public Class TaxFormW2Tests
     ' 2026: "Exportar a Excel" (ub20) fills the current SURI workbook layout, the one 2025 uses, where the
     ' Social Security tax withheld is column AT and the Medicare wages column AU (the 2020 layout has them
     ' in AP and AQ).
+    ' Above the wage base the tax withheld is capped at 2026's maximum, 11,439.00.
     <Fact>
     Public Sub ExcelW2For2026UsesTheCurrentWorkbookLayout()
         NewTaxCompany()
         AddEmployee("E1", "ANA", "PEREZ", "581000001")
         AddPayroll("E1", "20260130", 30000D)
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddPayroll("E2", "20260130", 200000D)
         Dim Seen As New List(Of String)
         Using NoteMessages(Seen, "SugerimosRevisarPlanillas=FirstButton", "FinExpExcel=FirstButton")
             Try
-                Dim F = OpenW2("2026", 1)
+                Dim F = OpenW2("2026", 2)
                 Dim Xlsx As String = WriteFromPanel(F, F.ub20, "ExcelExport", "2026", "W2-TALLER PRUEBA INC-2026.xlsx")
                 Assert.True(IO.File.Exists(Xlsx), "no workbook; messages: " & String.Join(" | ", Seen))
                 Dim Row = SheetRows(Xlsx, "Empleados")(0)
                 Assert.Equal("581000001", Row("B"))
                 Assert.Equal("1860", Row("AT"))
                 Assert.Equal("30000", Row("AU"))
+                Assert.Equal("11439", SheetRows(Xlsx, "Empleados")(1)("AT"))
                 Assert.Empty(Seen)
             Finally
                 CloseProgram()
