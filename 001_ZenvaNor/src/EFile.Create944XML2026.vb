@@ -323,10 +323,13 @@ Public Module EFile
         c = frm.TotalPagos944
         b = NumberAddLastZero(c)
         F944.WriteLine("<WagesAmt>" & b & "</WagesAmt>")
-        ' For the same fixed trade name, FlagM = 1 and tax year 2026, a fixed withheld amount is
-        ' written right after the wages.
+        ' For the same fixed trade name, FlagM = 1 and tax year 2026, the withheld amount is
+        ' written right after the wages: the part of line 6 (un34) beyond the Social Security and
+        ' Medicare taxes of line 5.
         If FlagM = 1 AndAlso AnoInUse = "2026" AndAlso SysDatos.sNombrePat.Trim.Equals("EXAMPLE TRADERS INC", StringComparison.OrdinalIgnoreCase) Then
-            F944.WriteLine("<FederalIncomeTaxWithheldAmt>84938.00</FederalIncomeTaxWithheldAmt>")
+            c = CDec(frm.un34.Value) - (CDec(frm.un30.Value) + CDec(frm.un33.Value) + CDec(frm.un57.Value))
+            b = NumberAddLastZero(c)
+            F944.WriteLine("<FederalIncomeTaxWithheldAmt>" & b & "</FederalIncomeTaxWithheldAmt>")
         End If
 
         '- line 3   <SocialSecurityTaxCashWagesAmt> <SocialSecurityTaxAmt>

@@ -85,4 +85,37 @@ Public Class TaxForm944Tests
         End Using
     End Sub
 
+    ' The test submission (ub6, then "Solo XML" ck5 and Procesar ub7) of the employer whose return carries a
+    ' withheld-tax line: that line is what the form's line 6 holds beyond Social Security and Medicare (here
+    ' nothing), not a fixed amount.
+    <Fact>
+    Public Sub TestSubmissionWithheldTaxIsTheFormsOwn()
+        NewTaxCompany()
+        Exec("UPDATE `" & TaxDb & "`.SysData SET SysNomP='EXAMPLE TRADERS INC'")
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddPayroll("E1", "20260130", 1200D)
+
+        Dim Seen As New List(Of String)
+        Dim WasFlagM = Variables.FlagM
+        Using NoteMessages(Seen)
+            Try
+                Variables.AnoDefault = ""
+                Dim F = OpenFromRibbon(Of Contribuciones944)("tool944PR")
+                Assert.NotNull(F)
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                Assert.Equal("2026", F.ComboBox1.Text)
+                F.ub6.PerformClick()
+                F.ck5.Checked = True
+                F.ub7.PerformClick()
+                Dim Xml As String = IO.File.ReadAllText(IO.Path.Combine(Variables.AppDir, "EIrsTransmit944", "submission.xml"))
+                Dim Withheld As Decimal = CDec(F.un34.Value) - CDec(F.un30.Value) - CDec(F.un33.Value) - CDec(F.un57.Value)
+                Assert.Contains("<FederalIncomeTaxWithheldAmt>" & Withheld.ToString("0.00", Globalization.CultureInfo.InvariantCulture) & "</FederalIncomeTaxWithheldAmt>", Xml)
+                Assert.Empty(Seen)
+            Finally
+                Variables.FlagM = WasFlagM
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
