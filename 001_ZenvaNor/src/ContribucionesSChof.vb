@@ -1144,10 +1144,10 @@ L3:
 
         Refresh()
         Exit Sub
-' Cancel path: the workbook is closed without SaveAs, the screen is reset and FileToSave is
-' emptied.
+' Cancel path: the workbook is closed unsaved (False, so Excel does not ask to save it), the
+' screen is reset and FileToSave is emptied.
 L4:
-        oBook.Close()
+        oBook.Close(False)
         oBook = Nothing
 
         oExcel.quit()
