@@ -1009,6 +1009,9 @@ Public Class ContribucionesSChof
         Application.DoEvents()
         If flagi = True Then Exit Sub
 
+        ' An error from here to the end of the loop shows its message, releases the reader,
+        ' connection and progress window, and leaves through L3, which closes Excel unsaved.
+        Try
         oExcel = CreateObject("Excel.Application")
         oBook = oExcel.Workbooks.Add
         oSheet = oExcel.Worksheets(1)
@@ -1102,6 +1105,13 @@ L1:
             rd.Dispose()
             conn.Close()
         Next
+        Catch ex As Exception
+            If rd IsNot Nothing Then rd.Dispose()
+            conn.Close()
+            ProcessDialog.HideProcess()
+            RenvoDor.Show(ex.Message, , "Atención")
+            GoTo L3
+        End Try
         ProcessDialog.HideProcess()
         ' SaveAs uses FileToSave, the path checked above and cleared of any old copy.
         oBook.SaveAs(FileToSave)

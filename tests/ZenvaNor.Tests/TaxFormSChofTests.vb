@@ -86,4 +86,35 @@ Public Class TaxFormSChofTests
         End Using
     End Sub
 
+    ' A chauffeur with no licence on file (NULL, as a converted company's rows can hold) stops the quarter's
+    ' Excel export with the error's message, and the progress window and the chauffeur's reader are
+    ' released rather than left open.
+    <Fact>
+    Public Sub ExcelExportStoppedByARowReleasesWhatItOpened()
+        NewTaxCompany()
+        AddEmployee("C1", "RAUL", "SOTO", "581000021", chofer:=1)
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET Licencia=NULL WHERE Codigo='C1'")
+        AddPayroll("C1", "20260702", 600D, segChof:=0.5D)
+
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of ContribucionesSChof)("toolSeguroChoferil")
+                Assert.True(WaitFor(Function() F.ComboBox1.Items.Count > 0 AndAlso Not F.Timer1.Enabled, 10), "the year was not loaded")
+                Dim Xls As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "ExcelSegChof", "TALLER PRUEBA INC", "2026", "SegChof-TALLER PRUEBA INC-2026-Trim3." & Variables.ExcelExt)
+                If IO.File.Exists(Xls) Then IO.File.Delete(Xls)
+                F.ComboBox1.Text = "2026"
+                Dim Thrown = Record.Exception(Sub() F.rbT3.PerformClick())
+                Assert.False(Global.ZenvaNor.My.MyProject.Forms.ProcessDialog.Visible, "the progress window stayed open")
+                Dim Rd = CType(GetType(ContribucionesSChof).GetField("rd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), MySqlConnector.MySqlDataReader)
+                Assert.True(Rd.IsClosed, "the reader and its connection stayed open")
+                Assert.Null(Thrown)
+                Assert.Single(Seen)
+                Assert.False(IO.File.Exists(Xls))
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
