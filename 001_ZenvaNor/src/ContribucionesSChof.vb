@@ -1271,6 +1271,9 @@ L4:
         conn = New MySqlConnection(ConnString)
         objCmd = New MySqlCommand("SELECT * FROM Empleados", conn)
 
+        ' An error from here to the end of the loop shows its message and releases the reader,
+        ' connection, file and progress window, leaving answer at 255.
+        Try
         conn.Open()
         Using da As New MySqlDataAdapter(objCmd)
             da.Fill(ds)
@@ -1363,6 +1366,15 @@ L1:
             rd.Dispose()
             conn.Close()
         Next
+        Catch ex As Exception
+            If rd IsNot Nothing Then rd.Dispose()
+            conn.Close()
+            FileClose(Fi)
+            ProcessDialog.HideProcess()
+            RenvoDor.Show(ex.Message, , "Atención")
+            answer = 255
+            Exit Sub
+        End Try
         mSem.Text = TSema
         FileClose(Fi)
         ProcessDialog.HideProcess()

@@ -88,9 +88,9 @@ Public Class TaxFormSChofTests
 
     ' A chauffeur with no licence on file (NULL, as a converted company's rows can hold) stops the quarter's
     ' Excel export with the error's message, and the progress window and the chauffeur's reader are
-    ' released rather than left open.
+    ' released rather than left open; the same for the quarter's text file, which is closed again.
     <Fact>
-    Public Sub ExcelExportStoppedByARowReleasesWhatItOpened()
+    Public Sub QuarterExportsStoppedByARowReleaseWhatTheyOpened()
         NewTaxCompany()
         AddEmployee("C1", "RAUL", "SOTO", "581000021", chofer:=1)
         Exec("UPDATE `" & TaxDb & "`.Empleados SET Licencia=NULL WHERE Codigo='C1'")
@@ -111,6 +111,14 @@ Public Class TaxFormSChofTests
                 Assert.Null(Thrown)
                 Assert.Single(Seen)
                 Assert.False(IO.File.Exists(Xls))
+
+                Dim Txt As String = IO.Path.Combine(Variables.Udir.Replace("\"c, IO.Path.DirectorySeparatorChar), "SegChof-Magnetico", "TALLER PRUEBA INC", "2026", "SegChof_TALLER PRUEBA INC.txt")
+                If IO.File.Exists(Txt) Then IO.File.Delete(Txt)
+                Thrown = Record.Exception(Sub() GetType(ContribucionesSChof).GetMethod("SetDirParaMagneticoSC", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing))
+                Assert.False(Global.ZenvaNor.My.MyProject.Forms.ProcessDialog.Visible, "the progress window stayed open")
+                IO.File.Open(Txt, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+                Assert.Null(Thrown)
+                Assert.Equal(2, Seen.Count)
             Finally
                 CloseProgram()
             End Try
