@@ -556,18 +556,18 @@ sigte:
                                     TDmr = ValCalT1
                                     TDma = 0
                                 End If
-                                ' Capped base: with a cap of 1000, a prior SS base of 900 and pay
-                                ' of 300 (ClaseEmpleado = 2), the total of 1200 exceeds the cap, so TDss =
-                                ' 1000 − 900 = 100. With a prior base at or above the cap, TDss =
-                                ' 0.
+                                ' Capped base: the cap covers the SS and SA bases together. With a cap
+                                ' of 1000, prior SS and SA bases of 600 and 300 and pay of 300 (either
+                                ' ClaseEmpleado), the total of 1200 exceeds the cap, so TDss =
+                                ' 1000 − 900 = 100. With prior bases at or above the cap, TDss = 0.
                                 TotBothSsSa = TTotSujSS + TTotSujSA
                                 If TotBothSsSa >= pMaxSSo Then
                                     TDss = 0
                                 ElseIf TotBothSsSa + ValCalT1 <= pMaxSSo Then
                                     TDss = ValCalT1
                                 ElseIf TotBothSsSa + ValCalT1 > pMaxSSo Then
-                                    If ClaseEmpleado = 1 Then TDss = pMaxSSo - TTotSujSA 'Ss = pMaxSSo - Sa
-                                    If ClaseEmpleado = 2 Then TDss = pMaxSSo - TTotSujSS 'Sa = pMaxSSo - Ss
+                                    If ClaseEmpleado = 1 Then TDss = pMaxSSo - TotBothSsSa 'Sa = pMaxSSo - (Ss + Sa)
+                                    If ClaseEmpleado = 2 Then TDss = pMaxSSo - TotBothSsSa 'Ss = pMaxSSo - (Ss + Sa)
                                 End If
 40:
                                 ' Same capping for the TotSujDs base against pMaxDes.

@@ -116,6 +116,41 @@ Public Class MaintenanceTests
         Assert.Equal(0D, Base(Db, "20260109", "TotSujDS"))
     End Sub
 
+    ' A1 is paid on rows of both kinds in one year (EmpAgrNS 1 files the Social Security base as SA, 0 as SS),
+    ' and the last row of each year crosses the year's cap (2025: 176,100; 2026: 184,500): its base is what
+    ' is left of the cap after both earlier bases, not after its own kind's only.
+    <Fact>
+    Public Sub RecalculationCapsTheSocialSecurityBaseAgainstBothKindsOfRows()
+        Dim Db As String = NewPayrollCompany()
+        AddPayEmployee("A1", "1", "EstCivil", "S", "Departamento", "TALLER", "FechaNac", "19800101", "TipoHora1", 15, "ClaFondo", "8810")
+        For Each R As Object() In {New Object() {"20250110", 1, 100000}, New Object() {"20250117", 0, 70000}, New Object() {"20250124", 1, 10000},
+                                   New Object() {"20260109", 0, 100000}, New Object() {"20260116", 1, 80000}, New Object() {"20260123", 0, 10000}}
+            Exec("INSERT INTO `" & Db & "`.Nominas (CodigoNM, FechaNM, DepartamentoNM, EmpAgrNS, TotalPagos) VALUES ('A1', @f, 'TALLER', @g, @p)", "@f", R(0), "@g", R(1), "@p", R(2))
+        Next
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), _
+                  Work = WhenShown(Of Mantenimiento)(Sub(M)
+                                                         M.ck1.Checked = False : M.ck4.Checked = False
+                                                         M.ck2.Checked = True : M.ck3.Checked = False
+                                                         M.ub2.PerformClick()
+                                                     End Sub), _
+                  Guard = Deadline()
+                PayRibbon(Of Form)("toolReconstruirBaseDatos")
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal(New String() {"RecalculoTotalesTerminado"}, Seen.ToArray())
+        Assert.Equal(100000D, Base(Db, "20250110", "TotSujSA"))
+        Assert.Equal(70000D, Base(Db, "20250117", "TotSujSS"))
+        Assert.Equal(6100D, Base(Db, "20250124", "TotSujSA"))
+        Assert.Equal(0D, Base(Db, "20250124", "TotSujSS"))
+        Assert.Equal(80000D, Base(Db, "20260116", "TotSujSA"))
+        Assert.Equal(4500D, Base(Db, "20260123", "TotSujSS"))
+        Assert.Equal(0D, Base(Db, "20260123", "TotSujSA"))
+    End Sub
+
     ''' <summary>Fails the test from within the ribbon's dialog when it has not returned 15 s on.</summary>
     Private Shared Function Deadline() As IDisposable
         Dim Tick As New System.Windows.Forms.Timer() With {.Interval = 15000}
