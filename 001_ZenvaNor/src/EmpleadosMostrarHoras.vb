@@ -187,8 +187,9 @@ Public Class EmpleadosMostrarHoras
         SetCodigoToShow()
     End Sub
     ''' <summary>
-    ''' Fills lbCodigos with active employee codes, adding inactive codes for rbP1 or rbP3. The list
-    ''' is then sized to fit its items.
+    ''' Fills lbCodigos with the active employee codes for rbP1 or rbP2 and the inactive codes for
+    ''' rbP1 or rbP3, the same lists and order ProcessBusquedaHoras adds grid rows in. The list is
+    ''' then sized to fit its items.
     ''' </summary>
     Private Sub FillLbCodigos()
 
@@ -196,9 +197,11 @@ Public Class EmpleadosMostrarHoras
         ' TotEmpActive is used as the count here, while ProcessBusquedaHoras loops over
         ' ConActiveList.Count.
         Dim elem As Long = TotEmpActive - 1
-        For i = 0 To elem
-            lbCodigos.Items.Add(ConActiveList(i))
-        Next
+        If rbP1.Checked Or rbP2.Checked Then
+            For i = 0 To elem
+                lbCodigos.Items.Add(ConActiveList(i))
+            Next
+        End If
         If rbP1.Checked Or rbP3.Checked Then
             Dim p As Long = TotEmpInactive - 1
             For i = 0 To p

@@ -143,4 +143,37 @@ Public Class EmployeeReportTests
         End Using
     End Sub
 
+    ' Inactive staff only (rbP3): the grid has the inactive E2 and E3, and the code list offers only those
+    ' two, so picking E2 in it goes to E2's row (with the active E1 listed first, it went to the next row).
+    <Fact>
+    Public Sub HoursWorkedOfInactiveStaffGoesToThePickedCode()
+        NewTaxCompany()
+        AddEmployee("E1", "ANA", "PEREZ", "581000001")
+        AddEmployee("E2", "JOSE", "DIAZ", "581000002")
+        AddEmployee("E3", "LUZ", "ORTIZ", "581000003")
+        Exec("UPDATE `" & TaxDb & "`.Empleados SET EmpSort=Codigo, Activo=IF(Codigo='E1', 0, 1)")
+        For Each C As String In {"E1", "E2", "E3"}
+            AddPayroll(C, "20260109", 600D)
+        Next
+        Dim Seen As New List(Of String)
+        Using NoteMessages(Seen)
+            Try
+                Dim F = OpenFromRibbon(Of EmpleadosMostrarHoras)("toolHorasTrabajadas")
+                F.rbP3.Checked = True
+                RaiseClick(F.rbP3)
+                F.rbc01.Checked = True
+                F.rbt03.Checked = True
+                F.ub3.PerformClick()
+                Assert.Equal(2, F.UltraGrid1.Rows.Count)
+                Assert.Equal({"E2", "E3"}, F.lbCodigos.Items.Cast(Of Object)().Select(Function(I) CStr(I)).ToArray())
+                F.lbCodigos.SelectedItem = "E2"
+                RaiseClick(F.lbCodigos)
+                Assert.Equal("Jose Diaz", CStr(F.UltraGrid1.ActiveRow.Cells("Nombre Empleado").Value))
+                Assert.Empty(Seen)
+            Finally
+                CloseProgram()
+            End Try
+        End Using
+    End Sub
+
 End Class
