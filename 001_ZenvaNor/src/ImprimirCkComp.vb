@@ -38,10 +38,13 @@ Public Class ImprimirCkComp
     End Sub
     ''' <summary>
     ''' Runs every time the form regains focus, not only once, so it re-reads saved settings, the
-    ''' pay dates and the employees each time.
+    ''' pay dates and the employees each time. The group, date and range picked before are kept
+    ''' while they are still listed.
     ''' </summary>
     Private Sub ImprimirCkComp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         UseForm = "ImprimirCkComp"
+        ' The group picked in ListBox4 before this activation, kept for the return.
+        Dim GrupoEscogido As Object = ListBox4.SelectedItem
         ' ImpCkOComp True means stub mode; ub3's text, set by these two methods, is what ub1_Click
         ' later reads to pick the mode.
         If Compdata.ImpCkOComp = True Then
@@ -66,7 +69,7 @@ Public Class ImprimirCkComp
         End If
         ' ImpDebI 0 to 3 selects rbd1 to rbd4. For 1 to 3, ListBox4 is filled with the
         ' departments, projects or categories, the sort goes back to rb1, and the first entry
-        ' becomes the filter value valor1.
+        ' becomes the filter value valor1 unless the group picked before is still listed.
         If Compdata.ImpDebI = 0 Then rbd1.Checked = True
         If Compdata.ImpDebI = 1 Then
             rbd2.Checked = True
@@ -124,6 +127,11 @@ Public Class ImprimirCkComp
             valor1 = ListBox4.Items.Item(0)
             ListBox4.SelectedIndex = 0
         End If
+        ' On a return to the form, the group picked before stays the filter while it is still listed.
+        If GrupoEscogido IsNot Nothing AndAlso ListBox4.Items.Contains(GrupoEscogido) Then
+            valor1 = GrupoEscogido
+            ListBox4.SelectedItem = GrupoEscogido
+        End If
         ' tDelayed 1 means delayed printing was on; the saved delay goes back into mTime.
         If Compdata.tDelayed = 1 Then
             rbt1.Checked = True
@@ -131,19 +139,38 @@ Public Class ImprimirCkComp
         End If
 
 noscrol:
+        ' The date, date text, range and pIDs picked before this activation, kept for the return.
+        Dim FechaEscogida As Object = ListBox1.SelectedItem
+        Dim FechaTexto As String = mbFecha.Text
+        Dim Desde As Integer = ListBox2.SelectedIndex
+        Dim Hasta As Integer = ListBox3.SelectedIndex
+        Dim PIDsAntes As New List(Of Integer)(CkCompTrans)
         ShowFechas()
         ' When ShowFechas found at least one date, the newest date, first because of the DESC
-        ' order, becomes the default.
+        ' order, becomes the default. On a return to the form, the date picked before stays while
+        ' it is still listed.
         If ListBox1.Items.Count > 0 Then
             mbFecha.Text = ListBox1.Items(0)
             ' valor8 holds the date converted back by FechaInvertE into the form stored in FechaNm.
             ' Every query compares against it.
             valor8 = FechaInvertE(ListBox1.Items(0))
+            If FechaEscogida IsNot Nothing AndAlso ListBox1.Items.Contains(FechaEscogida) Then
+                ListBox1.SelectedItem = FechaEscogida
+                mbFecha.Text = FechaTexto
+                valor8 = FechaInvertE(FechaEscogida)
+            End If
         End If
         ' rb5 and rb6 need the join with Empleados for their EmpSort and code orders; every other
         ' choice goes through CreateSQL.
         If rb5.Checked = True Then CreateSQLSegunArchivo() Else If rb6.Checked = True Then CreateSQLSegunCodigo() Else Call CreateSQL()
         Call GetEmpleados()
+        ' The range picked before is chosen again when the same employees are listed in the same
+        ' order.
+        If Desde >= 0 AndAlso Hasta >= 0 AndAlso CkCompTrans.SequenceEqual(PIDsAntes) Then
+            ListBox2.SelectedIndex = Desde
+            ListBox3.SelectedIndex = Hasta
+            Call setCkCompList()
+        End If
         FlagStart = False
         Me.Cursor = Cursors.Default
         Me.Text = SysDatos.sNombrePat

@@ -110,4 +110,53 @@ Public Class ChequeTests
         Assert.Equal(1, Lines.Count(Function(L) L = "CALLE SOL 10"))
     End Sub
 
+    ' An older run picked (its date and its second employee) stays picked when the screen is activated
+    ' again, as when a message or the PDF viewer closes: the date did go back to the newest run and the
+    ' range was emptied. So does a department picked as the filter (it went back to the first one).
+    <Fact>
+    Public Sub PickedDateAndRangeStayWhenTheScreenIsActivatedAgain()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("UPDATE `" & PayDb & "`.Empleados SET Departamento=IF(Codigo='A1', 'TALLER', 'VENTAS')")
+        For Each D As String In {"20260102", "20260109"}
+            Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, Nombre, ApellidoPat, DepartamentoNM, TotalPagos) SELECT Codigo, @f, Nombre, ApellidoPat, Departamento, 500 FROM `" & PayDb & "`.Empleados", "@f", D)
+        Next
+        Dim Older As Integer = CInt(Scalar("SELECT pID FROM `" & PayDb & "`.Nominas WHERE CodigoNM='A2' AND FechaNM='20260102'"))
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Compdata.ImpCkOComp = False
+                Dim P As ImprimirCkComp = PayRibbon(Of ImprimirCkComp)("toolImprimirChequeNomina")
+                Raise(P, GetType(Form), "OnActivated")
+                Assert.Equal("01/09/2026", CStr(P.ListBox1.SelectedItem))
+                P.ListBox1.SelectedIndex = 1
+                RaiseClick(P.ListBox1)
+                P.ListBox2.SelectedIndex = 1
+                P.ListBox3.SelectedIndex = 1
+                RaiseClick(P.ListBox3)
+                Raise(P, GetType(Form), "OnActivated")
+                Assert.Equal("01/02/2026", CStr(P.ListBox1.SelectedItem))
+                Assert.Equal("01022026", P.mbFecha.Text)
+                Assert.Equal("20260102", Variables.valor8)
+                Assert.Equal(1, P.ListBox2.SelectedIndex)
+                Assert.Equal(1, P.ListBox3.SelectedIndex)
+                Assert.Equal({Older}, Variables.CkCompTPrn.ToArray())
+                P.rbd2.Checked = True
+                RaiseClick(P.rbd2)
+                P.ListBox4.SelectedItem = "VENTAS"
+                RaiseClick(P.ListBox4)
+                P.ListBox2.SelectedIndex = 0
+                P.ListBox3.SelectedIndex = 0
+                RaiseClick(P.ListBox3)
+                Raise(P, GetType(Form), "OnActivated")
+                Assert.Equal("VENTAS", CStr(P.ListBox4.SelectedItem))
+                Assert.Equal("01/02/2026", CStr(P.ListBox1.SelectedItem))
+                Assert.Equal({Older}, Variables.CkCompTPrn.ToArray())
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
 End Class
