@@ -933,11 +933,10 @@ Partial Public Class ConfigCkComp
 
             MsgId = "SalvarChequeSiNo"
             ErrMsgDialog.ShowDialog()
-            ' An answer of 1 aborts the switch and clears flagas, so pressing again switches
-            ' without asking.
+            ' An answer of 1 aborts the switch and keeps flagas, so the changes are still unsaved
+            ' and pressing again asks again.
             If answer = 1 Then
                 FlagStart = False
-                flagas = False
                 Exit Sub
             End If
 

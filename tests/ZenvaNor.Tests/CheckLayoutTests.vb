@@ -66,6 +66,31 @@ Public Class CheckLayoutTests
         Assert.Contains("Nombre Empleado", PdfText(Pdf))
     End Sub
 
+    ' Unsaved changes (ub9, shown with the second stub, copies the first stub onto it) and the switch to the
+    ' other layout (ub8) answered "No" at the prompt: the screen stays, and the next switch asks again.
+    <Fact>
+    Public Sub CancelledSwitchStillAsksAboutTheUnsavedChanges()
+        NewPayrollCompany()
+        Dim Seen As New List(Of String)
+        Try
+            Using PayMessages(Seen, "SecondButton")
+                Dim F As ConfigCkComp = PayRibbon(Of ConfigCkComp)("toolConfigurarCheques")
+                Dim Caption As String = F.ub8.Text
+                F.rb3.Checked = True
+                RaiseClick(F.rb3)
+                F.ub9.PerformClick()
+                F.ub8.PerformClick()
+                Application.DoEvents()
+                F.ub8.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(Caption, F.ub8.Text)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Equal({"SalvarChequeSiNo", "SalvarChequeSiNo"}, Seen.ToArray())
+    End Sub
+
     ''' <summary>The visible label of the cheque template that shows the field.</summary>
     Private Shared Function Field_(F As ConfigCkComp, name As String) As Label
         Return F.PanelCk.Controls.OfType(Of Label)().Single(Function(L) L.Visible AndAlso L.Text = name)
