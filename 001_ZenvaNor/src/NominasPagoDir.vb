@@ -787,11 +787,12 @@ NoahC:
             rd.Dispose()
             Conn.Close()
             ' A listed employee stops the run: Fi is closed, leaving PreNotes.nmi empty, and
-            ' Panel5 shows who needs data.
+            ' Panel5 shows who needs data, without the Continuar a batch run may have left shown.
             If ListBox2.Items.Count > 0 Then
                 Label25.Text = "Los empleados mostrados no tienen información para Pago Directo" & vbCr & _
                                 "Debe entrar esos datos en el récord del Empleado"
                 FileClose(Fi)
+                ub10.Visible = False
                 Panel5.Visible = True
                 Panel5.BringToFront()
                 Exit Sub

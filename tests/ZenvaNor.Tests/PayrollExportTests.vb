@@ -82,6 +82,41 @@ Public Class PayrollExportTests
         Assert.StartsWith("9000001000001000000122658000000", Lines(15))
     End Sub
 
+    ' A batch run that waited on employees without pre-notes (Continuar shown) is left with Salir; the
+    ' pre-note run then lists A2, who has no direct-deposit data. That list offers no Continuar: the
+    ' pre-note file is already closed and there is no batch to go on with.
+    <Fact>
+    Public Sub PreNoteListAfterABatchWaitOffersNoContinue()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "PDCkOAhorro", "1", "PDRutaCuentaE", "021000021", "PDNumCuentaE", "111222333", "PDOKPreNote", "1")
+        AddPayEmployee("A2", "2", "PDOKPreNote", "0")
+        Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES ('A1', '20260109', 100), ('A2', '20260109', 200)")
+        Exec("UPDATE `" & PayDb & "`.SysData SET BcoNombre1='BANCO UNO', NumRuta1='21500000', IDCliente='9988'")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Raise(P, GetType(Form), "OnActivated")
+                Dim Folder As String = (Variables.Udir & "\PagoDirecto\" & SysDatos.sNombrePat & "\2026\").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                For Each Name In {"TraPagD.nmi", "PreNotes.nmi"}
+                    If IO.File.Exists(Folder & Name) Then IO.File.Delete(Folder & Name)
+                Next
+                P.ub1.PerformClick()
+                Assert.True(P.Panel5.Visible)
+                Assert.True(P.ub10.Visible)
+                P.ub13.PerformClick()
+                P.ub6.PerformClick()
+                P.ub9.PerformClick()
+                Assert.True(P.Panel5.Visible)
+                Assert.Equal({"A2"}, P.ListBox2.Items.Cast(Of String)().ToArray())
+                Assert.False(P.ub10.Visible)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
     ''' <summary>
     ''' The Pago Directo screen opened on the company's payrolls with bank BANCO UNO of the given route,
     ''' act run on it, and the lines of the TraPagD.nmi it wrote; every message shown is noted in seen.
