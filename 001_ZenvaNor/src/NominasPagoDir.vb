@@ -358,19 +358,18 @@ Public Class NominasPagoDir
                 x = x + 1
                 Continue While
             End If
-            ' On a disallowed character the last character is cut, since that is where a newly
-            ' typed one lands. Setting Text raises TextChanged again, so the shortened text is
-            ' checked once more.
+            ' A disallowed character is cut where it stands. Setting Text raises TextChanged
+            ' again, so the shortened text is checked once more there and this pass ends.
             b = sender.text
-            sender.text = b.Substring(0, LLen - 1)
+            sender.text = b.Remove(x - 1, 1)
             sender.SelectionStart = sender.MaxLength
-            x = x + 1
+            Exit Sub
         End While
         FChange2 = True
     End Sub
     Private Sub SetNumber(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbID.TextChanged, tbRuta.TextChanged
-        ' Digits only for tbRuta and tbID. It uses the same cut-the-last-character rule but stops
-        ' at the first bad character.
+        ' Digits only for tbRuta and tbID. The first bad character is cut the same way as in
+        ' SetChar.
         If FlagStart = True Then Exit Sub
         Dim LLen As Integer = Len(sender.Text)
         If sender.text = "" Then Exit Sub
@@ -381,7 +380,7 @@ Public Class NominasPagoDir
             bba = Asc(c)
             If bba < 48 Or bba > 57 Then
                 b = sender.text
-                sender.text = b.Substring(0, LLen - 1)
+                sender.text = b.Remove(x - 1, 1)
                 sender.SelectionStart = sender.MaxLength
                 Exit Sub
             End If

@@ -117,6 +117,30 @@ Public Class PayrollExportTests
         Assert.Empty(Seen)
     End Sub
 
+    ' A bank name or route typed or pasted with a disallowed character amid it loses just that character,
+    ' not the valid ones after it.
+    <Fact>
+    Public Sub BankDataDropsOnlyTheDisallowedCharacterAmidIt()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES ('A1', '20260109', 100)")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Raise(P, GetType(Form), "OnActivated")
+                P.ub2.PerformClick()
+                P.tbRuta.Text = "2150.0000"
+                Assert.Equal("21500000", P.tbRuta.Text)
+                P.tbNombre.Text = "BANCO & CIA"
+                Assert.Equal("BANCO  CIA", P.tbNombre.Text)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
     ''' <summary>
     ''' The Pago Directo screen opened on the company's payrolls with bank BANCO UNO of the given route,
     ''' act run on it, and the lines of the TraPagD.nmi it wrote; every message shown is noted in seen.
