@@ -20,8 +20,8 @@ Public Class NominasPagoDir
     Dim FChange2 As Boolean
     ''' <summary>
     ''' Bank data read from SysData: vlr(0) is the bank name, vlr(1) the route number with a leading
-    ''' 0 added on read, and vlr(2) the client ID. An empty vlr(0) opens the bank-data panel before
-    ''' any file is made.
+    ''' 0 added on read and on save, and vlr(2) the client ID. An empty vlr(0) opens the bank-data
+    ''' panel before any file is made.
     ''' </summary>
     Dim vlr(3) As String
     Dim FecEfectividad As String
@@ -191,8 +191,9 @@ Public Class NominasPagoDir
         ProcesarBatch()
     End Sub
     Private Sub ub2_Click(sender As Object, e As EventArgs) Handles ub2.Click
+        ' The route is shown as stored, without the leading 0 of vlr(1).
         tbNombre.Text = vlr(0)
-        tbRuta.Text = vlr(1)
+        tbRuta.Text = Mid(vlr(1), 2)
         tbID.Text = vlr(2)
         Panel2.Visible = True
         tbNombre.Focus()
@@ -209,7 +210,7 @@ Public Class NominasPagoDir
             SaveDatos()
             Exit Sub
         End If
-        If vlr(1) <> tbRuta.Text Then
+        If vlr(1) <> "0" & tbRuta.Text Then
             SaveDatos()
             Exit Sub
         End If
@@ -389,10 +390,9 @@ Public Class NominasPagoDir
         FChange2 = True
     End Sub
     Private Sub SaveDatos()
-        ' vlr(1) is kept as typed, without the leading 0 that getBancoInfo adds, until
-        ' getBancoInfo runs on the next activation.
+        ' vlr(1) takes the leading 0 that getBancoInfo adds on read; the route is stored as typed.
         vlr(0) = tbNombre.Text
-        vlr(1) = tbRuta.Text
+        vlr(1) = "0" & tbRuta.Text
         vlr(2) = tbID.Text
         Dim Conn As New MySqlConnector.MySqlConnection(ConnString)
         Dim comm As MySqlCommand = Conn.CreateCommand

@@ -141,6 +141,44 @@ Public Class PayrollExportTests
         Assert.Empty(Seen)
     End Sub
 
+    ' Bank data entered on the screen (the route 21500000, as stored) serves the file made right after it
+    ' with the same ten-character "0" route a reopened screen reads: full 94-character lines. Changing
+    ' only the bank's name later keeps the stored route as it was entered.
+    <Fact>
+    Public Sub BankDataEnteredOnTheScreenGivesFullWidthLines()
+        NewPayrollCompany()
+        AddTwoPayrollEmployees()
+        Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES ('A1', '20260109', 492.54), ('A2', '20260109', 687.33)")
+        Dim Seen As New List(Of String)
+        Dim Lines() As String
+        Try
+            Using Msg = PayMessages(Seen)
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Raise(P, GetType(Form), "OnActivated")
+                Dim Previous As String = (Variables.Udir & "\PagoDirecto\" & SysDatos.sNombrePat & "\2026\TraPagD.nmi").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                If IO.File.Exists(Previous) Then IO.File.Delete(Previous)
+                P.ub1.PerformClick()
+                Assert.True(P.Panel2.Visible)
+                P.tbNombre.Text = "BANCO UNO"
+                P.tbRuta.Text = "21500000"
+                P.tbID.Text = "9988"
+                P.ub3.PerformClick()
+                P.ub1.PerformClick()
+                Lines = IO.File.ReadAllLines(Previous)
+                P.ub2.PerformClick()
+                Assert.Equal("21500000", P.tbRuta.Text)
+                P.tbNombre.Text = "BANCO DOS"
+                P.ub3.PerformClick()
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+        Assert.StartsWith("101 0215000001", Lines(0))
+        Assert.All(Lines, Sub(L) Assert.Equal(94, L.Length))
+        Assert.Equal("21500000", CStr(Scalar("SELECT NumRuta1 FROM `" & PayDb & "`.SysData")))
+    End Sub
+
     ''' <summary>
     ''' The Pago Directo screen opened on the company's payrolls with bank BANCO UNO of the given route,
     ''' act run on it, and the lines of the TraPagD.nmi it wrote; every message shown is noted in seen.
