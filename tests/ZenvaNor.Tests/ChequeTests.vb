@@ -123,6 +123,7 @@ Public Class ChequeTests
         Next
         Dim Older As Integer = CInt(Scalar("SELECT pID FROM `" & PayDb & "`.Nominas WHERE CodigoNM='A2' AND FechaNM='20260102'"))
         Dim Seen As New List(Of String)
+        Dim Saved As SByte = Compdata.ImpDebI
         Try
             Using Msg = PayMessages(Seen)
                 Compdata.ImpCkOComp = False
@@ -154,6 +155,8 @@ Public Class ChequeTests
                 Assert.Equal({Older}, Variables.CkCompTPrn.ToArray())
             End Using
         Finally
+            Compdata.ImpDebI = Saved
+            FilesDef.CompdataXmlSaveNormal()
             ClosePayProgram()
         End Try
         Assert.Empty(Seen)

@@ -156,6 +156,7 @@ Public Class EmployeeReportTests
             AddPayroll(C, "20260109", 600D)
         Next
         Dim Seen As New List(Of String)
+        Dim Saved As Byte = FilesDef.Compdata.MosActInac
         Using NoteMessages(Seen)
             Try
                 Dim F = OpenFromRibbon(Of EmpleadosMostrarHoras)("toolHorasTrabajadas")
@@ -171,6 +172,8 @@ Public Class EmployeeReportTests
                 Assert.Equal("Jose Diaz", CStr(F.UltraGrid1.ActiveRow.Cells("Nombre Empleado").Value))
                 Assert.Empty(Seen)
             Finally
+                FilesDef.Compdata.MosActInac = Saved
+                FilesDef.CompdataXmlSaveNormal()
                 CloseProgram()
             End Try
         End Using
