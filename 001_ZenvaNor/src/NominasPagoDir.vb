@@ -316,9 +316,10 @@ Public Class NominasPagoDir
         Panel5.Visible = False
     End Sub
     Private Sub ub14_Click(sender As Object, e As EventArgs) Handles ub14.Click
-        ' Closes the output file before the print dialog opens; ListBox2 still holds the codes to
-        ' list.
+        ' Closes the output file before the print dialog opens, and with it hides the Continuar a
+        ' batch wait showed; ListBox2 still holds the codes to list.
         FileClose(Fi)
+        ub10.Visible = False
         answer = 0
         FormToPrint = "PrintEmpPreNotes"
         Imprimir.ShowDialog()

@@ -117,6 +117,32 @@ Public Class PayrollExportTests
         Assert.Empty(Seen)
     End Sub
 
+    ' The same batch wait left with Imprimir (ub14), which closes the file and prints the list on the screen:
+    ' Continuar goes too, as nothing is left to go on with.
+    <Fact>
+    Public Sub PrintedBatchWaitListOffersNoContinue()
+        NewPayrollCompany()
+        AddPayEmployee("A1", "1", "PDCkOAhorro", "1", "PDRutaCuentaE", "021000021", "PDNumCuentaE", "111222333", "PDOKPreNote", "1")
+        Exec("INSERT INTO `" & PayDb & "`.Nominas (CodigoNM, FechaNM, TotalNeto) VALUES ('A1', '20260109', 100)")
+        Exec("UPDATE `" & PayDb & "`.SysData SET BcoNombre1='BANCO UNO', NumRuta1='21500000', IDCliente='9988'")
+        Dim Seen As New List(Of String)
+        Try
+            Using Msg = PayMessages(Seen), Print = WhenShown(Of Imprimir)(Sub(I) I.ub1.PerformClick())
+                Dim P As NominasPagoDir = PayRibbon(Of NominasPagoDir)("PagoDirecto")
+                Raise(P, GetType(Form), "OnActivated")
+                Dim Folder As String = (Variables.Udir & "\PagoDirecto\" & SysDatos.sNombrePat & "\2026\").Replace("\"c, IO.Path.DirectorySeparatorChar)
+                If IO.File.Exists(Folder & "TraPagD.nmi") Then IO.File.Delete(Folder & "TraPagD.nmi")
+                P.ub1.PerformClick()
+                Assert.True(P.ub10.Visible)
+                P.ub14.PerformClick()
+                Assert.False(P.ub10.Visible)
+            End Using
+        Finally
+            ClosePayProgram()
+        End Try
+        Assert.Empty(Seen)
+    End Sub
+
     ' A bank name or route typed or pasted with a disallowed character amid it loses just that character,
     ' not the valid ones after it.
     <Fact>
