@@ -566,8 +566,7 @@ sigte:
                                 ElseIf TotBothSsSa + ValCalT1 <= pMaxSSo Then
                                     TDss = ValCalT1
                                 ElseIf TotBothSsSa + ValCalT1 > pMaxSSo Then
-                                    If ClaseEmpleado = 1 Then TDss = pMaxSSo - TotBothSsSa 'Sa = pMaxSSo - (Ss + Sa)
-                                    If ClaseEmpleado = 2 Then TDss = pMaxSSo - TotBothSsSa 'Ss = pMaxSSo - (Ss + Sa)
+                                    TDss = pMaxSSo - TotBothSsSa 'Ss or Sa = pMaxSSo - (Ss + Sa)
                                 End If
 40:
                                 ' Same capping for the TotSujDs base against pMaxDes.
